@@ -6,10 +6,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Its value 160 is also used as a slot number in SetJbk1_1_BW5_Val0_0_0.
     ''' </summary>
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 
     '――――────=≡≡≡ 敵キャラ(Teki1_1)の定義 ≡≡≡=────――――
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
 
     '――――────=≡≡≡ 自機弾(Jbk1_1)の定義 ≡≡≡=────――――

@@ -7,9 +7,7 @@ Imports System.Media
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 
-    Public Const ch_Item1_1_55_MAX As Integer = 359
 
 	''' <summary>
 	''' Draws every active segment of the first beam kind onto CanvasWork. It also draws a spinning

@@ -5,7 +5,6 @@ Partial Public Class Form1
     ''' This is the top of every icon source rectangle. The icon shrink phases write the literal 99
     ''' instead, so all phases agree only while this constant stays 99.
     ''' </summary>
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
     ''' <summary>
     ''' Draws the end text and its background for stage 10 in frames 4051-4500. Each image runs

@@ -1,7 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 
     Public Sub DisplayGameOver1_1(ByVal CanvasWork As Bitmap)
         '●ゲームオーバー看板表示

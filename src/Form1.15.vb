@@ -1,32 +1,9 @@
 Partial Public Class Form1
     Inherits Form
 
-    Public WG1366%, HG768%
-    Public ch_Jbk1_1_Px%, ch_Jbk1_1_Py%
+    Public ch_Jbk1_1_Px%
     Public ch_Jbk1_1_Rt1_2%
-    Public ch_Jbk1_2_Shot1_1_3Wt1_2_Stb%(,)
-    Public ch_Jbk1_2_Stb1_1_Shot1_1_3Wt1_2_Px%(,,)
-    Public ch_Jbk1_2_Stb1_1_Shot1_1_3Wt1_2_Py%(,,)
-    Public ch_Jbk1_2_Stb1_1_Shot1_1_3Wt1_2_Dx%(,,)
-    Public ch_Jbk1_2_Stb1_1_Shot1_1_3Wt1_2_Dy%(,,)
-    Public ch_Jbk1_2_Stb1_1_Shot1_1_3Wt1_2_Active%(,,)
-    Public ch_Jbk1_2_Stb1_1_Shot1_1_3Wt1_2_Sxyct%(,,)
-    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Px%()
-    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Py%()
-    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Dx%()
-    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Dy%()
-    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Drt%()
-    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Dr#()
-    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Szt%()
-    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Sz%()
-    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Active%()
-    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Py_Ft%, ch_Jbk1_3_Shot1_1_3Wt1_1_Py_St%
-    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Acnt%()
-    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Stf%()
-    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Stb%(,)
-    Public ch_Teki1_1_Px%()
-    Public ch_Teki1_1_Py%()
-    Public Const ch_Teki1_1_MAX% = 245
+    Public ch_Jbk1_3_Shot1_1_3Wt1_1_Py_Ft%
     ''' <summary>
     ''' The arrays need at least (245, 79, 3) bounds before this runs. The launch-flag array is not
     ''' reset here.

@@ -6,7 +6,6 @@ Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 
 
-    Public Const ch_Teki1_1_MAX As Int32 = 245
 
 
     ''' <summary>

@@ -8,7 +8,6 @@ Imports System.Drawing.Text
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
     ''' <summary>
     ''' Parks all 108 slots of the left stream off the right edge at B270 + 2550, vertically centred

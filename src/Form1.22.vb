@@ -11,7 +11,6 @@ Partial Public Class Form1
     '敵
     '敵１
 
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
     'スタッフロール
     '1

@@ -279,7 +279,6 @@ Partial Public Class Form1
         If ch_Jiki1_1_BkfCt1_1 >= 20 Then ch_Jiki1_1_BkfCt1_1 = 0
     End Sub
 
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
     Public Sub InitJiki1_1_Bakuhatuen1_1_0()
         Dim i As Integer
         ' Loops to MAX inclusive, so every debris array needs MAX + 1 = 161 elements.

@@ -1,7 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX = 160
 
 #Region "PutTeki1_1_V1_2_Val0_0_0"
     Public Sub PutTeki1_1_V1_2_Val0_0_0(ByVal Kazu0 As Integer, ByVal Kazu1 As Integer)

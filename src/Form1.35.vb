@@ -2,7 +2,6 @@ Partial Public Class Form1
     Inherits Form
 
     '        ミサイルデータ作成 Jiki1_1_ミサイル Val0_0_0
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160 '自機ミサイル数＋１
 
     '        敵デ－タ作成 Teki1_1
 

@@ -12,7 +12,6 @@ Partial Public Class Form1
 
 
     '[OK]●自機1_1
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 
     '[OK]●敵1_1
 

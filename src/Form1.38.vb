@@ -10,7 +10,6 @@ Partial Public Class Form1
     '自機の素材数
     '自機が動いているかの試験
     '爆発演出をするための素材数(カウント数でもある)
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 200 - 40
 
     '敵の数
 
@@ -240,7 +239,6 @@ Partial Public Class Form1
 
     End Sub
 
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
     ''' <summary>
     ''' Parks every V1_10 bullet off the board and clears its state and each enemy's spawn count.

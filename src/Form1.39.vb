@@ -9,7 +9,6 @@ Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 	
 	'Jiki1_1 Start
-	Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX as Integer = 160 '爆発MAX
 	'Jiki1_1 End
 	
 	'Teki1_1 Start
@@ -18,7 +17,6 @@ Partial Public Class Form1
 	''' Inclusive bound, so each enemy has 100 shot slots, 0 to 99, and the firing schedule uses all
 	''' of them.
 	''' </summary>
-	Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX as Integer = 99
 	'Teki1_1_V1_6_Val サークル parts  Start
 
     ''' <summary>

@@ -10,11 +10,9 @@ Partial Public Class Form1
     ''' <summary>
     ''' Its value 160 also serves as a slot bound in the wave grouping of the V1_10 pattern.
     ''' </summary>
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
     '変数定義（キャラクター 敵１）
     '爆発回転数
     '弾発射の向き設定数
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
     '敵10弾x10用
     '敵12弾x20用
     Sub PutTeki1_1_V1_10_Val0_0_0(ByVal Kazu0 As Integer, ByVal Kazu1 As Integer)

@@ -8,7 +8,6 @@ Partial Public Class Form1
     ''' <summary>
     ''' Also the period at which enemies 54 and 55 wrap their V1_12 counter back to 0.
     ''' </summary>
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 
     '-------------------------------------
     '　敵定数および変数

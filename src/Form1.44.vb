@@ -9,7 +9,6 @@ Partial Public Class Form1
 	
 	' 自機１
     '-------
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
     '-------
 	
 	' 敵機１
@@ -19,9 +18,7 @@ Partial Public Class Form1
     '-------
     '-------
     '-------
-    Public Const ch_Teki1_1_V1_20_Val0_0_0_MAX As Integer = 399
 	'-------
-	Public Const ch_Teki1_1_55_Bakuhatuen1_1_1_MAX As Integer = 256
 	
 	' ---------- キャラクター動作定義 ----------
 	

@@ -8,7 +8,6 @@ Partial Public Class Form1
     ''' <summary>
     ''' 160 is also the upper end of the enemy number range 156 to 160 in the firing code.
     ''' </summary>
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 
 #Region "ch_Teki1_1の変数宣言"
 

@@ -3,7 +3,6 @@ Option Explicit On
 Imports System.Math
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
     ''' <summary>
     ''' Places one shot of this pattern. Kazu0 picks the enemy and Kazu1 picks the shot slot. Every
     ''' array must be dimensioned to at least (55, 107), or an out-of-range index throws.

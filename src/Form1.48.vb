@@ -8,7 +8,6 @@ Partial Public Class Form1
     '自機領域
 
     '敵領域
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
     Public Sub SetTeki1_1_V36_3_Val0_0_0(ByVal Kazu0 As Integer)
         ' The counter below advances only while enemy 55 is active and its BonBon is 0. While it

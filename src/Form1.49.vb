@@ -8,7 +8,6 @@ Partial Public Class Form1
 
 #Region " ch_Teki Declare "
 
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
     ''' <summary>
     ''' Slot (Kazu0, Kazu1) is started only when it is idle, so calling this on a live bullet leaves

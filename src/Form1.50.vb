@@ -7,7 +7,6 @@ Partial Public Class Form1
 	'Chara
 	
 	'Max
-	Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 	
 	''' <summary>
 	''' Starts bullet Kazu1 of enemy Kazu0 by setting its position, speed and angle and marking it

@@ -4,12 +4,10 @@ Partial Public Class Form1
     ''' <summary>
     ''' Besides its own use, this 160 closes the enemy range 156..160 in PutTeki1_1_V36_4_Val0_0_1.
     ''' </summary>
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 
     ''' <summary>
     ''' This 99 also closes bullet block 96..99.
     ''' </summary>
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
     ''' <summary>
     ''' Arms bullet Kazu1 of enemy Kazu0. A slot that is already active is left untouched, so a

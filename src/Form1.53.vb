@@ -4,8 +4,6 @@ Partial Public Class Form1
     ''' This value 160 also serves as the bottom of bullet slots 160 to 164 when enemy bullet angles
     ''' are set up.
     ''' </summary>
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
     ''' <summary>
     ''' Sets up bullet slot Kazu1 of enemy Kazu0. Both indexes must be inside the bounds of every
     ''' array used here, or the indexing throws.

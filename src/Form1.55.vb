@@ -2,8 +2,6 @@ Option Strict Off
 Option Explicit On
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
     ''' <summary>
     ''' Places ring bullet Kazu1 next to enemy Kazu0 and sets its start position, speed and angle.
     ''' </summary>

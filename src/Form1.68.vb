@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 #Region "雑魚55.V36_LW3_Val0_0_1 変数宣言 ========================================================================="
 #End Region
 #Region "雑魚55.V36_BW_Val0_0_0 変数宣言 ======================================================================="

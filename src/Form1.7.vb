@@ -362,6 +362,5 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
 End Class

@@ -4,7 +4,6 @@ Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 
 
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
     ''' <summary>
     ''' Fires one three-bullet volley on every second call. Call n fires slots k, k+36 and k+72 with

@@ -13,7 +13,6 @@ Partial Public Class Form1
 	''' <summary>
 	''' SetTeki1_1_55_V36_BW3_Val0_0_1 also uses this as slot 99 at step 56.
 	''' </summary>
-	Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
 	'敵１号32(1.those)：ｃｈ_　Teki1_　1_　55_　V36_　BW3_　Val0_　0_　1_
 

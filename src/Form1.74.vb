@@ -1,7 +1,6 @@
 Partial Public Class Form1
     Inherits Form
 
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
     ''' <summary>
     ''' One full ring takes 72 calls. On each even count 2k the slots k-1, k+35, k+71 and k+107 are

@@ -4,9 +4,7 @@ Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 	
 
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
 
 

@@ -4,9 +4,7 @@ Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 
 
-	Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 
-	Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
 	''' <summary>
 	''' Starts one projectile in slot Kazu1. Slots form five fans of 36: 0-35, 36-71, 72-107,

@@ -7,12 +7,6 @@ Partial Public Class Form1
     ''' This value is also used below as a slot index. It equals (36 * 4) + 16, so the call at cnt =
     ''' 34 hits stream 4, slot 16. Changing it moves that launch.
     ''' </summary>
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
-    Public Const ch_Teki1_1_V1_2_Val0_0_0_MAX As Integer = 20 - 1
-    Public Const ch_Teki1_1_V1_6_cs_Val0_0_0_MAX As Integer = 60 - 1
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 100 - 1
-    Public Const ch_Teki1_1_V1_6_Val0_0_0_MAX As Integer = 120 - 1
-    Public Const ch_Teki1_1_V1_10_Val0_0_0_MAX As Integer = 200 - 1
     ''' <summary>
     ''' Resets all 216 slots (6 streams of 36) to inactive. Every array must already hold at least
     ''' 216 elements, or this loop throws.

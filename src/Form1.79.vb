@@ -8,10 +8,8 @@ Partial Public Class Form1
 
 
 
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 
 
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 
     ''' <summary>
     ''' Called once per step. Every second call releases a ring of six slots spaced 36 indices

@@ -4,7 +4,6 @@ Partial Public Class Form1
 #Region "インスタンス"
 
 #Region "PutTeki24"
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 #End Region
 
 #Region "UpTeki2"
@@ -14,11 +13,6 @@ Partial Public Class Form1
 #Region "キャラクタ変数定義"
 
     'アイテム
-    Public ch_Item1_1_x(,), ch_Item1_1_y(,) _
-        , ch_Item1_1_dx(,), ch_Item1_1_dy(,) _
-        , ch_Item1_1_cnt1_1(,), ch_Item1_1_cn1_1(,) _
-        , ch_Item1_1_dr1_1(,), ch_Item1_1_acnt(,) _
-        , ch_Item1_1_acn(,) As Integer
 
 #End Region
 

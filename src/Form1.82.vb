@@ -6,7 +6,6 @@ Imports System
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 	
-	Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 	
 	Public Sub InitLock_Layer_Ob_V6_Val0_0_0()
 		

@@ -3,7 +3,6 @@ Option Explicit On
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 
     ''' <summary>
     ''' Places this stage set's enemies for the current tick. A call does something only when

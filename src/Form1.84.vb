@@ -268,6 +268,5 @@ Partial Public Class Form1
     ''' <summary>
     ''' This value of 160 is used as the width of both wall strips.
     ''' </summary>
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 
 End Class

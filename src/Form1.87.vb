@@ -2,6 +2,174 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
+    ''' <summary>
+    ''' The enemy layer: draws the regular enemies (slots 0 to 125) and the boss (slot 55) in
+    ''' stages 1 to 10, runs their destroyed countdown, and draws the enemy explosion debris.
+    ''' </summary>
+    Public Sub DisplayTeki1_1(ByVal CanvasWork As Bitmap)
+        If m_Back_No >= 1 And m_Back_No <= 10 Then
+            ' Zak N is the enemy of stage N; stages 1 and 10 use Zak 1. Bf N is the boss of stage N.
+            Dim Zak As PictureBox = Me.PicTeki1_0_1
+            Dim Bf As PictureBox = Me.PicBf1_0_1_Ptn0_0_1
+            Dim Bkf As PictureBox = Me.PicBf1_0_1_Ptn0_0_1_Bkf0_0_1
+            Dim Tj As PictureBox = Nothing
+            If m_Back_No = 2 Then
+                Zak = Me.PicTeki1_0_2
+                Bf = Me.PicBf2_0_1_Ptn0_0_1
+                Bkf = Me.PicBf2_0_1_Ptn0_0_1_Bkf0_0_1
+                Tj = Me.PicBf2_0_1_Ptn0_0_1_tj
+            End If
+            If m_Back_No = 3 Then
+                Zak = Me.PicTeki1_0_3
+                Bf = Me.PicBf3_0_1_Ptn0_0_1
+                Bkf = Me.PicBf3_0_1_Ptn0_0_1_Bkf0_0_1
+                Tj = Me.PicBf3_0_1_Ptn0_0_1_tj
+            End If
+            If m_Back_No = 4 Then
+                Zak = Me.PicTeki1_0_4
+                Bf = Me.PicBf4_0_1_Ptn0_0_1
+                Bkf = Me.PicBf4_0_1_Ptn0_0_1_Bkf0_0_1
+                Tj = Me.PicBf4_0_1_Ptn0_0_1_tj
+            End If
+            If m_Back_No = 5 Then
+                Zak = Me.PicTeki1_0_5
+                Bf = Me.PicBf5_0_1_Ptn0_0_1
+                Bkf = Me.PicBf5_0_1_Ptn0_0_1_Bkf0_0_1
+                Tj = Me.PicBf5_0_1_Ptn0_0_1_tj
+            End If
+            If m_Back_No = 6 Then
+                Zak = Me.PicTeki1_0_6
+                Bf = Me.PicBf6_0_1_Ptn0_0_1
+                Bkf = Me.PicBf6_0_1_Ptn0_0_1_Bkf0_0_1
+                Tj = Me.PicBf6_0_1_Ptn0_0_1_tj
+            End If
+            If m_Back_No = 7 Then
+                Zak = Me.PicTeki1_0_7
+                Bf = Me.PicBf7_0_1_Ptn0_0_1
+                Bkf = Me.PicBf7_0_1_Ptn0_0_1_Bkf0_0_1
+                Tj = Me.PicBf7_0_1_Ptn0_0_1_tj
+            End If
+            If m_Back_No = 8 Then
+                Zak = Me.PicTeki1_0_8
+                Bf = Me.PicBf8_0_1_Ptn0_0_1
+                Bkf = Me.PicBf8_0_1_Ptn0_0_1_Bkf0_0_1
+                Tj = Me.PicBf8_0_1_Ptn0_0_1_tj
+            End If
+            If m_Back_No = 9 Then
+                Zak = Me.PicTeki1_0_9
+                Bf = Me.PicBf9_0_1_Ptn0_0_1
+                Bkf = Me.PicBf9_0_1_Ptn0_0_1_Bkf0_0_1
+                Tj = Me.PicBf9_0_1_Ptn0_0_1_tj
+            End If
+            If m_Back_No = 10 Then
+                Bf = Me.PicBf10_0_1_Ptn0_0_1
+                Bkf = Me.PicBf10_0_1_Ptn0_0_1_Bkf0_0_1
+            End If
+
+            Dim T As Integer
+            For T = 0 To 125
+                If ch_Teki1_1_Active(T) = 1 Then
+                    If ch_Teki1_1_BonBon(T) = 0 Then
+                        If T = 55 Then
+                            ' The boss bullet emitters are placed from Rt1_2 and Rt1_3: a
+                            ' 91-frame cycle moves each 20 out and back, as in
+                            ' DisplayTeki1_1_Hou1_1.
+                            ch_Teki1_1_Rt1_1(T) += 1
+                            If ch_Teki1_1_Rt1_1(T) >= 1 And ch_Teki1_1_Rt1_1(T) <= 10 Then
+                                ch_Teki1_1_Rt1_2(T) += 2
+                            End If
+                            If ch_Teki1_1_Rt1_1(T) >= 21 And ch_Teki1_1_Rt1_1(T) <= 30 Then
+                                ch_Teki1_1_Rt1_3(T) += 2
+                            End If
+                            If ch_Teki1_1_Rt1_1(T) >= 41 And ch_Teki1_1_Rt1_1(T) <= 50 Then
+                                ch_Teki1_1_Rt1_3(T) -= 2
+                            End If
+                            If ch_Teki1_1_Rt1_1(T) >= 61 And ch_Teki1_1_Rt1_1(T) <= 70 Then
+                                ch_Teki1_1_Rt1_2(T) -= 2
+                            End If
+                            If Not (ch_Teki1_1_Rt1_1(T) < 91) Then
+                                ch_Teki1_1_Rt1_1(T) = 0
+                            End If
+                            ' The 300x300 body is centred on Px + 15 and ends at the bottom of
+                            ' the hit box, Py + 60. The flame behind it grows with BkfCnt1_1.
+                            Graphics.FromImage(CanvasWork).DrawImage(Bkf.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 15, ch_Teki1_1_Py(T) - 240 - 16 * ch_Teki1_1_BkfCnt1_1(T)), New Size(60, 16 + 16 * ch_Teki1_1_BkfCnt1_1(T))), New Rectangle(New Point(0, 0), New Size(60, 16 + 16 * 10)), GraphicsUnit.Pixel)
+                            Graphics.FromImage(CanvasWork).DrawImage(Bf.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 135, ch_Teki1_1_Py(T) - 240), New Size(300, 300)), New Rectangle(New Point(0, 0), New Size(300, 300)), GraphicsUnit.Pixel)
+                            If Not Tj Is Nothing Then
+                                Graphics.FromImage(CanvasWork).DrawImage(Tj.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 135, ch_Teki1_1_Py(T) - 240), New Size(300, 300)), New Rectangle(New Point(0, 0), New Size(300, 300)), GraphicsUnit.Pixel)
+                            End If
+                        Else
+                            ' The 40x40 body turns with the heading Mr1_1 about its centre (Px + 15,
+                            ' Py + 15).
+                            Dim mtx As New System.Drawing.Drawing2D.Matrix()
+                            mtx.RotateAt(ch_Teki1_1_Mr1_1(T), New System.Drawing.Point(ch_Teki1_1_Px(T) + 15, ch_Teki1_1_Py(T) + 15))
+                            Dim grp As Graphics
+                            grp = Graphics.FromImage(CanvasWork)
+                            grp.Transform = mtx
+                            If D2_1D = 1 Then
+                                ' Two 20-pixel halves stretched by Sx and Sy, as DisplayJiki1_1 draws
+                                ' the ship.
+                                grp.DrawImage(Zak.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 5 - ch_Teki1_1_Sx1_1(T), ch_Teki1_1_Py(T) - 5 - (ch_Teki1_1_Sy1_1(T) / 2)), New Size(20 + ch_Teki1_1_Sx1_1(T), 40 + ch_Teki1_1_Sy1_1(T))), New Rectangle(New Point(0, 0), New Size(20, 40)), GraphicsUnit.Pixel)
+                                grp.DrawImage(Zak.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 5 + 20, ch_Teki1_1_Py(T) - 5 - (ch_Teki1_1_Sy1_2(T) / 2)), New Size(20 + ch_Teki1_1_Sx1_2(T), 40 + ch_Teki1_1_Sy1_2(T))), New Rectangle(New Point(20, 0), New Size(20, 40)), GraphicsUnit.Pixel)
+                            Else
+                                grp.DrawImage(Zak.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 5, ch_Teki1_1_Py(T) - 5), New Size(40, 40)), New Rectangle(New Point(0, 0), New Size(40, 40)), GraphicsUnit.Pixel)
+                            End If
+                        End If
+                    End If
+                    If ch_Teki1_1_BonBon(T) > 0 Then
+                        ch_Teki1_1_Dx(T) = 0
+                        ch_Teki1_1_Dy(T) = 0
+                        ch_Teki1_1_BonBon_Cnt(T) += 1
+                        If Not (ch_Teki1_1_BonBon_Cnt(T) < 22) Then
+                            ch_Teki1_1_Px(T) = CInt((B270 - 30) / 2)
+                            ch_Teki1_1_Py(T) = -2550
+                            ch_Teki1_1_Mrt1_1(T) = 0
+                            ch_Teki1_1_Mr1_1(T) = 0
+                            ch_Teki1_1_BonBon_Cnt(T) = 23
+                            ch_Teki1_1_BonBon(T) = 0
+                            ch_Teki1_1_Active(T) = 0
+                            m_Score += 32 * (1 + T)
+                            m_Gekituisuu += 1
+                        End If
+                    End If
+                End If
+            Next
+
+            ' Debris of every enemy, and the boss sets (_0 in stages 1 to 3, _1 in 4 to 10).
+            If m_Teki_Bakuen_On = 1 Then
+                Dim GB As Graphics = Graphics.FromImage(CanvasWork)
+                Dim i, j As Integer
+                For i = 0 To ch_Teki1_1_MAX
+                    For j = 0 To ch_Teki1_1_Bakuhatuen1_1_0_MAX
+                        If ch_Teki1_1_Bakuhatuen1_1_0_active(i, j) = 1 Then
+                            DisplayTeki1_1_Bakuhatuen1_1_0(GB, ch_Teki1_1_Bakuhatuen1_1_0_x(i, j), ch_Teki1_1_Bakuhatuen1_1_0_y(i, j), j)
+                        End If
+                    Next
+                Next
+                For j = 0 To 128
+                    If ch_Teki1_1_55_Bakuhatuen1_1_0_active(j) = 1 Then
+                        DisplayTeki1_1_Bakuhatuen1_1_0(GB, ch_Teki1_1_55_Bakuhatuen1_1_0_x(j), ch_Teki1_1_55_Bakuhatuen1_1_0_y(j), j)
+                    End If
+                Next
+                For j = 0 To ch_Teki1_1_55_Bakuhatuen1_1_1_MAX
+                    If ch_Teki1_1_55_Bakuhatuen1_1_1_active(j) = 1 Then
+                        DisplayTeki1_1_Bakuhatuen1_1_0(GB, ch_Teki1_1_55_Bakuhatuen1_1_1_x(j), ch_Teki1_1_55_Bakuhatuen1_1_1_y(j), j)
+                    End If
+                Next
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Draws one explosion particle from PicZbak5b centred on (x, y). As in the player's
+    ''' explosion, the index k picks the size and the 80x80 source cell: 0 to 15 draw 20 pixels,
+    ''' 16 to 31 draw 40, 32 to 47 draw 60 and 48 to 64 draw 80, and the bands repeat every 65.
+    ''' </summary>
+    Sub DisplayTeki1_1_Bakuhatuen1_1_0(ByVal GB As Graphics, ByVal x As Integer, ByVal y As Integer, ByVal k As Integer)
+        Dim b As Integer = (k Mod (ch_Teki1_1_Bakuhatuen1_1_0_MAX + 1)) \ 16
+        If b > 3 Then b = 3
+        GB.DrawImage(Me.PicZbak5b.Image, New Rectangle(New Point(x - 10 * (b + 1), y - 10 * (b + 1)), New Size(20 * (b + 1), 20 * (b + 1))), New Rectangle(New Point(80 * (b + 1 + b \ 3), 0), New Size(80, 80)), GraphicsUnit.Pixel)
+    End Sub
+
     '         0    1   2  3   4    5    6   7   8   9      10   11    12   13   14  15  16  17  18    19   20   21     22   23    24    25    '26T'
 
     Public Sub DisplayTeki1_1_Hou1_1(ByVal CanvasWork As Bitmap)

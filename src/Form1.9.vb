@@ -21,7 +21,6 @@ Partial Public Class Form1
 	'Ä³¸¯ÅÍ ¿¬¼ÓÀ¸·Î ÀÌµ¿ÇÏ´Â ¸ÕÁö ňzá¨ ¼³Á¤
 	
 	'Ä³¸¯ÅÍ Áö±×Àé±×Àº ³»·Á¿À´Â ÆøÅº ňzá¨ ¼³Á¤
-	Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 99
 	
 	'Ä³¸¯ÅÍ À§³«ÇÏ´Â ÆøÅº ňzá¨ ¼³Á¤
 	

@@ -10,7 +10,6 @@ Partial Public Class Form1
     ''' This value serves both as the source x offset into PicS_V_h_0_0_3 and as the top of the last
     ''' index range in the second loop of DisplayTeki1_1_S_V_36_h1_1. Changing it moves both.
     ''' </summary>
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
     ''' <summary>
     ''' Paints the two V_En sets onto CanvasWork and steps their acnt counters. The arrays must be
     ''' allocated with at least 246 by 72 elements before the call, or indexing throws.

@@ -10,44 +10,36 @@ Partial Public Class Form1
     ''' Every draw routine scans enemy numbers 0 to 245 inclusive, so each bullet array needs at
     ''' least 246 entries in its first dimension.
     ''' </summary>
-    Public Const ch_Teki1_1_MAX As Integer = 255 - 10
 
     '時計を表す自由散弾
-    Public Const ch_Teki1_1_V1_2_Val0_0_0_MAX As Integer = 4 + 15
     ''' <summary>
     ''' Highest slot index, 99, giving 100 slots per enemy; the second dimension must reach it.
     ''' </summary>
-    Public Const ch_Teki1_1_V1_10_cs_Val0_0_0_MAX As Integer = 50 * 2 - 1
 
     '自由散弾
     ''' <summary>
     ''' Highest slot index 119, giving 120 slots per enemy.
     ''' </summary>
-    Public Const ch_Teki1_1_V1_6_Val0_0_0_MAX As Integer = 60 * 2 - 1
 
     '自由散弾
     ''' <summary>
     ''' Highest slot index 199, giving 200 slots per enemy.
     ''' </summary>
-    Public Const ch_Teki1_1_V1_10_Val0_0_0_MAX As Integer = 20 * 10 - 1
 
     '自由真っ直ぐ
     ''' <summary>
     ''' Highest slot index 239, giving 240 slots per enemy.
     ''' </summary>
-    Public Const ch_Teki1_1_V1_12_Val0_0_0_MAX As Integer = 15 * 16 - 1
 
     '自由全方位
     ''' <summary>
     ''' Highest slot index 319, giving 320 slots per enemy.
     ''' </summary>
-    Public Const ch_Teki1_1_V1_16_Val0_0_0_MAX As Integer = 20 * 16 - 1
 
     '自由全方位
     ''' <summary>
     ''' Highest slot index 399, giving 400 slots per enemy.
     ''' </summary>
-    Public Const ch_Teki1_1_V1_20_Val0_0_0_MAX As Integer = 20 * 20 - 1
 
     ''' <summary>
     ''' Draws the live bullets of the ch_Teki1_1_V1_10_cs arrays onto CanvasWork, each rotated to

@@ -4,7 +4,6 @@ Partial Public Class Form1
     ''' <summary>
     ''' This value is also used as the source x of the stage 8 sprite cell.
     ''' </summary>
-    Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 
     ''' <summary>
     ''' Draws the two BW5 formations onto CanvasWork, first the _0_0_0 slots and then the _0_0_1

@@ -7,7 +7,6 @@ Partial Public Class Form1
 	''' <summary>
 	''' Also used as the source x column of the stage 9 laser sprites in DisplayTeki1_1Ray0_0.
 	''' </summary>
-	Public Const ch_Jiki1_1_Bakuhatuen1_1_0_MAX As Integer = 160
 	
 	
 	''' <summary>

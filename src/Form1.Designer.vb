@@ -2637,6 +2637,7 @@ Partial Class Form1
         ' 
         ' ScoreToolStripMenuItem
         ' 
+        ScoreToolStripMenuItem.CheckOnClick = True
         ScoreToolStripMenuItem.Name = "ScoreToolStripMenuItem"
         ScoreToolStripMenuItem.Size = New System.Drawing.Size(103, 22)
         ScoreToolStripMenuItem.Text = "Score"

@@ -228,6 +228,7 @@ Partial Class Form1
 
     Public Const ch_Jiki1_1_Stb1_1_RayShot1_1_MAX As Integer = 7
     Public Const ch_Teki1_1_MAX As Integer = 245
+    Public Const ch_Teki1_1_num As Integer = 55
 
     ''' <summary>
     ''' 64 gives 0 To 64, which is 65 positions. It is not of the n − 1 form used by most bounds
@@ -448,6 +449,9 @@ Partial Class Form1
     ''' arrays.
     ''' </summary>
     Public Const ch_Raystar1_1_Bakuhatuen1_1_0_MAX As Integer = 128
+    Public Const PI As Double = Math.PI
+    Public Const PAI As Double = Math.PI
+    Public Const Pi3_2 As Double = 3 * Math.PI / 2
 
     'Required by the Microsoft Windows Form Designer
     Private components As System.ComponentModel.IContainer

@@ -91,8 +91,8 @@ Partial Public Class Form1
                                 ch_Teki1_1_Rt1_1(T) = 0
                             End If
                             ' The 300x300 body is centred on Px + 15 and ends at the bottom of
-                            ' the hit box, Py + 60. The flame behind it grows with BkfCnt1_1.
-                            Graphics.FromImage(CanvasWork).DrawImage(Bkf.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 15, ch_Teki1_1_Py(T) - 240 - 16 * ch_Teki1_1_BkfCnt1_1(T)), New Size(60, 16 + 16 * ch_Teki1_1_BkfCnt1_1(T))), New Rectangle(New Point(0, 0), New Size(60, 16 + 16 * 10)), GraphicsUnit.Pixel)
+                            ' the hit box, Py + 60. The flame under it grows with BkfCnt1_1.
+                            Graphics.FromImage(CanvasWork).DrawImage(Bkf.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 15, ch_Teki1_1_Py(T) + 40), New Size(60, 16 + 16 * ch_Teki1_1_BkfCnt1_1(T))), New Rectangle(New Point(0, 0), New Size(60, 16 + 16 * 10)), GraphicsUnit.Pixel)
                             Graphics.FromImage(CanvasWork).DrawImage(Bf.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 135, ch_Teki1_1_Py(T) - 240), New Size(300, 300)), New Rectangle(New Point(0, 0), New Size(300, 300)), GraphicsUnit.Pixel)
                             If Not Tj Is Nothing Then
                                 Graphics.FromImage(CanvasWork).DrawImage(Tj.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 135, ch_Teki1_1_Py(T) - 240), New Size(300, 300)), New Rectangle(New Point(0, 0), New Size(300, 300)), GraphicsUnit.Pixel)

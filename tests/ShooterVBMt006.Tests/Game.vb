@@ -18,6 +18,23 @@ Public Class Game
         Form.Show()
     End Sub
 
+    ' A game in the given stage, ticked once from clock t - 1, so the tick's moves and the spawn
+    ' table run at clock t.
+    Public Shared Function At(ByVal stage As Integer, ByVal t As Integer) As Game
+        Dim g As New Game()
+        g("m_Back_No") = stage
+        g("m_GameTime") = t - 1
+        g.Tick()
+        Return g
+    End Function
+
+    ' Stage 1 from clock 201, when the ship is placed, to 291, when it is the player's.
+    Public Shared Function Playing() As Game
+        Dim g As Game = At(1, 201)
+        g.Tick(90)
+        Return g
+    End Function
+
     Default Public Property Item(ByVal name As String) As Object
         Get
             ' WithEvents controls are properties; the other members are fields.
@@ -38,6 +55,19 @@ Public Class Game
         For i As Integer = 1 To n
             [Call]("Timer1_Tick", Form, EventArgs.Empty)
         Next
+    End Sub
+
+    Public Function Arr(ByVal name As String) As Array
+        Return CType(Item(name), Array)
+    End Function
+
+    Public Sub Key(ByVal k As Keys, Optional ByVal up As Boolean = False)
+        [Call](If(up, "Form1_KeyUp", "Form1_KeyDown"), Form, New KeyEventArgs(k))
+    End Sub
+
+    ' A menu item as a user picks it: CheckOnClick toggles it, then Click runs the handler.
+    Public Sub Pick(ByVal name As String)
+        CType(Item(name), ToolStripMenuItem).PerformClick()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -53,6 +53,8 @@ Partial Public Class Form1
                                         ' Segments 15 and 16 get no beam sprite here, only a
                                         ' possible flash below.
                                         If j >= 3 And j <= 14 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (j - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                        g2d.Dispose()
+                                        g2d_matrix.Dispose()
                                     End If
                                     If i >= 0 And i <= 3 Then
                                         ' The flash fires once. State 1 draws it and moves the
@@ -72,6 +74,8 @@ Partial Public Class Form1
                                             ' place. Unlike the beam sprite, the flash does not
                                             ' depend on m_Jiki_No.
                                             g2d.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(c, i, j) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(c, i, j) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                            g2d.Dispose()
+                                            g2d_matrix.Dispose()
                                             bl_Teki1_1_Ray0_0_1_ww0_0_1_stf(c, i, j) = 2
                                         End If
                                     End If
@@ -83,6 +87,8 @@ Partial Public Class Form1
                                             Dim g2d As Graphics = Graphics.FromImage(CanvasWork)
                                             g2d.Transform = g2d_matrix
                                             g2d.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(c, i, j) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(c, i, j) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                            g2d.Dispose()
+                                            g2d_matrix.Dispose()
                                             bl_Teki1_1_Ray0_0_1_ww0_0_1_stf(c, i, j) = 2
                                         End If
                                     End If
@@ -124,6 +130,8 @@ Partial Public Class Form1
                                         If j = 1 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 670), New Size(40, 50)), GraphicsUnit.Pixel)
                                         If j = 2 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 610), New Size(40, 50)), GraphicsUnit.Pixel)
                                         If j >= 3 And j <= 14 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 560 - 50 * (j - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                        g2d.Dispose()
+                                        g2d_matrix.Dispose()
                                     End If
                                     ' This beam splits its flashes at ray 5 instead of ray 4: rays
                                     ' 0 to 4 spin one way and rays 5 to 9 the other.
@@ -135,6 +143,8 @@ Partial Public Class Form1
                                             Dim g2d As Graphics = Graphics.FromImage(CanvasWork)
                                             g2d.Transform = g2d_matrix
                                             g2d.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                            g2d.Dispose()
+                                            g2d_matrix.Dispose()
                                             bl_Teki1_1_Ray0_0_2_ww0_0_2_stf(c, i, j) = 2
                                         End If
                                     End If
@@ -146,6 +156,8 @@ Partial Public Class Form1
                                             Dim g2d As Graphics = Graphics.FromImage(CanvasWork)
                                             g2d.Transform = g2d_matrix
                                             g2d.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                            g2d.Dispose()
+                                            g2d_matrix.Dispose()
                                             bl_Teki1_1_Ray0_0_2_ww0_0_2_stf(c, i, j) = 2
                                         End If
                                     End If
@@ -201,6 +213,8 @@ Partial Public Class Form1
                             ' between them.
                             g2d.DrawImage(PicItem1_1.Image, New Rectangle(New Point(ch_Item1_1_x(i, j) - ch_Item1_1_acn(i, j), ch_Item1_1_y(i, j)), New Size(16, 32)), New Rectangle(New Point(0, 0), New Size(16, 32)), GraphicsUnit.Pixel)
                             g2d.DrawImage(PicItem1_1.Image, New Rectangle(New Point(ch_Item1_1_x(i, j) + 16 + ch_Item1_1_acn(i, j), ch_Item1_1_y(i, j)), New Size(16, 32)), New Rectangle(New Point(16, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+                            g2d.Dispose()
+                            g2d_matrix.Dispose()
                         End If
                         If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
                             Dim g2d_matrix As Drawing2D.Matrix
@@ -214,6 +228,8 @@ Partial Public Class Form1
                             g2d.DrawImage(PicItem1_0.Image, New Rectangle(New Point(ch_Item1_1_x(i, j), ch_Item1_1_y(i, j)), New Size(32, 32)), New Rectangle(New Point(0, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                             g2d.DrawImage(PicItem1_1.Image, New Rectangle(New Point(ch_Item1_1_x(i, j) - ch_Item1_1_acn(i, j), ch_Item1_1_y(i, j)), New Size(16, 32)), New Rectangle(New Point(0, 0), New Size(16, 32)), GraphicsUnit.Pixel)
                             g2d.DrawImage(PicItem1_1.Image, New Rectangle(New Point(ch_Item1_1_x(i, j) + 16 + ch_Item1_1_acn(i, j), ch_Item1_1_y(i, j)), New Size(16, 32)), New Rectangle(New Point(16, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+                            g2d.Dispose()
+                            g2d_matrix.Dispose()
                         End If
 
                     End If
@@ -255,6 +271,8 @@ Partial Public Class Form1
                         g2d.DrawImage(PicItem1_0.Image, New Rectangle(New Point(ch_Item1_1_55_x(i), ch_Item1_1_55_y(i)), New Size(32, 32)), New Rectangle(New Point(0, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         g2d.DrawImage(PicItem1_1.Image, New Rectangle(New Point(ch_Item1_1_55_x(i) - ch_Item1_1_55_acn(i), ch_Item1_1_55_y(i)), New Size(16, 32)), New Rectangle(New Point(0, 0), New Size(16, 32)), GraphicsUnit.Pixel)
                         g2d.DrawImage(PicItem1_1.Image, New Rectangle(New Point(ch_Item1_1_55_x(i) + 16 + ch_Item1_1_55_acn(i), ch_Item1_1_55_y(i)), New Size(16, 32)), New Rectangle(New Point(16, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+                        g2d.Dispose()
+                        g2d_matrix.Dispose()
                     End If
                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
                         Dim g2d_matrix As Drawing2D.Matrix
@@ -266,6 +284,8 @@ Partial Public Class Form1
                         g2d.DrawImage(PicItem1_0.Image, New Rectangle(New Point(ch_Item1_1_55_x(i), ch_Item1_1_55_y(i)), New Size(32, 32)), New Rectangle(New Point(0, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         g2d.DrawImage(PicItem1_1.Image, New Rectangle(New Point(ch_Item1_1_55_x(i) - ch_Item1_1_55_acn(i), ch_Item1_1_55_y(i)), New Size(16, 32)), New Rectangle(New Point(0, 0), New Size(16, 32)), GraphicsUnit.Pixel)
                         g2d.DrawImage(PicItem1_1.Image, New Rectangle(New Point(ch_Item1_1_55_x(i) + 16 + ch_Item1_1_55_acn(i), ch_Item1_1_55_y(i)), New Size(16, 32)), New Rectangle(New Point(16, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+                        g2d.Dispose()
+                        g2d_matrix.Dispose()
                     End If
 
                 End If

@@ -151,6 +151,8 @@ Partial Public Class Form1
                                             GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (ww - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                     End If
+                                    GH2.Dispose()
+                                    Mtx2.Dispose()
 
                                     ' The sparkle is drawn after the segment, so it lies on top.
                                     ' In this routine it also needs m_Jiki_No >= 1, unlike
@@ -173,6 +175,8 @@ Partial Public Class Form1
                                         ' half of it. The sparkle stays centred on the pivot (x, y
                                         ' + 46) only while that constant is 64.
                                         GH0.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                        GH0.Dispose()
+                                        Mtx0.Dispose()
                                         ' Setting stf to 2 means each sparkle is drawn in one
                                         ' frame only. It is drawn again only after stf is set back
                                         ' to 1.
@@ -248,6 +252,8 @@ Partial Public Class Form1
                                         ' later segment reads 50 pixels higher.
                                         GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (ww - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
                                     End If
+                                    GH2.Dispose()
+                                    Mtx2.Dispose()
                                 End If
 
                                 ' This check sits outside the m_Jiki_No test, so the sparkle is
@@ -263,6 +269,8 @@ Partial Public Class Form1
 
                                     GH0.Transform = Mtx0
                                     GH0.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(xpL, ww) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(xpL, ww) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                    GH0.Dispose()
+                                    Mtx0.Dispose()
                                     ' Set to 2 so the sparkle is drawn in one frame only, until
                                     ' stf is set back to 1.
                                     bl_Teki1_1_Ray0_1_ww0_0_stf(xpL, ww) = 2
@@ -337,6 +345,8 @@ Partial Public Class Form1
                                         If ww >= 3 And ww <= 14 Then
                                             GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(xpL, yj, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(xpL, yj, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (ww - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
+                                        GH2.Dispose()
+                                        Mtx2.Dispose()
 
 
                                     End If
@@ -353,6 +363,8 @@ Partial Public Class Form1
 
                                             GH0.Transform = Mtx0
                                             GH0.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(xpL, yj, ww) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(xpL, yj, ww) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                            GH0.Dispose()
+                                            Mtx0.Dispose()
                                             ' Set to 2 so this sparkle is drawn in one frame only.
                                             bl_Teki1_1_Ray0_0_0_ww0_0_0_stf(xpL, yj, ww) = 2
                                         End If 'If bl_Teki1_1_Ray0_0_0_ww0_0_0_stf(xpL, yj, ww) = 1 Then
@@ -370,6 +382,8 @@ Partial Public Class Form1
 
                                             GH0.Transform = Mtx0
                                             GH0.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(xpL, yj, ww) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(xpL, yj, ww) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                            GH0.Dispose()
+                                            Mtx0.Dispose()
                                             ' Set to 2 so this sparkle is drawn in one frame only.
                                             bl_Teki1_1_Ray0_0_0_ww0_0_0_stf(xpL, yj, ww) = 2
                                         End If 'If bl_Teki1_1_Ray0_0_0_ww0_0_0_stf(xpL, yj, ww) = 1 Then

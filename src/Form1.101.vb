@@ -37,6 +37,8 @@ Partial Public Class Form1
                         ' The transform must be assigned before DrawImage, or the sprite is drawn
                         ' unrotated.
                         grx.DrawImage(PicJiki1_1_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135, 300, 300)
+                        grx.Dispose()
+                        m1.Dispose()
 
 
                     End If
@@ -52,6 +54,8 @@ Partial Public Class Form1
                         'TransformプロパティでGraphicsオブジェクトに設定する
                         grx.Transform = m1
                         grx.DrawImage(PicJiki1_2_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135, 300, 300)
+                        grx.Dispose()
+                        m1.Dispose()
 
 
                     End If
@@ -67,6 +71,8 @@ Partial Public Class Form1
                         'TransformプロパティでGraphicsオブジェクトに設定する
                         grx.Transform = m1
                         grx.DrawImage(PicJiki1_3_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135, 300, 300)
+                        grx.Dispose()
+                        m1.Dispose()
 
                     End If
 
@@ -92,6 +98,8 @@ Partial Public Class Form1
                         'TransformプロパティでGraphicsオブジェクトに設定する
                         grx.Transform = m1
                         grx.DrawImage(PicJiki1_1_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135, 300, 300)
+                        grx.Dispose()
+                        m1.Dispose()
 
 
                         '回転の中心を設定(発射位置)
@@ -109,6 +117,8 @@ Partial Public Class Form1
                         'TransformプロパティでGraphicsオブジェクトに設定する
                         grx2.Transform = m2
                         grx2.DrawImage(PicJiki1_1_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135, 300, 300)
+                        grx2.Dispose()
+                        m2.Dispose()
 
                     End If
 
@@ -123,6 +133,8 @@ Partial Public Class Form1
                         'TransformプロパティでGraphicsオブジェクトに設定する
                         grx.Transform = m1
                         grx.DrawImage(PicJiki1_2_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135, 300, 300)
+                        grx.Dispose()
+                        m1.Dispose()
 
 
                         '回転の中心を設定(発射位置)
@@ -136,6 +148,8 @@ Partial Public Class Form1
                         'TransformプロパティでGraphicsオブジェクトに設定する
                         grx2.Transform = m2
                         grx2.DrawImage(PicJiki1_2_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135, 300, 300)
+                        grx2.Dispose()
+                        m2.Dispose()
 
                     End If
 
@@ -150,6 +164,8 @@ Partial Public Class Form1
                         'TransformプロパティでGraphicsオブジェクトに設定する
                         grx.Transform = m1
                         grx.DrawImage(PicJiki1_3_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135, 300, 300)
+                        grx.Dispose()
+                        m1.Dispose()
 
 
                         '回転の中心を設定(発射位置)
@@ -163,6 +179,8 @@ Partial Public Class Form1
                         'TransformプロパティでGraphicsオブジェクトに設定する
                         grx2.Transform = m2
                         grx2.DrawImage(PicJiki1_3_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135, 300, 300)
+                        grx2.Dispose()
+                        m2.Dispose()
 
                     End If
 

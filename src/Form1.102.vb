@@ -123,6 +123,8 @@ Partial Public Class Form1
 
                     End If
                 End If
+                If g IsNot Nothing Then g.Dispose()
+                If t IsNot Nothing Then t.Dispose()
             End If
 
             ' Stages 6, 8 and 10 draw a pair about the same pivot, one copy turned -90 and the

@@ -82,6 +82,8 @@ Partial Public Class Form1
                             ch_Jbk1_2_Shot1_1_3Wt1_1_Stf(ch_Cnt) = 2
                         End If
                     End If
+                    gh.Dispose()
+                    ch_Matrix.Dispose()
 
                     'X線弾の描画終了(â END
 
@@ -124,6 +126,8 @@ Partial Public Class Form1
                         End If
                     End If
 
+                    gh.Dispose()
+
                     'X線弾の描画終了(â END
 
                 End If
@@ -159,6 +163,8 @@ Partial Public Class Form1
                             ch_Jbk1_2_Shot1_1_3Wt1_1_Stf(ch_Cnt) = 2
                         End If
                     End If
+
+                    gh.Dispose()
 
                     'X線弾の描画終了(â END
 
@@ -228,6 +234,8 @@ Partial Public Class Form1
                                 End If
                             End If
 
+                            gh.Dispose()
+
                             'X線弾の描画終了(â END
 
                         End If
@@ -263,6 +271,8 @@ Partial Public Class Form1
                                     ch_Jbk1_2_Shot1_1_3Wt1_1_Stf(ch_Cnt) = 2
                                 End If
                             End If
+
+                            gh.Dispose()
 
                             'X線弾の描画終了(â END
 
@@ -300,6 +310,8 @@ Partial Public Class Form1
                                 End If
                             End If
 
+                            gh.Dispose()
+
                             'X線弾の描画終了(â END
 
                         End If
@@ -331,6 +343,7 @@ Partial Public Class Form1
                                 ' index grows the square by 2 per step around the same point:
                                 ' index 0 is 4x4 from Px-2, index 3 is 10x10 from Px-5.
                                 gm22.DrawImage(Me.PicMyshot1ygr_s.Image, ch_Jbk1_2_Stb1_1_Shot1_1_3Wt1_1_Px(ch_Cnt1, ch_Cnt2, ch_Cnt3) - 2 - ch_Cnt3, ch_Jbk1_2_Stb1_1_Shot1_1_3Wt1_1_Py(ch_Cnt1, ch_Cnt2, ch_Cnt3) - 2 - ch_Cnt3, 4 + 2 * ch_Cnt3, 4 + 2 * ch_Cnt3)
+                                gm22.Dispose()
                             End If
                         Next
                     Next
@@ -374,6 +387,8 @@ Partial Public Class Form1
                         End If
                     End If
 
+                    gh.Dispose()
+
                     'X線弾の描画終了(â END
 
                 End If
@@ -406,6 +421,8 @@ Partial Public Class Form1
                             ch_Jbk1_2_Shot1_1_3Wt1_2_Stf(ch_Cnt) = 2
                         End If
                     End If
+
+                    gh.Dispose()
 
                     'X線弾の描画終了(â END
 
@@ -440,6 +457,8 @@ Partial Public Class Form1
                             ch_Jbk1_2_Shot1_1_3Wt1_2_Stf(ch_Cnt) = 2
                         End If
                     End If
+
+                    gh.Dispose()
 
                     'X線弾の描画終了(â END
 

@@ -188,8 +188,8 @@ Partial Public Class Form1
             End If
         End If
 
-        ' Stage 10 also passes the test above, so both blocks run for it in the same frame.
-        If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
+        ' Stage 10 is left out here, since it uses the block above for the whole window.
+        If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Then
 
             If m_GameTime >= 201 And m_GameTime <= 1300 Then
                 '敵弾表示処理

@@ -14,10 +14,10 @@ Partial Public Class Form1
                 DisplayJbk1_2Shot1_2_Ptn1_1(CanvasWork)
             End If
         End If
-        ' Stage 10 is also in the list above, so on that stage both blocks run in the same call
-        ' and each of them draws the shots.
+        ' Stage 10 is left out here, since it uses the pattern method above for the whole
+        ' window.
         If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or _
-        m_Back_No = 8 Or m_Back_No = 10 Then
+        m_Back_No = 8 Then
             ' Up to time 1300 even stages draw like odd stages; from 1301 they switch to the
             ' 64-tall sprite below.
             If m_GameTime >= 201 And m_GameTime <= 1300 Then
@@ -78,6 +78,8 @@ Partial Public Class Form1
                                     ch_Jbk1_2_Shot1_1_3Wt1_2_Stf(i) = 2
                                 End If
                             End If
+                            gt.Dispose()
+                            mtx.Dispose()
                         End If
                     Next i
                 End If
@@ -118,6 +120,8 @@ Partial Public Class Form1
                                     ch_Jbk1_2_Shot1_1_3Wt1_2_Stf(i) = 2
                                 End If
                             End If
+                            gt.Dispose()
+                            mtx.Dispose()
                         End If
                     Next i
                 End If
@@ -154,6 +158,8 @@ Partial Public Class Form1
                                     ch_Jbk1_2_Shot1_1_3Wt1_2_Stf(i) = 2
                                 End If
                             End If
+                            gt.Dispose()
+                            mtx.Dispose()
                         End If
                     Next i
                 End If
@@ -177,6 +183,7 @@ Partial Public Class Form1
                                              ch_Jbk1_2_Stb1_1_Shot1_1_3Wt1_2_Px(i, j, k) - 2 - k, _
                                              ch_Jbk1_2_Stb1_1_Shot1_1_3Wt1_2_Py(i, j, k) - 2 - k, _
                                              4 + 2 * k, 4 + 2 * k)
+                                gt.Dispose()
                             End If
                         Next k
                     Next j
@@ -225,6 +232,8 @@ Partial Public Class Form1
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Stf(i) = 2
                         End If
                     End If
+                    gt.Dispose()
+                    mtx.Dispose()
                 End If
             Next i
         End If
@@ -265,6 +274,8 @@ Partial Public Class Form1
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Stf(i) = 2
                         End If
                     End If
+                    gt.Dispose()
+                    mtx.Dispose()
                 End If
             Next i
         End If
@@ -303,6 +314,8 @@ Partial Public Class Form1
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Stf(i) = 2
                         End If
                     End If
+                    gt.Dispose()
+                    mtx.Dispose()
                 End If
             Next i
         End If
@@ -320,10 +333,10 @@ Partial Public Class Form1
                 DisplayJbk1_3Shot1_1_Ptn1_1(CanvasWork)
             End If
         End If
-        ' On stage 10 the pattern call above runs first and sets every pending flash to 2, so the
-        ' blocks below never draw those flashes a second time.
+        ' Stage 10 is left out here, since it uses the pattern call above for the whole
+        ' window.
         If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or _
-        m_Back_No = 8 Or m_Back_No = 10 Then
+        m_Back_No = 8 Then
             If m_GameTime >= 201 And m_GameTime <= 1300 Then
                 DisplayJbk1_3Shot1_1_Ptn1_1(CanvasWork)
             End If
@@ -360,6 +373,8 @@ Partial Public Class Form1
                                     ch_Jbk1_3_Shot1_1_3Wt1_1_Stf(i) = 2
                                 End If
                             End If
+                            gt.Dispose()
+                            mtx.Dispose()
                         End If
                     Next i
                 End If
@@ -395,6 +410,8 @@ Partial Public Class Form1
                                     ch_Jbk1_3_Shot1_1_3Wt1_1_Stf(i) = 2
                                 End If
                             End If
+                            gt.Dispose()
+                            mtx.Dispose()
                         End If
                     Next i
                 End If
@@ -430,6 +447,8 @@ Partial Public Class Form1
                                     ch_Jbk1_3_Shot1_1_3Wt1_1_Stf(i) = 2
                                 End If
                             End If
+                            gt.Dispose()
+                            mtx.Dispose()
                         End If
                     Next i
                 End If
@@ -448,6 +467,7 @@ Partial Public Class Form1
                                              ch_Jbk1_3_Stb1_1_Shot1_1_3Wt1_1_Px(i, j, k) - 2 - k, _
                                              ch_Jbk1_3_Stb1_1_Shot1_1_3Wt1_1_Py(i, j, k) - 2 - k, _
                                              4 + 2 * k, 4 + 2 * k)
+                                gt.Dispose()
                             End If
                         Next k
                     Next j

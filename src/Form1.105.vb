@@ -105,16 +105,14 @@ Partial Public Class Form1
         Dim i1 As Integer
         Dim i2 As Integer
 
-        ' Back 10 appears in both lists. Between times 201 and 1300 the pattern is drawn twice,
-        ' but only the first pass shows the flash, because it sets Stf to 2. From 1301 to 4000,
-        ' back 10 draws both the normal sprite and the tall one.
+        ' Back 10 is in the first list only, so it uses the pattern for the whole window.
         If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Or m_Back_No = 9 Or m_Back_No = 10 Then
             If m_GameTime >= 201 And m_GameTime <= 4000 Then
                 Call DisplayJbk1_3Shot1_2_Ptn1_1(CanvasWork)
             End If
         End If
         ' Even backs switch at time 1301 from the normal sprite to the taller one.
-        If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
+        If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Then
             If m_GameTime >= 201 And m_GameTime <= 1300 Then
                 Call DisplayJbk1_3Shot1_2_Ptn1_1(CanvasWork)
             End If

@@ -48,6 +48,8 @@ Partial Public Class Form1
                             ch_Jbk1_3_Shot1_1_3Wt1_2_Stf(i) = 2
                         End If
                     End If
+                    gbuf.Dispose()
+                    my_Matrix.Dispose()
                 End If
             Next
         End If
@@ -71,6 +73,8 @@ Partial Public Class Form1
                             ch_Jbk1_3_Shot1_1_3Wt1_2_Stf(i) = 2
                         End If
                     End If
+                    gbuf.Dispose()
+                    my_Matrix.Dispose()
                 End If
             Next
         End If
@@ -90,6 +94,8 @@ Partial Public Class Form1
                             ch_Jbk1_3_Shot1_1_3Wt1_2_Stf(i) = 2
                         End If
                     End If
+                    gbuf.Dispose()
+                    my_Matrix.Dispose()
                 End If
             Next
         End If
@@ -136,6 +142,8 @@ Partial Public Class Form1
                                     ch_Jbk1_3_Shot1_1_3Wt1_2_Stf(i) = 2
                                 End If
                             End If
+                            gbuf.Dispose()
+                            my_Matrix.Dispose()
                         End If
                     Next
                 End If
@@ -158,6 +166,8 @@ Partial Public Class Form1
                                     ch_Jbk1_3_Shot1_1_3Wt1_2_Stf(i) = 2
                                 End If
                             End If
+                            gbuf.Dispose()
+                            my_Matrix.Dispose()
                         End If
                     Next
                 End If
@@ -177,6 +187,8 @@ Partial Public Class Form1
                                     ch_Jbk1_3_Shot1_1_3Wt1_2_Stf(i) = 2
                                 End If
                             End If
+                            gbuf.Dispose()
+                            my_Matrix.Dispose()
                         End If
                     Next
                 End If
@@ -198,6 +210,7 @@ Partial Public Class Form1
                             ' offset keeps each step centred on Px, Py. A fresh Graphics is used
                             ' here with no transform, so bursts are never rotated.
                             gbuf.DrawImage(Me.PicMyshot1ygr_s.Image, ch_Jbk1_3_Stb1_1_Shot1_1_3Wt1_2_Px(i1, i2, i) - 2 - i, ch_Jbk1_3_Stb1_1_Shot1_1_3Wt1_2_Py(i1, i2, i) - 2 - i, 4 + 2 * i, 4 + 2 * i)
+                            gbuf.Dispose()
                         End If
                     Next
                 Next
@@ -231,6 +244,8 @@ Partial Public Class Form1
                             ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(i) = 2
                         End If
                     End If
+                    gbuf.Dispose()
+                    my_Matrix.Dispose()
                 End If
             Next
         End If
@@ -252,6 +267,8 @@ Partial Public Class Form1
                             ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(i) = 2
                         End If
                     End If
+                    gbuf.Dispose()
+                    my_Matrix.Dispose()
                 End If
             Next
         End If
@@ -271,6 +288,8 @@ Partial Public Class Form1
                             ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(i) = 2
                         End If
                     End If
+                    gbuf.Dispose()
+                    my_Matrix.Dispose()
                 End If
             Next
         End If

@@ -57,6 +57,8 @@ Partial Public Class Form1
                                     ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(i) = 2
                                 End If
                             End If
+                            GrDest.Dispose()
+                            matrix.Dispose()
                         End If
                     Next
                 End If
@@ -80,6 +82,8 @@ Partial Public Class Form1
                                     ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(i) = 2
                                 End If
                             End If
+                            GrDest.Dispose()
+                            matrix.Dispose()
                         End If
                     Next
                 End If
@@ -99,6 +103,8 @@ Partial Public Class Form1
                                     ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(i) = 2
                                 End If
                             End If
+                            GrDest.Dispose()
+                            matrix.Dispose()
                         End If
                     Next
                 End If
@@ -126,6 +132,7 @@ Partial Public Class Form1
                                 ' 2 + i, so all four rings share the centre (Px, Py). For example,
                                 ' i = 0 gives 4 x 4 at Px - 2, and i = 3 gives 10 x 10 at Px - 5.
                                 GrDest.DrawImage(PicMyshot1ygr_s.Image, ch_Jiki1_1_Stb1_1_Shot1_1_3Wt1_1_Px(iii, ii, i) - 2 - i, ch_Jiki1_1_Stb1_1_Shot1_1_3Wt1_1_Py(iii, ii, i) - 2 - i, 4 + (2 * i), 4 + (2 * i))
+                                GrDest.Dispose()
                             End If
                         Next i
                     Next ii
@@ -177,6 +184,8 @@ Partial Public Class Form1
                                     GrDest.DrawImage(PicMyshot1ygmb.Image, CInt(sp_bl_1y_Ray2_ww1_x(i, ii) - 12), CInt(sp_bl_1y_Ray2_ww1_y(i, ii) - 25 + 40 - 12), 24, 32)
                                     bl_Ray2_ww1_stf(i, ii) = 2
                                 End If
+                                GrDest.Dispose()
+                                matrix.Dispose()
                             End If
                             If m_Jiki_No = 2 Then
                                 Dim matrix As New System.Drawing.Drawing2D.Matrix
@@ -196,6 +205,8 @@ Partial Public Class Form1
                                     GrDest.DrawImage(PicMyshot1yg.Image, CInt(sp_bl_1y_Ray2_ww1_x(i, ii) - 12), CInt(sp_bl_1y_Ray2_ww1_y(i, ii) - 25 + 40 - 12), 24, 32)
                                     bl_Ray2_ww1_stf(i, ii) = 2
                                 End If
+                                GrDest.Dispose()
+                                matrix.Dispose()
                             End If
                             If m_Jiki_No = 3 Then
                                 Dim matrix As New System.Drawing.Drawing2D.Matrix
@@ -215,6 +226,8 @@ Partial Public Class Form1
                                     GrDest.DrawImage(PicMyshot1ygy.Image, CInt(sp_bl_1y_Ray2_ww1_x(i, ii) - 12), CInt(sp_bl_1y_Ray2_ww1_y(i, ii) - 25 + 40 - 12), 24, 32)
                                     bl_Ray2_ww1_stf(i, ii) = 2
                                 End If
+                                GrDest.Dispose()
+                                matrix.Dispose()
                             End If
                         End If
                     End If
@@ -234,14 +247,17 @@ Partial Public Class Form1
                                     ' Spark i is a square of side 2i centred on (Px, Py). i = 0
                                     ' has zero size, and i = 7 gives 14 x 14.
                                     GrDest.DrawImage(PicMyshot1ygb.Image, ch_Jiki1_1_Stb1_1_RayShot1_1_Px(iii, ii, i) - i, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(iii, ii, i) - i, (2 * i), 2 * i)
+                                    GrDest.Dispose()
                                 End If
                                 If m_Jiki_No = 2 Then
                                     GrDest = Graphics.FromImage(CanvasWork)
                                     GrDest.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Stb1_1_RayShot1_1_Px(iii, ii, i) - i, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(iii, ii, i) - i, (2 * i), 2 * i)
+                                    GrDest.Dispose()
                                 End If
                                 If m_Jiki_No = 3 Then
                                     GrDest = Graphics.FromImage(CanvasWork)
                                     GrDest.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Stb1_1_RayShot1_1_Px(iii, ii, i) - i, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(iii, ii, i) - i, (2 * i), 2 * i)
+                                    GrDest.Dispose()
                                 End If
                             End If
                         End If
@@ -276,11 +292,14 @@ Partial Public Class Form1
                                     GrDest = Graphics.FromImage(CanvasWork)
                                     GrDest.Transform = matrix
                                     GrDest.DrawImage(PicLockMk1_1.Image, CInt(ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + (2 * ch_Teki1_1_BonBon_Cnt(i))), CInt(ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + (2 * ch_Teki1_1_BonBon_Cnt(i))), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
+                                    GrDest.Dispose()
+                                    matrix.Dispose()
                                 Else
                                     ' Even stages, and any m_Back_No outside 1, 3, 5, 7 and 9,
                                     ' draw the mark without rotation.
                                     Dim GrDest As Graphics = Graphics.FromImage(CanvasWork)
                                     GrDest.DrawImage(PicLockMk1_1.Image, CInt(ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + (2 * ch_Teki1_1_BonBon_Cnt(i))), CInt(ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + (2 * ch_Teki1_1_BonBon_Cnt(i))), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
+                                    GrDest.Dispose()
                                 End If
                             End If
                             If m_Jiki_No = 2 Then
@@ -291,9 +310,12 @@ Partial Public Class Form1
                                     GrDest = Graphics.FromImage(CanvasWork)
                                     GrDest.Transform = matrix
                                     GrDest.DrawImage(PicLockMk1_2.Image, CInt(ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + (2 * ch_Teki1_1_BonBon_Cnt(i))), CInt(ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + (2 * ch_Teki1_1_BonBon_Cnt(i))), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
+                                    GrDest.Dispose()
+                                    matrix.Dispose()
                                 Else
                                     Dim GrDest As Graphics = Graphics.FromImage(CanvasWork)
                                     GrDest.DrawImage(PicLockMk1_2.Image, CInt(ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + (2 * ch_Teki1_1_BonBon_Cnt(i))), CInt(ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + (2 * ch_Teki1_1_BonBon_Cnt(i))), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
+                                    GrDest.Dispose()
                                 End If
                             End If
                             If m_Jiki_No = 3 Then
@@ -304,9 +326,12 @@ Partial Public Class Form1
                                     GrDest = Graphics.FromImage(CanvasWork)
                                     GrDest.Transform = matrix
                                     GrDest.DrawImage(PicLockMk1_3.Image, CInt(ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + (2 * ch_Teki1_1_BonBon_Cnt(i))), CInt(ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + (2 * ch_Teki1_1_BonBon_Cnt(i))), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
+                                    GrDest.Dispose()
+                                    matrix.Dispose()
                                 Else
                                     Dim GrDest As Graphics = Graphics.FromImage(CanvasWork)
                                     GrDest.DrawImage(PicLockMk1_3.Image, CInt(ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + (2 * ch_Teki1_1_BonBon_Cnt(i))), CInt(ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + (2 * ch_Teki1_1_BonBon_Cnt(i))), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
+                                    GrDest.Dispose()
                                 End If
                             End If
                         End If

@@ -25,7 +25,9 @@ Partial Public Class Form1
                     ' This overload scales the whole image into the square, while every later
                     ' phase cuts the image into four 80 by 80 quadrants. The grow-in and the
                     ' quadrants only line up when the image is 160 by 160 pixels.
-                    Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, PointWork.X, PointWork.Y, SizeWork.Width, SizeWork.Height)
+                    Dim PanelGr As Graphics = Graphics.FromImage(CanvasWork)
+                    PanelGr.DrawImage(PicLockPn1_1.Image, PointWork.X, PointWork.Y, SizeWork.Width, SizeWork.Height)
+                    PanelGr.Dispose()
                 End If
                 ' Normal play: the square is split into four corner pieces that move apart and
                 ' back together, driven by s = ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St. Only values from 0
@@ -46,7 +48,7 @@ Partial Public Class Form1
                         ' top-left, (80,0) top-right, (0,80) bottom-left and (80,80) bottom-right.
                         ' They need the image to be at least 160 by 160 pixels.
                         Dim SrcRectangleWork As New Rectangle(New Point(0, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
 
                         ' The right pieces start one quadrant, 80 pixels, to the right of the left
                         ' pieces and move the opposite way.
@@ -54,7 +56,7 @@ Partial Public Class Form1
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
 
                         ' The bottom pieces start 80 pixels below the top pieces and move down
                         ' only 1 pixel per step.
@@ -62,13 +64,13 @@ Partial Public Class Form1
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(0, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0), ch_Jiki1_1_Py - 280 + 80 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
                     End If
                     ' Closing half, s from 17 to 32. This runs the opening in reverse, starting
                     ' one step inward of where s = 16 left the pieces: 75 and 60 pixels out
@@ -81,13 +83,13 @@ Partial Public Class Form1
                         Dim SizeWork As New Size(80, 80)
                         Dim RectangleWork As New Rectangle(PointWork, SizeWork)
                         Dim SrcRectangleWork As New Rectangle(New Point(0, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 75 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), ch_Jiki1_1_Py - 280 - 60 + 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
 
                         ' The bottom pair starts 15 pixels below closed and rises 1 pixel per
                         ' step. This reverses the 1-pixel-per-step descent of the opening half and
@@ -96,13 +98,13 @@ Partial Public Class Form1
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(0, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 75 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), ch_Jiki1_1_Py - 280 + 80 + 15 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
                     End If
                 End If
                 ' Shrink-away phase, with k = m_GameTime - 3901 running from 0 to 79. Each piece
@@ -123,25 +125,25 @@ Partial Public Class Form1
                         ' The source stays the full 80 by 80 quadrant, so the piece is scaled down
                         ' rather than cropped.
                         Dim SrcRectangleWork As New Rectangle(New Point(0, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 - 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901))
                         SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 80 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901))
                         SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(0, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 80 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901))
                         SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
                     End If
                     If (m_GameTime >= 3901) And (m_GameTime <= 3980) Then '拡散時
                         ' Uses the same closing-half positions as normal play, shifted and shrunk
@@ -151,25 +153,25 @@ Partial Public Class Form1
                             Dim SizeWork As New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                             Dim RectangleWork As New Rectangle(PointWork, SizeWork)
                             Dim SrcRectangleWork As New Rectangle(New Point(0, 0), New Size(80, 80))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
 
                             PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 75 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 - 60 + 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901))
                             SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                             RectangleWork = New Rectangle(PointWork, SizeWork)
                             SrcRectangleWork = New Rectangle(New Point(80, 0), New Size(80, 80))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
 
                             PointWork = New Point(ch_Jiki1_1_Px - 55 - 75 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 80 + 15 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901))
                             SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                             RectangleWork = New Rectangle(PointWork, SizeWork)
                             SrcRectangleWork = New Rectangle(New Point(0, 80), New Size(80, 80))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
 
                             PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 75 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 80 + 15 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901))
                             SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                             RectangleWork = New Rectangle(PointWork, SizeWork)
                             SrcRectangleWork = New Rectangle(New Point(80, 80), New Size(80, 80))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicLockPn1_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, PicLockPn1_1.Image, RectangleWork, SrcRectangleWork)
                         End If
                     End If
                 End If
@@ -180,7 +182,9 @@ Partial Public Class Form1
                 If (m_GameTime >= 321) And (m_GameTime <= 400) Then 'ゲーム開始時
                     Dim PointWork As New Point(ch_Jiki1_1_Px - 55 + 80 - (m_GameTime - 321), ch_Jiki1_1_Py - 280 + 80 - (m_GameTime - 321))
                     Dim SizeWork As New Size(2 * (m_GameTime - 321), 2 * (m_GameTime - 321))
-                    Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, PointWork.X, PointWork.Y, SizeWork.Width, SizeWork.Height)
+                    Dim PanelGr As Graphics = Graphics.FromImage(CanvasWork)
+                    PanelGr.DrawImage(PicLockPn2_1.Image, PointWork.X, PointWork.Y, SizeWork.Width, SizeWork.Height)
+                    PanelGr.Dispose()
                 End If
                 ' Same open and close cycle as ship 1, drawn from PicLockPn2_1.
                 If (m_GameTime >= 401) And (m_GameTime <= 3900) Then '通常時
@@ -189,50 +193,50 @@ Partial Public Class Form1
                         Dim SizeWork As New Size(80, 80)
                         Dim RectangleWork As New Rectangle(PointWork, SizeWork)
                         Dim SrcRectangleWork As New Rectangle(New Point(0, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0), ch_Jiki1_1_Py - 280 - 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0), ch_Jiki1_1_Py - 280 + 80 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(0, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0), ch_Jiki1_1_Py - 280 + 80 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
                     End If
                     If (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 17) And (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 32) Then
                         Dim PointWork As New Point(ch_Jiki1_1_Px - 55 - 75 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), ch_Jiki1_1_Py - 280 - 60 + 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17))
                         Dim SizeWork As New Size(80, 80)
                         Dim RectangleWork As New Rectangle(PointWork, SizeWork)
                         Dim SrcRectangleWork As New Rectangle(New Point(0, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 75 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), ch_Jiki1_1_Py - 280 - 60 + 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 - 75 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), ch_Jiki1_1_Py - 280 + 80 + 15 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(0, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 75 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), ch_Jiki1_1_Py - 280 + 80 + 15 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
                     End If
                 End If
                 ' Same shrink-away as ship 1, drawn from PicLockPn2_1.
@@ -242,25 +246,25 @@ Partial Public Class Form1
                         Dim SizeWork As New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                         Dim RectangleWork As New Rectangle(PointWork, SizeWork)
                         Dim SrcRectangleWork As New Rectangle(New Point(0, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 - 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901))
                         SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 80 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901))
                         SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(0, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 80 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901))
                         SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
                     End If
                     If (m_GameTime >= 3901) And (m_GameTime <= 3980) Then '拡散時
                         If (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 17) And (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 32) Then
@@ -268,25 +272,25 @@ Partial Public Class Form1
                             Dim SizeWork As New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                             Dim RectangleWork As New Rectangle(PointWork, SizeWork)
                             Dim SrcRectangleWork As New Rectangle(New Point(0, 0), New Size(80, 80))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
 
                             PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 75 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 - 60 + 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901))
                             SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                             RectangleWork = New Rectangle(PointWork, SizeWork)
                             SrcRectangleWork = New Rectangle(New Point(80, 0), New Size(80, 80))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
 
                             PointWork = New Point(ch_Jiki1_1_Px - 55 - 75 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 80 + 15 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901))
                             SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                             RectangleWork = New Rectangle(PointWork, SizeWork)
                             SrcRectangleWork = New Rectangle(New Point(0, 80), New Size(80, 80))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
 
                             PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 75 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 80 + 15 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901))
                             SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                             RectangleWork = New Rectangle(PointWork, SizeWork)
                             SrcRectangleWork = New Rectangle(New Point(80, 80), New Size(80, 80))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicLockPn2_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, PicLockPn2_1.Image, RectangleWork, SrcRectangleWork)
                         End If
                     End If
                 End If
@@ -297,7 +301,9 @@ Partial Public Class Form1
                 If (m_GameTime >= 321) And (m_GameTime <= 400) Then 'ゲーム開始時
                     Dim PointWork As New Point(ch_Jiki1_1_Px - 55 + 80 - (m_GameTime - 321), ch_Jiki1_1_Py - 280 + 80 - (m_GameTime - 321))
                     Dim SizeWork As New Size(2 * (m_GameTime - 321), 2 * (m_GameTime - 321))
-                    Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, PointWork.X, PointWork.Y, SizeWork.Width, SizeWork.Height)
+                    Dim PanelGr As Graphics = Graphics.FromImage(CanvasWork)
+                    PanelGr.DrawImage(PicLockPn3_1.Image, PointWork.X, PointWork.Y, SizeWork.Width, SizeWork.Height)
+                    PanelGr.Dispose()
                 End If
                 ' Same open and close cycle as ship 1, drawn from PicLockPn3_1.
                 If (m_GameTime >= 401) And (m_GameTime <= 3900) Then '通常時
@@ -306,50 +312,50 @@ Partial Public Class Form1
                         Dim SizeWork As New Size(80, 80)
                         Dim RectangleWork As New Rectangle(PointWork, SizeWork)
                         Dim SrcRectangleWork As New Rectangle(New Point(0, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0), ch_Jiki1_1_Py - 280 - 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0), ch_Jiki1_1_Py - 280 + 80 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(0, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0), ch_Jiki1_1_Py - 280 + 80 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
                     End If
                     If (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 17) And (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 32) Then
                         Dim PointWork As New Point(ch_Jiki1_1_Px - 55 - 75 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), ch_Jiki1_1_Py - 280 - 60 + 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17))
                         Dim SizeWork As New Size(80, 80)
                         Dim RectangleWork As New Rectangle(PointWork, SizeWork)
                         Dim SrcRectangleWork As New Rectangle(New Point(0, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 75 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), ch_Jiki1_1_Py - 280 - 60 + 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 - 75 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), ch_Jiki1_1_Py - 280 + 80 + 15 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(0, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 75 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), ch_Jiki1_1_Py - 280 + 80 + 15 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17))
                         SizeWork = New Size(80, 80)
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
                     End If
                 End If
                 ' Same shrink-away as ship 1, drawn from PicLockPn3_1.
@@ -359,25 +365,25 @@ Partial Public Class Form1
                         Dim SizeWork As New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                         Dim RectangleWork As New Rectangle(PointWork, SizeWork)
                         Dim SrcRectangleWork As New Rectangle(New Point(0, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 - 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901))
                         SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 0), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 80 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901))
                         SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(0, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
 
                         PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 80 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 0) + 0.5 * (m_GameTime - 3901))
                         SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                         RectangleWork = New Rectangle(PointWork, SizeWork)
                         SrcRectangleWork = New Rectangle(New Point(80, 80), New Size(80, 80))
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
                     End If
                     If (m_GameTime >= 3901) And (m_GameTime <= 3980) Then '拡散時
                         If (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 17) And (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 32) Then
@@ -385,25 +391,25 @@ Partial Public Class Form1
                             Dim SizeWork As New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                             Dim RectangleWork As New Rectangle(PointWork, SizeWork)
                             Dim SrcRectangleWork As New Rectangle(New Point(0, 0), New Size(80, 80))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
 
                             PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 75 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 - 60 + 4 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901))
                             SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                             RectangleWork = New Rectangle(PointWork, SizeWork)
                             SrcRectangleWork = New Rectangle(New Point(80, 0), New Size(80, 80))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
 
                             PointWork = New Point(ch_Jiki1_1_Px - 55 - 75 + 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 80 + 15 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901))
                             SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                             RectangleWork = New Rectangle(PointWork, SizeWork)
                             SrcRectangleWork = New Rectangle(New Point(0, 80), New Size(80, 80))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
 
                             PointWork = New Point(ch_Jiki1_1_Px - 55 + 80 + 75 - 5 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901), ch_Jiki1_1_Py - 280 + 80 + 15 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17) + 0.5 * (m_GameTime - 3901))
                             SizeWork = New Size(80 - (m_GameTime - 3901), 80 - (m_GameTime - 3901))
                             RectangleWork = New Rectangle(PointWork, SizeWork)
                             SrcRectangleWork = New Rectangle(New Point(80, 80), New Size(80, 80))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicLockPn3_1.Image, RectangleWork, SrcRectangleWork, GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, PicLockPn3_1.Image, RectangleWork, SrcRectangleWork)
                         End If
                     End If
                 End If

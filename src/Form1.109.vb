@@ -76,6 +76,8 @@ Partial Public Class Form1
                             ' smoke again only if stf is cleared elsewhere.
                             ch_Jbk1_1_BW_Val0_0_0_stf(i1) = 1
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
                 End If
@@ -124,6 +126,8 @@ Partial Public Class Form1
                                           New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Jbk1_1_BW_Val0_0_1_stf(i2) = 1
                         End If
+                        g2.Dispose()
+                        matrix2.Dispose()
 
                     End If
                 End If
@@ -179,6 +183,8 @@ Partial Public Class Form1
                                           New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Jbk1_1_BW2_Val0_0_0_stf(i1) = 1
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
                 End If
@@ -224,6 +230,8 @@ Partial Public Class Form1
                                           New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Jbk1_1_BW2_Val0_0_1_stf(i2) = 1
                         End If
+                        g2.Dispose()
+                        matrix2.Dispose()
 
                     End If
                 End If
@@ -280,6 +288,8 @@ Partial Public Class Form1
 
                             ch_Jbk1_1_BW3_Val0_0_0_stf(i1) = 1
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 End If
             End If
@@ -324,6 +334,8 @@ Partial Public Class Form1
                                           New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Jbk1_1_BW3_Val0_0_1_stf(i2) = 1
                         End If
+                        g2.Dispose()
+                        matrix2.Dispose()
 
                     End If
                 End If
@@ -376,6 +388,8 @@ Partial Public Class Form1
                                           New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Jbk1_1_BW4_Val0_0_0_stf(i1) = 1
                         End If
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 End If
             End If
@@ -420,6 +434,8 @@ Partial Public Class Form1
                                           New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Jbk1_1_BW4_Val0_0_1_stf(i2) = 1
                         End If
+                        g2.Dispose()
+                        matrix2.Dispose()
 
                     End If
                 End If

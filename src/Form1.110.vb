@@ -61,6 +61,8 @@ Partial Public Class Form1
                             ' sparks then still appear on the first call made on a matching stage.
                             ch_Jbk1_1_BW5_Val0_0_0_stf(ctr) = 1
                         End If
+                        G.Dispose()
+                        Brush.Dispose()
                     End If
                 End If
             End If
@@ -87,6 +89,8 @@ Partial Public Class Form1
                             G1.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbk1_1_BW5_Val0_0_1_x(ctr) - 5 + 8, ch_Jbk1_1_BW5_Val0_0_1_y(ctr) - 10 - 14), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Jbk1_1_BW5_Val0_0_1_stf(ctr) = 1
                         End If
+                        G1.Dispose()
+                        rtn.Dispose()
                     End If
                 End If
             End If
@@ -124,6 +128,8 @@ Partial Public Class Form1
                             G.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW_Val0_0_0_x(ctr) - 5 + 8, ch_Jbkf1_1_BW_Val0_0_0_y(ctr) - 10 - 14), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Jbkf1_1_BW_Val0_0_0_stf(ctr) = 1
                         End If
+                        G.Dispose()
+                        Brush.Dispose()
                     End If
                 End If
             End If
@@ -149,6 +155,8 @@ Partial Public Class Form1
                             G1.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW_Val0_0_1_x(ctr) - 5 + 8, ch_Jbkf1_1_BW_Val0_0_1_y(ctr) - 10 - 14), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Jbkf1_1_BW_Val0_0_1_stf(ctr) = 1
                         End If
+                        G1.Dispose()
+                        rtn.Dispose()
                     End If
                 End If
             End If
@@ -186,6 +194,8 @@ Partial Public Class Form1
                             G.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_0_x(ctr) - 5 + 8, ch_Jbkf1_1_BW2_Val0_0_0_y(ctr) - 10 - 14), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Jbkf1_1_BW2_Val0_0_0_stf(ctr) = 1
                         End If
+                        G.Dispose()
+                        Brush.Dispose()
                     End If
                 End If
             End If
@@ -211,6 +221,8 @@ Partial Public Class Form1
                             G1.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_1_x(ctr) - 5 + 8, ch_Jbkf1_1_BW2_Val0_0_1_y(ctr) - 10 - 14), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Jbkf1_1_BW2_Val0_0_1_stf(ctr) = 1
                         End If
+                        G1.Dispose()
+                        rtn.Dispose()
                     End If
                 End If
             End If
@@ -245,6 +257,8 @@ Partial Public Class Form1
                             G.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW3_Val0_0_0_x(ctr) - 5 + 8, ch_Jbkf1_1_BW3_Val0_0_0_y(ctr) - 10 - 14), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Jbkf1_1_BW3_Val0_0_0_stf(ctr) = 1
                         End If
+                        G.Dispose()
+                        Brush.Dispose()
                     End If
                 End If
             End If
@@ -270,6 +284,8 @@ Partial Public Class Form1
                             G1.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW3_Val0_0_1_x(ctr) - 5 + 8, ch_Jbkf1_1_BW3_Val0_0_1_y(ctr) - 10 - 14), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Jbkf1_1_BW3_Val0_0_1_stf(ctr) = 1
                         End If
+                        G1.Dispose()
+                        rtn.Dispose()
                     End If
                 End If
             End If

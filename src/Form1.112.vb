@@ -39,13 +39,13 @@ Partial Public Class Form1
             DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
             ' The full 550 x 240 source is scaled into the growing destination, so the whole text
             ' appears small rather than cropped.
-            Graphics.FromImage(CanvasWork).DrawImage(PicStart1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+            DrawCanvasImage(CanvasWork, PicStart1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
         End If
 
         '２６９止まり
         If m_GameTime >= 230 And m_GameTime <= 269 Then
             Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
-            Graphics.FromImage(CanvasWork).DrawImage(PicStart1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+            DrawCanvasImage(CanvasWork, PicStart1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
         End If
 
         '２７０ー３７０にかけて回転アフィン変換する
@@ -62,12 +62,14 @@ Partial Public Class Form1
             RG2.Transform = matRot2
             Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
             RG2.DrawImage(PicStart1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+            RG2.Dispose()
+            matRot2.Dispose()
         End If
 
         '３７１ー４１０止まり
         If m_GameTime >= 371 And m_GameTime <= 410 Then
             Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
-            Graphics.FromImage(CanvasWork).DrawImage(PicStart1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+            DrawCanvasImage(CanvasWork, PicStart1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
         End If
 
         '４１１ー４３０まで縮小
@@ -79,7 +81,7 @@ Partial Public Class Form1
             NSetHeight = 6 * (m_GameTime - 411)
             Disp = New Point((B270 - 550) / 2 + NSetWith, (B480 - 240) / 2 + NSetHeight)
             DispSize = New Size(550 - 2 * NSetWith, 240 - 2 * NSetHeight)
-            Graphics.FromImage(CanvasWork).DrawImage(PicStart1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+            DrawCanvasImage(CanvasWork, PicStart1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
         End If
 
     End Sub '1P用ゲームスタートポップスター表示処理(m_GameTime 210-430)  
@@ -103,13 +105,13 @@ Partial Public Class Form1
                 NSetHeight = 6 * (m_GameTime - 2210)
                 Disp = New System.Drawing.Point((B270 - 550) / 2 + 275 - NSetWith, (B480 - 240) / 2 + 120 - NSetHeight)
                 DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
-                Graphics.FromImage(CanvasWork).DrawImage(PicWarning1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+                DrawCanvasImage(CanvasWork, PicWarning1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
 
             '２２６９止まり
             If m_GameTime >= 2230 And m_GameTime <= 2269 Then
                 Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
-                Graphics.FromImage(CanvasWork).DrawImage(PicWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+                DrawCanvasImage(CanvasWork, PicWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
             '２２７０ー２３７０にかけて回転アフィン変換する
@@ -121,12 +123,14 @@ Partial Public Class Form1
                 RG2.Transform = matRot2
                 Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
                 RG2.DrawImage(PicWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                RG2.Dispose()
+                matRot2.Dispose()
             End If
 
             '２３７１ー２４１０止まり
             If m_GameTime >= 2371 And m_GameTime <= 2410 Then
                 Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
-                Graphics.FromImage(CanvasWork).DrawImage(PicWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+                DrawCanvasImage(CanvasWork, PicWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
             '２４１１ー２４３０まで縮小
@@ -135,7 +139,7 @@ Partial Public Class Form1
                 NSetHeight = 6 * (m_GameTime - 2411)
                 Disp = New Point((B270 - 550) / 2 + NSetWith, (B480 - 240) / 2 + NSetHeight)
                 DispSize = New Size(550 - 2 * NSetWith, 240 - 2 * NSetHeight)
-                Graphics.FromImage(CanvasWork).DrawImage(PicWarning1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+                DrawCanvasImage(CanvasWork, PicWarning1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
 
         End If
@@ -161,13 +165,13 @@ Partial Public Class Form1
                 NSetHeight = 6 * (m_GameTime - 3810)
                 Disp = New System.Drawing.Point((B270 - 550) / 2 + 275 - NSetWith, (B480 - 240) / 2 + 120 - NSetHeight)
                 DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
-                Graphics.FromImage(CanvasWork).DrawImage(PicClear1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+                DrawCanvasImage(CanvasWork, PicClear1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
 
             '３８６９止まり
             If m_GameTime >= 3830 And m_GameTime <= 3869 Then
                 Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
-                Graphics.FromImage(CanvasWork).DrawImage(PicClear1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+                DrawCanvasImage(CanvasWork, PicClear1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
             '３８７０ー３９７０にかけて回転アフィン変換する
@@ -179,12 +183,14 @@ Partial Public Class Form1
                 RG2.Transform = matRot2
                 Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
                 RG2.DrawImage(PicClear1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                RG2.Dispose()
+                matRot2.Dispose()
             End If
 
             '３９７１ー４０１０止まり
             If m_GameTime >= 3971 And m_GameTime <= 4010 Then
                 Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
-                Graphics.FromImage(CanvasWork).DrawImage(PicClear1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+                DrawCanvasImage(CanvasWork, PicClear1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
             '４０１１ー４０３０まで縮小
@@ -193,7 +199,7 @@ Partial Public Class Form1
                 NSetHeight = 6 * (m_GameTime - 4011)
                 Disp = New Point((B270 - 550) / 2 + NSetWith, (B480 - 240) / 2 + NSetHeight)
                 DispSize = New Size(550 - 2 * NSetWith, 240 - 2 * NSetHeight)
-                Graphics.FromImage(CanvasWork).DrawImage(PicClear1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+                DrawCanvasImage(CanvasWork, PicClear1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
 
         End If
@@ -223,13 +229,13 @@ Partial Public Class Form1
                 NSetHeight = 6 * (m_GameTime - 4110)
                 Disp = New System.Drawing.Point((B270 - 274) / 2 - 137 + 137 - NSetWith, (B480 - 240) / 2 + 120 - NSetHeight)
                 DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
-                Graphics.FromImage(CanvasWork).DrawImage(PicNext1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+                DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(274, 240))) 'キャンバス描画（サイズ可変）
             End If
 
             '４１６９止まり
             If m_GameTime >= 4130 And m_GameTime <= 4169 Then
                 Disp = New Point((B270 - 274) / 2 - 137, (B480 - 240) / 2)
-                Graphics.FromImage(CanvasWork).DrawImage(PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+                DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240))) 'キャンバス描画
             End If
 
             '４１７０ー４２７０にかけて回転アフィン変換する
@@ -245,12 +251,14 @@ Partial Public Class Form1
                 RG2.Transform = matRot2
                 Disp = New Point((B270 - 274) / 2 - 137, (B480 - 240) / 2)
                 RG2.DrawImage(PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                RG2.Dispose()
+                matRot2.Dispose()
             End If
 
             '４２７１ー４３１０止まり
             If m_GameTime >= 4271 And m_GameTime <= 4310 Then
                 Disp = New Point((B270 - 274) / 2 - 137, (B480 - 240) / 2)
-                Graphics.FromImage(CanvasWork).DrawImage(PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+                DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240))) 'キャンバス描画
             End If
 
             '４３１１ー４３３０まで縮小
@@ -261,7 +269,7 @@ Partial Public Class Form1
                 ' rounded to 14, and its height is 12.
                 Disp = New Point((B270 - 274) / 2 - 137 + NSetWith, (B480 - 240) / 2 + NSetHeight)
                 DispSize = New Size(274 - 2 * NSetWith, 240 - 2 * NSetHeight)
-                Graphics.FromImage(CanvasWork).DrawImage(PicNext1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+                DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(274, 240))) 'キャンバス描画（サイズ可変）
             End If
 
 
@@ -271,13 +279,13 @@ Partial Public Class Form1
                 NSetHeight = 6 * (m_GameTime - 4110)
                 Disp = New System.Drawing.Point((B270 - 274) / 2 + 137 + 137 - NSetWith, (B480 - 240) / 2 + 120 - NSetHeight)
                 DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
-                Graphics.FromImage(CanvasWork).DrawImage(PicNext1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+                DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(274, 0), New Size(274, 240))) 'キャンバス描画（サイズ可変）
             End If
 
             '４１６９止まり
             If m_GameTime >= 4130 And m_GameTime <= 4169 Then
                 Disp = New Point((B270 - 274) / 2 + 137, (B480 - 240) / 2)
-                Graphics.FromImage(CanvasWork).DrawImage(PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+                DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(274, 0), New Size(274, 240))) 'キャンバス描画
             End If
 
             '４１７０ー４２７０にかけて回転アフィン変換する
@@ -291,12 +299,14 @@ Partial Public Class Form1
                 RG2.Transform = matRot2
                 Disp = New Point((B270 - 274) / 2 + 137, (B480 - 240) / 2)
                 RG2.DrawImage(PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                RG2.Dispose()
+                matRot2.Dispose()
             End If
 
             '４２７１ー４３１０止まり
             If m_GameTime >= 4271 And m_GameTime <= 4310 Then
                 Disp = New Point((B270 - 274) / 2 + 137, (B480 - 240) / 2)
-                Graphics.FromImage(CanvasWork).DrawImage(PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+                DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(274, 0), New Size(274, 240))) 'キャンバス描画
             End If
 
             '４３１１ー４３３０まで縮小
@@ -305,7 +315,7 @@ Partial Public Class Form1
                 NSetHeight = 6 * (m_GameTime - 4311)
                 Disp = New Point((B270 - 274) / 2 + 137 + NSetWith, (B480 - 240) / 2 + NSetHeight)
                 DispSize = New Size(274 - 2 * NSetWith, 240 - 2 * NSetHeight)
-                Graphics.FromImage(CanvasWork).DrawImage(PicNext1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+                DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(274, 0), New Size(274, 240))) 'キャンバス描画（サイズ可変）
             End If
 
         End If
@@ -331,13 +341,13 @@ Partial Public Class Form1
                 NSetHeight = 6 * (m_GameTime - 2210)
                 Disp = New System.Drawing.Point((B270 - 550) / 2 + 275 - NSetWith, (B480 - 240) / 2 + 120 - NSetHeight)
                 DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
-                Graphics.FromImage(CanvasWork).DrawImage(PicFinalWarning1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+                DrawCanvasImage(CanvasWork, PicFinalWarning1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
 
             '２２６９止まり
             If m_GameTime >= 2230 And m_GameTime <= 2269 Then
                 Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
-                Graphics.FromImage(CanvasWork).DrawImage(PicFinalWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+                DrawCanvasImage(CanvasWork, PicFinalWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
             '２２７０ー２３７０にかけて回転アフィン変換する
@@ -349,12 +359,14 @@ Partial Public Class Form1
                 RG2.Transform = matRot2
                 Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
                 RG2.DrawImage(PicFinalWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                RG2.Dispose()
+                matRot2.Dispose()
             End If
 
             '２３７１ー２４１０止まり
             If m_GameTime >= 2371 And m_GameTime <= 2410 Then
                 Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
-                Graphics.FromImage(CanvasWork).DrawImage(PicFinalWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+                DrawCanvasImage(CanvasWork, PicFinalWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
             '２４１１ー２４３０まで縮小
@@ -363,7 +375,7 @@ Partial Public Class Form1
                 NSetHeight = 6 * (m_GameTime - 2411)
                 Disp = New Point((B270 - 550) / 2 + NSetWith, (B480 - 240) / 2 + NSetHeight)
                 DispSize = New Size(550 - 2 * NSetWith, 240 - 2 * NSetHeight)
-                Graphics.FromImage(CanvasWork).DrawImage(PicFinalWarning1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+                DrawCanvasImage(CanvasWork, PicFinalWarning1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
 
         End If
@@ -389,13 +401,13 @@ Partial Public Class Form1
                 NSetHeight = 6 * (m_GameTime - 3810)
                 Disp = New System.Drawing.Point((B270 - 550) / 2 + 275 - NSetWith, (B480 - 240) / 2 + 120 - NSetHeight)
                 DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
-                Graphics.FromImage(CanvasWork).DrawImage(PicClearAll1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+                DrawCanvasImage(CanvasWork, PicClearAll1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
 
             '３８６９止まり
             If m_GameTime >= 3830 And m_GameTime <= 3869 Then
                 Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
-                Graphics.FromImage(CanvasWork).DrawImage(PicClearAll1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+                DrawCanvasImage(CanvasWork, PicClearAll1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
             '３８７０ー３９７０にかけて回転アフィン変換する
@@ -407,12 +419,14 @@ Partial Public Class Form1
                 RG2.Transform = matRot2
                 Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
                 RG2.DrawImage(PicClearAll1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                RG2.Dispose()
+                matRot2.Dispose()
             End If
 
             '３９７１ー４０１０止まり
             If m_GameTime >= 3971 And m_GameTime <= 4010 Then
                 Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
-                Graphics.FromImage(CanvasWork).DrawImage(PicClearAll1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画
+                DrawCanvasImage(CanvasWork, PicClearAll1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
             '４０１１ー４０３０まで縮小
@@ -421,7 +435,7 @@ Partial Public Class Form1
                 NSetHeight = 6 * (m_GameTime - 4011)
                 Disp = New Point((B270 - 550) / 2 + NSetWith, (B480 - 240) / 2 + NSetHeight)
                 DispSize = New Size(550 - 2 * NSetWith, 240 - 2 * NSetHeight)
-                Graphics.FromImage(CanvasWork).DrawImage(PicClearAll1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel) 'キャンバス描画（サイズ可変）
+                DrawCanvasImage(CanvasWork, PicClearAll1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
 
         End If
@@ -429,5 +443,11 @@ Partial Public Class Form1
     End Sub '1P用ラストボス撃破クリア「GAME CLEAR」ピクチャー表示処理(m_GameTime 3810-4030)  
     '*************************************************************************************************
 
+
+    Private Sub DrawCanvasImage(ByVal CanvasWork As Bitmap, ByVal SrcImage As Image, ByVal DestRect As Rectangle, ByVal SrcRect As Rectangle) 'キャンバス描画共通処理
+        Using G As Graphics = Graphics.FromImage(CanvasWork)
+            G.DrawImage(SrcImage, DestRect, SrcRect, GraphicsUnit.Pixel)
+        End Using
+    End Sub
 
 End Class

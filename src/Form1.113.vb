@@ -31,6 +31,7 @@ Partial Public Class Form1
                 ' 240.
                 g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 - 137) + 137 - 6.85 * (m_GameTime - (4110 + Step110_time)), ((B480 - 240) / 2 + 120) - 6 * (m_GameTime - (4110 + Step110_time))), New _
                             Size(13.7 * (m_GameTime - (4110 + Step110_time)), 12 * (m_GameTime - (4110 + Step110_time)))), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g1.Dispose()
             End If
             If m_GameTime >= (4130 + Step110_time) And m_GameTime <= (4169 + Step110_time) Then
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く
@@ -40,6 +41,7 @@ Partial Public Class Form1
                 ' the image must be at least 548 wide.
                 g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 - 137), (B480 - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g1.Dispose()
             End If
             If m_GameTime >= (4170 + Step110_time) And m_GameTime <= (4270 + Step110_time) Then
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く
@@ -55,6 +57,8 @@ Partial Public Class Form1
                 g1.Transform = cyx5
                 g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 - 137), (B480 - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g1.Dispose()
+                cyx5.Dispose()
             End If
             If m_GameTime >= (4271 + Step110_time) And m_GameTime <= (4310 + Step110_time) Then
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く
@@ -62,6 +66,7 @@ Partial Public Class Form1
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                 g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 - 137), (B480 - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g1.Dispose()
             End If
             If m_GameTime >= (4311 + Step110_time) And m_GameTime <= (4330 + Step110_time) Then
                 'その後四角い形が　拡大しながら落ちて行き　消えていく
@@ -72,6 +77,7 @@ Partial Public Class Form1
                 g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 - 137) + 6.85 * (m_GameTime - (4311 + Step110_time)), (B480 - 240) / 2 + 6 * (m_GameTime - (4311 + Step110_time))), New _
                             Size(274 - 13.7 * (m_GameTime - (4311 + Step110_time)), 240 - 12 * (m_GameTime - (4311 + Step110_time)))), New Rectangle(New Point(0, 0), _
                         New Size(274, 240)), GraphicsUnit.Pixel)
+                g1.Dispose()
             End If
 
             '粉々の塊が　回転しながら落ちて行き　右下まで行って　消える
@@ -80,6 +86,7 @@ Partial Public Class Form1
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                 g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 + 137) + 137 - 6.85 * (m_GameTime - (4110 + Step110_time)), ((B480 - 240) / 2 + 120) - 6 * (m_GameTime - (4110 + Step110_time))), New _
                             Size(13.7 * (m_GameTime - (4110 + Step110_time)), 12 * (m_GameTime - (4110 + Step110_time)))), New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g1.Dispose()
             End If
             If m_GameTime >= (4130 + Step110_time) And m_GameTime <= (4169 + Step110_time) Then
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く
@@ -87,6 +94,7 @@ Partial Public Class Form1
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                 g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 + 137), (B480 - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g1.Dispose()
             End If
             If m_GameTime >= (4170 + Step110_time) And m_GameTime <= (4270 + Step110_time) Then
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く
@@ -99,6 +107,8 @@ Partial Public Class Form1
                 g1.Transform = cyx5
                 g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 + 137), (B480 - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g1.Dispose()
+                cyx5.Dispose()
             End If
             If m_GameTime >= (4271 + Step110_time) And m_GameTime <= (4310 + Step110_time) Then
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く
@@ -106,6 +116,7 @@ Partial Public Class Form1
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                 g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 + 137), (B480 - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel)
+                g1.Dispose()
             End If
             If m_GameTime >= (4311 + Step110_time) And m_GameTime <= (4330 + Step110_time) Then
                 'その後四角い形が　拡大しながら落ちて行き　消えていく
@@ -114,6 +125,7 @@ Partial Public Class Form1
                 g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 + 137) + 6.85 * (m_GameTime - (4311 + Step110_time)), (B480 - 240) / 2 + 6 * (m_GameTime - (4311 + Step110_time))), New _
                             Size(274 - 13.7 * (m_GameTime - (4311 + Step110_time)), 240 - 12 * (m_GameTime - (4311 + Step110_time)))), New Rectangle(New Point(274, 0), _
                         New Size(274, 240)), GraphicsUnit.Pixel)
+                g1.Dispose()
             End If
         End If
 

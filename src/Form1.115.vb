@@ -24,6 +24,7 @@ Partial Public Class Form1
                             CType((360 - 4 * (m_GameTime - 4051) + 80), Integer), _
                             CType((3.6 * (m_GameTime - 4051)), Integer), _
                             CType((8 * (m_GameTime - 4051)), Integer))
+                g.Dispose()
             End If
 
             ' The hold rectangle (-6, 40, 360, 800) is the size the zoom-in would reach at t =
@@ -33,6 +34,7 @@ Partial Public Class Form1
                 g.DrawImage(Me.PicLayerImage1_1.Image, _
                                             CType((0 - 6), Integer), CType((0 + 40), Integer), _
                                             CType((360), Integer), CType((0 + 800), Integer))
+                g.Dispose()
             End If
 
             ' This mirrors the zoom-in and keeps the same centre. At frame 4450 (t = 99) the image
@@ -44,6 +46,7 @@ Partial Public Class Form1
                             (0 + 40) + CType((4 * (m_GameTime - 4351)), Integer), _
                             360 - CType((3.6 * (m_GameTime - 4351)), Integer), _
                             800 - CType((8 * (m_GameTime - 4351)), Integer))
+                g.Dispose()
             End If
 
             If m_GameTime >= 4451 And m_GameTime <= 4500 Then
@@ -51,6 +54,7 @@ Partial Public Class Form1
                 g.DrawImage(Me.PicLayerImage1_1.Image, _
                             CType((174), Integer), CType((440), Integer), _
                             CType((0), Integer), CType((0), Integer))
+                g.Dispose()
             End If
         End If
 
@@ -68,6 +72,7 @@ Partial Public Class Form1
                             CType((B480 / 2 - 3.6 * (m_GameTime - 4151)), Integer), _
                             CType((5.5 * (m_GameTime - 4151)), Integer), _
                             CType((7.2 * (m_GameTime - 4151)), Integer))
+                g.Dispose()
             End If
 
             If m_GameTime >= 4251 And m_GameTime <= 4400 Then
@@ -75,6 +80,7 @@ Partial Public Class Form1
                 g.DrawImage(Me.PicBack0_0_0_Txt0_0_0.Image, _
                             0, 0, _
                             CType((B270), Integer), CType((B480), Integer))
+                g.Dispose()
             End If
 
             ' Zooms out from full size with the centre kept at (B270 / 2, B480 / 2). The width
@@ -87,6 +93,7 @@ Partial Public Class Form1
                             CType((0 + 3.6 * (m_GameTime - 4401)), Integer), _
                             CType((B270 - 5.5 * (m_GameTime - 4401)), Integer), _
                             CType((B480 - 7.2 * (m_GameTime - 4401)), Integer))
+                g.Dispose()
             End If
 
         End If
@@ -123,6 +130,8 @@ Partial Public Class Form1
                                                New Size(43 * (m_GameTime - 4741), 43 * (m_GameTime - 4741))), _
                             New Rectangle(New Point(61, 246), New Size(430, 430)), _
                                  GraphicsUnit.Pixel)
+                    grPicCd_Im_0_3.Dispose()
+                    bmAfter.Dispose()
 
                 End If
 
@@ -132,6 +141,7 @@ Partial Public Class Form1
                                  New Rectangle(New Point(61, 246), New Size(430, 430)), _
                                 New Rectangle(New Point(61, 246), New Size(430, 430)), _
                                  GraphicsUnit.Pixel)
+                    grPicCd_Im_0_3.Dispose()
                 End If
 
                 ' The panel shrinks and spins the way it grew. Its top-left moves in 21.5 pixels
@@ -147,6 +157,8 @@ Partial Public Class Form1
                                                New Size(430 - 43 * (m_GameTime - 4791), 430 - 43 * (m_GameTime - 4791))), _
                             New Rectangle(New Point(61, 246), New Size(430, 430)), _
                                  GraphicsUnit.Pixel)
+                    grPicCd_Im_0_3.Dispose()
+                    bmAfter.Dispose()
 
                 End If
             End If
@@ -160,6 +172,7 @@ Partial Public Class Form1
                              New Rectangle(275 - 0.5 * (25 * (m_GameTime - 4701)), 55 - 0.5 * (5 * (m_GameTime - 4701)), 25 * (m_GameTime - 4701), 5 * (m_GameTime - 4701)), _
                         New Rectangle(New Point(150, 30), New Size(250, 50)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_3.Dispose()
             End If
 
             If m_GameTime >= 4711 And m_GameTime <= 4790 Then
@@ -168,6 +181,7 @@ Partial Public Class Form1
                              New Rectangle(New Point(150, 30), New Size(250, 50)), _
                             New Rectangle(New Point(150, 30), New Size(250, 50)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_3.Dispose()
             End If
 
 
@@ -177,6 +191,7 @@ Partial Public Class Form1
                              New Rectangle(150 + 0.5 * (25 * (m_GameTime - 4791)), 30 + 0.5 * (5 * (m_GameTime - 4791)), 250 - 25 * (m_GameTime - 4791), 50 - 5 * (m_GameTime - 4791)), _
                              New Rectangle(New Point(150, 30), New Size(250, 50)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_3.Dispose()
             End If
 
             ' The first icon grows about (125, 164), the centre of its 130 x 130 source at (60,
@@ -189,6 +204,7 @@ Partial Public Class Form1
                              New Rectangle(125 - 0.5 * (13 * (m_GameTime - 4711)), 164 - 0.5 * (13 * (m_GameTime - 4711)), 13 * (m_GameTime - 4711), 13 * (m_GameTime - 4711)), _
                         New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_3.Dispose()
             End If
 
             If m_GameTime >= 4721 And m_GameTime <= 4790 Then
@@ -197,6 +213,7 @@ Partial Public Class Form1
                              New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_3.Dispose()
             End If
 
 
@@ -206,6 +223,7 @@ Partial Public Class Form1
                              New Rectangle(60 + 0.5 * (13 * (m_GameTime - 4791)), 99 + 0.5 * (13 * (m_GameTime - 4791)), 130 - 13 * (m_GameTime - 4791), 130 - 13 * (m_GameTime - 4791)), _
                          New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_3.Dispose()
             End If
 
             If m_GameTime >= 4721 And m_GameTime <= 4730 Then
@@ -214,6 +232,7 @@ Partial Public Class Form1
                              New Rectangle(276 - 0.5 * (13 * (m_GameTime - 4721)), 164 - 0.5 * (13 * (m_GameTime - 4721)), 13 * (m_GameTime - 4721), 13 * (m_GameTime - 4721)), _
                         New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_3.Dispose()
             End If
 
 
@@ -223,6 +242,7 @@ Partial Public Class Form1
                              New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_3.Dispose()
             End If
 
             If m_GameTime >= 4791 And m_GameTime <= 4800 Then
@@ -231,6 +251,7 @@ Partial Public Class Form1
                              New Rectangle(211 + 0.5 * (13 * (m_GameTime - 4791)), 99 + 0.5 * (13 * (m_GameTime - 4791)), 130 - 13 * (m_GameTime - 4791), 130 - 13 * (m_GameTime - 4791)), _
                          New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_3.Dispose()
             End If
 
             If m_GameTime >= 4731 And m_GameTime <= 4740 Then
@@ -239,6 +260,7 @@ Partial Public Class Form1
                              New Rectangle(425 - 0.5 * (13 * (m_GameTime - 4731)), 164 - 0.5 * (13 * (m_GameTime - 4731)), 13 * (m_GameTime - 4731), 13 * (m_GameTime - 4731)), _
                         New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_3.Dispose()
             End If
 
             If m_GameTime >= 4741 And m_GameTime <= 4790 Then
@@ -247,6 +269,7 @@ Partial Public Class Form1
                              New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_3.Dispose()
             End If
 
             If m_GameTime >= 4791 And m_GameTime <= 4800 Then
@@ -255,6 +278,7 @@ Partial Public Class Form1
                              New Rectangle(360 + 0.5 * (13 * (m_GameTime - 4791)), 99 + 0.5 * (13 * (m_GameTime - 4791)), 130 - 13 * (m_GameTime - 4791), 130 - 13 * (m_GameTime - 4791)), _
                          New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_3.Dispose()
             End If
 
             ' The second card repeats the first card's timing 100 frames later, with its main
@@ -270,6 +294,8 @@ Partial Public Class Form1
                                                New Size(43 * (m_GameTime - 4841), 43 * (m_GameTime - 4841))), _
                             New Rectangle(New Point(61, 246), New Size(430, 430)), _
                                  GraphicsUnit.Pixel)
+                    grPicCd_Im_0_4.Dispose()
+                    bmAfter.Dispose()
 
                 End If
 
@@ -279,6 +305,7 @@ Partial Public Class Form1
                                  New Rectangle(New Point(61, 246), New Size(430, 430)), _
                                 New Rectangle(New Point(61, 246), New Size(430, 430)), _
                                  GraphicsUnit.Pixel)
+                    grPicCd_Im_0_4.Dispose()
                 End If
 
                 If m_GameTime >= 4891 And m_GameTime <= 4900 Then
@@ -291,6 +318,8 @@ Partial Public Class Form1
                                                New Size(430 - 43 * (m_GameTime - 4891), 430 - 43 * (m_GameTime - 4891))), _
                             New Rectangle(New Point(61, 246), New Size(430, 430)), _
                                  GraphicsUnit.Pixel)
+                    grPicCd_Im_0_4.Dispose()
+                    bmAfter.Dispose()
 
                 End If
             End If
@@ -303,6 +332,7 @@ Partial Public Class Form1
                              New Rectangle(275 - 0.5 * (33 * (m_GameTime - 4801)), 48 - 0.5 * (8 * (m_GameTime - 4801)), 33 * (m_GameTime - 4801), 8 * (m_GameTime - 4801)), _
                         New Rectangle(New Point(110, 8), New Size(330, 80)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_4.Dispose()
             End If
 
             If m_GameTime >= 4811 And m_GameTime <= 4890 Then
@@ -311,6 +341,7 @@ Partial Public Class Form1
                              New Rectangle(New Point(110, 8), New Size(330, 80)), _
                             New Rectangle(New Point(110, 8), New Size(330, 80)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_4.Dispose()
             End If
 
 
@@ -320,6 +351,7 @@ Partial Public Class Form1
                              New Rectangle(110 + 0.5 * (33 * (m_GameTime - 4891)), 8 + 0.5 * (8 * (m_GameTime - 4891)), 330 - 33 * (m_GameTime - 4891), 80 - 8 * (m_GameTime - 4891)), _
                              New Rectangle(New Point(110, 8), New Size(330, 80)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_4.Dispose()
             End If
 
             ' Unlike the first card, the second card's icons spin about their own centres while
@@ -336,6 +368,8 @@ Partial Public Class Form1
                                            New Size(13 * (m_GameTime - 4811), 13 * (m_GameTime - 4811))), _
                         New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_4.Dispose()
+                bmAfter.Dispose()
 
             End If
 
@@ -347,6 +381,7 @@ Partial Public Class Form1
                         New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                             New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                             GraphicsUnit.Pixel)
+                grPicCd_Im_0_4.Dispose()
             End If
 
             ' The shrink starts at full size and 0 degrees, which matches the hold that ended at
@@ -361,6 +396,8 @@ Partial Public Class Form1
                                            New Size(130 - 13 * (m_GameTime - 4891), 130 - 13 * (m_GameTime - 4891))), _
                         New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_4.Dispose()
+                bmAfter.Dispose()
             End If
 
             If m_GameTime >= 4821 And m_GameTime <= 4830 Then
@@ -374,6 +411,8 @@ Partial Public Class Form1
                                            New Size(13 * (m_GameTime - 4821), 13 * (m_GameTime - 4821))), _
                         New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_4.Dispose()
+                bmAfter.Dispose()
             End If
 
             If m_GameTime >= 4831 And m_GameTime <= 4890 Then
@@ -382,6 +421,7 @@ Partial Public Class Form1
                              New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_4.Dispose()
             End If
 
             If m_GameTime >= 4891 And m_GameTime <= 4900 Then
@@ -395,6 +435,8 @@ Partial Public Class Form1
                                            New Size(130 - 13 * (m_GameTime - 4891), 130 - 13 * (m_GameTime - 4891))), _
                         New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_4.Dispose()
+                bmAfter.Dispose()
             End If
 
             If m_GameTime >= 4831 And m_GameTime <= 4840 Then
@@ -408,6 +450,8 @@ Partial Public Class Form1
                                            New Size(13 * (m_GameTime - 4831), 13 * (m_GameTime - 4831))), _
                         New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_4.Dispose()
+                bmAfter.Dispose()
             End If
 
             If m_GameTime >= 4841 And m_GameTime <= 4890 Then
@@ -416,6 +460,7 @@ Partial Public Class Form1
                              New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_4.Dispose()
             End If
 
             If m_GameTime >= 4891 And m_GameTime <= 4900 Then
@@ -429,6 +474,8 @@ Partial Public Class Form1
                                            New Size(130 - 13 * (m_GameTime - 4891), 130 - 13 * (m_GameTime - 4891))), _
                         New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
+                grPicCd_Im_0_4.Dispose()
+                bmAfter.Dispose()
             End If
 
         End If

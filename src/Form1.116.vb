@@ -30,6 +30,8 @@ Partial Public Class Form1
                                 ' The source is the 274x72 cell at the left of the sheet. The
                                 ' second set uses the cell that starts at x = 276.
                                 gr1.DrawImage(PicPanel0_0_0_FrObj0_0_1.Image, New Drawing.Rectangle(New Drawing.Point(ch_Lock_Layer_Ob_V6_Val0_0_0_x(j) - 122, ch_Lock_Layer_Ob_V6_Val0_0_0_y(j) - 21), New Drawing.Size(274, 72)), New Drawing.Rectangle(New Drawing.Point(0, 0), New Drawing.Size(274, 72)), Drawing.GraphicsUnit.Pixel)
+                                gr1.Dispose()
+                                m1.Dispose()
                             End If
                         End If
                     End If
@@ -46,6 +48,8 @@ Partial Public Class Form1
                                 gr2.Transform = m2
 
                                 gr2.DrawImage(PicPanel0_0_0_FrObj0_0_1.Image, New Drawing.Rectangle(New Drawing.Point(ch_Lock_Layer_Ob_V6_Val0_0_1_x(j) - 122, ch_Lock_Layer_Ob_V6_Val0_0_1_y(j) - 21), New Drawing.Size(274, 72)), New Drawing.Rectangle(New Drawing.Point(276, 0), New Drawing.Size(274, 72)), Drawing.GraphicsUnit.Pixel)
+                                gr2.Dispose()
+                                m2.Dispose()
                             End If
                         End If
                     End If
@@ -60,7 +64,7 @@ Partial Public Class Form1
     ''' offset is half the size, so the centre stays at (275, 489) throughout.
     ''' </summary>
     Public Sub DisplayLayerImage1_1(ByVal CanvasWork As System.Drawing.Bitmap)
-        Dim gr As Drawing.Graphics
+        Dim gr As Drawing.Graphics = Nothing
 
         If m_Back_No = 10 Then
 
@@ -86,6 +90,7 @@ Partial Public Class Form1
                 ' Width and height are zero here, at the point the shrink converges on.
                 gr.DrawImage(PicLayerImage1_1.Image, 275, 489, 0, 0)
             End If
+            If gr IsNot Nothing Then gr.Dispose()
         End If
 
     End Sub
@@ -97,7 +102,7 @@ Partial Public Class Form1
     ''' is: grow 5610-5629, hold 5630-5669, spin 5670-5770, hold 5771-5810, shrink 5811-5830.
     ''' </summary>
     Public Sub DisplayTheEnd1_1(ByVal CanvasWork As System.Drawing.Bitmap)
-        Dim gr As Drawing.Graphics
+        Dim gr As Drawing.Graphics = Nothing
 
         If m_Back_No = 10 Then
 
@@ -121,6 +126,7 @@ Partial Public Class Form1
                 gr = Drawing.Graphics.FromImage(CanvasWork)
                 gr.Transform = m1
                 gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 - 137, (B480 - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(0, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
+                m1.Dispose()
             End If
 
             If m_GameTime >= 5771 And m_GameTime <= 5810 Then
@@ -133,6 +139,7 @@ Partial Public Class Form1
                 ' 260.3 = 13.7 rounds to 14.
                 gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 - 137 + 6.85 * (m_GameTime - 5811), (B480 - 240) / 2 + 6 * (m_GameTime - 5811)), New Drawing.Size(274 - 13.7 * (m_GameTime - 5811), 240 - 12 * (m_GameTime - 5811))), New Drawing.Rectangle(New Drawing.Point(0, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
             End If
+            If gr IsNot Nothing Then gr.Dispose()
 
             If m_GameTime >= 5610 And m_GameTime <= 5629 Then
                 gr = Drawing.Graphics.FromImage(CanvasWork)
@@ -152,6 +159,7 @@ Partial Public Class Form1
                 gr = Drawing.Graphics.FromImage(CanvasWork)
                 gr.Transform = m1
                 gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 + 137, (B480 - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(274, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
+                m1.Dispose()
             End If
             If m_GameTime >= 5771 And m_GameTime <= 5810 Then
                 gr = Drawing.Graphics.FromImage(CanvasWork)
@@ -161,17 +169,19 @@ Partial Public Class Form1
                 gr = Drawing.Graphics.FromImage(CanvasWork)
                 gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 + 137 + 6.85 * (m_GameTime - 5811), (B480 - 240) / 2 + 6 * (m_GameTime - 5811)), New Drawing.Size(274 - 13.7 * (m_GameTime - 5811), 240 - 12 * (m_GameTime - 5811))), New Drawing.Rectangle(New Drawing.Point(274, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
             End If
+            If gr IsNot Nothing Then gr.Dispose()
         End If
 
     End Sub
 
     Public Sub DisplayScoreRanking1_1(ByVal CanvasWork As System.Drawing.Bitmap)
-        Dim CanvasGr As Drawing.Graphics
+        Dim CanvasGr As Drawing.Graphics = Nothing
         If m_Back_No = 10 Then
 
             Dim FontandSize As Drawing.Font
             Dim ColorBrush As Drawing.SolidBrush
             Dim LocationPoint As Drawing.Point
+            Dim BaseGr As Drawing.Graphics = Drawing.Graphics.FromImage(CanvasWork)
 
             ' CTime counts from GameTime 5689, so CTime 211, where the score panel starts, is
             ' GameTime 5900. The whole panel runs from CTime 211 to 1130, which is GameTime
@@ -190,7 +200,7 @@ Partial Public Class Form1
             End If
 
             If CTime >= 221 And CTime <= 1120 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicScore1_1.Image, 135, 80, 280, 40)
+                BaseGr.DrawImage(PicScore1_1.Image, 135, 80, 280, 40)
 
             End If
             If CTime >= 1121 And CTime <= 1130 Then
@@ -214,7 +224,7 @@ Partial Public Class Form1
             ' The label window below equals this hold window. Keep the two in step, so a label
             ' never shows over a row that is still growing or shrinking.
             If CTime >= 241 And CTime <= 1110 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking1_1.Image, 135, 130, 280, 40)
+                BaseGr.DrawImage(PicRanking1_1.Image, 135, 130, 280, 40)
 
             End If
             If CTime >= 1111 And CTime <= 1120 Then
@@ -226,7 +236,7 @@ Partial Public Class Form1
                 ' Str leaves a leading space for zero and positive numbers, so a gap of two
                 ' spaces follows the colon, and a negative value puts "-" in that spot. The
                 ' text is drawn after the row image so that it lies on top of it.
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_01 : " & Str(m_Score), FontandSize, ColorBrush, LocationPoint)
+                BaseGr.DrawString("SC_NO_01 : " & Str(m_Score), FontandSize, ColorBrush, LocationPoint)
             End If
             LocationPoint = New Drawing.Point(195, 80 + 63 + 50)
             '-----sc_no_02
@@ -235,7 +245,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 275 - 14 * (CTime - 251), 200 - 2 * (CTime - 251), 28 * (CTime - 251), 4 * (CTime - 251))
             End If
             If CTime >= 261 And CTime <= 1100 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking1_1.Image, 135, 180, 280, 40)
+                BaseGr.DrawImage(PicRanking1_1.Image, 135, 180, 280, 40)
 
             End If
             If CTime >= 1101 And CTime <= 1110 Then
@@ -247,7 +257,7 @@ Partial Public Class Form1
                 ' 322*(n-1). With m_Score = 5000 the rows read 5000, 4678, 4356 and so on down
                 ' to 2102 on row 10. Nothing clamps the value, so a score below 2898 puts
                 ' negative numbers on the lower rows.
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_02 : " & Str(m_Score - 322), FontandSize, ColorBrush, LocationPoint)
+                BaseGr.DrawString("SC_NO_02 : " & Str(m_Score - 322), FontandSize, ColorBrush, LocationPoint)
             End If
 
             LocationPoint = New Drawing.Point(195, 80 + 63 + 100)
@@ -257,7 +267,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 275 - 14 * (CTime - 271), 250 - 2 * (CTime - 271), 28 * (CTime - 271), 4 * (CTime - 271))
             End If
             If CTime >= 281 And CTime <= 1090 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking1_1.Image, 135, 230, 280, 40)
+                BaseGr.DrawImage(PicRanking1_1.Image, 135, 230, 280, 40)
 
             End If
             If CTime >= 1091 And CTime <= 1100 Then
@@ -265,7 +275,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 135 + 14 * (CTime - 1091), 230 + 2 * (CTime - 1091), 280 - 28 * (CTime - 1091), 40 - 4 * (CTime - 1091))
             End If
             If CTime >= 281 And CTime <= 1090 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_03 : " & Str(m_Score - 322 - 322), FontandSize, ColorBrush, LocationPoint)
+                BaseGr.DrawString("SC_NO_03 : " & Str(m_Score - 322 - 322), FontandSize, ColorBrush, LocationPoint)
             End If
 
             LocationPoint = New Drawing.Point(195, 80 + 63 + 150)
@@ -275,7 +285,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 275 - 14 * (CTime - 291), 300 - 2 * (CTime - 291), 28 * (CTime - 291), 4 * (CTime - 291))
             End If
             If CTime >= 301 And CTime <= 1080 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking1_1.Image, 135, 280, 280, 40)
+                BaseGr.DrawImage(PicRanking1_1.Image, 135, 280, 280, 40)
 
             End If
             If CTime >= 1081 And CTime <= 1090 Then
@@ -285,7 +295,7 @@ Partial Public Class Form1
             If CTime >= 301 And CTime <= 1080 Then
                 ' Here 644 - 322 is 966, three steps of 322, so this row still follows the
                 ' 322-per-row rule.
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_04 : " & Str(m_Score - 644 - 322), FontandSize, ColorBrush, LocationPoint)
+                BaseGr.DrawString("SC_NO_04 : " & Str(m_Score - 644 - 322), FontandSize, ColorBrush, LocationPoint)
             End If
 
             LocationPoint = New Drawing.Point(195, 80 + 63 + 200)
@@ -295,7 +305,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 275 - 14 * (CTime - 311), 350 - 2 * (CTime - 311), 28 * (CTime - 311), 4 * (CTime - 311))
             End If
             If CTime >= 321 And CTime <= 1070 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking1_1.Image, 135, 330, 280, 40)
+                BaseGr.DrawImage(PicRanking1_1.Image, 135, 330, 280, 40)
 
             End If
             If CTime >= 1071 And CTime <= 1080 Then
@@ -303,7 +313,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 135 + 14 * (CTime - 1071), 330 + 2 * (CTime - 1071), 280 - 28 * (CTime - 1071), 40 - 4 * (CTime - 1071))
             End If
             If CTime >= 321 And CTime <= 1070 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_05 : " & Str(m_Score - 644 - 322 - 322), FontandSize, ColorBrush, LocationPoint)
+                BaseGr.DrawString("SC_NO_05 : " & Str(m_Score - 644 - 322 - 322), FontandSize, ColorBrush, LocationPoint)
             End If
 
             LocationPoint = New Drawing.Point(195, 80 + 63 + 250)
@@ -313,7 +323,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 275 - 14 * (CTime - 331), 400 - 2 * (CTime - 331), 28 * (CTime - 331), 4 * (CTime - 331))
             End If
             If CTime >= 341 And CTime <= 1060 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking1_1.Image, 135, 380, 280, 40)
+                BaseGr.DrawImage(PicRanking1_1.Image, 135, 380, 280, 40)
 
             End If
             If CTime >= 1061 And CTime <= 1070 Then
@@ -321,7 +331,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 135 + 14 * (CTime - 1061), 380 + 2 * (CTime - 1061), 280 - 28 * (CTime - 1061), 40 - 4 * (CTime - 1061))
             End If
             If CTime >= 341 And CTime <= 1060 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_06 : " & Str(m_Score - 644 - 322 - 322 - 322), FontandSize, ColorBrush, LocationPoint)
+                BaseGr.DrawString("SC_NO_06 : " & Str(m_Score - 644 - 322 - 322 - 322), FontandSize, ColorBrush, LocationPoint)
             End If
 
             LocationPoint = New Drawing.Point(195, 80 + 63 + 300)
@@ -331,7 +341,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 275 - 14 * (CTime - 351), 450 - 2 * (CTime - 351), 28 * (CTime - 351), 4 * (CTime - 351))
             End If
             If CTime >= 361 And CTime <= 1050 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking1_1.Image, 135, 430, 280, 40)
+                BaseGr.DrawImage(PicRanking1_1.Image, 135, 430, 280, 40)
 
             End If
             If CTime >= 1051 And CTime <= 1060 Then
@@ -339,7 +349,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 135 + 14 * (CTime - 1051), 430 + 2 * (CTime - 1051), 280 - 28 * (CTime - 1051), 40 - 4 * (CTime - 1051))
             End If
             If CTime >= 361 And CTime <= 1050 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_07 : " & Str(m_Score - 644 - 322 - 322 - 322 - 322), FontandSize, ColorBrush, LocationPoint)
+                BaseGr.DrawString("SC_NO_07 : " & Str(m_Score - 644 - 322 - 322 - 322 - 322), FontandSize, ColorBrush, LocationPoint)
             End If
 
             LocationPoint = New Drawing.Point(195, 80 + 63 + 350)
@@ -349,7 +359,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 275 - 14 * (CTime - 371), 500 - 2 * (CTime - 371), 28 * (CTime - 371), 4 * (CTime - 371))
             End If
             If CTime >= 381 And CTime <= 1040 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking1_1.Image, 135, 480, 280, 40)
+                BaseGr.DrawImage(PicRanking1_1.Image, 135, 480, 280, 40)
 
             End If
             If CTime >= 1041 And CTime <= 1050 Then
@@ -357,7 +367,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 135 + 14 * (CTime - 1041), 480 + 2 * (CTime - 1041), 280 - 28 * (CTime - 1041), 40 - 4 * (CTime - 1041))
             End If
             If CTime >= 381 And CTime <= 1040 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_08 : " & Str(m_Score - 644 - 322 - 322 - 322 - 322 - 322), FontandSize, ColorBrush, LocationPoint)
+                BaseGr.DrawString("SC_NO_08 : " & Str(m_Score - 644 - 322 - 322 - 322 - 322 - 322), FontandSize, ColorBrush, LocationPoint)
             End If
 
             LocationPoint = New Drawing.Point(195, 80 + 63 + 400)
@@ -367,7 +377,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 275 - 14 * (CTime - 391), 550 - 2 * (CTime - 391), 28 * (CTime - 391), 4 * (CTime - 391))
             End If
             If CTime >= 401 And CTime <= 1030 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking1_1.Image, 135, 530, 280, 40)
+                BaseGr.DrawImage(PicRanking1_1.Image, 135, 530, 280, 40)
 
             End If
             If CTime >= 1031 And CTime <= 1040 Then
@@ -375,7 +385,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 135 + 14 * (CTime - 1031), 530 + 2 * (CTime - 1031), 280 - 28 * (CTime - 1031), 40 - 4 * (CTime - 1031))
             End If
             If CTime >= 401 And CTime <= 1030 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_09 : " & Str(m_Score - 644 - 322 - 322 - 322 - 322 - 322 - 322), FontandSize, ColorBrush, LocationPoint)
+                BaseGr.DrawString("SC_NO_09 : " & Str(m_Score - 644 - 322 - 322 - 322 - 322 - 322 - 322), FontandSize, ColorBrush, LocationPoint)
             End If
 
             LocationPoint = New Drawing.Point(195, 80 + 63 + 450)
@@ -385,7 +395,7 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 275 - 14 * (CTime - 411), 600 - 2 * (CTime - 411), 28 * (CTime - 411), 4 * (CTime - 411))
             End If
             If CTime >= 421 And CTime <= 1020 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicRanking1_1.Image, 135, 580, 280, 40)
+                BaseGr.DrawImage(PicRanking1_1.Image, 135, 580, 280, 40)
 
             End If
             If CTime >= 1021 And CTime <= 1030 Then
@@ -393,8 +403,12 @@ Partial Public Class Form1
                 CanvasGr.DrawImage(PicRanking1_1.Image, 135 + 14 * (CTime - 1021), 580 + 2 * (CTime - 1021), 280 - 28 * (CTime - 1021), 40 - 4 * (CTime - 1021))
             End If
             If CTime >= 421 And CTime <= 1020 Then
-                Graphics.FromImage(CanvasWork).DrawString("SC_NO_10 : " & Str(m_Score - 644 - 322 - 322 - 322 - 322 - 322 - 322 - 322), FontandSize, ColorBrush, LocationPoint)
+                BaseGr.DrawString("SC_NO_10 : " & Str(m_Score - 644 - 322 - 322 - 322 - 322 - 322 - 322 - 322), FontandSize, ColorBrush, LocationPoint)
             End If
+            If CanvasGr IsNot Nothing Then CanvasGr.Dispose()
+            BaseGr.Dispose()
+            FontandSize.Dispose()
+            ColorBrush.Dispose()
         End If
 
     End Sub

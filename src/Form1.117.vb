@@ -25,14 +25,17 @@ Partial Public Class Form1
                 ' rises by 28. At offset 9 it is 252 wide, and the next frame jumps to the full
                 ' 280.
                 BK.DrawImage(PicKiroku1_1.Image, 275 - 14 * (m_GameTime - (211 + CutTime)), 100 - 2 * (m_GameTime - (211 + CutTime)), 28 * (m_GameTime - (211 + CutTime)), 4 * (m_GameTime - (211 + CutTime)))
+                BK.Dispose()
             End If
             If m_GameTime >= 221 + CutTime And m_GameTime <= 1120 + CutTime Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKiroku1_1.Image, 135, 80, 280, 40)
+                BK.Dispose()
             End If
             If m_GameTime >= 1121 + CutTime And m_GameTime <= 1130 + CutTime Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKiroku1_1.Image, 135 + 14 * (m_GameTime - (1121 + CutTime)), 80 + 2 * (m_GameTime - (1121 + CutTime)), 280 - 28 * (m_GameTime - (1121 + CutTime)), 40 - 4 * (m_GameTime - (1121 + CutTime)))
+                BK.Dispose()
             End If
 
             'フォント確保
@@ -60,15 +63,18 @@ Partial Public Class Form1
                 ' frames apart. They close in the reverse order, bottom row first. 4.5F makes y a
                 ' Single, so odd offsets land on half pixels.
                 BK.DrawImage(PicKirokuHyou1_1.Image, 275 - 14 * (m_GameTime - (231 + CutTime)), 175 - 4.5F * (m_GameTime - (231 + CutTime)), 28 * (m_GameTime - (231 + CutTime)), 9 * (m_GameTime - (231 + CutTime)))
+                BK.Dispose()
             End If
             If m_GameTime >= (241 + CutTime) And m_GameTime <= (1110 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 135, 130, 280, 90)
+                BK.Dispose()
             End If
 
             If m_GameTime >= (1111 + CutTime) And m_GameTime <= (1120 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 135 + 14 * (m_GameTime - (1111 + CutTime)), 130 + 4.5F * (m_GameTime - (1111 + CutTime)), 280 - 28 * (m_GameTime - (1111 + CutTime)), 90 - 9 * (m_GameTime - (1111 + CutTime)))
+                BK.Dispose()
             End If
 
 
@@ -77,6 +83,7 @@ Partial Public Class Form1
             If m_GameTime >= (241 + CutTime) And m_GameTime <= (1110 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawString("SCORE: ", fn, br1, pt1)
+                BK.Dispose()
             End If
             ' Each value appears 20 frames after its label and goes 10 frames before its panel
             ' starts to shrink.
@@ -84,73 +91,88 @@ Partial Public Class Form1
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 ' Str puts a leading space before non-negative numbers.
                 BK.DrawString(Str(m_Score), fn, br1, pt2)
+                BK.Dispose()
             End If
             If m_GameTime >= (271 + CutTime) And m_GameTime <= (280 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 275 - 14 * (m_GameTime - (271 + CutTime)), 275 - 4.5F * (m_GameTime - (271 + CutTime)), 28 * (m_GameTime - (271 + CutTime)), 9 * (m_GameTime - (271 + CutTime)))
+                BK.Dispose()
             End If
             If m_GameTime >= (281 + CutTime) And m_GameTime <= (1090 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 135, 230, 280, 90)
+                BK.Dispose()
             End If
 
             If m_GameTime >= (1091 + CutTime) And m_GameTime <= (1100 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 135 + 14 * (m_GameTime - (1091 + CutTime)), 230 + 4.5F * (m_GameTime - (1091 + CutTime)), 280 - 28 * (m_GameTime - (1091 + CutTime)), 90 - 9 * (m_GameTime - (1091 + CutTime)))
+                BK.Dispose()
             End If
 
             'GEKITUI
             If m_GameTime >= (281 + CutTime) And m_GameTime <= (1090 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawString("GEKITUI : ", fn, br1, pt3)
+                BK.Dispose()
             End If
             If m_GameTime >= (301 + CutTime) And m_GameTime <= (1080 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawString(Str(m_Gekituisuu), fn, br1, pt4)
+                BK.Dispose()
             End If
 
             If m_GameTime >= (311 + CutTime) And m_GameTime <= (320 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 275 - 14 * (m_GameTime - (311 + CutTime)), 375 - 4.5F * (m_GameTime - (311 + CutTime)), 28 * (m_GameTime - (311 + CutTime)), 9 * (m_GameTime - (311 + CutTime)))
+                BK.Dispose()
             End If
             If m_GameTime >= (321 + CutTime) And m_GameTime <= (1070 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 135, 330, 280, 90)
+                BK.Dispose()
             End If
 
             If m_GameTime >= (1071 + CutTime) And m_GameTime <= (1080 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 135 + 14 * (m_GameTime - (1071 + CutTime)), 330 + 4.5F * (m_GameTime - (1071 + CutTime)), 280 - 28 * (m_GameTime - (1071 + CutTime)), 90 - 9 * (m_GameTime - (1071 + CutTime)))
+                BK.Dispose()
             End If
 
             'ITEM
             If m_GameTime >= (321 + CutTime) And m_GameTime <= (1070 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawString("ITEM : ", fn, br1, pt5)
+                BK.Dispose()
             End If
             If m_GameTime >= (341 + CutTime) And m_GameTime <= (1060 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawString(Str(m_Itemusuu), fn, br1, pt6)
+                BK.Dispose()
             End If
 
             If m_GameTime >= (351 + CutTime) And m_GameTime <= (360 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 275 - 14 * (m_GameTime - (351 + CutTime)), 475 - 4.5F * (m_GameTime - (351 + CutTime)), 28 * (m_GameTime - (351 + CutTime)), 9 * (m_GameTime - (351 + CutTime)))
+                BK.Dispose()
             End If
             If m_GameTime >= (361 + CutTime) And m_GameTime <= (1050 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 135, 430, 280, 90)
+                BK.Dispose()
             End If
 
             If m_GameTime >= (1051 + CutTime) And m_GameTime <= (1060 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 135 + 14 * (m_GameTime - (1051 + CutTime)), 430 + 4.5F * (m_GameTime - (1051 + CutTime)), 280 - 28 * (m_GameTime - (1051 + CutTime)), 90 - 9 * (m_GameTime - (1051 + CutTime)))
+                BK.Dispose()
             End If
 
             'GAME TIME
             If m_GameTime >= (361 + CutTime) And m_GameTime <= (1050 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawString("GAME TIME : ", fn, br1, pt7)
+                BK.Dispose()
             End If
             If m_GameTime >= (381 + CutTime) And m_GameTime <= (1040 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
@@ -158,32 +180,41 @@ Partial Public Class Form1
                 ' frame and is already above 7281 (381 + 6900). The same holds for the total
                 ' below.
                 BK.DrawString(Str(m_GameTime), fn, br1, pt8)
+                BK.Dispose()
             End If
 
             If m_GameTime >= (391 + CutTime) And m_GameTime <= (400 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 275 - 14 * (m_GameTime - (391 + CutTime)), 575 - 4.5F * (m_GameTime - (391 + CutTime)), 28 * (m_GameTime - (391 + CutTime)), 9 * (m_GameTime - (391 + CutTime)))
+                BK.Dispose()
             End If
             If m_GameTime >= (401 + CutTime) And m_GameTime <= (1030 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 135, 530, 280, 90)
+                BK.Dispose()
             End If
 
             If m_GameTime >= (1031 + CutTime) And m_GameTime <= (1040 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicKirokuHyou1_1.Image, 135 + 14 * (m_GameTime - (1031 + CutTime)), 530 + 4.5F * (m_GameTime - (1031 + CutTime)), 280 - 28 * (m_GameTime - (1031 + CutTime)), 90 - 9 * (m_GameTime - (1031 + CutTime)))
+                BK.Dispose()
             End If
 
             'TOTAL
             If m_GameTime >= (401 + CutTime) And m_GameTime <= (1030 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawString("TOTAL : ", fn, br1, pt9)
+                BK.Dispose()
             End If
             If m_GameTime >= (421 + CutTime) And m_GameTime <= (1020 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 ' The total is a plain sum of the four shown values, with no weighting.
                 BK.DrawString(Str(m_Score + m_Gekituisuu + m_Itemusuu + m_GameTime), fn, br1, pt10)
+                BK.Dispose()
             End If
+            fn.Dispose()
+            fn2.Dispose()
+            br1.Dispose()
 
 
         End If
@@ -208,6 +239,7 @@ Partial Public Class Form1
                 ' offset 19 it is 522.5 by 228, and from the next frame it is the full 550 by 240.
                 ' Fractional values are converted to Integer for Point and Size.
                 BK.DrawImage(PicOverAll1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + 275 - 13.75 * (m_GameTime - (4110 + CutTime)), (B480 - 240) / 2 + 120 - 6 * (m_GameTime - (4110 + CutTime))), New Size(27.5 * (m_GameTime - (4110 + CutTime)), 12 * (m_GameTime - (4110 + CutTime)))), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel) '縮小
+                BK.Dispose()
             End If
 
             If m_GameTime >= (4130 + CutTime) And m_GameTime <= (4169 + CutTime) Then
@@ -215,6 +247,7 @@ Partial Public Class Form1
                 ' The source rectangle with GraphicsUnit.Pixel maps exactly 550 by 240 image
                 ' pixels, so the drawn size does not depend on the image's resolution setting.
                 BK.DrawImage(PicOverAll1_1.Image, New Rectangle((B270 - 550) / 2, (B480 - 240) / 2, 550, 240), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel)
+                BK.Dispose()
 
             End If
 
@@ -235,6 +268,8 @@ Partial Public Class Form1
 
 
                 gr.DrawImage(PicOverAll1_1.Image, New Rectangle((B270 - 550) / 2, (B480 - 240) / 2, 550, 240), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel)
+                gr.Dispose()
+                MAX.Dispose()
 
 
             End If
@@ -242,6 +277,7 @@ Partial Public Class Form1
             If m_GameTime >= (4271 + CutTime) And m_GameTime <= (4310 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicOverAll1_1.Image, New Rectangle((B270 - 550) / 2, (B480 - 240) / 2, 550, 240), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel)
+                BK.Dispose()
 
             End If
 
@@ -250,6 +286,7 @@ Partial Public Class Form1
                 ' The banner shrinks toward the same centre. At offset 19 it is still 27.5 by 12,
                 ' and after that frame nothing is drawn.
                 BK.DrawImage(PicOverAll1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + 13.75 * (m_GameTime - (4311 + CutTime)), (B480 - 240) / 2 + 6 * (m_GameTime - (4311 + CutTime))), New Size(550 - 27.5 * (m_GameTime - (4311 + CutTime)), 240 - 12 * (m_GameTime - (4311 + CutTime)))), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel) '縮小
+                BK.Dispose()
             End If
 
 
@@ -270,14 +307,17 @@ Partial Public Class Form1
                 ' The width grows by 10 a frame about x = 275 and reaches 290 at frame 500. Frame
                 ' 501 shows the full 300 starting at x = 125.
                 BK.DrawImage(PicStageNo1_1.Image, New Rectangle(New Point(275 - 5 * (m_GameTime - 471), 335), New Size(10 * (m_GameTime - 471), 50)), New Rectangle(0, 50 * (m_Back_No - 1), 300, 50), System.Drawing.GraphicsUnit.Pixel)
+                BK.Dispose()
             End If
             If m_GameTime >= 501 And m_GameTime <= 570 Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicStageNo1_1.Image, New Rectangle(New Point(275 - 300 / 2, 335), New Size(300, 50)), New Rectangle(0, 50 * (m_Back_No - 1), 300, 50), System.Drawing.GraphicsUnit.Pixel)
+                BK.Dispose()
             End If
             If m_GameTime >= 571 And m_GameTime <= 600 Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 BK.DrawImage(PicStageNo1_1.Image, New Rectangle(New Point(275 - 300 / 2 + 5 * (m_GameTime - 571), 335), New Size(300 - 10 * (m_GameTime - 571), 50)), New Rectangle(0, 50 * (m_Back_No - 1), 300, 50), System.Drawing.GraphicsUnit.Pixel)
+                BK.Dispose()
             End If
 
         End If
@@ -294,17 +334,20 @@ Partial Public Class Form1
             ' The picture grows about (275, 398), the centre of the steady 550 by 320 box at (0,
             ' 238). At offset 9 it is 495 by 288.
             BK.DrawImage(Img, New Rectangle(New Point(275 - 55 / 2 * (ch_GameOver_cnt - 241), 398 - 16 * (ch_GameOver_cnt - 241)), New Size(55 * (ch_GameOver_cnt - 241), 32 * (ch_GameOver_cnt - 241))), New Rectangle(0, 0, 550, 4 * 80), System.Drawing.GraphicsUnit.Pixel)
+            BK.Dispose()
         End If
         If ch_GameOver_cnt >= 251 And ch_GameOver_cnt <= 400 Then
             Dim BK As Graphics = Graphics.FromImage(CanvasWork)
             ' The 550 by 320 source (4 * 80 rows) is drawn 1:1 for the 150 frames 251 to 400.
             BK.DrawImage(Img, New Rectangle(New Point(0, 238), New Size(550, 320)), New Rectangle(0, 0, 550, 4 * 80), System.Drawing.GraphicsUnit.Pixel)
+            BK.Dispose()
         End If
         'ゲームオーバーCGカットイン名表示部　退場時
         If ch_GameOver_cnt >= 401 And ch_GameOver_cnt <= 410 Then
             Dim BK As Graphics = Graphics.FromImage(CanvasWork)
             ' The picture shrinks toward the same centre and is 55 by 32 at the final frame, 410.
             BK.DrawImage(Img, New Rectangle(New Point(0 + 55 / 2 * (ch_GameOver_cnt - 401), 238 + 16 * (ch_GameOver_cnt - 401)), New Size(550 - 55 * (ch_GameOver_cnt - 401), 320 - 32 * (ch_GameOver_cnt - 401))), New Rectangle(0, 0, 550, 4 * 80), System.Drawing.GraphicsUnit.Pixel)
+            BK.Dispose()
         End If
 
     End Sub

@@ -18,7 +18,11 @@ Partial Public Class Form1
                     ' Two Next(10) draws subtracted give an offset of -9 to +9 pixels on each
                     ' axis. The offset is redrawn on every call, which makes the sign shake.
                     Dim GameOverText1Locate As New Point(172 + r1.Next(10) - r1.Next(10), 330 + r1.Next(10) - r1.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("GAME OVER", GameOverText, GameOverTextBrush, GameOverText1Locate)
+                    Dim GameOverGr As Graphics = Graphics.FromImage(CanvasWork)
+                    GameOverGr.DrawString("GAME OVER", GameOverText, GameOverTextBrush, GameOverText1Locate)
+                    GameOverGr.Dispose()
+                    GameOverText.Dispose()
+                    GameOverTextBrush.Dispose()
 
                     ch_GameOver_cnt += 1
                     ' The hint windows are nested. Lines appear top to bottom at counts 40, 80,
@@ -31,7 +35,11 @@ Partial Public Class Form1
                         ' Each hint line jitters by -4 to +4 pixels on each axis, and its x offset
                         ' mixes r1 with the line's own generator.
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r2.Next(5), 394 + r2.Next(5) - r2.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Play Continue", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Play Continue", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
                     If ch_GameOver_cnt >= 80 And ch_GameOver_cnt <= 560 Then
@@ -39,7 +47,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.Yellow)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r3.Next(5), 424 + r3.Next(5) - r3.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Right Click Player", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Right Click Player", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
                     If ch_GameOver_cnt >= 120 And ch_GameOver_cnt <= 520 Then
@@ -47,7 +59,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.Yellow)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r4.Next(5), 454 + r4.Next(5) - r4.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Select Jiki Suu", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Select Jiki Suu", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
 
@@ -59,7 +75,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.Yellow)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r5.Next(5), 484 + r5.Next(5) - r5.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Try Shooting", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Try Shooting", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
                     If ch_GameOver_cnt >= 200 And ch_GameOver_cnt <= 440 Then
@@ -67,7 +87,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.Yellow)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r6.Next(5), 514 + r6.Next(5) - r6.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Good Luck", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Good Luck", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
                     ' This wrap makes the sign repeat every 601 calls, and count 601 itself shows
@@ -85,7 +109,11 @@ Partial Public Class Form1
                     Dim GameOverText As New Font("Geneva", 32, FontStyle.Bold)
                     Dim GameOverTextBrush As New SolidBrush(Color.OrangeRed)
                     Dim GameOverText1Locate As New Point(172 + r1.Next(10) - r1.Next(10), 330 + r1.Next(10) - r1.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("GAME OVER", GameOverText, GameOverTextBrush, GameOverText1Locate)
+                    Dim GameOverGr As Graphics = Graphics.FromImage(CanvasWork)
+                    GameOverGr.DrawString("GAME OVER", GameOverText, GameOverTextBrush, GameOverText1Locate)
+                    GameOverGr.Dispose()
+                    GameOverText.Dispose()
+                    GameOverTextBrush.Dispose()
 
                     ch_GameOver_cnt += 1
                     If ch_GameOver_cnt >= 40 And ch_GameOver_cnt <= 600 Then
@@ -93,7 +121,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.OrangeRed)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r2.Next(5), 394 + r2.Next(5) - r2.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Play Continue", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Play Continue", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
                     If ch_GameOver_cnt >= 80 And ch_GameOver_cnt <= 560 Then
@@ -101,7 +133,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.OrangeRed)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r3.Next(5), 424 + r3.Next(5) - r3.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Right Click Player", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Right Click Player", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
                     If ch_GameOver_cnt >= 120 And ch_GameOver_cnt <= 520 Then
@@ -109,7 +145,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.OrangeRed)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r4.Next(5), 454 + r4.Next(5) - r4.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Select Jiki Suu", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Select Jiki Suu", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
                     If ch_GameOver_cnt >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX And ch_GameOver_cnt <= 480 Then
@@ -117,7 +157,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.OrangeRed)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r5.Next(5), 484 + r5.Next(5) - r5.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Try Shooting", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Try Shooting", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
 
                     End If
 
@@ -127,7 +171,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.OrangeRed)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r6.Next(5), 514 + r6.Next(5) - r6.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Good Luck", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Good Luck", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
                     If ch_GameOver_cnt >= 601 Then
@@ -142,7 +190,11 @@ Partial Public Class Form1
                     Dim GameOverText As New Font("Geneva", 32, FontStyle.Bold)
                     Dim GameOverTextBrush As New SolidBrush(Color.Cyan)
                     Dim GameOverText1Locate As New Point(172 + r1.Next(10) - r1.Next(10), 330 + r1.Next(10) - r1.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("GAME OVER", GameOverText, GameOverTextBrush, GameOverText1Locate)
+                    Dim GameOverGr As Graphics = Graphics.FromImage(CanvasWork)
+                    GameOverGr.DrawString("GAME OVER", GameOverText, GameOverTextBrush, GameOverText1Locate)
+                    GameOverGr.Dispose()
+                    GameOverText.Dispose()
+                    GameOverTextBrush.Dispose()
 
                     ch_GameOver_cnt += 1
                     If ch_GameOver_cnt >= 40 And ch_GameOver_cnt <= 600 Then
@@ -150,7 +202,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.Cyan)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r2.Next(5), 394 + r2.Next(5) - r2.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Play Continue", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Play Continue", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
                     If ch_GameOver_cnt >= 80 And ch_GameOver_cnt <= 560 Then
@@ -158,7 +214,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.Cyan)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r3.Next(5), 424 + r3.Next(5) - r3.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Right Click Player", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Right Click Player", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
                     If ch_GameOver_cnt >= 120 And ch_GameOver_cnt <= 520 Then
@@ -166,7 +226,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.Cyan)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r4.Next(5), 454 + r4.Next(5) - r4.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Select Jiki Suu", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Select Jiki Suu", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
 
@@ -175,7 +239,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.Cyan)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r5.Next(5), 484 + r5.Next(5) - r5.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Try Shooting", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Try Shooting", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
                     If ch_GameOver_cnt >= 200 And ch_GameOver_cnt <= 440 Then
@@ -183,7 +251,11 @@ Partial Public Class Form1
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.Cyan)
                         Dim ContinueTextLocate As New Point(172 + r1.Next(5) - r6.Next(5), 514 + r6.Next(5) - r6.Next(5))
-                        Graphics.FromImage(CanvasWork).DrawString("Good Luck", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        Dim ContinueGr As Graphics = Graphics.FromImage(CanvasWork)
+                        ContinueGr.DrawString("Good Luck", ContinueText, ContinueTextBrush, ContinueTextLocate)
+                        ContinueGr.Dispose()
+                        ContinueText.Dispose()
+                        ContinueTextBrush.Dispose()
                     End If
 
                     If ch_GameOver_cnt >= 601 Then

@@ -21,6 +21,8 @@ Partial Public Class Form1
                 m_Grp.Transform = m1_Matrix
                 ' The pointer is drawn before the dial, so the dial is painted over it.
                 m_Grp.DrawImage(Me.PicGage_En_0_0_04.Image, 54, 42 + Hy552, 20, 42)
+                m_Grp.Dispose()
+                m1_Matrix.Dispose()
 
                 Dim m2_Matrix As New System.Drawing.Drawing2D.Matrix()
                 ' The dial turns 8 degrees per tick from zero at m_GameTime 201 and completes a
@@ -30,28 +32,30 @@ Partial Public Class Form1
                 m_Grp = Graphics.FromImage(CanvasWork)
                 m_Grp.Transform = m2_Matrix
                 m_Grp.DrawImage(Me.PicGage_En_0_0_01.Image, 1, 10 + Hy552, 128, 128)
+                m_Grp.Dispose()
+                m2_Matrix.Dispose()
                 ' Each Graphics.FromImage starts with no transform, so the bars below stay
                 ' upright. Drawing them through m_Grp would rotate them with the dial.
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 1 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 16 Then
                     ' The bar grows 6 pixels per count, from width 0 at count 1 to 90 at count 16.
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_0_0_05.Image, 124, 65 + Hy552, 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 20)
+                    DrawGageImage(CanvasWork, Me.PicGage_En_0_0_05.Image, 124, 65 + Hy552, 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 20)
                 End If
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 17 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 31 Then
                     ' The bar jumps to 96 at count 17, then shrinks 6 per count to 12 at count 31.
                     ' Counts below 1 or above 31 draw no bar.
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_0_0_05.Image, 124, 65 + Hy552, 96 - 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), 20)
+                    DrawGageImage(CanvasWork, Me.PicGage_En_0_0_05.Image, 124, 65 + Hy552, 96 - 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), 20)
                 End If
                 ' The frame is drawn after the bar, so it lies over it.
-                Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_0_0_02.Image, 123, ch_Teki1_1_Bakuhatuen1_1_0_MAX + Hy552, 98, 22)
+                DrawGageImage(CanvasWork, Me.PicGage_En_0_0_02.Image, 123, ch_Teki1_1_Bakuhatuen1_1_0_MAX + Hy552, 98, 22)
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 1 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 8 Then
                     ' This overlay grows wider and taller and moves up as the count rises: count 8
                     ' gives y 38, width 84, height 23.
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_0_0_03.Image, 123, 45 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1) + Hy552, 12 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 16 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1))
+                    DrawGageImage(CanvasWork, Me.PicGage_En_0_0_03.Image, 123, 45 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1) + Hy552, 12 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 16 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1))
                 End If
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 9 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 16 Then
                     ' Count 9 gives y 37, width 96, height 24, and count 16 gives y 44, width 40,
                     ' height 17. Above 16 this overlay is not drawn.
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_0_0_03.Image, 123, 37 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9) + Hy552, 96 - 8 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9), 24 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9))
+                    DrawGageImage(CanvasWork, Me.PicGage_En_0_0_03.Image, 123, 37 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9) + Hy552, 96 - 8 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9), 24 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9))
                 End If
             End If
             ' Same layout as ship 1, using the En_1_0 images.
@@ -63,24 +67,28 @@ Partial Public Class Form1
                 m_Grp = Graphics.FromImage(CanvasWork)
                 m_Grp.Transform = m1_Matrix
                 m_Grp.DrawImage(Me.PicGage_En_1_0_04.Image, 54, 42 + Hy552, 20, 42)
+                m_Grp.Dispose()
+                m1_Matrix.Dispose()
 
                 Dim m2_Matrix As New System.Drawing.Drawing2D.Matrix()
                 m2_Matrix.RotateAt(8 * (m_GameTime - 201), New Point(65, 74 + Hy552))
                 m_Grp = Graphics.FromImage(CanvasWork)
                 m_Grp.Transform = m2_Matrix
                 m_Grp.DrawImage(Me.PicGage_En_1_0_01.Image, 1, 10 + Hy552, 128, 128)
+                m_Grp.Dispose()
+                m2_Matrix.Dispose()
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 1 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 16 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_1_0_05.Image, 124, 65 + Hy552, 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 20)
+                    DrawGageImage(CanvasWork, Me.PicGage_En_1_0_05.Image, 124, 65 + Hy552, 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 20)
                 End If
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 17 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 31 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_1_0_05.Image, 124, 65 + Hy552, 96 - 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), 20)
+                    DrawGageImage(CanvasWork, Me.PicGage_En_1_0_05.Image, 124, 65 + Hy552, 96 - 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), 20)
                 End If
-                Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_1_0_02.Image, 123, ch_Teki1_1_Bakuhatuen1_1_0_MAX + Hy552, 98, 22)
+                DrawGageImage(CanvasWork, Me.PicGage_En_1_0_02.Image, 123, ch_Teki1_1_Bakuhatuen1_1_0_MAX + Hy552, 98, 22)
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 1 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 8 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_1_0_03.Image, 123, 45 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1) + Hy552, 12 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 16 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1))
+                    DrawGageImage(CanvasWork, Me.PicGage_En_1_0_03.Image, 123, 45 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1) + Hy552, 12 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 16 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1))
                 End If
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 9 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 16 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_1_0_03.Image, 123, 37 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9) + Hy552, 96 - 8 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9), 24 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9))
+                    DrawGageImage(CanvasWork, Me.PicGage_En_1_0_03.Image, 123, 37 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9) + Hy552, 96 - 8 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9), 24 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9))
                 End If
             End If
             ' Same layout as ship 1, using the En_2_0 images.
@@ -92,24 +100,28 @@ Partial Public Class Form1
                 m_Grp = Graphics.FromImage(CanvasWork)
                 m_Grp.Transform = m1_Matrix
                 m_Grp.DrawImage(Me.PicGage_En_2_0_04.Image, 54, 42 + Hy552, 20, 42)
+                m_Grp.Dispose()
+                m1_Matrix.Dispose()
 
                 Dim m2_Matrix As New System.Drawing.Drawing2D.Matrix()
                 m2_Matrix.RotateAt(8 * (m_GameTime - 201), New Point(65, 74 + Hy552))
                 m_Grp = Graphics.FromImage(CanvasWork)
                 m_Grp.Transform = m2_Matrix
                 m_Grp.DrawImage(Me.PicGage_En_2_0_01.Image, 1, 10 + Hy552, 128, 128)
+                m_Grp.Dispose()
+                m2_Matrix.Dispose()
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 1 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 16 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_2_0_05.Image, 124, 65 + Hy552, 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 20)
+                    DrawGageImage(CanvasWork, Me.PicGage_En_2_0_05.Image, 124, 65 + Hy552, 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 20)
                 End If
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 17 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 31 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_2_0_05.Image, 124, 65 + Hy552, 96 - 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), 20)
+                    DrawGageImage(CanvasWork, Me.PicGage_En_2_0_05.Image, 124, 65 + Hy552, 96 - 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), 20)
                 End If
-                Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_2_0_02.Image, 123, ch_Teki1_1_Bakuhatuen1_1_0_MAX + Hy552, 98, 22)
+                DrawGageImage(CanvasWork, Me.PicGage_En_2_0_02.Image, 123, ch_Teki1_1_Bakuhatuen1_1_0_MAX + Hy552, 98, 22)
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 1 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 8 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_2_0_03.Image, 123, 45 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1) + Hy552, 12 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 16 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1))
+                    DrawGageImage(CanvasWork, Me.PicGage_En_2_0_03.Image, 123, 45 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1) + Hy552, 12 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 16 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1))
                 End If
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 9 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 16 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicGage_En_2_0_03.Image, 123, 37 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9) + Hy552, 96 - 8 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9), 24 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9))
+                    DrawGageImage(CanvasWork, Me.PicGage_En_2_0_03.Image, 123, 37 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9) + Hy552, 96 - 8 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9), 24 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 9))
                 End If
             End If
         End If
@@ -132,5 +144,10 @@ Partial Public Class Form1
                 End If
             End If
         End If
+    End Sub
+    Private Sub DrawGageImage(ByVal CanvasWork As Bitmap, ByVal Img As Image, ByVal X As Single, ByVal Y As Single, ByVal W As Single, ByVal H As Single)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
+            g.DrawImage(Img, X, Y, W, H)
+        End Using
     End Sub
 End Class

@@ -147,6 +147,7 @@ Partial Public Class Form1
         Call DisplayEndCg1_1(BITMAP1)
         Call DisplayGage1_1(BITMAP1)
 
+        Dim oldImage As Image = PicOnScreen1.Image
         PicOnScreen1.Image = BITMAP1
         ' RotateFlip turns the bitmap that was just assigned, in place. A 90 degree turn swaps its
         ' width and height, so the box shows a B480-wide, B270-high frame.
@@ -163,6 +164,9 @@ Partial Public Class Form1
         Else
             PicOnScreen2.Visible = False
             PicOnScreen2.Enabled = False
+        End If
+        If oldImage IsNot Nothing Then
+            oldImage.Dispose()
         End If
 
         ' The clock advances after drawing and before all movement and firing. Display calls see
@@ -490,7 +494,6 @@ Partial Public Class Form1
         Call MoveTeki1_1(213)
 
         Call MoveTeki1_1_Ray0_0()
-        Call MoveTeki1_1_Ray0_0()
         Call MoveTeki1_1_Ray0_1()
         Call MoveTeki1_1_Ray0_0_0()
         Call MoveTeki1_1_Ray0_0_1()
@@ -718,8 +721,6 @@ Partial Public Class Form1
                 Next i
             End If
         End If
-
-        Call MoveTeki1_1_V1_6_Val0_0_0()
 
         '22になる前に31になる前
         If m_Back_No = 6 Or m_Back_No = 8 Then

@@ -380,7 +380,7 @@ Partial Public Class Form1
     ''' Does nothing when the slot is already active. It clears BonBon but not the beam state.
     ''' </summary>
     Public Sub PutTeki1_1(ByVal ti1_1 As Integer, ByVal ADD_DX As Integer, ByVal ADD_DY As Integer)
-		Dim Px_v As New Random
+		Static Px_v As New Random
 		If ch_Teki1_1_Active(ti1_1) = 0 Then
 
             ' Random.Next(max) returns 0 to max − 1 and throws if B270 − 30 is negative.

@@ -329,6 +329,7 @@ Partial Public Class Form1
     ''' place. Each call reads the file from disk again, even when the number has not changed.
     ''' </summary>
     Public Sub Kabegami_Change()
+        Dim oldBack As System.Drawing.Image = Me.BackgroundImage
         ' Or evaluates both comparisons. That is harmless here because neither side has side
         ' effects.
         If (m_Back_No = 0 Or m_Back_No = 1) Then Me.BackgroundImage = System.Drawing.Image.FromFile("images/Kabegami01_01.jpg")
@@ -341,6 +342,7 @@ Partial Public Class Form1
         If (m_Back_No = 8) Then Me.BackgroundImage = System.Drawing.Image.FromFile("images/Kabegami01_08.jpg")
         If (m_Back_No = 9) Then Me.BackgroundImage = System.Drawing.Image.FromFile("images/Kabegami01_09.jpg")
         If (m_Back_No >= 10) Then Me.BackgroundImage = System.Drawing.Image.FromFile("images/Kabegami01_10.jpg")
+        If oldBack IsNot Nothing AndAlso oldBack IsNot Me.BackgroundImage Then oldBack.Dispose()
     End Sub
 
     ''' <summary>

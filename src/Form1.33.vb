@@ -127,17 +127,17 @@ Partial Public Class Form1
             End If
 
 
-            ' This issues slots 27 to 35 a second time, the same slots put at count 20.
+            ' This issues slots 36 to 44, so the slots put at count 20 are left in flight.
             If ch_Teki1_1_V_En_Val1_1_1_cnt(Kazu0) = 25 Then
-                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 27)
-                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 28)
-                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 29)
-                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 30)
-                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 31)
-                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 32)
-                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 33)
-                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 34)
-                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 35)
+                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 36)
+                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 37)
+                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 38)
+                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 39)
+                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 40)
+                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 41)
+                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 42)
+                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 43)
+                Call PutTeki1_1_V_En_Val1_1_1(Kazu0, 44)
             End If
 
 

@@ -118,7 +118,7 @@ Partial Public Class Form1
                 ch_Jiki1_1_Px += 10 * Math.Cos(Math.PI + 10 * (AutoPlay_Jiki1_1_Cmt - 351) * Math.PI / 180)
                 ch_Jiki1_1_Py += 10 * Math.Sin(Math.PI + 10 * (AutoPlay_Jiki1_1_Cmt - 351) * Math.PI / 180)
             End If
-            If AutoPlay_Jiki1_1_Cmt >= 371 Then
+            If AutoPlay_Jiki1_1_Cmt >= 388 Then
                 AutoPlay_Jiki1_1_Cmt = 0
             End If
         End If

@@ -47,8 +47,8 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
-                If Kazu1 >= 60 And Kazu1 <= 69 Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 69) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                If Kazu1 >= 60 And Kazu1 <= 79 Then
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 79) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_V1_10_cs_Val0_0_0_MAX Then

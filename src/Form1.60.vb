@@ -223,17 +223,17 @@ Partial Public Class Form1
             For tbl_ray = 0 To ch_Teki1_1_Ray0_0_0_ww0_0_0_MAX
                 Dim tbl2 As Integer
                 For tbl2 = 0 To 20
-                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(ch, tbl_ray, tbl_ray) = -2550
-                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(ch, tbl_ray, tbl_ray) = -3550
-                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active(ch, tbl_ray, tbl_ray) = 0
-                    bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(ch, tbl_ray, tbl_ray) = 0
-                    bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(ch, tbl_ray, tbl_ray) = 0
-                    bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(ch, tbl_ray, tbl_ray) = 0
-                    bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(ch, tbl_ray, tbl_ray) = 0
-                    bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(ch, tbl_ray, tbl_ray) = 0
-                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_rot(ch, tbl_ray, tbl_ray) = 0
-                    bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mv(ch, tbl_ray, tbl_ray) = 0
-                    bl_Teki1_1_Ray0_0_0_ww0_0_0_stf(ch, tbl_ray, tbl_ray) = 0
+                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(ch, tbl_ray, tbl2) = -2550
+                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(ch, tbl_ray, tbl2) = -3550
+                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active(ch, tbl_ray, tbl2) = 0
+                    bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(ch, tbl_ray, tbl2) = 0
+                    bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(ch, tbl_ray, tbl2) = 0
+                    bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(ch, tbl_ray, tbl2) = 0
+                    bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(ch, tbl_ray, tbl2) = 0
+                    bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(ch, tbl_ray, tbl2) = 0
+                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_rot(ch, tbl_ray, tbl2) = 0
+                    bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mv(ch, tbl_ray, tbl2) = 0
+                    bl_Teki1_1_Ray0_0_0_ww0_0_0_stf(ch, tbl_ray, tbl2) = 0
                 Next
                 bl_Teki1_1_Ray0_0_0_ww0_0_0_Set_Active(ch, tbl_ray) = 0
                 bl_Teki1_1_Ray0_0_0_ww0_0_0_St(ch, tbl_ray) = 0

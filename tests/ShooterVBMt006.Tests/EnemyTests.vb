@@ -68,4 +68,45 @@ Public Class EnemyTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EnemyShotsMoveOncePerTick()
+        Using g As Game = Game.At(1, 500)
+            g.Arr("ch_Teki1_1_V1_6_Val0_0_0_x").SetValue(100, 0, 0)
+            g.Arr("ch_Teki1_1_V1_6_Val0_0_0_y").SetValue(100, 0, 0)
+            g.Arr("ch_Teki1_1_V1_6_Val0_0_0_dx").SetValue(14, 0, 0)
+            g.Arr("ch_Teki1_1_V1_6_Val0_0_0_dy").SetValue(14, 0, 0)
+            g.Arr("ch_Teki1_1_V1_6_Val0_0_0_dr").SetValue(Math.PI / 2, 0, 0)
+            g.Arr("ch_Teki1_1_V1_6_Val0_0_0_active").SetValue(1, 0, 0)
+            g.Arr("bl_Teki1_1_Ray0_0_ww0_0_Set_Active").SetValue(1, 0)
+            g.Arr("bl_Teki1_1_Ray0_0_ww0_0_St").SetValue(-10, 0)
+            g.Tick()
+            Assert.Equal(114, g.Arr("ch_Teki1_1_V1_6_Val0_0_0_y").GetValue(0, 0))
+            Assert.Equal(-9, g.Arr("bl_Teki1_1_Ray0_0_ww0_0_St").GetValue(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StageThreeFiresItsFifthRingWhileTheFourthFlies()
+        Using g As Game = Game.At(3, 500)
+            g.Arr("ch_Teki1_1_Px").SetValue(200, 0)
+            g.Arr("ch_Teki1_1_Py").SetValue(200, 0)
+            g.Arr("ch_Teki1_1_V_En_Val1_1_1_cnt").SetValue(19, 0)
+            g.Tick(6)
+            For slot As Integer = 27 To 44
+                Assert.Equal(1, g.Arr("ch_Teki1_1_V_En_Val1_1_1_active").GetValue(0, slot))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheStageInitClearsEveryRaySegment()
+        Using g As Game = Game.At(1, 100)
+            g.Arr("sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active").SetValue(1, 0, 1, 5)
+            g.Arr("sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x").SetValue(100.0, 0, 1, 5)
+            g.Tick()
+            Assert.Equal(0, g.Arr("sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active").GetValue(0, 1, 5))
+            Assert.Equal(-2550.0, g.Arr("sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x").GetValue(0, 1, 5))
+        End Using
+    End Sub
+
 End Class

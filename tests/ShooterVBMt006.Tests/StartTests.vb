@@ -7,7 +7,11 @@ Public Class StartTests
             Dim t As Integer = g("m_GameTime")
             g.Tick()
             Assert.Equal(t + 1, g("m_GameTime"))
-            Assert.NotNull(CType(g("PicOnScreen1"), PictureBox).Image)
+            Dim frame As Image = CType(g("PicOnScreen1"), PictureBox).Image
+            Assert.NotNull(frame)
+            ' Each frame frees the one it replaces.
+            g.Tick()
+            Assert.Throws(Of ArgumentException)(Function() frame.Width)
         End Using
     End Sub
 

@@ -25,9 +25,7 @@ Partial Public Class Form1
                     ' This overload scales the whole image into the square, while every later
                     ' phase cuts the image into four 80 by 80 quadrants. The grow-in and the
                     ' quadrants only line up when the image is 160 by 160 pixels.
-                    Dim PanelGr As Graphics = Graphics.FromImage(CanvasWork)
-                    PanelGr.DrawImage(PicLockPn1_1.Image, PointWork.X, PointWork.Y, SizeWork.Width, SizeWork.Height)
-                    PanelGr.Dispose()
+                    DrawGageImage(CanvasWork, PicLockPn1_1.Image, PointWork.X, PointWork.Y, SizeWork.Width, SizeWork.Height)
                 End If
                 ' Normal play: the square is split into four corner pieces that move apart and
                 ' back together, driven by s = ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St. Only values from 0
@@ -182,9 +180,7 @@ Partial Public Class Form1
                 If (m_GameTime >= 321) And (m_GameTime <= 400) Then 'ゲーム開始時
                     Dim PointWork As New Point(ch_Jiki1_1_Px - 55 + 80 - (m_GameTime - 321), ch_Jiki1_1_Py - 280 + 80 - (m_GameTime - 321))
                     Dim SizeWork As New Size(2 * (m_GameTime - 321), 2 * (m_GameTime - 321))
-                    Dim PanelGr As Graphics = Graphics.FromImage(CanvasWork)
-                    PanelGr.DrawImage(PicLockPn2_1.Image, PointWork.X, PointWork.Y, SizeWork.Width, SizeWork.Height)
-                    PanelGr.Dispose()
+                    DrawGageImage(CanvasWork, PicLockPn2_1.Image, PointWork.X, PointWork.Y, SizeWork.Width, SizeWork.Height)
                 End If
                 ' Same open and close cycle as ship 1, drawn from PicLockPn2_1.
                 If (m_GameTime >= 401) And (m_GameTime <= 3900) Then '通常時
@@ -301,9 +297,7 @@ Partial Public Class Form1
                 If (m_GameTime >= 321) And (m_GameTime <= 400) Then 'ゲーム開始時
                     Dim PointWork As New Point(ch_Jiki1_1_Px - 55 + 80 - (m_GameTime - 321), ch_Jiki1_1_Py - 280 + 80 - (m_GameTime - 321))
                     Dim SizeWork As New Size(2 * (m_GameTime - 321), 2 * (m_GameTime - 321))
-                    Dim PanelGr As Graphics = Graphics.FromImage(CanvasWork)
-                    PanelGr.DrawImage(PicLockPn3_1.Image, PointWork.X, PointWork.Y, SizeWork.Width, SizeWork.Height)
-                    PanelGr.Dispose()
+                    DrawGageImage(CanvasWork, PicLockPn3_1.Image, PointWork.X, PointWork.Y, SizeWork.Width, SizeWork.Height)
                 End If
                 ' Same open and close cycle as ship 1, drawn from PicLockPn3_1.
                 If (m_GameTime >= 401) And (m_GameTime <= 3900) Then '通常時

@@ -18,17 +18,17 @@ Partial Public Class Form1
                 For iii = 0 To 20
                     ' -2550 and -3550 sit off-screen, so nothing is drawn until the pattern fires
                     ' again.
-                    sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, ii, ii) = -2550
-                    sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, ii, ii) = -3550
-                    sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_active(i, ii, ii) = 0
-                    bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr(i, ii, ii) = 0
-                    bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr2(i, ii, ii) = 0
-                    bl_Teki1_1_Ray0_0_1_ww0_0_1_D_Mt(i, ii, ii) = 0
-                    bl_Teki1_1_Ray0_0_1_ww0_0_1_dx(i, ii, ii) = 0
-                    bl_Teki1_1_Ray0_0_1_ww0_0_1_dy(i, ii, ii) = 0
-                    sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_rot(i, ii, ii) = 0
-                    bl_Teki1_1_Ray0_0_1_ww0_0_1_D_Mv(i, ii, ii) = 0
-                    bl_Teki1_1_Ray0_0_1_ww0_0_1_stf(i, ii, ii) = 0
+                    sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, ii, iii) = -2550
+                    sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, ii, iii) = -3550
+                    sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_active(i, ii, iii) = 0
+                    bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr(i, ii, iii) = 0
+                    bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr2(i, ii, iii) = 0
+                    bl_Teki1_1_Ray0_0_1_ww0_0_1_D_Mt(i, ii, iii) = 0
+                    bl_Teki1_1_Ray0_0_1_ww0_0_1_dx(i, ii, iii) = 0
+                    bl_Teki1_1_Ray0_0_1_ww0_0_1_dy(i, ii, iii) = 0
+                    sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_rot(i, ii, iii) = 0
+                    bl_Teki1_1_Ray0_0_1_ww0_0_1_D_Mv(i, ii, iii) = 0
+                    bl_Teki1_1_Ray0_0_1_ww0_0_1_stf(i, ii, iii) = 0
                 Next iii
                 ' Zeroing these leaves the pattern inactive with its counters restarted.
                 bl_Teki1_1_Ray0_0_1_ww0_0_1_Set_Active(i, ii) = 0

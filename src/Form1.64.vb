@@ -18,18 +18,18 @@ Dim iky2 As Integer
 				For iky2 = 0 To 20
 					' -2550 and -3550 place the bullet off screen. The volley origin below uses
 					' the same pair.
-					sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(ik2_Max, ikt, ikt) = -2550
-					sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(ik2_Max, ikt, ikt) = -3550
-					sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_active(ik2_Max, ikt, ikt) = 0
-					bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr(ik2_Max, ikt, ikt) = 0
-					bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr2(ik2_Max, ikt, ikt) = 0
-					bl_Teki1_1_Ray0_0_2_ww0_0_2_D_Mt(ik2_Max, ikt, ikt) = 0
+					sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(ik2_Max, ikt, iky2) = -2550
+					sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(ik2_Max, ikt, iky2) = -3550
+					sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_active(ik2_Max, ikt, iky2) = 0
+					bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr(ik2_Max, ikt, iky2) = 0
+					bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr2(ik2_Max, ikt, iky2) = 0
+					bl_Teki1_1_Ray0_0_2_ww0_0_2_D_Mt(ik2_Max, ikt, iky2) = 0
 
-					bl_Teki1_1_Ray0_0_2_ww0_0_2_dx(ik2_Max, ikt, ikt) = 0
-					bl_Teki1_1_Ray0_0_2_ww0_0_2_dy(ik2_Max, ikt, ikt) = 0
-					sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_rot(ik2_Max, ikt, ikt) = 0
-					bl_Teki1_1_Ray0_0_2_ww0_0_2_D_Mv(ik2_Max, ikt, ikt) = 0
-					bl_Teki1_1_Ray0_0_2_ww0_0_2_stf(ik2_Max, ikt, ikt) = 0
+					bl_Teki1_1_Ray0_0_2_ww0_0_2_dx(ik2_Max, ikt, iky2) = 0
+					bl_Teki1_1_Ray0_0_2_ww0_0_2_dy(ik2_Max, ikt, iky2) = 0
+					sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_rot(ik2_Max, ikt, iky2) = 0
+					bl_Teki1_1_Ray0_0_2_ww0_0_2_D_Mv(ik2_Max, ikt, iky2) = 0
+					bl_Teki1_1_Ray0_0_2_ww0_0_2_stf(ik2_Max, ikt, iky2) = 0
 				Next iky2
 				' Volley-level flags, timers and origin hold one entry per enemy slot and volley.
 				bl_Teki1_1_Ray0_0_2_ww0_0_2_Set_Active(ik2_Max, ikt) = 0

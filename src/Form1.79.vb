@@ -400,18 +400,21 @@ Partial Public Class Form1
                 Dim G As Graphics
                 G = Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicJikiSelect01_02.Image, 0, 0, B270, B480)
+                G.Dispose()
                 G = Nothing
             End If
             If m_Jiki_No = 2 Then
                 Dim G As Graphics
                 G = Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicJikiSelect01_01.Image, 0, 0, B270, B480)
+                G.Dispose()
                 G = Nothing
             End If
             If m_Jiki_No = 3 Then
                 Dim G As Graphics
                 G = Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicJikiSelect01_03.Image, 0, 0, B270, B480)
+                G.Dispose()
                 G = Nothing
             End If
         End If

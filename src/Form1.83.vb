@@ -222,7 +222,7 @@ Partial Public Class Form1
                 PutTeki1_1p(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ((B270 - 30) / 2 + 68), -330, 0, 3)
             End If
 
-            If m_GameTime = 2490 Then
+            If m_GameTime = 2390 Then
                 PutTeki1_1p(116, (-191), 40, 0, 0)
                 ' The outer side spawns start 101 further out than the plain side ones: -191 on
                 ' the left, and B270 + 161 on the right (641 when B270 = 480).

@@ -24,36 +24,44 @@ Partial Public Class Form1
 						' The target is offset by half its size so the sprite is centred: x = 100
 						' gives a 20-pixel square from 90 to 110.
 						GB.DrawImage(Me.PicRaystar1_hn1.Image, New Rectangle(New Point(ch_Raystar1_1_Bakuhatuen1_1_0_x(SS, TT) - (10), ch_Raystar1_1_Bakuhatuen1_1_0_y(SS, TT) - (10)), New Size(20, 20)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+						GB.Dispose()
 					End If
 					If (TT >= 16) And (TT <= 31) Then
 						Dim GB As Graphics = Graphics.FromImage(CanvasWork)
 						GB.DrawImage(Me.PicRaystar1_hn1.Image, New Rectangle(New Point(ch_Raystar1_1_Bakuhatuen1_1_0_x(SS, TT) - (20), ch_Raystar1_1_Bakuhatuen1_1_0_y(SS, TT) - (20)), New Size(40, 40)), New Rectangle(New Point(0, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+						GB.Dispose()
 					End If
 					If (TT >= 32) And (TT <= 47) Then
 						Dim GB As Graphics = Graphics.FromImage(CanvasWork)
 						GB.DrawImage(Me.PicRaystar1_hn1.Image, New Rectangle(New Point(ch_Raystar1_1_Bakuhatuen1_1_0_x(SS, TT) - (30), ch_Raystar1_1_Bakuhatuen1_1_0_y(SS, TT) - (30)), New Size(60, 60)), New Rectangle(New Point(0, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+						GB.Dispose()
 					End If
 					' This band ends at the constant and the next starts at 65, so they join
 					' without gap or overlap only while the constant is 64.
 					If (TT >= 48) And (TT <= ch_Teki1_1_Bakuhatuen1_1_0_MAX) Then
 						Dim GB As Graphics = Graphics.FromImage(CanvasWork)
 						GB.DrawImage(Me.PicRaystar1_hn1.Image, New Rectangle(New Point(ch_Raystar1_1_Bakuhatuen1_1_0_x(SS, TT) - (40), ch_Raystar1_1_Bakuhatuen1_1_0_y(SS, TT) - (40)), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+						GB.Dispose()
 					End If
 					If (TT >= 65) And (TT <= 75) Then
 						Dim GB As Graphics = Graphics.FromImage(CanvasWork)
 						GB.DrawImage(Me.PicRaystar1_hn1.Image, New Rectangle(New Point(ch_Raystar1_1_Bakuhatuen1_1_0_x(SS, TT) - (10), ch_Raystar1_1_Bakuhatuen1_1_0_y(SS, TT) - (10)), New Size(20, 20)), New Rectangle(New Point(0, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+						GB.Dispose()
 					End If
 					If (TT >= 76) And (TT <= 85) Then
 						Dim GB As Graphics = Graphics.FromImage(CanvasWork)
 						GB.DrawImage(Me.PicRaystar1_hn1.Image, New Rectangle(New Point(ch_Raystar1_1_Bakuhatuen1_1_0_x(SS, TT) - (20), ch_Raystar1_1_Bakuhatuen1_1_0_y(SS, TT) - (20)), New Size(40, 40)), New Rectangle(New Point(0, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+						GB.Dispose()
 					End If
 					If (TT >= 86) And (TT <= 100) Then
 						Dim GB As Graphics = Graphics.FromImage(CanvasWork)
 						GB.DrawImage(Me.PicRaystar1_hn1.Image, New Rectangle(New Point(ch_Raystar1_1_Bakuhatuen1_1_0_x(SS, TT) - (30), ch_Raystar1_1_Bakuhatuen1_1_0_y(SS, TT) - (30)), New Size(60, 60)), New Rectangle(New Point(0, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+						GB.Dispose()
 					End If
 					If (TT >= 101) And (TT <= 128) Then
 						Dim GB As Graphics = Graphics.FromImage(CanvasWork)
 						GB.DrawImage(Me.PicRaystar1_hn1.Image, New Rectangle(New Point(ch_Raystar1_1_Bakuhatuen1_1_0_x(SS, TT) - (40), ch_Raystar1_1_Bakuhatuen1_1_0_y(SS, TT) - (40)), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+						GB.Dispose()
 					End If
 				End If
 			Next 
@@ -69,6 +77,7 @@ Partial Public Class Form1
 			' Py = 100 and B480 = 480 they span -380 to 580.
 			GB.DrawImage(Me.PicBack0_0_0_f0_0_0.Image, ch_Back0_0_9_Px, ch_Back0_0_9_Py - (B480), B270, B480)
 			GB.DrawImage(Me.PicBack0_0_0_f0_0_0.Image, ch_Back0_0_9_Px, ch_Back0_0_9_Py, B270, B480)
+			GB.Dispose()
 		End If
 	End Sub
 End Class

@@ -790,7 +790,11 @@ Partial Public Class Form1
 
                                         End If
 
+                                        canvas1.Dispose()
+                                        rotatedImageObj1.Dispose()
+
                                     Else
+                                        canvas1 = Graphics.FromImage(CanvasWork)
                                         If m_Back_No = 1 Then
                                             ' This flat draw scales the whole plate image to 120
                                             ' by 120 at (Px - 45, Py - 45). That is the same
@@ -798,37 +802,38 @@ Partial Public Class Form1
                                             ' with no base and no rotation. This Graphics is
                                             ' created fresh with no transform, so no matrix set
                                             ' for other turrets affects it.
-                                            Call Graphics.FromImage(CanvasWork).DrawImage(PicBack_0_0_0_Obj0_0_1.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
+                                            Call canvas1.DrawImage(PicBack_0_0_0_Obj0_0_1.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
                                         End If
                                         If m_Back_No = 2 Then
-                                            Call Graphics.FromImage(CanvasWork).DrawImage(PicBack_0_0_0_Obj0_0_2.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
+                                            Call canvas1.DrawImage(PicBack_0_0_0_Obj0_0_2.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
                                         End If
                                         If m_Back_No = 3 Then
-                                            Call Graphics.FromImage(CanvasWork).DrawImage(PicBack_0_0_0_Obj0_0_3.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
+                                            Call canvas1.DrawImage(PicBack_0_0_0_Obj0_0_3.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
                                         End If
                                         If m_Back_No = 4 Then
-                                            Call Graphics.FromImage(CanvasWork).DrawImage(PicBack_0_0_0_Obj0_0_4.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
+                                            Call canvas1.DrawImage(PicBack_0_0_0_Obj0_0_4.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
                                         End If
                                         If m_Back_No = 5 Then
-                                            Call Graphics.FromImage(CanvasWork).DrawImage(PicBack_0_0_0_Obj0_0_5.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
+                                            Call canvas1.DrawImage(PicBack_0_0_0_Obj0_0_5.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
                                         End If
                                         If m_Back_No = 6 Then
-                                            Call Graphics.FromImage(CanvasWork).DrawImage(PicBack_0_0_0_Obj0_0_6.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
+                                            Call canvas1.DrawImage(PicBack_0_0_0_Obj0_0_6.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
                                         End If
                                         If m_Back_No = 7 Then
                                             ' The lower-case picBack name here is the same
                                             ' background 7 image used by the rotated draws.
-                                            Call Graphics.FromImage(CanvasWork).DrawImage(picBack_0_0_0_Obj0_0_7.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
+                                            Call canvas1.DrawImage(picBack_0_0_0_Obj0_0_7.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
                                         End If
                                         If m_Back_No = 8 Then
-                                            Call Graphics.FromImage(CanvasWork).DrawImage(PicBack_0_0_0_Obj0_0_8.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
+                                            Call canvas1.DrawImage(PicBack_0_0_0_Obj0_0_8.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
                                         End If
                                         If m_Back_No = 9 Then
-                                            Call Graphics.FromImage(CanvasWork).DrawImage(PicBack_0_0_0_Obj0_0_9.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
+                                            Call canvas1.DrawImage(PicBack_0_0_0_Obj0_0_9.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
                                         End If
                                         If m_Back_No = 10 Then
-                                            Call Graphics.FromImage(CanvasWork).DrawImage(PicBack_0_0_0_Obj0_0_10.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
+                                            Call canvas1.DrawImage(PicBack_0_0_0_Obj0_0_10.Image, ch_Teki1_1_Px(i) - 15 - 30, ch_Teki1_1_Py(i) - 30 - 15, 60 * 2, 60 * 2)
                                         End If
+                                        canvas1.Dispose()
                                     End If
                                 End If
                             End If

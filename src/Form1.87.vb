@@ -92,11 +92,13 @@ Partial Public Class Form1
                             End If
                             ' The 300x300 body is centred on Px + 15 and ends at the bottom of
                             ' the hit box, Py + 60. The flame under it grows with BkfCnt1_1.
-                            Graphics.FromImage(CanvasWork).DrawImage(Bkf.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 15, ch_Teki1_1_Py(T) + 40), New Size(60, 16 + 16 * ch_Teki1_1_BkfCnt1_1(T))), New Rectangle(New Point(0, 0), New Size(60, 16 + 16 * 10)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(Bf.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 135, ch_Teki1_1_Py(T) - 240), New Size(300, 300)), New Rectangle(New Point(0, 0), New Size(300, 300)), GraphicsUnit.Pixel)
+                            Dim grb As Graphics = Graphics.FromImage(CanvasWork)
+                            grb.DrawImage(Bkf.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 15, ch_Teki1_1_Py(T) + 40), New Size(60, 16 + 16 * ch_Teki1_1_BkfCnt1_1(T))), New Rectangle(New Point(0, 0), New Size(60, 16 + 16 * 10)), GraphicsUnit.Pixel)
+                            grb.DrawImage(Bf.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 135, ch_Teki1_1_Py(T) - 240), New Size(300, 300)), New Rectangle(New Point(0, 0), New Size(300, 300)), GraphicsUnit.Pixel)
                             If Not Tj Is Nothing Then
-                                Graphics.FromImage(CanvasWork).DrawImage(Tj.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 135, ch_Teki1_1_Py(T) - 240), New Size(300, 300)), New Rectangle(New Point(0, 0), New Size(300, 300)), GraphicsUnit.Pixel)
+                                grb.DrawImage(Tj.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 135, ch_Teki1_1_Py(T) - 240), New Size(300, 300)), New Rectangle(New Point(0, 0), New Size(300, 300)), GraphicsUnit.Pixel)
                             End If
+                            grb.Dispose()
                         Else
                             ' The 40x40 body turns with the heading Mr1_1 about its centre (Px + 15,
                             ' Py + 15).
@@ -113,6 +115,8 @@ Partial Public Class Form1
                             Else
                                 grp.DrawImage(Zak.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 5, ch_Teki1_1_Py(T) - 5), New Size(40, 40)), New Rectangle(New Point(0, 0), New Size(40, 40)), GraphicsUnit.Pixel)
                             End If
+                            grp.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
                     If ch_Teki1_1_BonBon(T) > 0 Then
@@ -155,6 +159,7 @@ Partial Public Class Form1
                         DisplayTeki1_1_Bakuhatuen1_1_0(GB, ch_Teki1_1_55_Bakuhatuen1_1_1_x(j), ch_Teki1_1_55_Bakuhatuen1_1_1_y(j), j)
                     End If
                 Next
+                GB.Dispose()
             End If
         End If
     End Sub
@@ -316,6 +321,10 @@ Partial Public Class Form1
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)
                             End If
+                            grp2.Dispose()
+                            mtx2.Dispose()
+                            grp.Dispose()
+                            mtx.Dispose()
                         End If
 
                         ' Stage 6 uses the larger image set, a 60x100 head and a 50x80 arm,
@@ -335,6 +344,10 @@ Partial Public Class Form1
                             grp2 = Graphics.FromImage(CanvasWork)
                             grp2.Transform = mtx2
                             grp2.DrawImage(Me.PicTeki2_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(x) - 10, ch_Teki1_1_Py(x) - 25 + 15), New System.Drawing.Size(50, 80)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(50, 80)), GraphicsUnit.Pixel)
+                            grp2.Dispose()
+                            mtx2.Dispose()
+                            grp.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
 
@@ -358,6 +371,10 @@ Partial Public Class Form1
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)
                             End If
+                            grp2.Dispose()
+                            mtx2.Dispose()
+                            grp.Dispose()
+                            mtx.Dispose()
                         End If
                         If m_Back_No = 6 Then
                             Dim mtx As New System.Drawing.Drawing2D.Matrix()
@@ -374,6 +391,10 @@ Partial Public Class Form1
                             grp2 = Graphics.FromImage(CanvasWork)
                             grp2.Transform = mtx2
                             grp2.DrawImage(Me.PicTeki2_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(x) - 10, ch_Teki1_1_Py(x) - 25 + 15), New System.Drawing.Size(50, 80)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(50, 80)), GraphicsUnit.Pixel)
+                            grp2.Dispose()
+                            mtx2.Dispose()
+                            grp.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
 
@@ -398,6 +419,10 @@ Partial Public Class Form1
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)
                             End If
+                            grp2.Dispose()
+                            mtx2.Dispose()
+                            grp.Dispose()
+                            mtx.Dispose()
                         End If
                         If m_Back_No = 6 Then
                             Dim mtx As New System.Drawing.Drawing2D.Matrix()
@@ -414,6 +439,10 @@ Partial Public Class Form1
                             grp2 = Graphics.FromImage(CanvasWork)
                             grp2.Transform = mtx2
                             grp2.DrawImage(Me.PicTeki2_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(x) - 10, ch_Teki1_1_Py(x) - 25 + 15), New System.Drawing.Size(50, 80)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(50, 80)), GraphicsUnit.Pixel)
+                            grp2.Dispose()
+                            mtx2.Dispose()
+                            grp.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
 
@@ -437,6 +466,10 @@ Partial Public Class Form1
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)
                             End If
+                            grp2.Dispose()
+                            mtx2.Dispose()
+                            grp.Dispose()
+                            mtx.Dispose()
                         End If
                         If m_Back_No = 6 Then
                             Dim mtx As New System.Drawing.Drawing2D.Matrix()
@@ -453,6 +486,10 @@ Partial Public Class Form1
                             grp2 = Graphics.FromImage(CanvasWork)
                             grp2.Transform = mtx2
                             grp2.DrawImage(Me.PicTeki2_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(x) - 10, ch_Teki1_1_Py(x) - 25 + 15), New System.Drawing.Size(50, 80)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(50, 80)), GraphicsUnit.Pixel)
+                            grp2.Dispose()
+                            mtx2.Dispose()
+                            grp.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
 

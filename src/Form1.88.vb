@@ -167,6 +167,8 @@ Partial Public Class Form1
                             g.DrawImage(PicTeki3_0_1_Hd1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 15, ch_Teki1_1_Py(T) - 40), New Size(60, 110)), New Rectangle(New Point(0, 0), New Size(60, 110)), GraphicsUnit.Pixel)
 
 
+                            g.Dispose()
+                            rM.Dispose()
                             rM = New Drawing2D.Matrix()
                             ' Turns the layer toward the player: Atan2 of enemy centre minus
                             ' player centre gives radians, times 180 over pi gives the degrees
@@ -200,6 +202,8 @@ Partial Public Class Form1
                             ' Destination and source sizes match (60 by 104), so the image is
                             ' drawn unscaled; changing one size without the other stretches it.
                             g.DrawImage(PicTeki3_0_1_Hu1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 15, (ch_Teki1_1_Py(T) - 37 + 22)), New Size(60, 104)), New Rectangle(New Point(0, 0), New Size(60, 104)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            rM.Dispose()
 
 
                         End If
@@ -218,6 +222,8 @@ Partial Public Class Form1
                             '敵表示０１：飛行機１本体
                             g.DrawImage(PicTeki1_0_1_Hd1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 30), New Size(50, 90)), New Rectangle(New Point(0, 0), New Size(50, 90)), GraphicsUnit.Pixel)
 
+                            g.Dispose()
+                            rM.Dispose()
                             rM = New Drawing2D.Matrix()
                             ' Pivot works out to (Px+15, Py+15), the same as the body's, since
                             ' -5+20 = 15 and -17+12+20 = 15. The angle is the negative of Rt1_6,
@@ -311,6 +317,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicTeki1_0_1.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Px(T) + (-5 + (+20 + (+0.7 * ch_Teki1_1_Rt1_2(T))))), CInt(ch_Teki1_1_Py(T) + (-5 + (-16)))), New Size(20 + 20, 40)), New Rectangle(New Point(0, 0), New Size(20 + 20, 40)), GraphicsUnit.Pixel)
 
                             End If
+                            g.Dispose()
+                            rM.Dispose()
 
                         End If
                     End If
@@ -329,6 +337,8 @@ Partial Public Class Form1
                             g.DrawImage(PicTeki2_0_1_Hd1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 15, ch_Teki1_1_Py(T) - 35), New Size(60, 100)), New Rectangle(New Point(0, 0), New Size(60, 100)), GraphicsUnit.Pixel)
 
 
+                            g.Dispose()
+                            rM.Dispose()
                             rM = New Drawing2D.Matrix()
                             ' Pivot is (Px+15, Py+15) again, since -10+25 = 15 and -25+15+25 = 15.
                             rM.RotateAt(ch_Teki1_1_Rt1_6(T), New Point(ch_Teki1_1_Px(T) + (-10 + 25), ch_Teki1_1_Py(T) + (-25 + (15 * 1)) + 25))
@@ -359,6 +369,8 @@ Partial Public Class Form1
                             ' Destination and source are both 50 by 80, so this layer is drawn
                             ' unscaled.
                             g.DrawImage(PicTeki2_0_1_Hu1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 25 + 15), New Size(50, 80)), New Rectangle(New Point(0, 0), New Size(50, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            rM.Dispose()
 
                         End If
                     End If

@@ -187,6 +187,10 @@ Partial Public Class Form1
                             ' Py+15 therefore sits 30 px below its top edge on the vertical centre
                             ' line, and the rest of the barrel swings around that point.
                             g2.DrawImage(PicTeki3_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_Px(Teki1_1_No) - 15, ch_Teki1_1_Py(Teki1_1_No) - 37 + 22), New Size(60, 60 + 44)), New System.Drawing.Rectangle(New Point(0, 0), New Size(60, 60 + 44)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
+                            g2.Dispose()
+                            mu.Dispose()
                         End If
                     End If
 
@@ -302,6 +306,10 @@ Partial Public Class Form1
                                 g2.DrawImage(PicTeki1_0_1.Image, New System.Drawing.Rectangle(New Point(CType(ch_Teki1_1_Px(Teki1_1_No) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(Teki1_1_No), Integer), ch_Teki1_1_Py(Teki1_1_No) - 5 - 16), New Size(40, 40)), New System.Drawing.Rectangle(New Point(0, 0), New Size(40, 40)), GraphicsUnit.Pixel)
                                 g2.DrawImage(PicTeki1_0_1.Image, New System.Drawing.Rectangle(New Point(CType(ch_Teki1_1_Px(Teki1_1_No) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(Teki1_1_No), Integer), ch_Teki1_1_Py(Teki1_1_No) - 5 - 16), New Size(40, 40)), New System.Drawing.Rectangle(New Point(0, 0), New Size(40, 40)), GraphicsUnit.Pixel)
                             End If
+                            g.Dispose()
+                            m.Dispose()
+                            g2.Dispose()
+                            mu.Dispose()
                         End If
                     End If
 
@@ -358,6 +366,10 @@ Partial Public Class Form1
                             ' The 50 px wide barrel starts at Px-10, which puts the pivot on its
                             ' centre line, 25 px below its top edge.
                             g2.DrawImage(PicTeki2_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_Px(Teki1_1_No) - 10, ch_Teki1_1_Py(Teki1_1_No) - 25 + 15), New Size(50, 80)), New System.Drawing.Rectangle(New Point(0, 0), New Size(50, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
+                            g2.Dispose()
+                            mu.Dispose()
                         End If
                     End If
 
@@ -410,6 +422,10 @@ Partial Public Class Form1
                             End If
 
                             g2.DrawImage(PicTeki3_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_Px(Teki1_1_No) - 15, ch_Teki1_1_Py(Teki1_1_No) - 37 + 22), New Size(60, 60 + 44)), New System.Drawing.Rectangle(New Point(0, 0), New Size(60, 60 + 44)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
+                            g2.Dispose()
+                            mu.Dispose()
                         End If
                     End If
 
@@ -515,6 +531,10 @@ Partial Public Class Form1
                                 g2.DrawImage(PicTeki1_0_1.Image, New System.Drawing.Rectangle(New Point(CType(ch_Teki1_1_Px(Teki1_1_No) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(Teki1_1_No), Integer), ch_Teki1_1_Py(Teki1_1_No) - 5 - 16), New Size(40, 40)), New System.Drawing.Rectangle(New Point(0, 0), New Size(40, 40)), GraphicsUnit.Pixel)
                                 g2.DrawImage(PicTeki1_0_1.Image, New System.Drawing.Rectangle(New Point(CType(ch_Teki1_1_Px(Teki1_1_No) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(Teki1_1_No), Integer), ch_Teki1_1_Py(Teki1_1_No) - 5 - 16), New Size(40, 40)), New System.Drawing.Rectangle(New Point(0, 0), New Size(40, 40)), GraphicsUnit.Pixel)
                             End If
+                            g.Dispose()
+                            m.Dispose()
+                            g2.Dispose()
+                            mu.Dispose()
                         End If
                     End If
 
@@ -567,6 +587,10 @@ Partial Public Class Form1
                             End If
 
                             g2.DrawImage(PicTeki2_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_Px(Teki1_1_No) - 10, ch_Teki1_1_Py(Teki1_1_No) - 25 + 15), New Size(50, 80)), New System.Drawing.Rectangle(New Point(0, 0), New Size(50, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
+                            g2.Dispose()
+                            mu.Dispose()
                         End If
                     End If
                 End If

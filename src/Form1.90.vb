@@ -55,6 +55,8 @@ For i = 0 To ch_Teki1_1_MAX
         ' unrotated.
         grx.Transform = Mx
         grx.DrawImage(Me.PicS_V_h_0_0_3.Image, New Rectangle(New Point(ch_Teki1_1_V_En_Val1_1_0_x(i, j) - 3, ch_Teki1_1_V_En_Val1_1_0_y(i, j) - 11), New Size(16, 32)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+        grx.Dispose()
+        Mx.Dispose()
                 End If
             End If
         End If
@@ -85,6 +87,8 @@ For i = 0 To ch_Teki1_1_MAX
         grx = Graphics.FromImage(CanvasWork)
         grx.Transform = Mx
         grx.DrawImage(Me.PicS_V_h_0_0_3.Image, New Rectangle(New Point(ch_Teki1_1_V_En_Val1_1_1_x(i, j) - 3, ch_Teki1_1_V_En_Val1_1_1_y(i, j) - 11), New Size(16, 32)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+        grx.Dispose()
+        Mx.Dispose()
         End If
 
             End If
@@ -128,6 +132,8 @@ Public Sub DisplayTeki1_1_S_V_36_h1_1(ByVal CanvasWork As Bitmap)
                             grx.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 5, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_V36_Val0_0_0_stf(i, j) = 1
                         End If
+                        grx.Dispose()
+                        Mx.Dispose()
                     End If
                     If m_Back_No = 3 Then
                         Dim Mx As Matrix
@@ -135,7 +141,7 @@ Public Sub DisplayTeki1_1_S_V_36_h1_1(ByVal CanvasWork As Bitmap)
                         Mx = New Matrix
                         ' For background 3 the target widens to 32x32 and the source frame moves
                         ' to x 32.
-                        Mx.RotateAt(CInt(-90 + ch_Teki1_1_V36_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 11 + 6, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 11 + 16))
+                        Mx.RotateAt(CInt(-90 + ch_Teki1_1_V36_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 11 + 16, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 11 + 16))
                         grx = Graphics.FromImage(CanvasWork)
                         grx.Transform = Mx
                         grx.DrawImage(Me.PicS_V_h_0_0_1.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 11, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 11), New Size(32, 32)), New Rectangle(New Point(32, 0), New Size(32, 32)), GraphicsUnit.Pixel)
@@ -143,12 +149,14 @@ Public Sub DisplayTeki1_1_S_V_36_h1_1(ByVal CanvasWork As Bitmap)
                             grx.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 5, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_V36_Val0_0_0_stf(i, j) = 1
                         End If
+                        grx.Dispose()
+                        Mx.Dispose()
                     End If
                     If m_Back_No = 5 Then
                         Dim Mx As Matrix
                         Dim grx As Graphics
                         Mx = New Matrix
-                        Mx.RotateAt(CInt(-90 + ch_Teki1_1_V36_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 11 + 6, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 11 + 16))
+                        Mx.RotateAt(CInt(-90 + ch_Teki1_1_V36_Val0_0_0_dr(i, j) * 180 / Math.PI), New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 11 + 16, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 11 + 16))
                         grx = Graphics.FromImage(CanvasWork)
                         grx.Transform = Mx
                         ' Background 5 is the only case that takes its frame from PicS_V_h_0_0_4
@@ -158,6 +166,8 @@ Public Sub DisplayTeki1_1_S_V_36_h1_1(ByVal CanvasWork As Bitmap)
                             grx.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 5, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_V36_Val0_0_0_stf(i, j) = 1
                         End If
+                        grx.Dispose()
+                        Mx.Dispose()
                     End If
                     If m_Back_No = 7 Then
                         Dim Mx As Matrix
@@ -177,6 +187,8 @@ Public Sub DisplayTeki1_1_S_V_36_h1_1(ByVal CanvasWork As Bitmap)
                             grx.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 5, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_V36_Val0_0_0_stf(i, j) = 1
                         End If
+                        grx.Dispose()
+                        Mx.Dispose()
                     End If
                     If m_Back_No = 9 Then
                         Dim Mx As Matrix
@@ -196,6 +208,8 @@ Public Sub DisplayTeki1_1_S_V_36_h1_1(ByVal CanvasWork As Bitmap)
                             grx.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 5, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_V36_Val0_0_0_stf(i, j) = 1
                         End If
+                        grx.Dispose()
+                        Mx.Dispose()
                     End If
                 End If
             End If
@@ -223,6 +237,8 @@ Public Sub DisplayTeki1_1_S_V_36_h1_1(ByVal CanvasWork As Bitmap)
                             grx.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 5, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_V36_Val0_0_1_stf(i, j) = 1
                         End If
+                        grx.Dispose()
+                        Mx.Dispose()
                     End If
                     If m_Back_No = 3 Then
                         Dim Mx As Matrix
@@ -237,6 +253,8 @@ Public Sub DisplayTeki1_1_S_V_36_h1_1(ByVal CanvasWork As Bitmap)
                             grx.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 5, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_V36_Val0_0_1_stf(i, j) = 1
                         End If
+                        grx.Dispose()
+                        Mx.Dispose()
                     End If
                     If m_Back_No = 5 Then
                         Dim Mx As Matrix
@@ -250,6 +268,8 @@ Public Sub DisplayTeki1_1_S_V_36_h1_1(ByVal CanvasWork As Bitmap)
                             grx.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 5, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_V36_Val0_0_1_stf(i, j) = 1
                         End If
+                        grx.Dispose()
+                        Mx.Dispose()
                     End If
                     If m_Back_No = 7 Then
                         Dim Mx As Matrix
@@ -267,6 +287,8 @@ Public Sub DisplayTeki1_1_S_V_36_h1_1(ByVal CanvasWork As Bitmap)
                             grx.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 5, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_V36_Val0_0_1_stf(i, j) = 1
                         End If
+                        grx.Dispose()
+                        Mx.Dispose()
                     End If
                     If m_Back_No = 9 Then
                         Dim Mx As Matrix
@@ -284,6 +306,8 @@ Public Sub DisplayTeki1_1_S_V_36_h1_1(ByVal CanvasWork As Bitmap)
                             grx.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 5, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_V36_Val0_0_1_stf(i, j) = 1
                         End If
+                        grx.Dispose()
+                        Mx.Dispose()
                     End If
                 End If
             End If

@@ -75,6 +75,8 @@ Partial Public Class Form1
 										' keeps stf at 0.
 										ch_Teki1_1_V36_3_Val0_0_0_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 							End If
@@ -117,6 +119,8 @@ Partial Public Class Form1
 													New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
 										ch_Teki1_1_V36_3_Val0_0_1_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 							End If
@@ -183,6 +187,8 @@ Partial Public Class Form1
 													New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
 										ch_Teki1_1_V36_4_Val0_0_0_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 								If m_Back_No = 4 Then
@@ -306,6 +312,8 @@ Partial Public Class Form1
 													New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
 										ch_Teki1_1_V36_4_Val0_0_1_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 								If m_Back_No = 4 Then

@@ -65,6 +65,8 @@ Public Sub DisplayTeki1_1_S_V_36_6_h1_1(ByVal CanvasWork As System.Drawing.Bitma
 									grDC.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_6_Val0_0_0_x(hr, iX) - 5, ch_Teki1_1_V36_6_Val0_0_0_y(hr, iX) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
 									ch_Teki1_1_V36_6_Val0_0_0_stf(hr, iX) = 1
 								End If
+								grDC.Dispose()
+								rotaX.Dispose()
 								
 							End If
 							
@@ -86,6 +88,8 @@ Public Sub DisplayTeki1_1_S_V_36_6_h1_1(ByVal CanvasWork As System.Drawing.Bitma
 									grDC.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_6_Val0_0_0_x(hr, iX) - 5, ch_Teki1_1_V36_6_Val0_0_0_y(hr, iX) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
 									ch_Teki1_1_V36_6_Val0_0_0_stf(hr, iX) = 1
 								End If
+								grDC.Dispose()
+								rotaX.Dispose()
 							End If
 							
 							
@@ -118,6 +122,8 @@ Public Sub DisplayTeki1_1_S_V_36_6_h1_1(ByVal CanvasWork As System.Drawing.Bitma
 									grDC.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_6_Val0_0_1_x(hr, iX) - 5, ch_Teki1_1_V36_6_Val0_0_1_y(hr, iX) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
 									ch_Teki1_1_V36_6_Val0_0_1_stf(hr, iX) = 1
 								End If
+								grDC.Dispose()
+								rotaX.Dispose()
 								
 							End If
 							
@@ -138,6 +144,8 @@ Public Sub DisplayTeki1_1_S_V_36_6_h1_1(ByVal CanvasWork As System.Drawing.Bitma
 									grDC.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_V36_6_Val0_0_1_x(hr, iX) - 5, ch_Teki1_1_V36_6_Val0_0_1_y(hr, iX) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), System.Drawing.GraphicsUnit.Pixel)
 									ch_Teki1_1_V36_6_Val0_0_1_stf(hr, iX) = 1
 								End If
+								grDC.Dispose()
+								rotaX.Dispose()
 							End If
 							
 						End If
@@ -180,6 +188,8 @@ Public Sub DisplayTeki1_1_Hou_V1_5_Val0_0_0(ByVal CanvasWork As System.Drawing.B
 							grDC.Transform = rotaX
 							' Source and destination are both 32x40, so the sprite is drawn 1:1.
 							grDC.DrawImage(Me.PicTeki3_0_1_Ht1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Hou_V1_5_Val0_0_0_x(iX, im) - 11, ch_Teki1_1_Hou_V1_5_Val0_0_0_y(iX, im) - 15), New Size(32, 40)), New Rectangle(New Point(0, 0), New Size(32, 40)), System.Drawing.GraphicsUnit.Pixel)
+							grDC.Dispose()
+							rotaX.Dispose()
 							
 						End If
 					End If
@@ -211,6 +221,8 @@ Public Sub DisplayTeki1_1_Hou_V1_36_Val0_0_0(ByVal CanvasWork As System.Drawing.
 							Dim grDC As Graphics = Graphics.FromImage(CanvasWork)
 							grDC.Transform = rotaX
 							grDC.DrawImage(Me.PicTeki1_0_1_Ht1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Hou_V1_36_Val0_0_0_x(iX, im) - 7, ch_Teki1_1_Hou_V1_36_Val0_0_0_y(iX, im) - 15), New Size(24, 40)), New Rectangle(New Point(0, 0), New Size(24, 40)), System.Drawing.GraphicsUnit.Pixel)
+							grDC.Dispose()
+							rotaX.Dispose()
 							
 						End If
 					End If
@@ -233,6 +245,8 @@ Public Sub DisplayTeki1_1_Hou_V1_36_Val0_0_0(ByVal CanvasWork As System.Drawing.
 							Dim grDC As Graphics = Graphics.FromImage(CanvasWork)
 							grDC.Transform = rotaX
 							grDC.DrawImage(Me.PicTeki1_0_1_Ht1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Hou_V1_36_Val0_0_0_x(iX, im) - 7, ch_Teki1_1_Hou_V1_36_Val0_0_0_y(iX, im) - 15), New Size(24, 40)), New Rectangle(New Point(0, 0), New Size(24, 40)), System.Drawing.GraphicsUnit.Pixel)
+							grDC.Dispose()
+							rotaX.Dispose()
 							
 						End If
 					End If
@@ -264,6 +278,8 @@ Public Sub DisplayTeki1_1_Hou_V1_36_Val0_0_1(ByVal CanvasWork As System.Drawing.
 							Dim grDC As Graphics = Graphics.FromImage(CanvasWork)
 							grDC.Transform = rotaX
 							grDC.DrawImage(Me.PicTeki1_0_1_Ht1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Hou_V1_36_Val0_0_1_x(iX, im) - 7, ch_Teki1_1_Hou_V1_36_Val0_0_1_y(iX, im) - 15), New Size(24, 40)), New Rectangle(New Point(0, 0), New Size(24, 40)), System.Drawing.GraphicsUnit.Pixel)
+							grDC.Dispose()
+							rotaX.Dispose()
 							
 						End If
 					End If
@@ -284,6 +300,8 @@ Public Sub DisplayTeki1_1_Hou_V1_36_Val0_0_1(ByVal CanvasWork As System.Drawing.
 							Dim grDC As Graphics = Graphics.FromImage(CanvasWork)
 							grDC.Transform = rotaX
 							grDC.DrawImage(Me.PicTeki1_0_1_Ht1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Hou_V1_36_Val0_0_1_x(iX, im) - 7, ch_Teki1_1_Hou_V1_36_Val0_0_1_y(iX, im) - 15), New Size(24, 40)), New Rectangle(New Point(0, 0), New Size(24, 40)), System.Drawing.GraphicsUnit.Pixel)
+							grDC.Dispose()
+							rotaX.Dispose()
 							
 						End If
 					End If
@@ -318,6 +336,8 @@ Public Sub DisplayTeki1_1_Hou_V1_36_Val0_0_0_D6(ByVal CanvasWork As System.Drawi
 							Dim grDC As Graphics = Graphics.FromImage(CanvasWork)
 							grDC.Transform = rotaX
 							grDC.DrawImage(Me.PicTeki1_0_1_Ht1_0_2.Image, New Rectangle(New Point(ch_Teki1_1_Hou_V1_36_Val0_0_0_x(iX, im) - 3, ch_Teki1_1_Hou_V1_36_Val0_0_0_y(iX, im) - 20), New Size(16, 50)), New Rectangle(New Point(0, 0), New Size(16, 50)), System.Drawing.GraphicsUnit.Pixel)
+							grDC.Dispose()
+							rotaX.Dispose()
 							
 						End If
 					End If
@@ -338,6 +358,8 @@ Public Sub DisplayTeki1_1_Hou_V1_36_Val0_0_0_D6(ByVal CanvasWork As System.Drawi
 							Dim grDC As Graphics = Graphics.FromImage(CanvasWork)
 							grDC.Transform = rotaX
 							grDC.DrawImage(Me.PicTeki1_0_1_Ht1_0_2.Image, New Rectangle(New Point(ch_Teki1_1_Hou_V1_36_Val0_0_0_x(iX, im) - 3, ch_Teki1_1_Hou_V1_36_Val0_0_0_y(iX, im) - 20), New Size(16, 50)), New Rectangle(New Point(0, 0), New Size(16, 50)), System.Drawing.GraphicsUnit.Pixel)
+							grDC.Dispose()
+							rotaX.Dispose()
 							
 						End If
 					End If
@@ -370,6 +392,8 @@ Public Sub DisplayTeki1_1_Hou_V1_36_Val0_0_1_D6(ByVal CanvasWork As System.Drawi
 							Dim grDC As Graphics = Graphics.FromImage(CanvasWork)
 							grDC.Transform = rotaX
 							grDC.DrawImage(Me.PicTeki1_0_1_Ht1_0_2.Image, New Rectangle(New Point(ch_Teki1_1_Hou_V1_36_Val0_0_1_x(iX, im) - 3, ch_Teki1_1_Hou_V1_36_Val0_0_1_y(iX, im) - 20), New Size(16, 50)), New Rectangle(New Point(0, 0), New Size(16, 50)), System.Drawing.GraphicsUnit.Pixel)
+							grDC.Dispose()
+							rotaX.Dispose()
 							
 						End If
 					End If
@@ -390,6 +414,8 @@ Public Sub DisplayTeki1_1_Hou_V1_36_Val0_0_1_D6(ByVal CanvasWork As System.Drawi
 							Dim grDC As Graphics = Graphics.FromImage(CanvasWork)
 							grDC.Transform = rotaX
 							grDC.DrawImage(Me.PicTeki1_0_1_Ht1_0_2.Image, New Rectangle(New Point(ch_Teki1_1_Hou_V1_36_Val0_0_1_x(iX, im) - 3, ch_Teki1_1_Hou_V1_36_Val0_0_1_y(iX, im) - 20), New Size(16, 50)), New Rectangle(New Point(0, 0), New Size(16, 50)), System.Drawing.GraphicsUnit.Pixel)
+							grDC.Dispose()
+							rotaX.Dispose()
 							
 						End If
 					End If

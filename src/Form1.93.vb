@@ -59,6 +59,8 @@ Partial Public Class Form1
 
 							'はねB
 							objGrp.DrawImage(PicTeki1_0_1_Ht1_0_2.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_V1_36_Val0_0_0_x(iCount, jCount) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(iCount)), ch_Teki1_1_Hou_V1_36_Val0_0_0_y(iCount, jCount) - 15 - 20), New Size(20, 40)), New Rectangle(New Point(0, 0), New Size(20, 40)), GraphicsUnit.Pixel)
+							objGrp.Dispose()
+							objMtx.Dispose()
 						End If
 					End If
 				End If
@@ -94,6 +96,8 @@ Partial Public Class Form1
 
 							'はねB
 							objGrp2.DrawImage(PicTeki1_0_1_Ht1_0_2.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_V1_36_Val0_0_0_x(iCount, jCount) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(iCount)), ch_Teki1_1_Hou_V1_36_Val0_0_0_y(iCount, jCount) - 15 - 20), New Size(20, 40)), New Rectangle(New Point(0, 0), New Size(20, 40)), GraphicsUnit.Pixel)
+							objGrp2.Dispose()
+							objMtx2.Dispose()
 						End If
 					End If
 				End If
@@ -136,6 +140,8 @@ Partial Public Class Form1
 
 							'はねB
 							objGrp.DrawImage(PicTeki1_0_1_Ht1_0_2.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_V1_36_Val0_0_1_x(iCount, jCount) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(iCount)), ch_Teki1_1_Hou_V1_36_Val0_0_1_y(iCount, jCount) - 15 - 20), New Size(20, 40)), New Rectangle(New Point(0, 0), New Size(20, 40)), GraphicsUnit.Pixel)
+							objGrp.Dispose()
+							objMtx.Dispose()
 						End If
 					End If
 				End If
@@ -167,6 +173,8 @@ Partial Public Class Form1
 
 							'はねB
 							objGrp2.DrawImage(PicTeki1_0_1_Ht1_0_2.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_V1_36_Val0_0_1_x(iCount, jCount) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(iCount)), ch_Teki1_1_Hou_V1_36_Val0_0_1_y(iCount, jCount) - 15 - 20), New Size(20, 40)), New Rectangle(New Point(0, 0), New Size(20, 40)), GraphicsUnit.Pixel)
+							objGrp2.Dispose()
+							objMtx2.Dispose()
 						End If
 					End If
 				End If
@@ -206,6 +214,8 @@ Partial Public Class Form1
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
 							objGrp.DrawImage(PicS_V_h_0_0_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_5_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_5_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(0, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+							objGrp.Dispose()
+							objMtx.Dispose()
 						End If
 
 						'横ミサイル
@@ -226,6 +236,8 @@ Partial Public Class Form1
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
 							objGrp.DrawImage(PicS_V_h_0_0_1.Image, New Rectangle(New Point(ch_Teki1_1_V1_5_Val0_0_0_x(iCount, jCount) - 11, ch_Teki1_1_V1_5_Val0_0_0_y(iCount, jCount) - 11), New Size(32, 32)), New Rectangle(New Point(0, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+							objGrp.Dispose()
+							objMtx.Dispose()
 						End If
 					End If
 				End If
@@ -265,6 +277,8 @@ Partial Public Class Form1
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
 							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_2_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_2_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+							objGrp.Dispose()
+							objMtx.Dispose()
 						End If
 
 						'2008/06/10
@@ -283,6 +297,8 @@ Partial Public Class Form1
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
 							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_2_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_2_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(128, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+							objGrp.Dispose()
+							objMtx.Dispose()
 						End If
 					End If
 				End If
@@ -319,6 +335,8 @@ Partial Public Class Form1
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
 							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_4_ek_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_4_ek_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(96, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+							objGrp.Dispose()
+							objMtx.Dispose()
 						End If
 
 						'2008/06/10
@@ -335,6 +353,8 @@ Partial Public Class Form1
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
 							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_4_ek_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_4_ek_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(128, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+							objGrp.Dispose()
+							objMtx.Dispose()
 						End If
 					End If
 				End If
@@ -369,6 +389,8 @@ Partial Public Class Form1
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
 							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_8_ek_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_8_ek_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+							objGrp.Dispose()
+							objMtx.Dispose()
 						End If
 
 						'2008/06/10
@@ -385,6 +407,8 @@ Partial Public Class Form1
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
 							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_8_ek_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_8_ek_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(96, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+							objGrp.Dispose()
+							objMtx.Dispose()
 						End If
 					End If
 				End If
@@ -419,6 +443,8 @@ Partial Public Class Form1
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
 							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_4_cs_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_4_cs_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(32, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+							objGrp.Dispose()
+							objMtx.Dispose()
 						End If
 					End If
 				End If
@@ -454,6 +480,8 @@ Partial Public Class Form1
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
 							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_6_cs_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_6_cs_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+							objGrp.Dispose()
+							objMtx.Dispose()
 						End If
 					End If
 				End If
@@ -487,6 +515,8 @@ Partial Public Class Form1
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
 							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_8_cs_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_8_cs_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(96, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+							objGrp.Dispose()
+							objMtx.Dispose()
 						End If
 					End If
 				End If

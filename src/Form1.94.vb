@@ -75,6 +75,8 @@ Partial Public Class Form1
                             ' position, and the pivot above assumes that same offset, so change
                             ' both together. This cell sits at sheet x = 32 * 4 = 128.
                             G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_10_cs_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_10_cs_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(32 * 4, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
+                            G.Dispose()
+                            m.Dispose()
                         End If
                     End If
                 End If
@@ -99,6 +101,8 @@ Partial Public Class Form1
                             Dim G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             G.Transform = m
                             G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_6_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_6_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(0, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
+                            G.Dispose()
+                            m.Dispose()
                         End If
                         ' And binds tighter than Or, so this reads as enemies 15 to 17, 28 to 30,
                         ' or 52. The outer parentheses keep the stage test over all three.
@@ -108,6 +112,8 @@ Partial Public Class Form1
                             Dim G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             G.Transform = m
                             G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_6_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_6_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(0, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
+                            G.Dispose()
+                            m.Dispose()
                         End If
                         If m_Back_No = 4 And (cTeki1_1_V1_10_Val0_0_0_No >= 15 And cTeki1_1_V1_10_Val0_0_0_No <= 17 Or cTeki1_1_V1_10_Val0_0_0_No >= 28 And cTeki1_1_V1_10_Val0_0_0_No <= 30 Or cTeki1_1_V1_10_Val0_0_0_No = 52) Then
                             Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -116,6 +122,8 @@ Partial Public Class Form1
                             G.Transform = m
                             ' Cell at 3 * 16 = 48, the fourth column.
                             G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_6_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_6_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(3 * 16, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
+                            G.Dispose()
+                            m.Dispose()
                         End If
                     End If
                 End If
@@ -138,6 +146,8 @@ Partial Public Class Form1
                             Dim G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             G.Transform = m
                             G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_10_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_10_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(2 * 16, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
+                            G.Dispose()
+                            m.Dispose()
                         End If
                         If m_Back_No = 8 And (cTeki1_1_V1_10_Val0_0_0_No >= 15 And cTeki1_1_V1_10_Val0_0_0_No <= 17 Or cTeki1_1_V1_10_Val0_0_0_No >= 28 And cTeki1_1_V1_10_Val0_0_0_No <= 30 Or cTeki1_1_V1_10_Val0_0_0_No = 52) Then
                             Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -145,6 +155,8 @@ Partial Public Class Form1
                             Dim G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             G.Transform = m
                             G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_10_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_10_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
+                            G.Dispose()
+                            m.Dispose()
                         End If
                     End If
                 End If
@@ -167,6 +179,8 @@ Partial Public Class Form1
                             Dim G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             G.Transform = m
                             G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_12_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_12_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(6 * 16, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
+                            G.Dispose()
+                            m.Dispose()
                         End If
                         If m_Back_No = 3 And (cTeki1_1_V1_10_Val0_0_0_No >= 15 And cTeki1_1_V1_10_Val0_0_0_No <= 17 Or cTeki1_1_V1_10_Val0_0_0_No >= 28 And cTeki1_1_V1_10_Val0_0_0_No <= 30 Or cTeki1_1_V1_10_Val0_0_0_No = 52) Then
                             Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -174,6 +188,8 @@ Partial Public Class Form1
                             Dim G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             G.Transform = m
                             G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_12_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_12_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(8 * 16, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
+                            G.Dispose()
+                            m.Dispose()
                         End If
                     End If
                 End If
@@ -196,6 +212,8 @@ Partial Public Class Form1
                             Dim G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             G.Transform = m
                             G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_16_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_16_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(6 * 16, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
+                            G.Dispose()
+                            m.Dispose()
                         End If
                         If m_Back_No = 7 And (cTeki1_1_V1_10_Val0_0_0_No >= 15 And cTeki1_1_V1_10_Val0_0_0_No <= 17 Or cTeki1_1_V1_10_Val0_0_0_No >= 28 And cTeki1_1_V1_10_Val0_0_0_No <= 30 Or cTeki1_1_V1_10_Val0_0_0_No = 52) Then
                             Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -203,6 +221,8 @@ Partial Public Class Form1
                             Dim G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             G.Transform = m
                             G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_16_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_16_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(8 * 16, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
+                            G.Dispose()
+                            m.Dispose()
                         End If
                     End If
                 End If
@@ -227,6 +247,8 @@ Partial Public Class Form1
                             Dim G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             G.Transform = m
                             G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_20_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_20_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(6 * 16, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
+                            G.Dispose()
+                            m.Dispose()
                         End If
                         If m_Back_No = 10 And (cTeki1_1_V1_10_Val0_0_0_No >= 15 And cTeki1_1_V1_10_Val0_0_0_No <= 17 Or cTeki1_1_V1_10_Val0_0_0_No >= 28 And cTeki1_1_V1_10_Val0_0_0_No <= 30 Or cTeki1_1_V1_10_Val0_0_0_No = 52) Then
                             Dim m As New System.Drawing.Drawing2D.Matrix()
@@ -234,6 +256,8 @@ Partial Public Class Form1
                             Dim G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             G.Transform = m
                             G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_20_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_20_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(8 * 16, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
+                            G.Dispose()
+                            m.Dispose()
                         End If
                     End If
                 End If

@@ -52,6 +52,7 @@ Partial Public Class Form1
                             ' ship alone.
                             ch_Teki1_1_55_V36_BW_Val0_0_0_stf(i) = 1
                         End If
+                        g.Dispose() : m.Dispose()
                     End If
                     ' This is a separate If rather than ElseIf, but 1 and 3 cannot both match, so
                     ' at most one sprite is drawn per ship.
@@ -72,6 +73,7 @@ Partial Public Class Form1
                             g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW_Val0_0_0_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW_Val0_0_0_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW_Val0_0_0_stf(i) = 1
                         End If
+                        g.Dispose() : m.Dispose()
                     End If
                 End If
             End If
@@ -99,6 +101,7 @@ Partial Public Class Form1
                             g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW_Val0_0_1_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW_Val0_0_1_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW_Val0_0_1_stf(i) = 1
                         End If
+                        g.Dispose() : m.Dispose()
                     End If
                     If m_Back_No = 3 Then
                         Dim g As Graphics
@@ -117,6 +120,7 @@ Partial Public Class Form1
                             g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW_Val0_0_1_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW_Val0_0_1_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW_Val0_0_1_stf(i) = 1
                         End If
+                        g.Dispose() : m.Dispose()
                     End If
                 End If
             End If
@@ -151,6 +155,7 @@ Partial Public Class Form1
                             g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW2_Val0_0_0_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW2_Val0_0_0_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW2_Val0_0_0_stf(i) = 1
                         End If
+                        g.Dispose() : m.Dispose()
                     End If
                 End If
             End If
@@ -178,6 +183,7 @@ Partial Public Class Form1
                             g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW2_Val0_0_1_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW2_Val0_0_1_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW2_Val0_0_1_stf(i) = 1
                         End If
+                        g.Dispose() : m.Dispose()
                     End If
                 End If
             End If

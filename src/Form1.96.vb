@@ -48,6 +48,8 @@ Partial Public Class Form1
                             Call g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW3_Val0_0_0_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW3_Val0_0_0_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0 * 16, 0 * 16), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW3_Val0_0_0_stf(i) = 1
                         End If
+                        g.Dispose()
+                        rot.Dispose()
                     End If
                     '5面
                     If m_Back_No = 5 Then
@@ -67,6 +69,8 @@ Partial Public Class Form1
                             Call g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW3_Val0_0_0_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW3_Val0_0_0_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0 * 16, 0 * 16), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW3_Val0_0_0_stf(i) = 1
                         End If
+                        g.Dispose()
+                        rot.Dispose()
                     End If
                 End If
             End If
@@ -94,6 +98,8 @@ Partial Public Class Form1
                             Call g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0 * 16, 0 * 16), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW3_Val0_0_1_stf(i) = 1
                         End If
+                        g.Dispose()
+                        rot.Dispose()
                     End If
                     '5面
                     If m_Back_No = 5 Then
@@ -110,6 +116,8 @@ Partial Public Class Form1
                             Call g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0 * 16, 0 * 16), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW3_Val0_0_1_stf(i) = 1
                         End If
+                        g.Dispose()
+                        rot.Dispose()
                     End If
                 End If
             End If
@@ -150,6 +158,8 @@ Partial Public Class Form1
                             Call g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW4_Val0_0_0_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW4_Val0_0_0_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0 * 16, 0 * 16), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW4_Val0_0_0_stf(i) = 1
                         End If
+                        g.Dispose()
+                        rot.Dispose()
                     End If
                 End If
             End If
@@ -174,6 +184,8 @@ Partial Public Class Form1
                             Call g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW4_Val0_0_1_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW4_Val0_0_1_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0 * 16, 0 * 16), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW4_Val0_0_1_stf(i) = 1
                         End If
+                        g.Dispose()
+                        rot.Dispose()
                     End If
                 End If
             End If

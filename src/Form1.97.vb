@@ -52,6 +52,8 @@ Partial Public Class Form1
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW5_Val0_0_0_stf(i) = 1
                         End If
+                        g.Dispose()
+                        bitmap019.Dispose()
                     End If
                     If m_Back_No = 8 Then
                         Dim bitmap020 As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
@@ -68,6 +70,8 @@ Partial Public Class Form1
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW5_Val0_0_0_stf(i) = 1
                         End If
+                        g.Dispose()
+                        bitmap020.Dispose()
                     End If
                     If m_Back_No = 9 Then
                         Dim bitmap021 As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
@@ -83,6 +87,8 @@ Partial Public Class Form1
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW5_Val0_0_0_stf(i) = 1
                         End If
+                        g.Dispose()
+                        bitmap021.Dispose()
                     End If
                 End If
             End If
@@ -110,6 +116,8 @@ Partial Public Class Form1
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 5 + 8, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW5_Val0_0_1_stf(r) = 1
                         End If
+                        g.Dispose()
+                        bitmap019.Dispose()
                     End If
                     If m_Back_No = 8 Then
                         Dim bitmap020 As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
@@ -124,6 +132,8 @@ Partial Public Class Form1
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 5 + 8, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW5_Val0_0_1_stf(r) = 1
                         End If
+                        g.Dispose()
+                        bitmap020.Dispose()
                     End If
                     If m_Back_No = 9 Then
                         Dim bitmap021 As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
@@ -138,6 +148,8 @@ Partial Public Class Form1
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 5 + 8, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW5_Val0_0_1_stf(r) = 1
                         End If
+                        g.Dispose()
+                        bitmap021.Dispose()
                     End If
                 End If
             End If
@@ -173,6 +185,8 @@ Partial Public Class Form1
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW6_Val0_0_0_x(i) - 5 + 8, ch_Teki1_1_55_V36_BW6_Val0_0_0_y(i) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW6_Val0_0_0_stf(i) = 1
                         End If
+                        g.Dispose()
+                        bitmap019.Dispose()
                     End If
                 End If
             End If
@@ -198,6 +212,8 @@ Partial Public Class Form1
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW6_Val0_0_1_x(r) - 5 + 8, ch_Teki1_1_55_V36_BW6_Val0_0_1_y(r) - 10 - 14), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             ch_Teki1_1_55_V36_BW6_Val0_0_1_stf(r) = 1
                         End If
+                        g.Dispose()
+                        bitmap019.Dispose()
                     End If
                 End If
             End If

@@ -43,6 +43,8 @@ Partial Public Class Form1
                             '2重処理防止
                             ch_Teki1_1_55_V36_LW_Val0_0_0_stf(loopA) = 1
                         End If
+                        objGr.Dispose()
+                        objPath.Dispose()
                     End If
                 End If
             End If
@@ -72,6 +74,8 @@ Partial Public Class Form1
                             '2重処理防止
                             ch_Teki1_1_55_V36_LW_Val0_0_1_stf(loopA) = 1
                         End If
+                        objGr.Dispose()
+                        objPath.Dispose()
                     End If
                 End If
             End If
@@ -105,6 +109,8 @@ Partial Public Class Form1
                             '2重処理防止
                             ch_Teki1_1_55_V36_LW3_Val0_0_0_stf(loopA) = 1
                         End If
+                        objGr.Dispose()
+                        objPath.Dispose()
                     End If
                     '3-1面
                     If m_Back_No = 3 Then
@@ -127,6 +133,8 @@ Partial Public Class Form1
                             '2重処理防止
                             ch_Teki1_1_55_V36_LW3_Val0_0_0_stf(loopA) = 1
                         End If
+                        objGr.Dispose()
+                        objPath.Dispose()
                     End If
                 End If
             End If
@@ -153,6 +161,8 @@ Partial Public Class Form1
                             '2重処理防止
                             ch_Teki1_1_55_V36_LW3_Val0_0_1_stf(loopA) = 1
                         End If
+                        objGr.Dispose()
+                        objPath.Dispose()
                     End If
                     '3-1面
                     If m_Back_No = 3 Then
@@ -170,6 +180,8 @@ Partial Public Class Form1
                             '2重処理防止
                             ch_Teki1_1_55_V36_LW3_Val0_0_1_stf(loopA) = 1
                         End If
+                        objGr.Dispose()
+                        objPath.Dispose()
                     End If
                 End If
             End If

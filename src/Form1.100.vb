@@ -49,10 +49,10 @@ Partial Public Class Form1
                                         If j = 1 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(0, 670), New Size(40, 50)), GraphicsUnit.Pixel)
                                         If j = 2 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(0, 610), New Size(40, 50)), GraphicsUnit.Pixel)
                                         ' Segments 3 to 14 take rows that step up the sheet by 50
-                                        ' pixels: j = 3 reads from y 510 and j = 4 from y 460.
+                                        ' pixels: j = 3 reads from y 560 and j = 4 from y 510.
                                         ' Segments 15 and 16 get no beam sprite here, only a
                                         ' possible flash below.
-                                        If j >= 3 And j <= 14 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (j - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                        If j >= 3 And j <= 14 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (j - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
                                         g2d.Dispose()
                                         g2d_matrix.Dispose()
                                     End If
@@ -129,7 +129,7 @@ Partial Public Class Form1
                                         ' sprite sheet, at the same rows as the first beam.
                                         If j = 1 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 670), New Size(40, 50)), GraphicsUnit.Pixel)
                                         If j = 2 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 610), New Size(40, 50)), GraphicsUnit.Pixel)
-                                        If j >= 3 And j <= 14 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 560 - 50 * (j - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                        If j >= 3 And j <= 14 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 560 - 50 * (j - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
                                         g2d.Dispose()
                                         g2d_matrix.Dispose()
                                     End If

@@ -83,8 +83,8 @@ Partial Public Class Form1
                                         End If
                                         If ww >= 3 And ww <= 14 Then
                                             ' The source row moves up 50 pixels per segment. ww =
-                                            ' 3 reads y = 510, and ww = 12 reads y = 60.
-                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (ww - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                            ' 3 reads y = 560, and ww = 14 reads y = 10.
+                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (ww - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                     End If
 
@@ -96,7 +96,7 @@ Partial Public Class Form1
                                             GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(40, 610), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                         If ww >= 3 And ww <= 14 Then
-                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(40, 560 - 50 * (ww - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(40, 560 - 50 * (ww - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                     End If
 
@@ -108,7 +108,7 @@ Partial Public Class Form1
                                             GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(80, 610), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                         If ww >= 3 And ww <= 14 Then
-                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(80, 560 - 50 * (ww - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(80, 560 - 50 * (ww - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                     End If
 
@@ -120,7 +120,7 @@ Partial Public Class Form1
                                             GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(120, 610), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                         If ww >= 3 And ww <= 14 Then
-                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(120, 560 - 50 * (ww - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(120, 560 - 50 * (ww - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                     End If
 
@@ -135,7 +135,7 @@ Partial Public Class Form1
                                             GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 610), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                         If ww >= 3 And ww <= 14 Then
-                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 560 - 50 * (ww - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 560 - 50 * (ww - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                     End If
 
@@ -148,7 +148,7 @@ Partial Public Class Form1
                                             GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 610), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                         If ww >= 3 And ww <= 14 Then
-                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (ww - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (ww - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                     End If
                                     GH2.Dispose()
@@ -248,9 +248,9 @@ Partial Public Class Form1
                                         GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 610), New Size(40, 50)), GraphicsUnit.Pixel)
                                     End If
                                     If ww >= 3 And ww <= 14 Then
-                                        ' Same rows as Ray0_0: ww = 3 reads y = 510, and each
+                                        ' Same rows as Ray0_0: ww = 3 reads y = 560, and each
                                         ' later segment reads 50 pixels higher.
-                                        GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (ww - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                        GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (ww - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
                                     End If
                                     GH2.Dispose()
                                     Mtx2.Dispose()
@@ -343,7 +343,7 @@ Partial Public Class Form1
                                             GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(xpL, yj, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(xpL, yj, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 610), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                         If ww >= 3 And ww <= 14 Then
-                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(xpL, yj, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(xpL, yj, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (ww - 2)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(xpL, yj, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(xpL, yj, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(0, 560 - 50 * (ww - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                         GH2.Dispose()
                                         Mtx2.Dispose()

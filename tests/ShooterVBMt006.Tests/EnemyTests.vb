@@ -103,9 +103,34 @@ Public Class EnemyTests
         Using g As Game = Game.At(1, 100)
             g.Arr("sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active").SetValue(1, 0, 1, 5)
             g.Arr("sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x").SetValue(100.0, 0, 1, 5)
+            For Each kind As String In {"1_ww0_0_1", "2_ww0_0_2"}
+                g.Arr("sp_bl_1y_Teki1_1_Ray0_0_" & kind & "_active").SetValue(1, 0, 1, 5)
+                g.Arr("sp_bl_1y_Teki1_1_Ray0_0_" & kind & "_x").SetValue(100.0, 0, 1, 5)
+            Next
             g.Tick()
             Assert.Equal(0, g.Arr("sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active").GetValue(0, 1, 5))
             Assert.Equal(-2550.0, g.Arr("sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x").GetValue(0, 1, 5))
+            For Each kind As String In {"1_ww0_0_1", "2_ww0_0_2"}
+                Assert.Equal(0, g.Arr("sp_bl_1y_Teki1_1_Ray0_0_" & kind & "_active").GetValue(0, 1, 5))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheFourteenthBeamSegmentReadsTheSheetsTopRow()
+        Using g As Game = Game.At(1, 300)
+            Dim sheet As New Bitmap(200, 720)
+            Graphics.FromImage(sheet).Clear(Color.Red)
+            CType(g("PicB_Laser0_0_1_Ptn0_0_1_D40_0_1"), PictureBox).Image = sheet
+            g.Arr("ch_Teki1_1_Active").SetValue(1, 0)
+            g.Arr("sp_bl_1y_Teki1_1_Ray0_0_ww0_0_active").SetValue(1, 0, 14)
+            g.Arr("sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x").SetValue(100.0, 0, 14)
+            g.Arr("sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y").SetValue(100.0, 0, 14)
+            g.Arr("bl_Teki1_1_Ray0_0_ww0_0_Dr").SetValue(Math.PI / 2, 0, 14)
+            g.Arr("bl_Teki1_1_Ray0_0_ww0_0_Dr2").SetValue(0.0, 0, 14)
+            Dim canvas As New Bitmap(200, 200)
+            g.Call("DisplayTeki1_1Ray0_0", canvas)
+            Assert.Equal(Color.Red.ToArgb(), canvas.GetPixel(100, 90).ToArgb())
         End Using
     End Sub
 

@@ -129,26 +129,26 @@ Partial Public Class Form1
                 If ch_Jiki1_1_Px < 0 Then
                     ch_Jiki1_1_Px = 0
                 End If
-                ' The right limit B270 - 50 keeps the whole 50-pixel-wide region of the craft
+                ' The right limit Screen_Width - 50 keeps the whole 50-pixel-wide region of the craft
                 ' inside the area.
-                If ch_Jiki1_1_Px >= B270 - 50 Then
-                    ch_Jiki1_1_Px = B270 - 50
+                If ch_Jiki1_1_Px >= Screen_Width - 50 Then
+                    ch_Jiki1_1_Px = Screen_Width - 50
                 End If
                 If m_GameTime >= 221 And m_GameTime <= 3900 Then
                     If ch_Jiki1_1_Py <= 260 Then
                         ch_Jiki1_1_Py = 260
                     End If
                 End If
-                ' Up to game time 290 the lower limit is B480 + 320, so the craft can still be
-                ' below the screen during its entry. After that it is held at B480 - 60.
+                ' Up to game time 290 the lower limit is Screen_Height + 320, so the craft can still be
+                ' below the screen during its entry. After that it is held at Screen_Height - 60.
                 If m_GameTime >= 0 And m_GameTime <= 290 Then
-                    If ch_Jiki1_1_Py >= B480 + 320 Then
-                        ch_Jiki1_1_Py = B480 + 320
+                    If ch_Jiki1_1_Py >= Screen_Height + 320 Then
+                        ch_Jiki1_1_Py = Screen_Height + 320
                     End If
                 End If
                 If m_GameTime >= 291 Then
-                    If ch_Jiki1_1_Py >= B480 - 60 Then
-                        ch_Jiki1_1_Py = B480 - 60
+                    If ch_Jiki1_1_Py >= Screen_Height - 60 Then
+                        ch_Jiki1_1_Py = Screen_Height - 60
                     End If
                 End If
             End If
@@ -265,8 +265,8 @@ Partial Public Class Form1
         For Kazu1 = 0 To 35
             ' Parked outside the area to the right. Slots are not moved or tested until
             ' PutJbk1_1_BW_Val0_0_0 sets active to 1.
-            ch_Jbk1_1_BW_Val0_0_0_x(Kazu1) = B270 + 2550
-            ch_Jbk1_1_BW_Val0_0_0_y(Kazu1) = (B480 - 10) / 2
+            ch_Jbk1_1_BW_Val0_0_0_x(Kazu1) = Screen_Width + 2550
+            ch_Jbk1_1_BW_Val0_0_0_y(Kazu1) = (Screen_Height - 10) / 2
             ch_Jbk1_1_BW_Val0_0_0_dx(Kazu1) = 0
             ch_Jbk1_1_BW_Val0_0_0_dy(Kazu1) = 0
             ch_Jbk1_1_BW_Val0_0_0_dr(Kazu1) = 0
@@ -466,9 +466,9 @@ Partial Public Class Form1
 
                 ' A bullet more than 1000 pixels outside the play area goes back to its parking
                 ' spot and frees its slot for PutJbk1_1_BW_Val0_0_0.
-                If ch_Jbk1_1_BW_Val0_0_0_x(Kazu1) <= -1000 Or ch_Jbk1_1_BW_Val0_0_0_x(Kazu1) >= B270 + 1000 Or ch_Jbk1_1_BW_Val0_0_0_y(Kazu1) <= -1000 Or ch_Jbk1_1_BW_Val0_0_0_y(Kazu1) >= B480 + 1000 Then
-                    ch_Jbk1_1_BW_Val0_0_0_x(Kazu1) = B270 + 2550
-                    ch_Jbk1_1_BW_Val0_0_0_y(Kazu1) = (B480 - 10) / 2
+                If ch_Jbk1_1_BW_Val0_0_0_x(Kazu1) <= -1000 Or ch_Jbk1_1_BW_Val0_0_0_x(Kazu1) >= Screen_Width + 1000 Or ch_Jbk1_1_BW_Val0_0_0_y(Kazu1) <= -1000 Or ch_Jbk1_1_BW_Val0_0_0_y(Kazu1) >= Screen_Height + 1000 Then
+                    ch_Jbk1_1_BW_Val0_0_0_x(Kazu1) = Screen_Width + 2550
+                    ch_Jbk1_1_BW_Val0_0_0_y(Kazu1) = (Screen_Height - 10) / 2
                     ch_Jbk1_1_BW_Val0_0_0_dx(Kazu1) = 0
                     ch_Jbk1_1_BW_Val0_0_0_dy(Kazu1) = 0
                     ch_Jbk1_1_BW_Val0_0_0_active(Kazu1) = 0
@@ -490,8 +490,8 @@ Partial Public Class Form1
     Public Sub InitJbk1_1_BW_Val0_0_1()
         Dim Kazu1 As Integer
         For Kazu1 = 0 To 35
-            ch_Jbk1_1_BW_Val0_0_1_x(Kazu1) = B270 + 2550
-            ch_Jbk1_1_BW_Val0_0_1_y(Kazu1) = (B480 - 10) / 2
+            ch_Jbk1_1_BW_Val0_0_1_x(Kazu1) = Screen_Width + 2550
+            ch_Jbk1_1_BW_Val0_0_1_y(Kazu1) = (Screen_Height - 10) / 2
             ch_Jbk1_1_BW_Val0_0_1_dx(Kazu1) = 0
             ch_Jbk1_1_BW_Val0_0_1_dy(Kazu1) = 0
             ch_Jbk1_1_BW_Val0_0_1_dr(Kazu1) = 0

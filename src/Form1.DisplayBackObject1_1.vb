@@ -35,7 +35,7 @@ Partial Public Class Form1
                                     ' The plate counter advances only while Py is 70 or more. A
                                     ' turret above that line holds its phase and resumes where it
                                     ' stopped once it moves down past 70. The drawing below uses
-                                    ' the narrower window 70 to B480 + 700, so beyond the lower
+                                    ' the narrower window 70 to Screen_Height + 700, so beyond the lower
                                     ' bound the counter keeps running while only the flat image is
                                     ' shown.
                                     If ch_Teki1_1_Py(i) >= 70 Then
@@ -173,7 +173,7 @@ Partial Public Class Form1
                                     ' advancing. Inside this window the turret is drawn as a
                                     ' rotating base with four plates. Outside it, the Else branch
                                     ' draws one flat image instead.
-                                    If ch_Teki1_1_Py(i) >= 70 And ch_Teki1_1_Py(i) <= B480 + 700 Then
+                                    If ch_Teki1_1_Py(i) >= 70 And ch_Teki1_1_Py(i) <= Screen_Height + 700 Then
 
                                         '画像を回転する(ビーム)
                                         rotatedImageObj1 = New System.Drawing.Drawing2D.Matrix()
@@ -871,7 +871,7 @@ Partial Public Class Form1
                         ' This parks the slot at Py -2550, far above the 70 line. If the slot were
                         ' active there, this method would only draw the flat image and would not
                         ' advance its plate cycle.
-                        ch_Teki1_1_Px(i) = (B270 - 30) / 2
+                        ch_Teki1_1_Px(i) = (Screen_Width - 30) / 2
                         ch_Teki1_1_Py(i) = -2550
                         ' Mrt1_1 and Mr1_1 are cleared together with the position.
                         ch_Teki1_1_Mrt1_1(i) = 0

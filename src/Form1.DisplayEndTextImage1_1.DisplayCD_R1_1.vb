@@ -62,14 +62,14 @@ Partial Public Class Form1
         ' the text wherever both overlap.
         If m_Back_No = 10 Then
 
-            ' Zooms in about (B270 / 2, B480 / 2) at 5.5 x 7.2 pixels per frame. This phase lasts
-            ' 100 frames, so it lines up with the full-size hold at frame 4251 only when B270 is
-            ' 550 and B480 is 720. Other sizes make the image jump at that frame.
+            ' Zooms in about (Screen_Width / 2, Screen_Height / 2) at 5.5 x 7.2 pixels per frame. This phase lasts
+            ' 100 frames, so it lines up with the full-size hold at frame 4251 only when Screen_Width is
+            ' 550 and Screen_Height is 720. Other sizes make the image jump at that frame.
             If m_GameTime >= 4151 And m_GameTime <= 4250 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(Me.PicBack0_0_0_Txt0_0_0.Image, _
-                            CType((B270 / 2 - 2.75 * (m_GameTime - 4151)), Integer), _
-                            CType((B480 / 2 - 3.6 * (m_GameTime - 4151)), Integer), _
+                            CType((Screen_Width / 2 - 2.75 * (m_GameTime - 4151)), Integer), _
+                            CType((Screen_Height / 2 - 3.6 * (m_GameTime - 4151)), Integer), _
                             CType((5.5 * (m_GameTime - 4151)), Integer), _
                             CType((7.2 * (m_GameTime - 4151)), Integer))
                 g.Dispose()
@@ -79,20 +79,20 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(Me.PicBack0_0_0_Txt0_0_0.Image, _
                             0, 0, _
-                            CType((B270), Integer), CType((B480), Integer))
+                            CType((Screen_Width), Integer), CType((Screen_Height), Integer))
                 g.Dispose()
             End If
 
-            ' Zooms out from full size with the centre kept at (B270 / 2, B480 / 2). The width
-            ' stays positive up to frame 4500 only while B270 is over 544.5 (5.5 x 99). The height
-            ' stays positive only while B480 is over 712.8 (7.2 x 99).
+            ' Zooms out from full size with the centre kept at (Screen_Width / 2, Screen_Height / 2). The width
+            ' stays positive up to frame 4500 only while Screen_Width is over 544.5 (5.5 x 99). The height
+            ' stays positive only while Screen_Height is over 712.8 (7.2 x 99).
             If m_GameTime >= 4401 And m_GameTime <= 4500 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(Me.PicBack0_0_0_Txt0_0_0.Image, _
                             CType((0 + 2.75 * (m_GameTime - 4401)), Integer), _
                             CType((0 + 3.6 * (m_GameTime - 4401)), Integer), _
-                            CType((B270 - 5.5 * (m_GameTime - 4401)), Integer), _
-                            CType((B480 - 7.2 * (m_GameTime - 4401)), Integer))
+                            CType((Screen_Width - 5.5 * (m_GameTime - 4401)), Integer), _
+                            CType((Screen_Height - 7.2 * (m_GameTime - 4401)), Integer))
                 g.Dispose()
             End If
 

@@ -316,13 +316,13 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Opening sequence for back number 0, covering game time -400 to 750. Every call first clears
-    ''' the whole B270 x B480 area to black, so each frame is built from scratch.
+    ''' the whole Screen_Width x Screen_Height area to black, so each frame is built from scratch.
     ''' </summary>
     Public Sub DisplayStartText1_1(ByVal CanvasWork As Bitmap)
         If m_Back_No = 0 Then
             If m_GameTime >= -0400 And m_GameTime <= 0750 Then
 
-                Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, B270, B480)
+                Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, Screen_Width, Screen_Height)
 
                 If m_Back_No = 0 Then
                     If m_GameTime >= -0400 And m_GameTime <= -0364 Then
@@ -331,7 +331,7 @@ Partial Public Class Form1
                         ' degrees per frame (one full turn) while it grows about (275, 360). At t
                         ' = 36 the rectangle is x 0, y 0, 551 x 720, since CInt(-0.4) = 0 and
                         ' CInt(550.8) = 551. The fixed centre and sizes assume a 550 x 720 canvas
-                        ' and do not follow B270 and B480.
+                        ' and do not follow Screen_Width and Screen_Height.
                         Mtx.RotateAt(10 * (m_GameTime + 0400), New Point(275, 360))
                         ' FromImage returns a new Graphics on each call, so this Transform applies
                         ' only inside the With block and later draws stay unrotated.
@@ -344,7 +344,7 @@ Partial Public Class Form1
                     ' Frame -200 falls in both this window and the next. The next spin starts at
                     ' width 0 there, so it adds nothing visible.
                     If m_GameTime >= -0363 And m_GameTime <= -0200 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicTitle00.Image, 0, 0, B270, B480)
+                        Graphics.FromImage(CanvasWork).DrawImage(PicTitle00.Image, 0, 0, Screen_Width, Screen_Height)
                     End If
 
                     If m_GameTime >= -0200 And m_GameTime <= -0164 Then
@@ -357,33 +357,33 @@ Partial Public Class Form1
                     End If
 
                     If m_GameTime >= -0163 And m_GameTime <= 0750 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStartText1_0.Image, 0, 0, B270, B480)
+                        Graphics.FromImage(CanvasWork).DrawImage(PicStartText1_0.Image, 0, 0, Screen_Width, Screen_Height)
                     End If
 
                     If m_GameTime >= -0143 And m_GameTime <= 0750 Then
                         ' The 400 x 4000 strip starts 100 pixels below the bottom edge at frame
-                        ' -143 and climbs 7 pixels per frame. By frame -43 its top is at B480 -
+                        ' -143 and climbs 7 pixels per frame. By frame -43 its top is at Screen_Height -
                         ' 600.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStartText1_1.Image, B270 - 410, B480 + 100 - 7 * (m_GameTime + 0143), 400, 4000)
+                        Graphics.FromImage(CanvasWork).DrawImage(PicStartText1_1.Image, Screen_Width - 410, Screen_Height + 100 - 7 * (m_GameTime + 0143), 400, 4000)
                     End If
 
                     If m_GameTime >= 0501 And m_GameTime <= 0510 Then
                         ' From frame 501 to 510 the picture grows by 54 x 24 per frame about the
                         ' screen centre, reaching 486 x 216 at 510. At 511 it jumps to the held
                         ' 540 x 240, and the 548 x 240 source is squeezed to 540 wide.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicGoodLuck1_1.Image, New Rectangle(New Point(CInt(B270 / 2 - 27 * (m_GameTime - 501)), CInt(B480 / 2 - 12 * (m_GameTime - 501))), New Size(54 * (m_GameTime - 501), 24 * (m_GameTime - 501))), New Rectangle(New Point(0, 0), New Size(548, 240)), GraphicsUnit.Pixel)
+                        Graphics.FromImage(CanvasWork).DrawImage(PicGoodLuck1_1.Image, New Rectangle(New Point(CInt(Screen_Width / 2 - 27 * (m_GameTime - 501)), CInt(Screen_Height / 2 - 12 * (m_GameTime - 501))), New Size(54 * (m_GameTime - 501), 24 * (m_GameTime - 501))), New Rectangle(New Point(0, 0), New Size(548, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If m_GameTime >= 0511 And m_GameTime <= 0620 Then
                         ' "/" yields a Double, and CInt rounds halves to even, so an odd size
                         ' difference centres to an even pixel.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicGoodLuck1_1.Image, New Rectangle(New Point(CInt((B270 - 540) / 2), CInt((B480 - 240) / 2)), New Size(540, 240)), New Rectangle(New Point(0, 0), New Size(548, 240)), GraphicsUnit.Pixel)
+                        Graphics.FromImage(CanvasWork).DrawImage(PicGoodLuck1_1.Image, New Rectangle(New Point(CInt((Screen_Width - 540) / 2), CInt((Screen_Height - 240) / 2)), New Size(540, 240)), New Rectangle(New Point(0, 0), New Size(548, 240)), GraphicsUnit.Pixel)
                     End If
 
                     If m_GameTime >= 0621 And m_GameTime <= 0630 Then
                         ' Frames 621 to 630 run the growth backwards, from 540 x 240 down to 54 x
                         ' 24 at 630. From 631 the picture is gone.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicGoodLuck1_1.Image, New Rectangle(New Point(CInt(B270 / 2 - 270 + 27 * (m_GameTime - 621)), CInt(B480 / 2 - 120 + 12 * (m_GameTime - 621))), New Size(540 - 54 * (m_GameTime - 621), 240 - 24 * (m_GameTime - 621))), New Rectangle(New Point(0, 0), New Size(548, 240)), GraphicsUnit.Pixel)
+                        Graphics.FromImage(CanvasWork).DrawImage(PicGoodLuck1_1.Image, New Rectangle(New Point(CInt(Screen_Width / 2 - 270 + 27 * (m_GameTime - 621)), CInt(Screen_Height / 2 - 120 + 12 * (m_GameTime - 621))), New Size(540 - 54 * (m_GameTime - 621), 240 - 24 * (m_GameTime - 621))), New Rectangle(New Point(0, 0), New Size(548, 240)), GraphicsUnit.Pixel)
                     End If
                 End If
             End If
@@ -398,24 +398,24 @@ Partial Public Class Form1
     Public Sub DisplayTitlePtn(ByVal CanvasWork As Bitmap, ByVal ImageName As Image, ByVal Suu10 As Integer)
 
         If m_GameTime >= 0 And m_GameTime <= 0100 Then
-            Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, B270, B480)
+            Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, Screen_Width, Screen_Height)
 
             ' DisplayTitle passes back numbers 1 to 12, so this test always passes for its calls.
             If m_Back_No >= 0 Then
                 If m_GameTime >= 0 And m_GameTime <= 0036 Then
                     Dim Mtx As New System.Drawing.Drawing2D.Matrix
-                    Mtx.RotateAt(CInt(Suu10 * (m_GameTime - 0) * 1), New Point(CInt(B270 / 2), CInt(B480 / 2)))
+                    Mtx.RotateAt(CInt(Suu10 * (m_GameTime - 0) * 1), New Point(CInt(Screen_Width / 2), CInt(Screen_Height / 2)))
                     With System.Drawing.Graphics.FromImage(CanvasWork)
                         .Transform = Mtx
                         ' The size grows by 15 x 20 per frame about the screen centre, reaching
                         ' 540 x 720 at frame 36. At frame 37 the picture is redrawn stretched to
-                        ' B270 x B480.
-                        .DrawImage(ImageName, CInt((B270 / 2) - 7.5 * (m_GameTime - 0) * 1), CInt((B480 / 2) - 10 * (m_GameTime - 0) * 1), CInt(15 * (m_GameTime - 0) * 1), 20 * (m_GameTime - 0) * 1)
+                        ' Screen_Width x Screen_Height.
+                        .DrawImage(ImageName, CInt((Screen_Width / 2) - 7.5 * (m_GameTime - 0) * 1), CInt((Screen_Height / 2) - 10 * (m_GameTime - 0) * 1), CInt(15 * (m_GameTime - 0) * 1), 20 * (m_GameTime - 0) * 1)
                     End With
                 End If
 
                 If m_GameTime >= 0037 And m_GameTime <= 0100 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(ImageName, 0, 0, B270, B480)
+                    Graphics.FromImage(CanvasWork).DrawImage(ImageName, 0, 0, Screen_Width, Screen_Height)
                 End If
 
             End If
@@ -459,7 +459,7 @@ Partial Public Class Form1
     ''' outside these windows.
     ''' </summary>
     Public Sub DisplayEndCg1_1_Ptn(ByVal CanvasWork As Bitmap, ByVal ImageCg As Image, ByVal Suu200 As Integer)
-        Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, B270, B480)
+        Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, Screen_Width, Screen_Height)
 
         If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then
             Dim Mtx As New System.Drawing.Drawing2D.Matrix
@@ -471,7 +471,7 @@ Partial Public Class Form1
         End If
 
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 0, 0, B270, B480)
+            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 0, 0, Screen_Width, Screen_Height)
         End If
 
         '終わる-------------------------------------------------------------

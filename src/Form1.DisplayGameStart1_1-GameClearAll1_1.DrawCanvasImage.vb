@@ -33,9 +33,9 @@ Partial Public Class Form1
             ' to the full 550 x 240.
             NSetWith = 13.75 * (m_GameTime - 210)
             NSetHeight = 6 * (m_GameTime - 210)
-            ' (B270 - 550) / 2 + 275 reduces to B270 / 2, so subtracting the half-size keeps the
+            ' (Screen_Width - 550) / 2 + 275 reduces to Screen_Width / 2, so subtracting the half-size keeps the
             ' banner's center fixed at the canvas center while it grows from size 0 at 210.
-            Disp = New System.Drawing.Point((B270 - 550) / 2 + 275 - NSetWith, (B480 - 240) / 2 + 120 - NSetHeight)
+            Disp = New System.Drawing.Point((Screen_Width - 550) / 2 + 275 - NSetWith, (Screen_Height - 240) / 2 + 120 - NSetHeight)
             DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
             ' The full 550 x 240 source is scaled into the growing destination, so the whole text
             ' appears small rather than cropped.
@@ -44,13 +44,13 @@ Partial Public Class Form1
 
         '２６９止まり
         If m_GameTime >= 230 And m_GameTime <= 269 Then
-            Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+            Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
             DrawCanvasImage(CanvasWork, PicStart1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
         End If
 
         '２７０ー３７０にかけて回転アフィン変換する
         If m_GameTime >= 270 And m_GameTime <= 370 Then
-            PntR2 = New Point(B270 / 2, B480 / 2)
+            PntR2 = New Point(Screen_Width / 2, Screen_Height / 2)
             matRot2 = New Drawing2D.Matrix()
             ' 3.6 degrees per tick over 100 ticks is exactly 360, so at 370 the banner is upright
             ' again and the still frame at 371 follows without a jump. The pivot is the canvas
@@ -60,7 +60,7 @@ Partial Public Class Form1
             ' The transform is set only on RG2. The other phases draw through fresh Graphics
             ' objects, so they stay unrotated.
             RG2.Transform = matRot2
-            Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+            Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
             RG2.DrawImage(PicStart1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
             RG2.Dispose()
             matRot2.Dispose()
@@ -68,7 +68,7 @@ Partial Public Class Form1
 
         '３７１ー４１０止まり
         If m_GameTime >= 371 And m_GameTime <= 410 Then
-            Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+            Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
             DrawCanvasImage(CanvasWork, PicStart1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
         End If
 
@@ -79,7 +79,7 @@ Partial Public Class Form1
             ' height is 240 - 228 = 12. From 431 on, nothing is drawn.
             NSetWith = 13.75 * (m_GameTime - 411)
             NSetHeight = 6 * (m_GameTime - 411)
-            Disp = New Point((B270 - 550) / 2 + NSetWith, (B480 - 240) / 2 + NSetHeight)
+            Disp = New Point((Screen_Width - 550) / 2 + NSetWith, (Screen_Height - 240) / 2 + NSetHeight)
             DispSize = New Size(550 - 2 * NSetWith, 240 - 2 * NSetHeight)
             DrawCanvasImage(CanvasWork, PicStart1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
         End If
@@ -103,25 +103,25 @@ Partial Public Class Form1
             If m_GameTime >= 2210 And m_GameTime <= 2229 Then
                 NSetWith = 13.75 * (m_GameTime - 2210)
                 NSetHeight = 6 * (m_GameTime - 2210)
-                Disp = New System.Drawing.Point((B270 - 550) / 2 + 275 - NSetWith, (B480 - 240) / 2 + 120 - NSetHeight)
+                Disp = New System.Drawing.Point((Screen_Width - 550) / 2 + 275 - NSetWith, (Screen_Height - 240) / 2 + 120 - NSetHeight)
                 DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
                 DrawCanvasImage(CanvasWork, PicWarning1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
 
             '２２６９止まり
             If m_GameTime >= 2230 And m_GameTime <= 2269 Then
-                Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
                 DrawCanvasImage(CanvasWork, PicWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
             '２２７０ー２３７０にかけて回転アフィン変換する
             If m_GameTime >= 2270 And m_GameTime <= 2370 Then
-                PntR2 = New Point(B270 / 2, B480 / 2)
+                PntR2 = New Point(Screen_Width / 2, Screen_Height / 2)
                 matRot2 = New Drawing2D.Matrix()
                 matRot2.RotateAt(3.6 * (m_GameTime - 2270), PntR2) '回転角度と中心座標の指定
                 RG2 = Graphics.FromImage(CanvasWork)
                 RG2.Transform = matRot2
-                Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
                 RG2.DrawImage(PicWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                 RG2.Dispose()
                 matRot2.Dispose()
@@ -129,7 +129,7 @@ Partial Public Class Form1
 
             '２３７１ー２４１０止まり
             If m_GameTime >= 2371 And m_GameTime <= 2410 Then
-                Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
                 DrawCanvasImage(CanvasWork, PicWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
@@ -137,7 +137,7 @@ Partial Public Class Form1
             If m_GameTime >= 2411 And m_GameTime <= 2430 Then
                 NSetWith = 13.75 * (m_GameTime - 2411)
                 NSetHeight = 6 * (m_GameTime - 2411)
-                Disp = New Point((B270 - 550) / 2 + NSetWith, (B480 - 240) / 2 + NSetHeight)
+                Disp = New Point((Screen_Width - 550) / 2 + NSetWith, (Screen_Height - 240) / 2 + NSetHeight)
                 DispSize = New Size(550 - 2 * NSetWith, 240 - 2 * NSetHeight)
                 DrawCanvasImage(CanvasWork, PicWarning1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
@@ -163,25 +163,25 @@ Partial Public Class Form1
             If m_GameTime >= 3810 And m_GameTime <= 3829 Then
                 NSetWith = 13.75 * (m_GameTime - 3810)
                 NSetHeight = 6 * (m_GameTime - 3810)
-                Disp = New System.Drawing.Point((B270 - 550) / 2 + 275 - NSetWith, (B480 - 240) / 2 + 120 - NSetHeight)
+                Disp = New System.Drawing.Point((Screen_Width - 550) / 2 + 275 - NSetWith, (Screen_Height - 240) / 2 + 120 - NSetHeight)
                 DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
                 DrawCanvasImage(CanvasWork, PicClear1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
 
             '３８６９止まり
             If m_GameTime >= 3830 And m_GameTime <= 3869 Then
-                Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
                 DrawCanvasImage(CanvasWork, PicClear1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
             '３８７０ー３９７０にかけて回転アフィン変換する
             If m_GameTime >= 3870 And m_GameTime <= 3970 Then
-                PntR2 = New Point(B270 / 2, B480 / 2)
+                PntR2 = New Point(Screen_Width / 2, Screen_Height / 2)
                 matRot2 = New Drawing2D.Matrix()
                 matRot2.RotateAt(3.6 * (m_GameTime - 2270), PntR2) '回転角度と中心座標の指定
                 RG2 = Graphics.FromImage(CanvasWork)
                 RG2.Transform = matRot2
-                Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
                 RG2.DrawImage(PicClear1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                 RG2.Dispose()
                 matRot2.Dispose()
@@ -189,7 +189,7 @@ Partial Public Class Form1
 
             '３９７１ー４０１０止まり
             If m_GameTime >= 3971 And m_GameTime <= 4010 Then
-                Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
                 DrawCanvasImage(CanvasWork, PicClear1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
@@ -197,7 +197,7 @@ Partial Public Class Form1
             If m_GameTime >= 4011 And m_GameTime <= 4030 Then
                 NSetWith = 13.75 * (m_GameTime - 4011)
                 NSetHeight = 6 * (m_GameTime - 4011)
-                Disp = New Point((B270 - 550) / 2 + NSetWith, (B480 - 240) / 2 + NSetHeight)
+                Disp = New Point((Screen_Width - 550) / 2 + NSetWith, (Screen_Height - 240) / 2 + NSetHeight)
                 DispSize = New Size(550 - 2 * NSetWith, 240 - 2 * NSetHeight)
                 DrawCanvasImage(CanvasWork, PicClear1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
@@ -220,36 +220,36 @@ Partial Public Class Form1
         If m_Back_No >= 1 And m_Back_No <= 9 Then
             ' The NEXT STAGE image is split at x = 274 into two halves that are drawn and spun
             ' separately. This first set of blocks handles the left half, whose right edge sits at
-            ' the canvas center, since B270 / 2 - 274 + 274 = B270 / 2.
+            ' the canvas center, since Screen_Width / 2 - 274 + 274 = Screen_Width / 2.
             If m_GameTime >= 4110 And m_GameTime <= 4129 Then
                 ' At 6.85 per tick the half-width is 130.15 at 4129, so the half reaches 260.3
-                ' wide, rounded to 260, before snapping to 274 at 4130. Its center stays at B270 /
+                ' wide, rounded to 260, before snapping to 274 at 4130. Its center stays at Screen_Width /
                 ' 2 - 137 throughout.
                 NSetWith = 6.85 * (m_GameTime - 4110)
                 NSetHeight = 6 * (m_GameTime - 4110)
-                Disp = New System.Drawing.Point((B270 - 274) / 2 - 137 + 137 - NSetWith, (B480 - 240) / 2 + 120 - NSetHeight)
+                Disp = New System.Drawing.Point((Screen_Width - 274) / 2 - 137 + 137 - NSetWith, (Screen_Height - 240) / 2 + 120 - NSetHeight)
                 DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
                 DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(274, 240))) 'キャンバス描画（サイズ可変）
             End If
 
             '４１６９止まり
             If m_GameTime >= 4130 And m_GameTime <= 4169 Then
-                Disp = New Point((B270 - 274) / 2 - 137, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 274) / 2 - 137, (Screen_Height - 240) / 2)
                 DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240))) 'キャンバス描画
             End If
 
             '４１７０ー４２７０にかけて回転アフィン変換する
             If m_GameTime >= 4170 And m_GameTime <= 4270 Then
                 ' The pivot is a quarter of the canvas width, while this left half is centered at
-                ' B270 / 2 - 137. The two coincide only when B270 is 548; with any other width the
+                ' Screen_Width / 2 - 137. The two coincide only when Screen_Width is 548; with any other width the
                 ' half swings around a point off its own center. The angle is negated so the left
                 ' half turns counterclockwise, against the right half.
-                PntR2 = New Point(B270 / 4, B480 / 2)
+                PntR2 = New Point(Screen_Width / 4, Screen_Height / 2)
                 matRot2 = New Drawing2D.Matrix()
                 matRot2.RotateAt((-1) * 3.6 * (m_GameTime - 4170), PntR2) '回転角度と中心座標の指定
                 RG2 = Graphics.FromImage(CanvasWork)
                 RG2.Transform = matRot2
-                Disp = New Point((B270 - 274) / 2 - 137, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 274) / 2 - 137, (Screen_Height - 240) / 2)
                 RG2.DrawImage(PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
                 RG2.Dispose()
                 matRot2.Dispose()
@@ -257,7 +257,7 @@ Partial Public Class Form1
 
             '４２７１ー４３１０止まり
             If m_GameTime >= 4271 And m_GameTime <= 4310 Then
-                Disp = New Point((B270 - 274) / 2 - 137, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 274) / 2 - 137, (Screen_Height - 240) / 2)
                 DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(0, 0), New Size(274, 240))) 'キャンバス描画
             End If
 
@@ -267,7 +267,7 @@ Partial Public Class Form1
                 NSetHeight = 6 * (m_GameTime - 4311)
                 ' As in the zoom, the half keeps its center. At 4330 its width is 274 - 260.3,
                 ' rounded to 14, and its height is 12.
-                Disp = New Point((B270 - 274) / 2 - 137 + NSetWith, (B480 - 240) / 2 + NSetHeight)
+                Disp = New Point((Screen_Width - 274) / 2 - 137 + NSetWith, (Screen_Height - 240) / 2 + NSetHeight)
                 DispSize = New Size(274 - 2 * NSetWith, 240 - 2 * NSetHeight)
                 DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(274, 240))) 'キャンバス描画（サイズ可変）
             End If
@@ -277,27 +277,27 @@ Partial Public Class Form1
             If m_GameTime >= 4110 And m_GameTime <= 4129 Then
                 NSetWith = 6.85 * (m_GameTime - 4110)
                 NSetHeight = 6 * (m_GameTime - 4110)
-                Disp = New System.Drawing.Point((B270 - 274) / 2 + 137 + 137 - NSetWith, (B480 - 240) / 2 + 120 - NSetHeight)
+                Disp = New System.Drawing.Point((Screen_Width - 274) / 2 + 137 + 137 - NSetWith, (Screen_Height - 240) / 2 + 120 - NSetHeight)
                 DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
                 DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(274, 0), New Size(274, 240))) 'キャンバス描画（サイズ可変）
             End If
 
             '４１６９止まり
             If m_GameTime >= 4130 And m_GameTime <= 4169 Then
-                Disp = New Point((B270 - 274) / 2 + 137, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 274) / 2 + 137, (Screen_Height - 240) / 2)
                 DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(274, 0), New Size(274, 240))) 'キャンバス描画
             End If
 
             '４１７０ー４２７０にかけて回転アフィン変換する
             If m_GameTime >= 4170 And m_GameTime <= 4270 Then
                 ' This mirrors the left-half pivot. Three quarters of the width matches the right
-                ' half's center, B270 / 2 + 137, only when B270 is 548. This half turns clockwise.
-                PntR2 = New Point(B270 * 3 / 4, B480 / 2)
+                ' half's center, Screen_Width / 2 + 137, only when Screen_Width is 548. This half turns clockwise.
+                PntR2 = New Point(Screen_Width * 3 / 4, Screen_Height / 2)
                 matRot2 = New Drawing2D.Matrix()
                 matRot2.RotateAt(3.6 * (m_GameTime - 4170), PntR2) '回転角度と中心座標の指定
                 RG2 = Graphics.FromImage(CanvasWork)
                 RG2.Transform = matRot2
-                Disp = New Point((B270 - 274) / 2 + 137, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 274) / 2 + 137, (Screen_Height - 240) / 2)
                 RG2.DrawImage(PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel)
                 RG2.Dispose()
                 matRot2.Dispose()
@@ -305,7 +305,7 @@ Partial Public Class Form1
 
             '４２７１ー４３１０止まり
             If m_GameTime >= 4271 And m_GameTime <= 4310 Then
-                Disp = New Point((B270 - 274) / 2 + 137, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 274) / 2 + 137, (Screen_Height - 240) / 2)
                 DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, New Size(274, 240)), New Rectangle(New Point(274, 0), New Size(274, 240))) 'キャンバス描画
             End If
 
@@ -313,7 +313,7 @@ Partial Public Class Form1
             If m_GameTime >= 4311 And m_GameTime <= 4330 Then
                 NSetWith = 6.85 * (m_GameTime - 4311)
                 NSetHeight = 6 * (m_GameTime - 4311)
-                Disp = New Point((B270 - 274) / 2 + 137 + NSetWith, (B480 - 240) / 2 + NSetHeight)
+                Disp = New Point((Screen_Width - 274) / 2 + 137 + NSetWith, (Screen_Height - 240) / 2 + NSetHeight)
                 DispSize = New Size(274 - 2 * NSetWith, 240 - 2 * NSetHeight)
                 DrawCanvasImage(CanvasWork, PicNext1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(274, 0), New Size(274, 240))) 'キャンバス描画（サイズ可変）
             End If
@@ -339,25 +339,25 @@ Partial Public Class Form1
             If m_GameTime >= 2210 And m_GameTime <= 2229 Then
                 NSetWith = 13.75 * (m_GameTime - 2210)
                 NSetHeight = 6 * (m_GameTime - 2210)
-                Disp = New System.Drawing.Point((B270 - 550) / 2 + 275 - NSetWith, (B480 - 240) / 2 + 120 - NSetHeight)
+                Disp = New System.Drawing.Point((Screen_Width - 550) / 2 + 275 - NSetWith, (Screen_Height - 240) / 2 + 120 - NSetHeight)
                 DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
                 DrawCanvasImage(CanvasWork, PicFinalWarning1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
 
             '２２６９止まり
             If m_GameTime >= 2230 And m_GameTime <= 2269 Then
-                Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
                 DrawCanvasImage(CanvasWork, PicFinalWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
             '２２７０ー２３７０にかけて回転アフィン変換する
             If m_GameTime >= 2270 And m_GameTime <= 2370 Then
-                PntR2 = New Point(B270 / 2, B480 / 2)
+                PntR2 = New Point(Screen_Width / 2, Screen_Height / 2)
                 matRot2 = New Drawing2D.Matrix()
                 matRot2.RotateAt(3.6 * (m_GameTime - 2270), PntR2) '回転角度と中心座標の指定
                 RG2 = Graphics.FromImage(CanvasWork)
                 RG2.Transform = matRot2
-                Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
                 RG2.DrawImage(PicFinalWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                 RG2.Dispose()
                 matRot2.Dispose()
@@ -365,7 +365,7 @@ Partial Public Class Form1
 
             '２３７１ー２４１０止まり
             If m_GameTime >= 2371 And m_GameTime <= 2410 Then
-                Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
                 DrawCanvasImage(CanvasWork, PicFinalWarning1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
@@ -373,7 +373,7 @@ Partial Public Class Form1
             If m_GameTime >= 2411 And m_GameTime <= 2430 Then
                 NSetWith = 13.75 * (m_GameTime - 2411)
                 NSetHeight = 6 * (m_GameTime - 2411)
-                Disp = New Point((B270 - 550) / 2 + NSetWith, (B480 - 240) / 2 + NSetHeight)
+                Disp = New Point((Screen_Width - 550) / 2 + NSetWith, (Screen_Height - 240) / 2 + NSetHeight)
                 DispSize = New Size(550 - 2 * NSetWith, 240 - 2 * NSetHeight)
                 DrawCanvasImage(CanvasWork, PicFinalWarning1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
@@ -399,25 +399,25 @@ Partial Public Class Form1
             If m_GameTime >= 3810 And m_GameTime <= 3829 Then
                 NSetWith = 13.75 * (m_GameTime - 3810)
                 NSetHeight = 6 * (m_GameTime - 3810)
-                Disp = New System.Drawing.Point((B270 - 550) / 2 + 275 - NSetWith, (B480 - 240) / 2 + 120 - NSetHeight)
+                Disp = New System.Drawing.Point((Screen_Width - 550) / 2 + 275 - NSetWith, (Screen_Height - 240) / 2 + 120 - NSetHeight)
                 DispSize = New System.Drawing.Size(2 * NSetWith, 2 * NSetHeight)
                 DrawCanvasImage(CanvasWork, PicClearAll1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If
 
             '３８６９止まり
             If m_GameTime >= 3830 And m_GameTime <= 3869 Then
-                Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
                 DrawCanvasImage(CanvasWork, PicClearAll1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
             '３８７０ー３９７０にかけて回転アフィン変換する
             If m_GameTime >= 3870 And m_GameTime <= 3970 Then
-                PntR2 = New Point(B270 / 2, B480 / 2)
+                PntR2 = New Point(Screen_Width / 2, Screen_Height / 2)
                 matRot2 = New Drawing2D.Matrix()
                 matRot2.RotateAt(3.6 * (m_GameTime - 2270), PntR2) '回転角度と中心座標の指定
                 RG2 = Graphics.FromImage(CanvasWork)
                 RG2.Transform = matRot2
-                Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
                 RG2.DrawImage(PicClearAll1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                 RG2.Dispose()
                 matRot2.Dispose()
@@ -425,7 +425,7 @@ Partial Public Class Form1
 
             '３９７１ー４０１０止まり
             If m_GameTime >= 3971 And m_GameTime <= 4010 Then
-                Disp = New Point((B270 - 550) / 2, (B480 - 240) / 2)
+                Disp = New Point((Screen_Width - 550) / 2, (Screen_Height - 240) / 2)
                 DrawCanvasImage(CanvasWork, PicClearAll1_1.Image, New Rectangle(Disp, New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画
             End If
 
@@ -433,7 +433,7 @@ Partial Public Class Form1
             If m_GameTime >= 4011 And m_GameTime <= 4030 Then
                 NSetWith = 13.75 * (m_GameTime - 4011)
                 NSetHeight = 6 * (m_GameTime - 4011)
-                Disp = New Point((B270 - 550) / 2 + NSetWith, (B480 - 240) / 2 + NSetHeight)
+                Disp = New Point((Screen_Width - 550) / 2 + NSetWith, (Screen_Height - 240) / 2 + NSetHeight)
                 DispSize = New Size(550 - 2 * NSetWith, 240 - 2 * NSetHeight)
                 DrawCanvasImage(CanvasWork, PicClearAll1_1.Image, New Rectangle(Disp, DispSize), New Rectangle(New Point(0, 0), New Size(550, 240))) 'キャンバス描画（サイズ可変）
             End If

@@ -235,10 +235,10 @@ Partial Public Class Form1
 
             If m_GameTime >= (4110 + CutTime) And m_GameTime <= (4129 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
-                ' The banner grows from nothing about the screen centre (B270 / 2, B480 / 2). At
+                ' The banner grows from nothing about the screen centre (Screen_Width / 2, Screen_Height / 2). At
                 ' offset 19 it is 522.5 by 228, and from the next frame it is the full 550 by 240.
                 ' Fractional values are converted to Integer for Point and Size.
-                BK.DrawImage(PicOverAll1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + 275 - 13.75 * (m_GameTime - (4110 + CutTime)), (B480 - 240) / 2 + 120 - 6 * (m_GameTime - (4110 + CutTime))), New Size(27.5 * (m_GameTime - (4110 + CutTime)), 12 * (m_GameTime - (4110 + CutTime)))), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel) '縮小
+                BK.DrawImage(PicOverAll1_1.Image, New Rectangle(New Point((Screen_Width - 550) / 2 + 275 - 13.75 * (m_GameTime - (4110 + CutTime)), (Screen_Height - 240) / 2 + 120 - 6 * (m_GameTime - (4110 + CutTime))), New Size(27.5 * (m_GameTime - (4110 + CutTime)), 12 * (m_GameTime - (4110 + CutTime)))), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel) '縮小
                 BK.Dispose()
             End If
 
@@ -246,7 +246,7 @@ Partial Public Class Form1
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 ' The source rectangle with GraphicsUnit.Pixel maps exactly 550 by 240 image
                 ' pixels, so the drawn size does not depend on the image's resolution setting.
-                BK.DrawImage(PicOverAll1_1.Image, New Rectangle((B270 - 550) / 2, (B480 - 240) / 2, 550, 240), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel)
+                BK.DrawImage(PicOverAll1_1.Image, New Rectangle((Screen_Width - 550) / 2, (Screen_Height - 240) / 2, 550, 240), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel)
                 BK.Dispose()
 
             End If
@@ -258,7 +258,7 @@ Partial Public Class Form1
                 ' 3.6 degrees a frame over the 101 frames 8160 to 8260 (4170 + 3990 to 4270 +
                 ' 3990) turns the banner from 0 to 360, so its last spin frame is upright and
                 ' matches the still image drawn from the next frame.
-                MAX.RotateAt(3.6 * (m_GameTime - (4170 + CutTime)), New Point(B270 / 2, B480 / 2))
+                MAX.RotateAt(3.6 * (m_GameTime - (4170 + CutTime)), New Point(Screen_Width / 2, Screen_Height / 2))
 
                 gr = Graphics.FromImage(CanvasWork)
 
@@ -267,7 +267,7 @@ Partial Public Class Form1
                 gr.Transform = MAX
 
 
-                gr.DrawImage(PicOverAll1_1.Image, New Rectangle((B270 - 550) / 2, (B480 - 240) / 2, 550, 240), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel)
+                gr.DrawImage(PicOverAll1_1.Image, New Rectangle((Screen_Width - 550) / 2, (Screen_Height - 240) / 2, 550, 240), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel)
                 gr.Dispose()
                 MAX.Dispose()
 
@@ -276,7 +276,7 @@ Partial Public Class Form1
 
             If m_GameTime >= (4271 + CutTime) And m_GameTime <= (4310 + CutTime) Then
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
-                BK.DrawImage(PicOverAll1_1.Image, New Rectangle((B270 - 550) / 2, (B480 - 240) / 2, 550, 240), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel)
+                BK.DrawImage(PicOverAll1_1.Image, New Rectangle((Screen_Width - 550) / 2, (Screen_Height - 240) / 2, 550, 240), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel)
                 BK.Dispose()
 
             End If
@@ -285,7 +285,7 @@ Partial Public Class Form1
                 Dim BK As Graphics = Graphics.FromImage(CanvasWork)
                 ' The banner shrinks toward the same centre. At offset 19 it is still 27.5 by 12,
                 ' and after that frame nothing is drawn.
-                BK.DrawImage(PicOverAll1_1.Image, New Rectangle(New Point((B270 - 550) / 2 + 13.75 * (m_GameTime - (4311 + CutTime)), (B480 - 240) / 2 + 6 * (m_GameTime - (4311 + CutTime))), New Size(550 - 27.5 * (m_GameTime - (4311 + CutTime)), 240 - 12 * (m_GameTime - (4311 + CutTime)))), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel) '縮小
+                BK.DrawImage(PicOverAll1_1.Image, New Rectangle(New Point((Screen_Width - 550) / 2 + 13.75 * (m_GameTime - (4311 + CutTime)), (Screen_Height - 240) / 2 + 6 * (m_GameTime - (4311 + CutTime))), New Size(550 - 27.5 * (m_GameTime - (4311 + CutTime)), 240 - 12 * (m_GameTime - (4311 + CutTime)))), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel) '縮小
                 BK.Dispose()
             End If
 

@@ -26,10 +26,10 @@ Partial Public Class Form1
                 '色のない４個で消えていくパーツ　左上
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                 ' Width grows by 13.7 and height by 12 per tick. The corner moves back by half of
-                ' that, so the half stays centred on (B270 - 274) / 2, B480 / 2. It starts at zero
+                ' that, so the half stays centred on (Screen_Width - 274) / 2, Screen_Height / 2. It starts at zero
                 ' size and reaches 260 x 228 at the last tick, then the hold phase snaps to 274 x
                 ' 240.
-                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 - 137) + 137 - 6.85 * (m_GameTime - (4110 + Step110_time)), ((B480 - 240) / 2 + 120) - 6 * (m_GameTime - (4110 + Step110_time))), New _
+                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((Screen_Width - 274) / 2 - 137) + 137 - 6.85 * (m_GameTime - (4110 + Step110_time)), ((Screen_Height - 240) / 2 + 120) - 6 * (m_GameTime - (4110 + Step110_time))), New _
                             Size(13.7 * (m_GameTime - (4110 + Step110_time)), 12 * (m_GameTime - (4110 + Step110_time)))), New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
                 g1.Dispose()
             End If
@@ -39,7 +39,7 @@ Partial Public Class Form1
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                 ' The source is the image's left 274 x 240; the right half reads x 274 to 548, so
                 ' the image must be at least 548 wide.
-                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 - 137), (B480 - 240) / 2), New Size(274, 240)), _
+                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((Screen_Width - 274) / 2 - 137), (Screen_Height - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
                 g1.Dispose()
             End If
@@ -48,14 +48,14 @@ Partial Public Class Form1
                 '色がある左上４個
                 Dim cyx5 As Matrix = New Matrix()
                 ' 3.6 degrees per tick over 100 ticks makes exactly -360 degrees, so the half ends
-                ' upright and matches the next hold phase. The pivot B270 / 4 equals the half's
-                ' centre only when B270 is 548.
-                cyx5.RotateAt(-3.6 * (m_GameTime - (4170 + Step110_time)), New Point((B270) / 4, (B480) / 2))
+                ' upright and matches the next hold phase. The pivot Screen_Width / 4 equals the half's
+                ' centre only when Screen_Width is 548.
+                cyx5.RotateAt(-3.6 * (m_GameTime - (4170 + Step110_time)), New Point((Screen_Width) / 4, (Screen_Height) / 2))
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                 ' The transform belongs to this new Graphics alone, so it does not rotate any
                 ' later draw.
                 g1.Transform = cyx5
-                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 - 137), (B480 - 240) / 2), New Size(274, 240)), _
+                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((Screen_Width - 274) / 2 - 137), (Screen_Height - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
                 g1.Dispose()
                 cyx5.Dispose()
@@ -64,7 +64,7 @@ Partial Public Class Form1
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く
                 '色がある左上４個
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
-                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 - 137), (B480 - 240) / 2), New Size(274, 240)), _
+                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((Screen_Width - 274) / 2 - 137), (Screen_Height - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
                 g1.Dispose()
             End If
@@ -74,7 +74,7 @@ Partial Public Class Form1
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                 ' This reverses the grow step: from full size down to 13.7 x 12 at the last tick,
                 ' still centred. Nothing is drawn after it.
-                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 - 137) + 6.85 * (m_GameTime - (4311 + Step110_time)), (B480 - 240) / 2 + 6 * (m_GameTime - (4311 + Step110_time))), New _
+                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((Screen_Width - 274) / 2 - 137) + 6.85 * (m_GameTime - (4311 + Step110_time)), (Screen_Height - 240) / 2 + 6 * (m_GameTime - (4311 + Step110_time))), New _
                             Size(274 - 13.7 * (m_GameTime - (4311 + Step110_time)), 240 - 12 * (m_GameTime - (4311 + Step110_time)))), New Rectangle(New Point(0, 0), _
                         New Size(274, 240)), GraphicsUnit.Pixel)
                 g1.Dispose()
@@ -84,7 +84,7 @@ Partial Public Class Form1
             If m_GameTime >= (4110 + Step110_time) And m_GameTime <= (4129 + Step110_time) Then
                 '色のない４個で消えていくパーツ　右下
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
-                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 + 137) + 137 - 6.85 * (m_GameTime - (4110 + Step110_time)), ((B480 - 240) / 2 + 120) - 6 * (m_GameTime - (4110 + Step110_time))), New _
+                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((Screen_Width - 274) / 2 + 137) + 137 - 6.85 * (m_GameTime - (4110 + Step110_time)), ((Screen_Height - 240) / 2 + 120) - 6 * (m_GameTime - (4110 + Step110_time))), New _
                             Size(13.7 * (m_GameTime - (4110 + Step110_time)), 12 * (m_GameTime - (4110 + Step110_time)))), New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel)
                 g1.Dispose()
             End If
@@ -92,7 +92,7 @@ Partial Public Class Form1
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く
                 '色がある右下４個
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
-                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 + 137), (B480 - 240) / 2), New Size(274, 240)), _
+                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((Screen_Width - 274) / 2 + 137), (Screen_Height - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel)
                 g1.Dispose()
             End If
@@ -100,12 +100,12 @@ Partial Public Class Form1
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く
                 '色がある右下４個
                 Dim cyx5 As Matrix = New Matrix()
-                ' The right half turns the opposite way. Its pivot B270 * 3 / 4 equals its centre
-                ' B270 / 2 + 137 only when B270 is 548.
-                cyx5.RotateAt(3.6 * (m_GameTime - (4170 + Step110_time)), New Point((B270) * 3 / 4, (B480) / 2))
+                ' The right half turns the opposite way. Its pivot Screen_Width * 3 / 4 equals its centre
+                ' Screen_Width / 2 + 137 only when Screen_Width is 548.
+                cyx5.RotateAt(3.6 * (m_GameTime - (4170 + Step110_time)), New Point((Screen_Width) * 3 / 4, (Screen_Height) / 2))
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                 g1.Transform = cyx5
-                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 + 137), (B480 - 240) / 2), New Size(274, 240)), _
+                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((Screen_Width - 274) / 2 + 137), (Screen_Height - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel)
                 g1.Dispose()
                 cyx5.Dispose()
@@ -114,7 +114,7 @@ Partial Public Class Form1
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く
                 '色がある右下４個
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
-                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 + 137), (B480 - 240) / 2), New Size(274, 240)), _
+                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((Screen_Width - 274) / 2 + 137), (Screen_Height - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel)
                 g1.Dispose()
             End If
@@ -122,7 +122,7 @@ Partial Public Class Form1
                 'その後四角い形が　拡大しながら落ちて行き　消えていく
                 '色がある右下４個
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
-                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((B270 - 274) / 2 + 137) + 6.85 * (m_GameTime - (4311 + Step110_time)), (B480 - 240) / 2 + 6 * (m_GameTime - (4311 + Step110_time))), New _
+                g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((Screen_Width - 274) / 2 + 137) + 6.85 * (m_GameTime - (4311 + Step110_time)), (Screen_Height - 240) / 2 + 6 * (m_GameTime - (4311 + Step110_time))), New _
                             Size(274 - 13.7 * (m_GameTime - (4311 + Step110_time)), 240 - 12 * (m_GameTime - (4311 + Step110_time)))), New Rectangle(New Point(274, 0), _
                         New Size(274, 240)), GraphicsUnit.Pixel)
                 g1.Dispose()

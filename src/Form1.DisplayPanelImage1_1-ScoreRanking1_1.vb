@@ -97,7 +97,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' The banner source is two 274x240 cells side by side, at x = 0 and x = 274, and the left
-    ''' half is drawn before the right. With L = (B270-274)/2, the left half spans L-137 to
+    ''' half is drawn before the right. With L = (Screen_Width-274)/2, the left half spans L-137 to
     ''' L+137 and the right half spans L+137 to L+411, so they meet edge to edge. The timeline
     ''' is: grow 5610-5629, hold 5630-5669, spin 5670-5770, hold 5771-5810, shrink 5811-5830.
     ''' </summary>
@@ -110,64 +110,64 @@ Partial Public Class Form1
                 gr = Drawing.Graphics.FromImage(CanvasWork)
                 ' `/` gives a Double, and the implicit conversion to Integer for Point and
                 ' Size rounds half to even. With t = GameTime - 5610 running 0 to 19, the
-                ' centre stays at (L, M+120), where M = (B480-240)/2. At t = 19 the size is
+                ' centre stays at (L, M+120), where M = (Screen_Height-240)/2. At t = 19 the size is
                 ' 260x228, from 13.7*19 = 260.3.
-                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 - 137 + 137 - 6.85 * (m_GameTime - 5610), (B480 - 240) / 2 + 120 - 6 * (m_GameTime - 5610)), New Drawing.Size(13.7 * (m_GameTime - 5610), 12 * (m_GameTime - 5610))), New Drawing.Rectangle(New Drawing.Point(0, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
+                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((Screen_Width - 274) / 2 - 137 + 137 - 6.85 * (m_GameTime - 5610), (Screen_Height - 240) / 2 + 120 - 6 * (m_GameTime - 5610)), New Drawing.Size(13.7 * (m_GameTime - 5610), 12 * (m_GameTime - 5610))), New Drawing.Rectangle(New Drawing.Point(0, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 5630 And m_GameTime <= 5669 Then
                 gr = Drawing.Graphics.FromImage(CanvasWork)
-                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 - 137, (B480 - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(0, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
+                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((Screen_Width - 274) / 2 - 137, (Screen_Height - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(0, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 5670 And m_GameTime <= 5770 Then
                 Dim m1 As New Drawing2D.Matrix
                 ' At -3.6 degrees per tick, 100 ticks reach -360, so at 5770 the half is
                 ' upright again and the hold from 5771 starts without a jump.
-                m1.RotateAt(-3.6 * (m_GameTime - 5670), New Drawing.Point(B270 / 4, B480 / 2))
+                m1.RotateAt(-3.6 * (m_GameTime - 5670), New Drawing.Point(Screen_Width / 4, Screen_Height / 2))
                 gr = Drawing.Graphics.FromImage(CanvasWork)
                 gr.Transform = m1
-                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 - 137, (B480 - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(0, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
+                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((Screen_Width - 274) / 2 - 137, (Screen_Height - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(0, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
                 m1.Dispose()
             End If
 
             If m_GameTime >= 5771 And m_GameTime <= 5810 Then
                 gr = Drawing.Graphics.FromImage(CanvasWork)
-                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 - 137, (B480 - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(0, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
+                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((Screen_Width - 274) / 2 - 137, (Screen_Height - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(0, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 5811 And m_GameTime <= 5830 Then
                 gr = Drawing.Graphics.FromImage(CanvasWork)
                 ' The half shrinks toward the same centre. At 5830 it is 14x12, because 274 -
                 ' 260.3 = 13.7 rounds to 14.
-                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 - 137 + 6.85 * (m_GameTime - 5811), (B480 - 240) / 2 + 6 * (m_GameTime - 5811)), New Drawing.Size(274 - 13.7 * (m_GameTime - 5811), 240 - 12 * (m_GameTime - 5811))), New Drawing.Rectangle(New Drawing.Point(0, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
+                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((Screen_Width - 274) / 2 - 137 + 6.85 * (m_GameTime - 5811), (Screen_Height - 240) / 2 + 6 * (m_GameTime - 5811)), New Drawing.Size(274 - 13.7 * (m_GameTime - 5811), 240 - 12 * (m_GameTime - 5811))), New Drawing.Rectangle(New Drawing.Point(0, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
             End If
             If gr IsNot Nothing Then gr.Dispose()
 
             If m_GameTime >= 5610 And m_GameTime <= 5629 Then
                 gr = Drawing.Graphics.FromImage(CanvasWork)
                 ' The growth centre here is L+274, the centre of the right half's final rect.
-                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 + 137 + 137 - 6.85 * (m_GameTime - 5610), (B480 - 240) / 2 + 120 - 6 * (m_GameTime - 5610)), New Drawing.Size(13.7 * (m_GameTime - 5610), 12 * (m_GameTime - 5610))), New Drawing.Rectangle(New Drawing.Point(274, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
+                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((Screen_Width - 274) / 2 + 137 + 137 - 6.85 * (m_GameTime - 5610), (Screen_Height - 240) / 2 + 120 - 6 * (m_GameTime - 5610)), New Drawing.Size(13.7 * (m_GameTime - 5610), 12 * (m_GameTime - 5610))), New Drawing.Rectangle(New Drawing.Point(274, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 5630 And m_GameTime <= 5669 Then
                 gr = Drawing.Graphics.FromImage(CanvasWork)
-                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 + 137, (B480 - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(274, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
+                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((Screen_Width - 274) / 2 + 137, (Screen_Height - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(274, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 5670 And m_GameTime <= 5770 Then
 
                 Dim m1 As New Drawing2D.Matrix
                 ' This turns at +3.6 degrees per tick, opposite to the left half, about a
-                ' pivot at three quarters of B270.
-                m1.RotateAt(3.6 * (m_GameTime - 5670), New Drawing.Point(B270 * 3 / 4, B480 / 2))
+                ' pivot at three quarters of Screen_Width.
+                m1.RotateAt(3.6 * (m_GameTime - 5670), New Drawing.Point(Screen_Width * 3 / 4, Screen_Height / 2))
                 gr = Drawing.Graphics.FromImage(CanvasWork)
                 gr.Transform = m1
-                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 + 137, (B480 - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(274, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
+                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((Screen_Width - 274) / 2 + 137, (Screen_Height - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(274, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
                 m1.Dispose()
             End If
             If m_GameTime >= 5771 And m_GameTime <= 5810 Then
                 gr = Drawing.Graphics.FromImage(CanvasWork)
-                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 + 137, (B480 - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(274, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
+                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((Screen_Width - 274) / 2 + 137, (Screen_Height - 240) / 2), New Drawing.Size(274, 240)), New Drawing.Rectangle(New Drawing.Point(274, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 5811 And m_GameTime <= 5830 Then
                 gr = Drawing.Graphics.FromImage(CanvasWork)
-                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((B270 - 274) / 2 + 137 + 6.85 * (m_GameTime - 5811), (B480 - 240) / 2 + 6 * (m_GameTime - 5811)), New Drawing.Size(274 - 13.7 * (m_GameTime - 5811), 240 - 12 * (m_GameTime - 5811))), New Drawing.Rectangle(New Drawing.Point(274, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
+                gr.DrawImage(PicEnd1_1.Image, New Drawing.Rectangle(New Drawing.Point((Screen_Width - 274) / 2 + 137 + 6.85 * (m_GameTime - 5811), (Screen_Height - 240) / 2 + 6 * (m_GameTime - 5811)), New Drawing.Size(274 - 13.7 * (m_GameTime - 5811), 240 - 12 * (m_GameTime - 5811))), New Drawing.Rectangle(New Drawing.Point(274, 0), New Drawing.Size(274, 240)), Drawing.GraphicsUnit.Pixel)
             End If
             If gr IsNot Nothing Then gr.Dispose()
         End If

@@ -73,10 +73,10 @@ Partial Public Class Form1
 		If m_Filter_On = 1 Then
 			Dim GB As Graphics
 			GB = Graphics.FromImage(CanvasWork)
-			' This copy sits one height B480 above the second, so the two stack vertically: with
-			' Py = 100 and B480 = 480 they span -380 to 580.
-			GB.DrawImage(Me.PicBack0_0_0_f0_0_0.Image, ch_Back0_0_9_Px, ch_Back0_0_9_Py - (B480), B270, B480)
-			GB.DrawImage(Me.PicBack0_0_0_f0_0_0.Image, ch_Back0_0_9_Px, ch_Back0_0_9_Py, B270, B480)
+			' This copy sits one height Screen_Height above the second, so the two stack vertically: with
+			' Py = 100 and Screen_Height = 480 they span -380 to 580.
+			GB.DrawImage(Me.PicBack0_0_0_f0_0_0.Image, ch_Back0_0_9_Px, ch_Back0_0_9_Py - (Screen_Height), Screen_Width, Screen_Height)
+			GB.DrawImage(Me.PicBack0_0_0_f0_0_0.Image, ch_Back0_0_9_Px, ch_Back0_0_9_Py, Screen_Width, Screen_Height)
 			GB.Dispose()
 		End If
 	End Sub

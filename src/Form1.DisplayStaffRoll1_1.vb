@@ -16,10 +16,10 @@ Partial Public Class Form1
                 ' The start position is set only on the frame where m_GameTime exactly equals
                 ' ch_Teki1_1_V1_10_Val0_0_0_MAX. If m_GameTime never takes that value, the roll
                 ' keeps its old position.
-                ch_StaffRoll1_1_Px = B270 / 2 - 140
+                ch_StaffRoll1_1_Px = Screen_Width / 2 - 140
                 ' Every credit line's y is this value plus a multiple of 240, so changing the
                 ' start moves the whole roll.
-                ch_StaffRoll1_1_Py = B480 + 100
+                ch_StaffRoll1_1_Py = Screen_Height + 100
                 ch_StaffRoll1_1_Dx = 0
                 ch_StaffRoll1_1_Dy = 0
             End If

@@ -124,7 +124,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Dy(T) = 0
                         ch_Teki1_1_BonBon_Cnt(T) += 1
                         If Not (ch_Teki1_1_BonBon_Cnt(T) < 22) Then
-                            ch_Teki1_1_Px(T) = CInt((B270 - 30) / 2)
+                            ch_Teki1_1_Px(T) = CInt((Screen_Width - 30) / 2)
                             ch_Teki1_1_Py(T) = -2550
                             ch_Teki1_1_Mrt1_1(T) = 0
                             ch_Teki1_1_Mr1_1(T) = 0
@@ -188,7 +188,7 @@ Partial Public Class Form1
                 If ch_Teki1_1_BonBon(x) = 0 Then
                     ' Animation counters advance only while the body is inside this area.
                     ' Outside it the parts freeze but are still drawn below.
-                    If ch_Teki1_1_Px(x) >= 0 And ch_Teki1_1_Px(x) <= (B270 - 30) And ch_Teki1_1_Py(x) >= -30 And ch_Teki1_1_Py(x) <= 690 Then
+                    If ch_Teki1_1_Px(x) >= 0 And ch_Teki1_1_Px(x) <= (Screen_Width - 30) And ch_Teki1_1_Py(x) >= -30 And ch_Teki1_1_Py(x) <= 690 Then
                         ch_Teki1_1_Rt1_1(x) += 1
                         ' Each rise below is cancelled by a matching fall in the same cycle:
                         ' Rt1_2 +20/-20, Rt1_4 +30/-30, Rt1_3 +20/-20, Rt1_5 +30/-30. Every
@@ -504,9 +504,9 @@ Partial Public Class Form1
                     ' draw the body while it runs.
                     If Not (ch_Teki1_1_BonBon_Cnt(x) < 22) Then
                         ' Parks the enemy horizontally centered in the allowed range and far
-                        ' above the area. CInt rounds half to even, so B270 = 481 gives 225.5,
+                        ' above the area. CInt rounds half to even, so Screen_Width = 481 gives 225.5,
                         ' which becomes 226.
-                        ch_Teki1_1_Px(x) = CInt((B270 - 30) / 2)
+                        ch_Teki1_1_Px(x) = CInt((Screen_Width - 30) / 2)
                         ch_Teki1_1_Py(x) = -2550
                         ch_Teki1_1_Mrt1_1(x) = 0
                         ch_Teki1_1_Mr1_1(x) = 0

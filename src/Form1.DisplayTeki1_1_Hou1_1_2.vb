@@ -50,10 +50,10 @@ Partial Public Class Form1
                 If ch_Teki1_1_BonBon(T) = 0 Then
 
                     '描画範囲
-                    If ch_Teki1_1_Px(T) >= 0 And ch_Teki1_1_Px(T) <= B270 - 30 And ch_Teki1_1_Py(T) >= -30 And ch_Teki1_1_Py(T) <= 690 Then
+                    If ch_Teki1_1_Px(T) >= 0 And ch_Teki1_1_Px(T) <= Screen_Width - 30 And ch_Teki1_1_Py(T) >= -30 And ch_Teki1_1_Py(T) <= 690 Then
 
                         ' Counters only step while the enemy is inside the draw range (x from 0 to
-                        ' B270-30, y from -30 to 690). Outside it they freeze, but the drawing
+                        ' Screen_Width-30, y from -30 to 690). Outside it they freeze, but the drawing
                         ' further down still runs.
                         ch_Teki1_1_Rt1_1(T) += 1
                         ' Each phase pair cancels over one cycle: Rt1_2 gains 20 and later loses
@@ -386,9 +386,9 @@ Partial Public Class Form1
                     ' The count rises before the test, so from 0 the reset happens on the 22nd
                     ' frame.
                     If ch_Teki1_1_BonBon_Cnt(T) >= 32 - 10 Then
-                        ' "/" gives a Double that is rounded back to Integer. With B270 = 511, 481
+                        ' "/" gives a Double that is rounded back to Integer. With Screen_Width = 511, 481
                         ' / 2 = 240.5 becomes 240, since halves round to even.
-                        ch_Teki1_1_Px(T) = (B270 - 30) / 2
+                        ch_Teki1_1_Px(T) = (Screen_Width - 30) / 2
                         ' Far above the draw range's y of -30, so the parked enemy is neither
                         ' stepped nor seen on screen.
                         ch_Teki1_1_Py(T) = -2550

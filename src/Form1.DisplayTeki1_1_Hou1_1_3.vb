@@ -17,8 +17,8 @@ Partial Public Class Form1
                 ' turret is neither drawn nor exploded.
                 If (ch_Teki1_1_BonBon(Teki1_1_No) = 0) Then     'BonBonの間は処理なし
                     '弾
-                    If (ch_Teki1_1_Px(Teki1_1_No) >= 0 And ch_Teki1_1_Px(Teki1_1_No) <= B270 - 30 And ch_Teki1_1_Py(Teki1_1_No) >= -30 And ch_Teki1_1_Py(Teki1_1_No) <= 690) Then
-                        ' Swing counters advance only while the turret is inside x 0..B270-30 and
+                    If (ch_Teki1_1_Px(Teki1_1_No) >= 0 And ch_Teki1_1_Px(Teki1_1_No) <= Screen_Width - 30 And ch_Teki1_1_Py(Teki1_1_No) >= -30 And ch_Teki1_1_Py(Teki1_1_No) <= 690) Then
+                        ' Swing counters advance only while the turret is inside x 0..Screen_Width-30 and
                         ' y -30..690. A turret outside that box keeps its phase frozen, and this
                         ' includes the parked position y = -2550 set on reset.
                         ch_Teki1_1_Rt1_1(Teki1_1_No) += 1
@@ -606,7 +606,7 @@ Partial Public Class Form1
                         ' The / operator gives a Double, and CType to Integer rounds a half to the
                         ' even number. For example, 241 / 2 = 120.5 becomes 120. The y of -2550
                         ' parks the turret far outside the -30..690 band used above.
-                        ch_Teki1_1_Px(Teki1_1_No) = CType((B270 - 30) / 2, Integer)
+                        ch_Teki1_1_Px(Teki1_1_No) = CType((Screen_Width - 30) / 2, Integer)
                         ch_Teki1_1_Py(Teki1_1_No) = -2550
                         ch_Teki1_1_Mrt1_1(Teki1_1_No) = 0
                         ch_Teki1_1_Mr1_1(Teki1_1_No) = 0

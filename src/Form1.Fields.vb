@@ -93,12 +93,12 @@ Partial Public Class Form1
     '-----------------
     Dim WG1366 As Integer = 1366
     ''' <summary>
-    ''' Use the values, not the digits in the names. B270 holds 550 and B480 holds 720, while WG1366
-    ''' and HG768 do match their values.
+    ''' WG1366 and HG768 match their values. Screen_Width and Screen_Height are the size of the play
+    ''' screen, PicOnScreen1.
     ''' </summary>
     Dim HG768 As Integer = 768
-    Dim B270 As Integer = 550
-    Dim B480 As Integer = 720
+    Dim Screen_Width As Integer = 550
+    Dim Screen_Height As Integer = 720
 
 
     '====================

@@ -114,9 +114,9 @@ Partial Public Class Form1
                     End If
                 End If
                 If ch_Item1_1_Active(i, j) = 1 Then
-                    ' Inside the band from B480 - 350 to B480 + 200 the item homes on the ship;
+                    ' Inside the band from Screen_Height - 350 to Screen_Height + 200 the item homes on the ship;
                     ' outside it, it follows the fixed fan velocity of its slot.
-                    If ch_Item1_1_y(i, j) <= B480 + 200 And ch_Item1_1_y(i, j) >= B480 - 350 Then
+                    If ch_Item1_1_y(i, j) <= Screen_Height + 200 And ch_Item1_1_y(i, j) >= Screen_Height - 350 Then
                         ch_Item1_1_dx(i, j) = -8
                         ch_Item1_1_dy(i, j) = -8
                         ' Angle from the ship center (Px+25, Py+30) to the item center (x+16,
@@ -211,9 +211,9 @@ Partial Public Class Form1
                 If (ch_Item1_1_x(i, j) + 16 >= ch_Jiki1_1_Px And ch_Item1_1_x(i, j) + 16 <= ch_Jiki1_1_Px + 50 And ch_Item1_1_y(i, j) + 8 >= ch_Jiki1_1_Py And ch_Item1_1_y(i, j) + 8 <= ch_Jiki1_1_Py + 60) Then
                     ch_Item1_1_Active2(i, j) = 1
                 End If
-                ' Passing B480 + 100 frees the slot; Active2 is not cleared here, the next spawn
+                ' Passing Screen_Height + 100 frees the slot; Active2 is not cleared here, the next spawn
                 ' clears it.
-                If ch_Item1_1_y(i, j) >= B480 + 100 Then
+                If ch_Item1_1_y(i, j) >= Screen_Height + 100 Then
                     ch_Item1_1_x(i, j) = -5550
                     ch_Item1_1_y(i, j) = 5550
                     ch_Item1_1_dx(i, j) = 0
@@ -602,7 +602,7 @@ Partial Public Class Form1
                     ch_Item1_1_55_Active2(i) = 1
 
                 End If
-                If ch_Item1_1_55_y(i) >= B480 + 100 Then
+                If ch_Item1_1_55_y(i) >= Screen_Height + 100 Then
                     ch_Item1_1_55_x(i) = -5550
                     ch_Item1_1_55_y(i) = 5550
                     ch_Item1_1_55_dx(i) = 0
@@ -650,9 +650,9 @@ Partial Public Class Form1
 
             p = New Random
 
-            ' Each star starts at x = B270 / 2, 300 px above y = 0, heading straight down at 6 px
+            ' Each star starts at x = Screen_Width / 2, 300 px above y = 0, heading straight down at 6 px
             ' per frame.
-            ch_Raystar1_1_x(Kazu1) = B270 / 2
+            ch_Raystar1_1_x(Kazu1) = Screen_Width / 2
             ch_Raystar1_1_y(Kazu1) = (-300)
             ch_Raystar1_1_dx(Kazu1) = 6
             ch_Raystar1_1_dy(Kazu1) = 6
@@ -795,9 +795,9 @@ Partial Public Class Form1
                     If ch_Raystar1_1_Bakuhatuen1_1_0_dy(i, j) = 0 Then
                         ch_Raystar1_1_Bakuhatuen1_1_0_dy(i, j) = -20
                     End If
-                    ' Beyond 100 px outside 0..B270 and 0..B480 the particle is parked and freed,
+                    ' Beyond 100 px outside 0..Screen_Width and 0..Screen_Height the particle is parked and freed,
                     ' to be relaunched on the next call.
-                    If ch_Raystar1_1_Bakuhatuen1_1_0_x(i, j) <= -100 Or ch_Raystar1_1_Bakuhatuen1_1_0_x(i, j) >= B270 + 100 Or ch_Raystar1_1_Bakuhatuen1_1_0_y(i, j) <= -100 Or ch_Raystar1_1_Bakuhatuen1_1_0_y(i, j) >= B480 + 100 Then
+                    If ch_Raystar1_1_Bakuhatuen1_1_0_x(i, j) <= -100 Or ch_Raystar1_1_Bakuhatuen1_1_0_x(i, j) >= Screen_Width + 100 Or ch_Raystar1_1_Bakuhatuen1_1_0_y(i, j) <= -100 Or ch_Raystar1_1_Bakuhatuen1_1_0_y(i, j) >= Screen_Height + 100 Then
                         ch_Raystar1_1_Bakuhatuen1_1_0_x(i, j) = -2550
                         ch_Raystar1_1_Bakuhatuen1_1_0_y(i, j) = -3550
                         ch_Raystar1_1_Bakuhatuen1_1_0_active(i, j) = 0

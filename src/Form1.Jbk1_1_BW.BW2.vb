@@ -168,11 +168,11 @@ Partial Public Class Form1
                 ch_Jbk1_1_BW_Val0_0_1_y(cnt) += CInt(ch_Jbk1_1_BW_Val0_0_1_dy(cnt) * Math.Sin(0 + ch_Jbk1_1_BW_Val0_0_1_dr(cnt)))
                 ' A bullet that curves out past an edge and comes back within the 1000 margin
                 ' stays live.
-                If ch_Jbk1_1_BW_Val0_0_1_x(cnt) <= -1000 Or ch_Jbk1_1_BW_Val0_0_1_x(cnt) >= B270 + 1000 Or ch_Jbk1_1_BW_Val0_0_1_y(cnt) <= -1000 Or ch_Jbk1_1_BW_Val0_0_1_y(cnt) >= B480 + 1000 Then
+                If ch_Jbk1_1_BW_Val0_0_1_x(cnt) <= -1000 Or ch_Jbk1_1_BW_Val0_0_1_x(cnt) >= Screen_Width + 1000 Or ch_Jbk1_1_BW_Val0_0_1_y(cnt) <= -1000 Or ch_Jbk1_1_BW_Val0_0_1_y(cnt) >= Screen_Height + 1000 Then
                     ' A parked slot sits at a fixed spot with zero speed and is free again for Put
                     ' to reuse.
-                    ch_Jbk1_1_BW_Val0_0_1_x(cnt) = B270 + 2550
-                    ch_Jbk1_1_BW_Val0_0_1_y(cnt) = CInt((B480 - 10) / 2.0#)
+                    ch_Jbk1_1_BW_Val0_0_1_x(cnt) = Screen_Width + 2550
+                    ch_Jbk1_1_BW_Val0_0_1_y(cnt) = CInt((Screen_Height - 10) / 2.0#)
                     ch_Jbk1_1_BW_Val0_0_1_dx(cnt) = 0
                     ch_Jbk1_1_BW_Val0_0_1_dy(cnt) = 0
                     ch_Jbk1_1_BW_Val0_0_1_active(cnt) = 0
@@ -209,8 +209,8 @@ Partial Public Class Form1
 
         For cnt = 0 To 71 Step 1
             ' This is the same parking spot Move uses for retired bullets.
-            ch_Jbk1_1_BW2_Val0_0_0_x(cnt) = B270 + 2550
-            ch_Jbk1_1_BW2_Val0_0_0_y(cnt) = CInt((B480 - 10) / 2.0#)
+            ch_Jbk1_1_BW2_Val0_0_0_x(cnt) = Screen_Width + 2550
+            ch_Jbk1_1_BW2_Val0_0_0_y(cnt) = CInt((Screen_Height - 10) / 2.0#)
             ch_Jbk1_1_BW2_Val0_0_0_dx(cnt) = 0
             ch_Jbk1_1_BW2_Val0_0_0_dy(cnt) = 0
             ch_Jbk1_1_BW2_Val0_0_0_dr(cnt) = 0.0#
@@ -463,9 +463,9 @@ Partial Public Class Form1
                 ' CInt(24 * 0.788) = 19.
                 ch_Jbk1_1_BW2_Val0_0_0_x(cnt) += CInt(ch_Jbk1_1_BW2_Val0_0_0_dx(cnt) * Math.Cos(0 + ch_Jbk1_1_BW2_Val0_0_0_dr(cnt)))
                 ch_Jbk1_1_BW2_Val0_0_0_y(cnt) += CInt(ch_Jbk1_1_BW2_Val0_0_0_dy(cnt) * Math.Sin(0 + ch_Jbk1_1_BW2_Val0_0_0_dr(cnt)))
-                If ch_Jbk1_1_BW2_Val0_0_0_x(cnt) <= -1000 Or ch_Jbk1_1_BW2_Val0_0_0_x(cnt) >= B270 + 1000 Or ch_Jbk1_1_BW2_Val0_0_0_y(cnt) <= -1000 Or ch_Jbk1_1_BW2_Val0_0_0_y(cnt) >= B480 + 1000 Then
-                    ch_Jbk1_1_BW2_Val0_0_0_x(cnt) = B270 + 2550
-                    ch_Jbk1_1_BW2_Val0_0_0_y(cnt) = CInt((B480 - 10) / 2.0#)
+                If ch_Jbk1_1_BW2_Val0_0_0_x(cnt) <= -1000 Or ch_Jbk1_1_BW2_Val0_0_0_x(cnt) >= Screen_Width + 1000 Or ch_Jbk1_1_BW2_Val0_0_0_y(cnt) <= -1000 Or ch_Jbk1_1_BW2_Val0_0_0_y(cnt) >= Screen_Height + 1000 Then
+                    ch_Jbk1_1_BW2_Val0_0_0_x(cnt) = Screen_Width + 2550
+                    ch_Jbk1_1_BW2_Val0_0_0_y(cnt) = CInt((Screen_Height - 10) / 2.0#)
                     ch_Jbk1_1_BW2_Val0_0_0_dx(cnt) = 0
                     ch_Jbk1_1_BW2_Val0_0_0_dy(cnt) = 0
                     ch_Jbk1_1_BW2_Val0_0_0_active(cnt) = 0
@@ -494,8 +494,8 @@ Partial Public Class Form1
         Dim cnt As Integer
 
         For cnt = 0 To 71 Step 1
-            ch_Jbk1_1_BW2_Val0_0_1_x(cnt) = B270 + 2550
-            ch_Jbk1_1_BW2_Val0_0_1_y(cnt) = CInt((B480 - 10) / 2.0#)
+            ch_Jbk1_1_BW2_Val0_0_1_x(cnt) = Screen_Width + 2550
+            ch_Jbk1_1_BW2_Val0_0_1_y(cnt) = CInt((Screen_Height - 10) / 2.0#)
             ch_Jbk1_1_BW2_Val0_0_1_dx(cnt) = 0
             ch_Jbk1_1_BW2_Val0_0_1_dy(cnt) = 0
             ch_Jbk1_1_BW2_Val0_0_1_dr(cnt) = 0.0#

@@ -190,11 +190,11 @@ Partial Public Class Form1
 
                 ' The field keeps a 1000-unit margin on every side, so a bullet that has curved
                 ' far out still has room to come back before it is parked.
-                If ch_Jbk1_1_BW2_Val0_0_1_x(Debug1) <= -1000 Or ch_Jbk1_1_BW2_Val0_0_1_x(Debug1) >= B270 + 1000 Or ch_Jbk1_1_BW2_Val0_0_1_y(Debug1) <= -1000 Or ch_Jbk1_1_BW2_Val0_0_1_y(Debug1) >= B480 + 1000 Then
-                    ' A parked bullet sits at B270 + 2550 and half of B480 - 10, with zero speed.
+                If ch_Jbk1_1_BW2_Val0_0_1_x(Debug1) <= -1000 Or ch_Jbk1_1_BW2_Val0_0_1_x(Debug1) >= Screen_Width + 1000 Or ch_Jbk1_1_BW2_Val0_0_1_y(Debug1) <= -1000 Or ch_Jbk1_1_BW2_Val0_0_1_y(Debug1) >= Screen_Height + 1000 Then
+                    ' A parked bullet sits at Screen_Width + 2550 and half of Screen_Height - 10, with zero speed.
                     ' Clearing active frees the slot for the next launch.
-                    ch_Jbk1_1_BW2_Val0_0_1_x(Debug1) = B270 + 2550
-                    ch_Jbk1_1_BW2_Val0_0_1_y(Debug1) = CInt((B480 - 10) / 2)
+                    ch_Jbk1_1_BW2_Val0_0_1_x(Debug1) = Screen_Width + 2550
+                    ch_Jbk1_1_BW2_Val0_0_1_y(Debug1) = CInt((Screen_Height - 10) / 2)
                     ch_Jbk1_1_BW2_Val0_0_1_dx(Debug1) = 0
                     ch_Jbk1_1_BW2_Val0_0_1_dy(Debug1) = 0
                     ch_Jbk1_1_BW2_Val0_0_1_active(Debug1) = 0
@@ -227,8 +227,8 @@ Partial Public Class Form1
         Dim Debug1 As Integer
 
         For Debug1 = 0 To 107
-            ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) = B270 + 2550
-            ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) = CInt((B480 - 10) / 2)
+            ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) = Screen_Width + 2550
+            ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) = CInt((Screen_Height - 10) / 2)
             ch_Jbk1_1_BW3_Val0_0_0_dx(Debug1) = 0
             ch_Jbk1_1_BW3_Val0_0_0_dy(Debug1) = 0
             ch_Jbk1_1_BW3_Val0_0_0_dr(Debug1) = 0
@@ -510,9 +510,9 @@ Partial Public Class Form1
 
                 ' The bounds and parking are the same as in the pair wave, so both waves park
                 ' bullets at the same spot.
-                If ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) <= -1000 Or ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) >= B270 + 1000 Or ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) <= -1000 Or ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) >= B480 + 1000 Then
-                    ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) = B270 + 2550
-                    ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) = CInt((B480 - 10) / 2)
+                If ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) <= -1000 Or ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) >= Screen_Width + 1000 Or ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) <= -1000 Or ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) >= Screen_Height + 1000 Then
+                    ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) = Screen_Width + 2550
+                    ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) = CInt((Screen_Height - 10) / 2)
                     ch_Jbk1_1_BW3_Val0_0_0_dx(Debug1) = 0
                     ch_Jbk1_1_BW3_Val0_0_0_dy(Debug1) = 0
                     ch_Jbk1_1_BW3_Val0_0_0_active(Debug1) = 0
@@ -540,8 +540,8 @@ Partial Public Class Form1
         Dim Debug1 As Integer
 
         For Debug1 = 0 To 107
-            ch_Jbk1_1_BW3_Val0_0_1_x(Debug1) = B270 + 2550
-            ch_Jbk1_1_BW3_Val0_0_1_y(Debug1) = CInt((B480 - 10) / 2)
+            ch_Jbk1_1_BW3_Val0_0_1_x(Debug1) = Screen_Width + 2550
+            ch_Jbk1_1_BW3_Val0_0_1_y(Debug1) = CInt((Screen_Height - 10) / 2)
             ch_Jbk1_1_BW3_Val0_0_1_dx(Debug1) = 0
             ch_Jbk1_1_BW3_Val0_0_1_dy(Debug1) = 0
             ch_Jbk1_1_BW3_Val0_0_1_dr(Debug1) = 0

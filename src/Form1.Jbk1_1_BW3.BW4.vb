@@ -268,14 +268,14 @@ Partial Public Class Form1
                     CInt(ch_Jbk1_1_BW3_Val0_0_1_dx(AKn1) * Math.Cos(0 + ch_Jbk1_1_BW3_Val0_0_1_dr(AKn1)))
                 ch_Jbk1_1_BW3_Val0_0_1_y(AKn1) += _
                     CInt(ch_Jbk1_1_BW3_Val0_0_1_dy(AKn1) * Math.Sin(0 + ch_Jbk1_1_BW3_Val0_0_1_dr(AKn1)))
-                ' B270 and B480 bound the field here, with a 1000-unit margin on each side. A shot
+                ' Screen_Width and Screen_Height bound the field here, with a 1000-unit margin on each side. A shot
                 ' outside it is parked and its slot is freed for PutJbk1_1_BW3_Val0_0_1.
-                If ch_Jbk1_1_BW3_Val0_0_1_x(AKn1) <= -1000 Or Me.B270 + 1000 <= ch_Jbk1_1_BW3_Val0_0_1_x(AKn1) Or _
-                   ch_Jbk1_1_BW3_Val0_0_1_y(AKn1) <= -1000 Or Me.B480 + 1000 <= ch_Jbk1_1_BW3_Val0_0_1_y(AKn1) Then
-                    ' This is the same park spot InitJbk1_1_BW4_Val0_0_0 uses. With B480 = 480 the
+                If ch_Jbk1_1_BW3_Val0_0_1_x(AKn1) <= -1000 Or Me.Screen_Width + 1000 <= ch_Jbk1_1_BW3_Val0_0_1_x(AKn1) Or _
+                   ch_Jbk1_1_BW3_Val0_0_1_y(AKn1) <= -1000 Or Me.Screen_Height + 1000 <= ch_Jbk1_1_BW3_Val0_0_1_y(AKn1) Then
+                    ' This is the same park spot InitJbk1_1_BW4_Val0_0_0 uses. With Screen_Height = 480 the
                     ' parked y is 235.
-                    ch_Jbk1_1_BW3_Val0_0_1_x(AKn1) = Me.B270 + 2550
-                    ch_Jbk1_1_BW3_Val0_0_1_y(AKn1) = CInt((Me.B480 - 10) / 2)
+                    ch_Jbk1_1_BW3_Val0_0_1_x(AKn1) = Me.Screen_Width + 2550
+                    ch_Jbk1_1_BW3_Val0_0_1_y(AKn1) = CInt((Me.Screen_Height - 10) / 2)
                     ch_Jbk1_1_BW3_Val0_0_1_dx(AKn1) = 0
                     ch_Jbk1_1_BW3_Val0_0_1_dy(AKn1) = 0
                     ch_Jbk1_1_BW3_Val0_0_1_active(AKn1) = 0
@@ -307,8 +307,8 @@ Partial Public Class Form1
     Sub InitJbk1_1_BW4_Val0_0_0()
         Dim AKn1 As Integer
         For AKn1 = 0 To 144 - 1
-            ch_Jbk1_1_BW4_Val0_0_0_x(AKn1) = Me.B270 + 2550
-            ch_Jbk1_1_BW4_Val0_0_0_y(AKn1) = CInt((Me.B480 - 10) / 2)
+            ch_Jbk1_1_BW4_Val0_0_0_x(AKn1) = Me.Screen_Width + 2550
+            ch_Jbk1_1_BW4_Val0_0_0_y(AKn1) = CInt((Me.Screen_Height - 10) / 2)
             ch_Jbk1_1_BW4_Val0_0_0_dx(AKn1) = 0
             ch_Jbk1_1_BW4_Val0_0_0_dy(AKn1) = 0
             ch_Jbk1_1_BW4_Val0_0_0_dr(AKn1) = 0

@@ -314,14 +314,14 @@ Partial Public Class Form1
 				ch_Jbk1_1_BW4_Val0_0_1_y(j) = ch_Jbk1_1_BW4_Val0_0_1_y(j) + ch_Jbk1_1_BW4_Val0_0_1_dy(j) * Math.Sin(0 + ch_Jbk1_1_BW4_Val0_0_1_dr(j))
 				
 				'¹üÀ§¹Û¿ä¸é ÃÊ±âÈ­
-				If ch_Jbk1_1_BW4_Val0_0_1_x(j) <= 0 - 1000 Or ch_Jbk1_1_BW4_Val0_0_1_x(j) >= (B270) + 1000 Or ch_Jbk1_1_BW4_Val0_0_1_y(j) <= 0 - 1000 Or ch_Jbk1_1_BW4_Val0_0_1_y(j) >= (B480) + 1000 Then
+				If ch_Jbk1_1_BW4_Val0_0_1_x(j) <= 0 - 1000 Or ch_Jbk1_1_BW4_Val0_0_1_x(j) >= (Screen_Width) + 1000 Or ch_Jbk1_1_BW4_Val0_0_1_y(j) <= 0 - 1000 Or ch_Jbk1_1_BW4_Val0_0_1_y(j) >= (Screen_Height) + 1000 Then
 					
-					' Parked beyond the right margin of B270 plus 1000; the slot is inactive, so
+					' Parked beyond the right margin of Screen_Width plus 1000; the slot is inactive, so
 					' it is no longer moved.
-					ch_Jbk1_1_BW4_Val0_0_1_x(j) = B270 + 2550
-					' The division yields a Double that is rounded into the Integer; with B480 =
+					ch_Jbk1_1_BW4_Val0_0_1_x(j) = Screen_Width + 2550
+					' The division yields a Double that is rounded into the Integer; with Screen_Height =
 					' 480 this is 235.
-					ch_Jbk1_1_BW4_Val0_0_1_y(j) = (B480 - 10) / 2
+					ch_Jbk1_1_BW4_Val0_0_1_y(j) = (Screen_Height - 10) / 2
 					ch_Jbk1_1_BW4_Val0_0_1_dx(j) = 0
 					ch_Jbk1_1_BW4_Val0_0_1_dy(j) = 0
 					ch_Jbk1_1_BW4_Val0_0_1_active(j) = 0
@@ -363,8 +363,8 @@ Partial Public Class Form1
 			
 			
 			' Same parked position a BW4 bullet gets when it leaves the area.
-			ch_Jbk1_1_BW5_Val0_0_0_x(j) = B270 + 2550
-			ch_Jbk1_1_BW5_Val0_0_0_y(j) = (B480 - 10) / 2
+			ch_Jbk1_1_BW5_Val0_0_0_x(j) = Screen_Width + 2550
+			ch_Jbk1_1_BW5_Val0_0_0_y(j) = (Screen_Height - 10) / 2
 			ch_Jbk1_1_BW5_Val0_0_0_dx(j) = 0
 			ch_Jbk1_1_BW5_Val0_0_0_dy(j) = 0
 			ch_Jbk1_1_BW5_Val0_0_0_dr(j) = 0

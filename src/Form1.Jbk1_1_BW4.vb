@@ -285,15 +285,15 @@ Partial Public Class Form1
                 'コメント(博13)
                 ch_Jbk1_1_BW4_Val0_0_0_x(i) += CType(ch_Jbk1_1_BW4_Val0_0_0_dx(i) * Cos(ch_Jbk1_1_BW4_Val0_0_0_dr(i) + (0 * PI / 2)), Integer)
                 ch_Jbk1_1_BW4_Val0_0_0_y(i) += CType(ch_Jbk1_1_BW4_Val0_0_0_dy(i) * Sin(ch_Jbk1_1_BW4_Val0_0_0_dr(i) + (0 * PI / 2)), Integer)
-                ' The 1000-unit margin around the B270 by B480 area lets a curling bullet leave
+                ' The 1000-unit margin around the Screen_Width by Screen_Height area lets a curling bullet leave
                 ' the area and swing back before it is recycled.
-                If (ch_Jbk1_1_BW4_Val0_0_0_x(i) <= -1000 Or ch_Jbk1_1_BW4_Val0_0_0_x(i) >= B270 + 1000 Or ch_Jbk1_1_BW4_Val0_0_0_y(i) <= -1000 Or ch_Jbk1_1_BW4_Val0_0_0_y(i) >= B480 + 1000) Then
+                If (ch_Jbk1_1_BW4_Val0_0_0_x(i) <= -1000 Or ch_Jbk1_1_BW4_Val0_0_0_x(i) >= Screen_Width + 1000 Or ch_Jbk1_1_BW4_Val0_0_0_y(i) <= -1000 Or ch_Jbk1_1_BW4_Val0_0_0_y(i) >= Screen_Height + 1000) Then
                     ' A recycled slot is parked far to the right with zero speed and marked free,
                     ' which matches the state that Init gives the second fan.
-                    ch_Jbk1_1_BW4_Val0_0_0_x(i) = B270 + 2550
-                    ' "/" is floating division, so the midpoint is rounded. For example, B480 =
+                    ch_Jbk1_1_BW4_Val0_0_0_x(i) = Screen_Width + 2550
+                    ' "/" is floating division, so the midpoint is rounded. For example, Screen_Height =
                     ' 480 gives 235, and 481 gives 235.5, which rounds to 236.
-                    ch_Jbk1_1_BW4_Val0_0_0_y(i) = CType((B480 - 10) / 2, Integer)
+                    ch_Jbk1_1_BW4_Val0_0_0_y(i) = CType((Screen_Height - 10) / 2, Integer)
                     ch_Jbk1_1_BW4_Val0_0_0_dx(i) = 0
                     ch_Jbk1_1_BW4_Val0_0_0_dy(i) = 0
                     ch_Jbk1_1_BW4_Val0_0_0_active(i) = 0
@@ -331,8 +331,8 @@ Partial Public Class Form1
         For i = 0 To 143
             'コメント(博21)
             'タマの設定
-            ch_Jbk1_1_BW4_Val0_0_1_x(i) = B270 + 2550
-            ch_Jbk1_1_BW4_Val0_0_1_y(i) = CType((B480 - 10) / 2, Integer)
+            ch_Jbk1_1_BW4_Val0_0_1_x(i) = Screen_Width + 2550
+            ch_Jbk1_1_BW4_Val0_0_1_y(i) = CType((Screen_Height - 10) / 2, Integer)
             ch_Jbk1_1_BW4_Val0_0_1_dx(i) = 0
             ch_Jbk1_1_BW4_Val0_0_1_dy(i) = 0
             ch_Jbk1_1_BW4_Val0_0_1_dr(i) = 0

@@ -296,13 +296,13 @@ Partial Public Class Form1
                 ' bullet makes no sideways progress.
                 ch_Jbk1_1_BW5_Val0_0_1_x(i) += CInt(ch_Jbk1_1_BW5_Val0_0_1_dx(i) * Math.Cos(0 + ch_Jbk1_1_BW5_Val0_0_1_dr(i)))
                 ch_Jbk1_1_BW5_Val0_0_1_y(i) += CInt(ch_Jbk1_1_BW5_Val0_0_1_dy(i) * Math.Sin(0 + ch_Jbk1_1_BW5_Val0_0_1_dr(i)))
-                ' The bullet is dropped only when it is 1000 units beyond any edge of the 0..B270
-                ' by 0..B480 field. Bullets can therefore arc well off-screen and still come back.
-                If ch_Jbk1_1_BW5_Val0_0_1_x(i) <= (0 - 1000) Or ch_Jbk1_1_BW5_Val0_0_1_x(i) >= (B270 + 1000) Or ch_Jbk1_1_BW5_Val0_0_1_y(i) <= (0 - 1000) Or ch_Jbk1_1_BW5_Val0_0_1_y(i) >= (B480 + 1000) Then
+                ' The bullet is dropped only when it is 1000 units beyond any edge of the 0..Screen_Width
+                ' by 0..Screen_Height field. Bullets can therefore arc well off-screen and still come back.
+                If ch_Jbk1_1_BW5_Val0_0_1_x(i) <= (0 - 1000) Or ch_Jbk1_1_BW5_Val0_0_1_x(i) >= (Screen_Width + 1000) Or ch_Jbk1_1_BW5_Val0_0_1_y(i) <= (0 - 1000) Or ch_Jbk1_1_BW5_Val0_0_1_y(i) >= (Screen_Height + 1000) Then
                     ' A dropped bullet is parked far to the right of the field with zero speed.
                     ' Only the active flag keeps it out of later ticks.
-                    ch_Jbk1_1_BW5_Val0_0_1_x(i) = B270 + 2550
-                    ch_Jbk1_1_BW5_Val0_0_1_y(i) = CInt((B480 - 10) / 2)
+                    ch_Jbk1_1_BW5_Val0_0_1_x(i) = Screen_Width + 2550
+                    ch_Jbk1_1_BW5_Val0_0_1_y(i) = CInt((Screen_Height - 10) / 2)
                     ch_Jbk1_1_BW5_Val0_0_1_dx(i) = 0
                     ch_Jbk1_1_BW5_Val0_0_1_dy(i) = 0
                     ch_Jbk1_1_BW5_Val0_0_1_active(i) = 0

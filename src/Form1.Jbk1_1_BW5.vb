@@ -319,13 +319,13 @@ Partial Public Class Form1
                 ' stretched along one axis.
                 ch_Jbk1_1_BW5_Val0_0_0_x(lp_i) = ch_Jbk1_1_BW5_Val0_0_0_x(lp_i) + CInt(ch_Jbk1_1_BW5_Val0_0_0_dx(lp_i) * Math.Cos(0 + ch_Jbk1_1_BW5_Val0_0_0_dr(lp_i)))
                 ch_Jbk1_1_BW5_Val0_0_0_y(lp_i) = ch_Jbk1_1_BW5_Val0_0_0_y(lp_i) + CInt(ch_Jbk1_1_BW5_Val0_0_0_dy(lp_i) * Math.Sin(0 + ch_Jbk1_1_BW5_Val0_0_0_dr(lp_i)))
-                ' A bullet is cleared only once it is 1000 pixels outside 0..B270 or 0..B480, so a
+                ' A bullet is cleared only once it is 1000 pixels outside 0..Screen_Width or 0..Screen_Height, so a
                 ' curving bullet may leave the field and return.
-                If ch_Jbk1_1_BW5_Val0_0_0_x(lp_i) <= -1000 Or ch_Jbk1_1_BW5_Val0_0_0_x(lp_i) >= B270 + 1000 Or ch_Jbk1_1_BW5_Val0_0_0_y(lp_i) <= -1000 Or ch_Jbk1_1_BW5_Val0_0_0_y(lp_i) >= B480 + 1000 Then
-                    ' The parked position is far right at mid-height; for example, B480 of 480
+                If ch_Jbk1_1_BW5_Val0_0_0_x(lp_i) <= -1000 Or ch_Jbk1_1_BW5_Val0_0_0_x(lp_i) >= Screen_Width + 1000 Or ch_Jbk1_1_BW5_Val0_0_0_y(lp_i) <= -1000 Or ch_Jbk1_1_BW5_Val0_0_0_y(lp_i) >= Screen_Height + 1000 Then
+                    ' The parked position is far right at mid-height; for example, Screen_Height of 480
                     ' gives y 235. Setting active to 0 frees the slot.
-                    ch_Jbk1_1_BW5_Val0_0_0_x(lp_i) = B270 + 2550
-                    ch_Jbk1_1_BW5_Val0_0_0_y(lp_i) = CInt((B480 - 10) / 2)
+                    ch_Jbk1_1_BW5_Val0_0_0_x(lp_i) = Screen_Width + 2550
+                    ch_Jbk1_1_BW5_Val0_0_0_y(lp_i) = CInt((Screen_Height - 10) / 2)
                     ch_Jbk1_1_BW5_Val0_0_0_dx(lp_i) = 0
                     ch_Jbk1_1_BW5_Val0_0_0_dy(lp_i) = 0
                     ch_Jbk1_1_BW5_Val0_0_0_active(lp_i) = 0
@@ -356,8 +356,8 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitJbk1_1_BW5_Val0_0_1()
         For lp_i As Integer = 0 To 179
-            ch_Jbk1_1_BW5_Val0_0_1_x(lp_i) = B270 + 2550
-            ch_Jbk1_1_BW5_Val0_0_1_y(lp_i) = CInt((B480 - 10) / 2)
+            ch_Jbk1_1_BW5_Val0_0_1_x(lp_i) = Screen_Width + 2550
+            ch_Jbk1_1_BW5_Val0_0_1_y(lp_i) = CInt((Screen_Height - 10) / 2)
             ch_Jbk1_1_BW5_Val0_0_1_dx(lp_i) = 0
             ch_Jbk1_1_BW5_Val0_0_1_dy(lp_i) = 0
             ch_Jbk1_1_BW5_Val0_0_1_dr(lp_i) = 0

@@ -250,8 +250,8 @@ Partial Public Class Form1
 
         For Kazu1 = 0 To 35
 
-            ch_Jbkf1_1_BW_Val0_0_0_x(Kazu1) = B270 + 2550
-            ch_Jbkf1_1_BW_Val0_0_0_y(Kazu1) = (B480 - 10) / 2
+            ch_Jbkf1_1_BW_Val0_0_0_x(Kazu1) = Screen_Width + 2550
+            ch_Jbkf1_1_BW_Val0_0_0_y(Kazu1) = (Screen_Height - 10) / 2
 
             ch_Jbkf1_1_BW_Val0_0_0_dx(Kazu1) = 0
             ch_Jbkf1_1_BW_Val0_0_0_dy(Kazu1) = 0
@@ -594,10 +594,10 @@ Partial Public Class Form1
                 ch_Jbkf1_1_BW_Val0_0_0_y(a) += CInt(ch_Jbkf1_1_BW_Val0_0_0_dy(a) * Math.Sin(0.0# + ch_Jbkf1_1_BW_Val0_0_0_dr(a)))
 
                 '画面外判断　Xの-1000から+1000　Yの-1000から+1000外なら画面外と判断
-                If (ch_Jbkf1_1_BW_Val0_0_0_x(a) <= -1000 Or ch_Jbkf1_1_BW_Val0_0_0_x(a) >= B270 + 1000 Or ch_Jbkf1_1_BW_Val0_0_0_y(a) <= -1000 Or ch_Jbkf1_1_BW_Val0_0_0_y(a) >= B480 + 1000) Then
+                If (ch_Jbkf1_1_BW_Val0_0_0_x(a) <= -1000 Or ch_Jbkf1_1_BW_Val0_0_0_x(a) >= Screen_Width + 1000 Or ch_Jbkf1_1_BW_Val0_0_0_y(a) <= -1000 Or ch_Jbkf1_1_BW_Val0_0_0_y(a) >= Screen_Height + 1000) Then
 
-                    ch_Jbkf1_1_BW_Val0_0_0_x(a) = B270 + 2550
-                    ch_Jbkf1_1_BW_Val0_0_0_y(a) = (B480 - 10) / 2
+                    ch_Jbkf1_1_BW_Val0_0_0_x(a) = Screen_Width + 2550
+                    ch_Jbkf1_1_BW_Val0_0_0_y(a) = (Screen_Height - 10) / 2
 
                     ch_Jbkf1_1_BW_Val0_0_0_dx(a) = 0
                     ch_Jbkf1_1_BW_Val0_0_0_dy(a) = 0
@@ -642,8 +642,8 @@ Partial Public Class Form1
 
         For Kazu1 = 0 To 35
 
-            ch_Jbkf1_1_BW_Val0_0_1_x(Kazu1) = B270 + 2550
-            ch_Jbkf1_1_BW_Val0_0_1_y(Kazu1) = (B480 - 10) / 2
+            ch_Jbkf1_1_BW_Val0_0_1_x(Kazu1) = Screen_Width + 2550
+            ch_Jbkf1_1_BW_Val0_0_1_y(Kazu1) = (Screen_Height - 10) / 2
 
             ch_Jbkf1_1_BW_Val0_0_1_dx(Kazu1) = 0
             ch_Jbkf1_1_BW_Val0_0_1_dy(Kazu1) = 0
@@ -967,10 +967,10 @@ Partial Public Class Form1
                 ch_Jbkf1_1_BW_Val0_0_1_y(a) += CInt(ch_Jbkf1_1_BW_Val0_0_1_dy(a) * Math.Sin(0.0# + ch_Jbkf1_1_BW_Val0_0_1_dr(a)))
 
                 '画面外判断　Xの-1000から+1000　Yの-1000から+1000外なら画面外と判断
-                If (ch_Jbkf1_1_BW_Val0_0_1_x(a) <= -1000 Or ch_Jbkf1_1_BW_Val0_0_1_x(a) >= B270 + 1000 Or ch_Jbkf1_1_BW_Val0_0_1_y(a) <= -1000 Or ch_Jbkf1_1_BW_Val0_0_1_y(a) >= B480 + 1000) Then
+                If (ch_Jbkf1_1_BW_Val0_0_1_x(a) <= -1000 Or ch_Jbkf1_1_BW_Val0_0_1_x(a) >= Screen_Width + 1000 Or ch_Jbkf1_1_BW_Val0_0_1_y(a) <= -1000 Or ch_Jbkf1_1_BW_Val0_0_1_y(a) >= Screen_Height + 1000) Then
 
-                    ch_Jbkf1_1_BW_Val0_0_1_x(a) = B270 + 2550
-                    ch_Jbkf1_1_BW_Val0_0_1_y(a) = (B480 - 10) / 2
+                    ch_Jbkf1_1_BW_Val0_0_1_x(a) = Screen_Width + 2550
+                    ch_Jbkf1_1_BW_Val0_0_1_y(a) = (Screen_Height - 10) / 2
 
                     ch_Jbkf1_1_BW_Val0_0_1_dx(a) = 0
                     ch_Jbkf1_1_BW_Val0_0_1_dy(a) = 0

@@ -13,10 +13,10 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitJbkf1_1_BW2_Val0_0_0()
         For i As Integer = 0 To 71
-            ' The parking spot lies beyond the right-hand removal limit of B270 + 1000, so a
+            ' The parking spot lies beyond the right-hand removal limit of Screen_Width + 1000, so a
             ' parked slot is never drawn on screen.
-            ch_Jbkf1_1_BW2_Val0_0_0_x(i) = B270 + 2550
-            ch_Jbkf1_1_BW2_Val0_0_0_y(i) = CInt((B480 - 10) / 2)
+            ch_Jbkf1_1_BW2_Val0_0_0_x(i) = Screen_Width + 2550
+            ch_Jbkf1_1_BW2_Val0_0_0_y(i) = CInt((Screen_Height - 10) / 2)
 
             ch_Jbkf1_1_BW2_Val0_0_0_dx(i) = 0
             ch_Jbkf1_1_BW2_Val0_0_0_dy(i) = 0
@@ -313,13 +313,13 @@ Partial Public Class Form1
 
                 ' The 1000-pixel margin on every side lets a curving shot leave the screen and
                 ' swing back before it is removed.
-                If ch_Jbkf1_1_BW2_Val0_0_0_x(i) <= -1000 Or ch_Jbkf1_1_BW2_Val0_0_0_x(i) >= B270 + 1000 _
-                 Or ch_Jbkf1_1_BW2_Val0_0_0_y(i) <= -1000 Or ch_Jbkf1_1_BW2_Val0_0_0_y(i) >= B480 + 1000 Then
+                If ch_Jbkf1_1_BW2_Val0_0_0_x(i) <= -1000 Or ch_Jbkf1_1_BW2_Val0_0_0_x(i) >= Screen_Width + 1000 _
+                 Or ch_Jbkf1_1_BW2_Val0_0_0_y(i) <= -1000 Or ch_Jbkf1_1_BW2_Val0_0_0_y(i) >= Screen_Height + 1000 Then
 
                     ' Removal puts the slot back in the same parked state that
                     ' InitJbkf1_1_BW2_Val0_0_0 uses, so PutJbkf1_1_BW2_Val0_0_0 can reuse it.
-                    ch_Jbkf1_1_BW2_Val0_0_0_x(i) = B270 + 2550
-                    ch_Jbkf1_1_BW2_Val0_0_0_y(i) = CInt((B480 - 10) / 2)
+                    ch_Jbkf1_1_BW2_Val0_0_0_x(i) = Screen_Width + 2550
+                    ch_Jbkf1_1_BW2_Val0_0_0_y(i) = CInt((Screen_Height - 10) / 2)
                     ch_Jbkf1_1_BW2_Val0_0_0_dx(i) = 0
                     ch_Jbkf1_1_BW2_Val0_0_0_dy(i) = 0
                     ch_Jbkf1_1_BW2_Val0_0_0_active(i) = 0
@@ -353,8 +353,8 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitJbkf1_1_BW2_Val0_0_1()
         For i As Integer = 0 To 71
-            ch_Jbkf1_1_BW2_Val0_0_1_x(i) = B270 + 2550
-            ch_Jbkf1_1_BW2_Val0_0_1_y(i) = CInt((B480 - 10) / 2)
+            ch_Jbkf1_1_BW2_Val0_0_1_x(i) = Screen_Width + 2550
+            ch_Jbkf1_1_BW2_Val0_0_1_y(i) = CInt((Screen_Height - 10) / 2)
 
             ch_Jbkf1_1_BW2_Val0_0_1_dx(i) = 0
             ch_Jbkf1_1_BW2_Val0_0_1_dy(i) = 0
@@ -628,11 +628,11 @@ Partial Public Class Form1
 
 
                 ' Uses the same 1000-pixel margin and the same parking rule as the first stream.
-                If ch_Jbkf1_1_BW2_Val0_0_1_x(i) <= -1000 Or ch_Jbkf1_1_BW2_Val0_0_1_x(i) >= B270 + 1000 _
-                 Or ch_Jbkf1_1_BW2_Val0_0_1_y(i) <= -1000 Or ch_Jbkf1_1_BW2_Val0_0_1_y(i) >= B480 + 1000 Then
+                If ch_Jbkf1_1_BW2_Val0_0_1_x(i) <= -1000 Or ch_Jbkf1_1_BW2_Val0_0_1_x(i) >= Screen_Width + 1000 _
+                 Or ch_Jbkf1_1_BW2_Val0_0_1_y(i) <= -1000 Or ch_Jbkf1_1_BW2_Val0_0_1_y(i) >= Screen_Height + 1000 Then
 
-                    ch_Jbkf1_1_BW2_Val0_0_1_x(i) = B270 + 2550
-                    ch_Jbkf1_1_BW2_Val0_0_1_y(i) = CInt((B480 - 10) / 2)
+                    ch_Jbkf1_1_BW2_Val0_0_1_x(i) = Screen_Width + 2550
+                    ch_Jbkf1_1_BW2_Val0_0_1_y(i) = CInt((Screen_Height - 10) / 2)
                     ch_Jbkf1_1_BW2_Val0_0_1_dx(i) = 0
                     ch_Jbkf1_1_BW2_Val0_0_1_dy(i) = 0
                     ch_Jbkf1_1_BW2_Val0_0_1_active(i) = 0

@@ -10,7 +10,7 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' Parks all 108 slots of the left stream off the right edge at B270 + 2550, vertically centred
+    ''' Parks all 108 slots of the left stream off the right edge at Screen_Width + 2550, vertically centred
     ''' and inactive. The arrays must hold at least 108 entries. Clearing the counter restarts the
     ''' spawn pattern from its first step.
     ''' </summary>
@@ -18,10 +18,10 @@ Partial Public Class Form1
         Dim i As Integer
 
         For i = 0 To 107
-            ch_Jbkf1_1_BW3_Val0_0_0_x(i) = B270 + 850 * 3
-            ' The division gives a Double that is rounded into the Integer. For example, B480 =
+            ch_Jbkf1_1_BW3_Val0_0_0_x(i) = Screen_Width + 850 * 3
+            ' The division gives a Double that is rounded into the Integer. For example, Screen_Height =
             ' 480 parks the slot at y = 235.
-            ch_Jbkf1_1_BW3_Val0_0_0_y(i) = (B480 - 10) / 2
+            ch_Jbkf1_1_BW3_Val0_0_0_y(i) = (Screen_Height - 10) / 2
             ch_Jbkf1_1_BW3_Val0_0_0_dx(i) = 0
             ch_Jbkf1_1_BW3_Val0_0_0_dy(i) = 0
             ch_Jbkf1_1_BW3_Val0_0_0_dr(i) = 0
@@ -312,9 +312,9 @@ Partial Public Class Form1
 
                 ' Bullets may travel up to 1000 px beyond the field and still fly. Past that they
                 ' are parked and made idle.
-                If ch_Jbkf1_1_BW3_Val0_0_0_x(i) <= -1000 Or ch_Jbkf1_1_BW3_Val0_0_0_x(i) >= B270 + 1000 Or ch_Jbkf1_1_BW3_Val0_0_0_y(i) <= -1000 Or ch_Jbkf1_1_BW3_Val0_0_0_y(i) >= B480 + 1000 Then
-                    ch_Jbkf1_1_BW3_Val0_0_0_x(i) = B270 + 850 * 3
-                    ch_Jbkf1_1_BW3_Val0_0_0_y(i) = (B480 - 10) / 2
+                If ch_Jbkf1_1_BW3_Val0_0_0_x(i) <= -1000 Or ch_Jbkf1_1_BW3_Val0_0_0_x(i) >= Screen_Width + 1000 Or ch_Jbkf1_1_BW3_Val0_0_0_y(i) <= -1000 Or ch_Jbkf1_1_BW3_Val0_0_0_y(i) >= Screen_Height + 1000 Then
+                    ch_Jbkf1_1_BW3_Val0_0_0_x(i) = Screen_Width + 850 * 3
+                    ch_Jbkf1_1_BW3_Val0_0_0_y(i) = (Screen_Height - 10) / 2
                     ch_Jbkf1_1_BW3_Val0_0_0_dx(i) = 0
                     ch_Jbkf1_1_BW3_Val0_0_0_dy(i) = 0
                     ch_Jbkf1_1_BW3_Val0_0_0_active(i) = 0
@@ -343,8 +343,8 @@ Partial Public Class Form1
         Dim i As Integer
 
         For i = 0 To 107
-            ch_Jbkf1_1_BW3_Val0_0_1_x(i) = B270 + 850 * 3
-            ch_Jbkf1_1_BW3_Val0_0_1_y(i) = (B480 - 10) / 2
+            ch_Jbkf1_1_BW3_Val0_0_1_x(i) = Screen_Width + 850 * 3
+            ch_Jbkf1_1_BW3_Val0_0_1_y(i) = (Screen_Height - 10) / 2
             ch_Jbkf1_1_BW3_Val0_0_1_dx(i) = 0
             ch_Jbkf1_1_BW3_Val0_0_1_dy(i) = 0
             ch_Jbkf1_1_BW3_Val0_0_1_dr(i) = 0

@@ -90,13 +90,13 @@ Partial Public Class Form1
                 ' dx and dy scale x and y separately.
                 ch_Jbkf1_1_BW3_Val0_0_1_x(i) += CInt(ch_Jbkf1_1_BW3_Val0_0_1_dx(i) * Math.Cos(0 + ch_Jbkf1_1_BW3_Val0_0_1_dr(i)))
                 ch_Jbkf1_1_BW3_Val0_0_1_y(i) += CInt(ch_Jbkf1_1_BW3_Val0_0_1_dy(i) * Math.Sin(0 + ch_Jbkf1_1_BW3_Val0_0_1_dr(i)))
-                ' A bullet is dropped once it is 1000 or more beyond the 0 to B270 or 0 to B480
+                ' A bullet is dropped once it is 1000 or more beyond the 0 to Screen_Width or 0 to Screen_Height
                 ' range. It is then parked far to the right with zero speed and made inactive.
-                If ch_Jbkf1_1_BW3_Val0_0_1_x(i) <= -1000 Or ch_Jbkf1_1_BW3_Val0_0_1_x(i) >= B270 + 1000 Or ch_Jbkf1_1_BW3_Val0_0_1_y(i) <= -1000 Or ch_Jbkf1_1_BW3_Val0_0_1_y(i) >= B480 + 1000 Then
-                    ch_Jbkf1_1_BW3_Val0_0_1_x(i) = B270 + 2550
-                    ' The division gives a Double that is rounded into the Integer; with B480 =
+                If ch_Jbkf1_1_BW3_Val0_0_1_x(i) <= -1000 Or ch_Jbkf1_1_BW3_Val0_0_1_x(i) >= Screen_Width + 1000 Or ch_Jbkf1_1_BW3_Val0_0_1_y(i) <= -1000 Or ch_Jbkf1_1_BW3_Val0_0_1_y(i) >= Screen_Height + 1000 Then
+                    ch_Jbkf1_1_BW3_Val0_0_1_x(i) = Screen_Width + 2550
+                    ' The division gives a Double that is rounded into the Integer; with Screen_Height =
                     ' 480 this is 235.
-                    ch_Jbkf1_1_BW3_Val0_0_1_y(i) = (B480 - 10) / 2
+                    ch_Jbkf1_1_BW3_Val0_0_1_y(i) = (Screen_Height - 10) / 2
                     ch_Jbkf1_1_BW3_Val0_0_1_dx(i) = 0
                     ch_Jbkf1_1_BW3_Val0_0_1_dy(i) = 0
                     ch_Jbkf1_1_BW3_Val0_0_1_active(i) = 0
@@ -206,7 +206,7 @@ Partial Public Class Form1
         For i = 0 To ch_Teki1_1_MAX
 
             '敵１
-            ch_Teki1_1_Px(i) = (B270 - 30) / 2
+            ch_Teki1_1_Px(i) = (Screen_Width - 30) / 2
             ch_Teki1_1_Py(i) = -2550
             ch_Teki1_1_Dx(i) = 0
             ch_Teki1_1_Dy(i) = 0
@@ -307,8 +307,8 @@ Partial Public Class Form1
 
         'スタッフロール
         '1
-        ch_StaffRoll1_1_Px = B270 / 2 - 140
-        ch_StaffRoll1_1_Py = B480 + 100
+        ch_StaffRoll1_1_Px = Screen_Width / 2 - 140
+        ch_StaffRoll1_1_Py = Screen_Height + 100
         ch_StaffRoll1_1_Dx = 0
         ch_StaffRoll1_1_Dy = 0
 

@@ -101,7 +101,7 @@ Partial Public Class Form1
 		' Enemy indexes 0 to 55 are fixed here rather than taken from ch_Teki1_1_MAX, so every
 		' per-enemy beam array needs at least 56 entries.
 		For ti1_1 = 0 To 55
-			If ch_Teki1_1_Py(ti1_1) >= 30 And ch_Teki1_1_Py(ti1_1) <= B480 + 1000 Then
+			If ch_Teki1_1_Py(ti1_1) >= 30 And ch_Teki1_1_Py(ti1_1) <= Screen_Height + 1000 Then
 				' Set_Active is 0 while waiting, 1 while running and 2 when finished. Nothing here
 				' sets it back to 0, and PutTeki1_1 does not either. Each enemy slot gets one beam
 				' until InitJiki1_1_Ray1_1 runs again.
@@ -253,12 +253,12 @@ Partial Public Class Form1
                                 sp_bl_1y_Ray2_ww1_rot(ti1_1, 20) = 0
                             End If
                         End If
-                        If sp_bl_1y_Ray2_ww1_x(ti1_1, ti1_2) > B270 + 800 Or sp_bl_1y_Ray2_ww1_x(ti1_1, ti1_2) < -800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, ti1_2) > B480 + 800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, ti1_2) < -800 Then
+                        If sp_bl_1y_Ray2_ww1_x(ti1_1, ti1_2) > Screen_Width + 800 Or sp_bl_1y_Ray2_ww1_x(ti1_1, ti1_2) < -800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, ti1_2) > Screen_Height + 800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, ti1_2) < -800 Then
                             sp_bl_1y_Ray2_ww1_active(ti1_1, ti1_2) = 2
                             sp_bl_1y_Ray2_ww1_rot(ti1_1, ti1_2) = 0
                             ' The whole beam ends only once the segment at index
                             ' ch_Teki1_1_V1_2_Val0_0_0_MAX is out of bounds as well.
-                            If sp_bl_1y_Ray2_ww1_x(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) > B270 + 800 Or sp_bl_1y_Ray2_ww1_x(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) > B480 + 800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -800 Then
+                            If sp_bl_1y_Ray2_ww1_x(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Width + 800 Or sp_bl_1y_Ray2_ww1_x(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Height + 800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -800 Then
                                 sp_bl_1y_Ray2_ww1_active(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) = 2
                                 bl_Ray2_ww1_Set_Active(ti1_1) = 2
                                 bl_Ray2_ww1_St(ti1_1) = -1000
@@ -315,7 +315,7 @@ Partial Public Class Form1
                         ' Any horizontal step from −4 to 0 becomes −20.
                         If ch_Jiki1_1_Stb1_1_RayShot1_1_Dx(ti1_1, n1_1, c1) >= -4 And ch_Jiki1_1_Stb1_1_RayShot1_1_Dx(ti1_1, n1_1, c1) <= 0 Then ch_Jiki1_1_Stb1_1_RayShot1_1_Dx(ti1_1, n1_1, c1) = -20
 						If ch_Jiki1_1_Stb1_1_RayShot1_1_Dy(ti1_1, n1_1, c1) = 0 Then ch_Jiki1_1_Stb1_1_RayShot1_1_Dy(ti1_1, n1_1, c1) = 0
-						If ch_Jiki1_1_Stb1_1_RayShot1_1_Px(ti1_1, n1_1, c1) <= -100 Or ch_Jiki1_1_Stb1_1_RayShot1_1_Px(ti1_1, n1_1, c1) >= B270 + 100 Or ch_Jiki1_1_Stb1_1_RayShot1_1_Py(ti1_1, n1_1, c1) <= -100 Or ch_Jiki1_1_Stb1_1_RayShot1_1_Py(ti1_1, n1_1, c1) >= B480 + 100 Then
+						If ch_Jiki1_1_Stb1_1_RayShot1_1_Px(ti1_1, n1_1, c1) <= -100 Or ch_Jiki1_1_Stb1_1_RayShot1_1_Px(ti1_1, n1_1, c1) >= Screen_Width + 100 Or ch_Jiki1_1_Stb1_1_RayShot1_1_Py(ti1_1, n1_1, c1) <= -100 Or ch_Jiki1_1_Stb1_1_RayShot1_1_Py(ti1_1, n1_1, c1) >= Screen_Height + 100 Then
 							ch_Jiki1_1_Stb1_1_RayShot1_1_Px(ti1_1, n1_1, c1) = -2550
 							ch_Jiki1_1_Stb1_1_RayShot1_1_Py(ti1_1, n1_1, c1) = -3550
 							ch_Jiki1_1_Stb1_1_RayShot1_1_Active(ti1_1, n1_1, c1) = 2
@@ -338,7 +338,7 @@ Partial Public Class Form1
 	Public Sub PutJiki1_1_Lock1_1()
 		Dim ti1_1 As Integer
 		For ti1_1 = 0 To ch_Teki1_1_MAX
-			If ch_Teki1_1_Px(ti1_1) + 15 >= 0 And ch_Teki1_1_Px(ti1_1) + 15 <= B270 - 30 And ch_Teki1_1_Py(ti1_1) + 15 >= 30 And ch_Teki1_1_Py(ti1_1) + 15 <= B480 + 72 Then
+			If ch_Teki1_1_Px(ti1_1) + 15 >= 0 And ch_Teki1_1_Px(ti1_1) + 15 <= Screen_Width - 30 And ch_Teki1_1_Py(ti1_1) + 15 >= 30 And ch_Teki1_1_Py(ti1_1) + 15 <= Screen_Height + 72 Then
 				' BonBon blocks only a new lock; a marker that is already active keeps tracking
 				' and scoring.
 				If ch_Jiki1_1_Lock1_1_Active(ti1_1) = 0 And ch_Teki1_1_BonBon(ti1_1) = 0 Then
@@ -383,8 +383,8 @@ Partial Public Class Form1
 		Static Px_v As New Random
 		If ch_Teki1_1_Active(ti1_1) = 0 Then
 
-            ' Random.Next(max) returns 0 to max − 1 and throws if B270 − 30 is negative.
-            ch_Teki1_1_Px(ti1_1) = Px_v.Next(B270 - 30)
+            ' Random.Next(max) returns 0 to max − 1 and throws if Screen_Width − 30 is negative.
+            ch_Teki1_1_Px(ti1_1) = Px_v.Next(Screen_Width - 30)
             ' The enemy starts above the lock-on window and the beam trigger, which both need y of
             ' at least 30.
             ch_Teki1_1_Py(ti1_1) = -500

@@ -16,10 +16,10 @@ Partial Public Class Form1
         ' already on screen while they run.
         Me.Show()
 
-        ' PicOnScreen1 sits at the form's top-left corner; its size comes from B270 and B480.
+        ' PicOnScreen1 sits at the form's top-left corner; its size comes from Screen_Width and Screen_Height.
         PicOnScreen1.Left = 0
         PicOnScreen1.Top = 0
-        PicOnScreen1.Size = New Size(B270, B480)
+        PicOnScreen1.Size = New Size(Screen_Width, Screen_Height)
         Me.BackColor = Color.Black
 
         ' This is the same wallpaper that Kabegami_Change picks for m_Back_No 0 or 1. If the

@@ -13,8 +13,8 @@ Partial Public Class Form1
 		
 		' Every array must already hold indices 0 to 35, that is, 36 elements.
 		For i = 0 To 35
-			ch_Lock_Layer_Ob_V6_Val0_0_0_x(i) = B270 + 2550
-			ch_Lock_Layer_Ob_V6_Val0_0_0_y(i) = CInt((B480 - 30) / 2)
+			ch_Lock_Layer_Ob_V6_Val0_0_0_x(i) = Screen_Width + 2550
+			ch_Lock_Layer_Ob_V6_Val0_0_0_y(i) = CInt((Screen_Height - 30) / 2)
 			ch_Lock_Layer_Ob_V6_Val0_0_0_dx(i) = 0
 			ch_Lock_Layer_Ob_V6_Val0_0_0_dy(i) = 0
 			ch_Lock_Layer_Ob_V6_Val0_0_0_dr(i) = 0
@@ -39,7 +39,7 @@ Partial Public Class Form1
 			' The spawn point is set only when m_Back_No is 10. The shot routine here only fires
 			' in that case.
 			If m_Back_No = 10 Then
-				ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) = CInt((B270 - 30) / 2 - 180 - 212)
+				ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) = CInt((Screen_Width - 30) / 2 - 180 - 212)
 				ch_Lock_Layer_Ob_V6_Val0_0_0_y(Kazu1) = 0
 			End If
 			
@@ -48,29 +48,29 @@ Partial Public Class Form1
 				ch_Lock_Layer_Ob_V6_Val0_0_0_dy(Kazu1) = 12
 			End If
 			If Kazu1 >= 0 And Kazu1 <= 5 Then
-				' Aims at (B270/2, B480+100). Atan2 gives the direction from that point to (x+15,
+				' Aims at (Screen_Width/2, Screen_Height+100). Atan2 gives the direction from that point to (x+15,
 				' y+15), and adding π turns it toward the point. Then 10° per slot within the
 				' group of six, minus 25°, spreads the fan from −25° (first slot) to +25° (sixth
 				' slot). Example: a spawn straight above the aim point gives −90° + 180° = 90°, so
 				' Sin is 1 and y grows by 12 per frame.
-				ch_Lock_Layer_Ob_V6_Val0_0_0_dr(Kazu1) = 10 * (Kazu1 - 0) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_0_y(Kazu1) + 15 - (B480 + 100)), ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) + 15 - B270 / 2)
+				ch_Lock_Layer_Ob_V6_Val0_0_0_dr(Kazu1) = 10 * (Kazu1 - 0) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_0_y(Kazu1) + 15 - (Screen_Height + 100)), ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) + 15 - Screen_Width / 2)
 			End If
 			' The later groups repeat the same formula, each measured from its own first index, so
 			' their offsets also run from −25° to +25°.
 			If Kazu1 >= 6 And Kazu1 <= 11 Then
-				ch_Lock_Layer_Ob_V6_Val0_0_0_dr(Kazu1) = 10 * (Kazu1 - 6) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_0_y(Kazu1) + 15 - (B480 + 100)), ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) + 15 - B270 / 2)
+				ch_Lock_Layer_Ob_V6_Val0_0_0_dr(Kazu1) = 10 * (Kazu1 - 6) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_0_y(Kazu1) + 15 - (Screen_Height + 100)), ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) + 15 - Screen_Width / 2)
 			End If
 			If Kazu1 >= 12 And Kazu1 <= 17 Then
-				ch_Lock_Layer_Ob_V6_Val0_0_0_dr(Kazu1) = 10 * (Kazu1 - 12) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_0_y(Kazu1) + 15 - (B480 + 100)), ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) + 15 - B270 / 2)
+				ch_Lock_Layer_Ob_V6_Val0_0_0_dr(Kazu1) = 10 * (Kazu1 - 12) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_0_y(Kazu1) + 15 - (Screen_Height + 100)), ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) + 15 - Screen_Width / 2)
 			End If
 			If Kazu1 >= 18 And Kazu1 <= 23 Then
-				ch_Lock_Layer_Ob_V6_Val0_0_0_dr(Kazu1) = 10 * (Kazu1 - 18) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_0_y(Kazu1) + 15 - (B480 + 100)), ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) + 15 - B270 / 2)
+				ch_Lock_Layer_Ob_V6_Val0_0_0_dr(Kazu1) = 10 * (Kazu1 - 18) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_0_y(Kazu1) + 15 - (Screen_Height + 100)), ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) + 15 - Screen_Width / 2)
 			End If
 			If Kazu1 >= 24 And Kazu1 <= 29 Then
-				ch_Lock_Layer_Ob_V6_Val0_0_0_dr(Kazu1) = 10 * (Kazu1 - 24) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_0_y(Kazu1) + 15 - (B480 + 100)), ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) + 15 - B270 / 2)
+				ch_Lock_Layer_Ob_V6_Val0_0_0_dr(Kazu1) = 10 * (Kazu1 - 24) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_0_y(Kazu1) + 15 - (Screen_Height + 100)), ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) + 15 - Screen_Width / 2)
 			End If
 			If Kazu1 >= 30 And Kazu1 <= 35 Then
-				ch_Lock_Layer_Ob_V6_Val0_0_0_dr(Kazu1) = 10 * (Kazu1 - 30) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_0_y(Kazu1) + 15 - (B480 + 100)), ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) + 15 - B270 / 2)
+				ch_Lock_Layer_Ob_V6_Val0_0_0_dr(Kazu1) = 10 * (Kazu1 - 30) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_0_y(Kazu1) + 15 - (Screen_Height + 100)), ch_Lock_Layer_Ob_V6_Val0_0_0_x(Kazu1) + 15 - Screen_Width / 2)
 			End If
 			
 			' Resetting drt makes each new shot fly straight for its first 23 frames before it
@@ -150,11 +150,11 @@ Partial Public Class Form1
 				
 				' A bullet may stray up to 160 past any edge, using the explosion size constant as
 				' the margin, before it is retired.
-				If ch_Lock_Layer_Ob_V6_Val0_0_0_x(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_0_x(i) >= (B270 + ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Or ch_Lock_Layer_Ob_V6_Val0_0_0_y(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_0_y(i) >= (B480 + ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Then
+				If ch_Lock_Layer_Ob_V6_Val0_0_0_x(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_0_x(i) >= (Screen_Width + ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Or ch_Lock_Layer_Ob_V6_Val0_0_0_y(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_0_y(i) >= (Screen_Height + ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Then
 					' This is the same far-right parking spot Init uses. Inactive slots are never
 					' moved, so they stay there.
-					ch_Lock_Layer_Ob_V6_Val0_0_0_x(i) = B270 + 2550
-					ch_Lock_Layer_Ob_V6_Val0_0_0_y(i) = CInt((B480 - 10) / 2)
+					ch_Lock_Layer_Ob_V6_Val0_0_0_x(i) = Screen_Width + 2550
+					ch_Lock_Layer_Ob_V6_Val0_0_0_y(i) = CInt((Screen_Height - 10) / 2)
 					ch_Lock_Layer_Ob_V6_Val0_0_0_active(i) = 0
 				End If
 				
@@ -184,8 +184,8 @@ Partial Public Class Form1
 		Dim i As Integer
 		
 		For i = 0 To 35
-			ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) = B270 + 2550
-			ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) = CInt((B480 - 30) / 2)
+			ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) = Screen_Width + 2550
+			ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) = CInt((Screen_Height - 30) / 2)
 			ch_Lock_Layer_Ob_V6_Val0_0_1_dx(i) = 0
 			ch_Lock_Layer_Ob_V6_Val0_0_1_dy(i) = 0
 			ch_Lock_Layer_Ob_V6_Val0_0_1_dr(i) = 0
@@ -205,7 +205,7 @@ Partial Public Class Form1
 		If ch_Lock_Layer_Ob_V6_Val0_0_1_active(Kazu1) = 0 Then
 			
 			If m_Back_No = 10 Then
-				ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) = CInt((B270 - 30) / 2 + 180 + 212)
+				ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) = CInt((Screen_Width - 30) / 2 + 180 + 212)
 				ch_Lock_Layer_Ob_V6_Val0_0_1_y(Kazu1) = 0
 			End If
 			
@@ -214,22 +214,22 @@ Partial Public Class Form1
 				ch_Lock_Layer_Ob_V6_Val0_0_1_dy(Kazu1) = 12
 			End If
 			If Kazu1 >= 0 And Kazu1 <= 5 Then
-				ch_Lock_Layer_Ob_V6_Val0_0_1_dr(Kazu1) = 10 * (Kazu1 - 0) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_1_y(Kazu1) + 15 - (B480 + 100)), ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) + 15 - B270 / 2)
+				ch_Lock_Layer_Ob_V6_Val0_0_1_dr(Kazu1) = 10 * (Kazu1 - 0) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_1_y(Kazu1) + 15 - (Screen_Height + 100)), ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) + 15 - Screen_Width / 2)
 			End If
 			If Kazu1 >= 6 And Kazu1 <= 11 Then
-				ch_Lock_Layer_Ob_V6_Val0_0_1_dr(Kazu1) = 10 * (Kazu1 - 6) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_1_y(Kazu1) + 15 - (B480 + 100)), ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) + 15 - B270 / 2)
+				ch_Lock_Layer_Ob_V6_Val0_0_1_dr(Kazu1) = 10 * (Kazu1 - 6) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_1_y(Kazu1) + 15 - (Screen_Height + 100)), ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) + 15 - Screen_Width / 2)
 			End If
 			If Kazu1 >= 12 And Kazu1 <= 17 Then
-				ch_Lock_Layer_Ob_V6_Val0_0_1_dr(Kazu1) = 10 * (Kazu1 - 12) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_1_y(Kazu1) + 15 - (B480 + 100)), ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) + 15 - B270 / 2)
+				ch_Lock_Layer_Ob_V6_Val0_0_1_dr(Kazu1) = 10 * (Kazu1 - 12) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_1_y(Kazu1) + 15 - (Screen_Height + 100)), ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) + 15 - Screen_Width / 2)
 			End If
 			If Kazu1 >= 18 And Kazu1 <= 23 Then
-				ch_Lock_Layer_Ob_V6_Val0_0_1_dr(Kazu1) = 10 * (Kazu1 - 18) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_1_y(Kazu1) + 15 - (B480 + 100)), ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) + 15 - B270 / 2)
+				ch_Lock_Layer_Ob_V6_Val0_0_1_dr(Kazu1) = 10 * (Kazu1 - 18) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_1_y(Kazu1) + 15 - (Screen_Height + 100)), ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) + 15 - Screen_Width / 2)
 			End If
 			If Kazu1 >= 24 And Kazu1 <= 29 Then
-				ch_Lock_Layer_Ob_V6_Val0_0_1_dr(Kazu1) = 10 * (Kazu1 - 24) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_1_y(Kazu1) + 15 - (B480 + 100)), ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) + 15 - B270 / 2)
+				ch_Lock_Layer_Ob_V6_Val0_0_1_dr(Kazu1) = 10 * (Kazu1 - 24) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_1_y(Kazu1) + 15 - (Screen_Height + 100)), ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) + 15 - Screen_Width / 2)
 			End If
 			If Kazu1 >= 30 And Kazu1 <= 35 Then
-				ch_Lock_Layer_Ob_V6_Val0_0_1_dr(Kazu1) = 10 * (Kazu1 - 30) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_1_y(Kazu1) + 15 - (B480 + 100)), ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) + 15 - B270 / 2)
+				ch_Lock_Layer_Ob_V6_Val0_0_1_dr(Kazu1) = 10 * (Kazu1 - 30) * Math.PI / 180.0# - 25 * Math.PI / 180.0# + Math.PI + Math.Atan2((ch_Lock_Layer_Ob_V6_Val0_0_1_y(Kazu1) + 15 - (Screen_Height + 100)), ch_Lock_Layer_Ob_V6_Val0_0_1_x(Kazu1) + 15 - Screen_Width / 2)
 			End If
 			
 			ch_Lock_Layer_Ob_V6_Val0_0_1_drt(Kazu1) = 0
@@ -299,9 +299,9 @@ Partial Public Class Form1
 				ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) = ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) + CInt(ch_Lock_Layer_Ob_V6_Val0_0_1_dx(i) * Math.Cos(ch_Lock_Layer_Ob_V6_Val0_0_1_dr(i)))
 				ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) = ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) + CInt(ch_Lock_Layer_Ob_V6_Val0_0_1_dy(i) * Math.Sin(ch_Lock_Layer_Ob_V6_Val0_0_1_dr(i)))
 				
-				If ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) >= (B270 + ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Or ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) >= (B480 + ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Then
-					ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) = B270 + 2550
-					ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) = CInt((B480 - 10) / 2)
+				If ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) >= (Screen_Width + ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Or ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) >= (Screen_Height + ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Then
+					ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) = Screen_Width + 2550
+					ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) = CInt((Screen_Height - 10) / 2)
 					ch_Lock_Layer_Ob_V6_Val0_0_1_active(i) = 0
 				End If
 				

@@ -15,16 +15,16 @@ Partial Public Class Form1
                 If m_Back_No >= 1 Or m_Back_No = 40 Then ch_Back0_0_0_Px = 0
                 If m_Back_No = 20 Or m_Back_No = 30 Or m_Back_No = 50 Or m_Back_No = 60 Or m_Back_No = 70 Then ch_Back0_0_0_Px = 0
                 ch_Back0_0_0_Py = ch_Back0_0_0_Py + ch_Back0_0_0_Dy
-                ' Resets to 0 rather than subtracting B480, so any overshoot is dropped. The
+                ' Resets to 0 rather than subtracting Screen_Height, so any overshoot is dropped. The
                 ' faster the layer, the larger the jump at the wrap.
-                If ch_Back0_0_0_Py >= B480 Then ch_Back0_0_0_Py = 0
+                If ch_Back0_0_0_Py >= Screen_Height Then ch_Back0_0_0_Py = 0
             Else
                 ch_Back0_0_0_Dx = 0
                 ch_Back0_0_0_Dy = 2 + m_Back_Speed_Level
                 If m_Back_No >= 1 Or m_Back_No = 40 Then ch_Back0_0_0_Px = 0
                 If m_Back_No = 20 Or m_Back_No = 30 Or m_Back_No = 50 Or m_Back_No = 60 Or m_Back_No = 70 Then ch_Back0_0_0_Px = 0
                 ch_Back0_0_0_Py = ch_Back0_0_0_Py + ch_Back0_0_0_Dy
-                If ch_Back0_0_0_Py >= B480 Then ch_Back0_0_0_Py = 0
+                If ch_Back0_0_0_Py >= Screen_Height Then ch_Back0_0_0_Py = 0
             End If
             If m_Back_No = 8 Or m_Back_No = 9 Or m_Back_No = 10 Then
                 If m_GameTime >= 2501 And m_GameTime <= 4100 Then
@@ -36,7 +36,7 @@ Partial Public Class Form1
                         ch_Back0_0_1_Sd_Px = 0
                     End If
                     ch_Back0_0_1_Sd_Py = ch_Back0_0_1_Sd_Py + ch_Back0_0_1_Sd_Dy
-                    If ch_Back0_0_1_Sd_Py >= B480 Then ch_Back0_0_1_Sd_Py = 0
+                    If ch_Back0_0_1_Sd_Py >= Screen_Height Then ch_Back0_0_1_Sd_Py = 0
                 Else
                     ch_Back0_0_1_Sd_Dx = 0
                     ch_Back0_0_1_Sd_Dy = 3 + m_Back_Speed_Level
@@ -46,7 +46,7 @@ Partial Public Class Form1
                         ch_Back0_0_1_Sd_Px = 0
                     End If
                     ch_Back0_0_1_Sd_Py = ch_Back0_0_1_Sd_Py + ch_Back0_0_1_Sd_Dy
-                    If ch_Back0_0_1_Sd_Py >= B480 Then ch_Back0_0_1_Sd_Py = 0
+                    If ch_Back0_0_1_Sd_Py >= Screen_Height Then ch_Back0_0_1_Sd_Py = 0
                 End If
             End If
             If m_GameTime >= 2501 And m_GameTime <= 4100 Then
@@ -58,7 +58,7 @@ Partial Public Class Form1
                     ch_Back0_0_1_Px = 0
                 End If
                 ch_Back0_0_1_Py = ch_Back0_0_1_Py + ch_Back0_0_1_Dy
-                If ch_Back0_0_1_Py >= B480 Then ch_Back0_0_1_Py = 0
+                If ch_Back0_0_1_Py >= Screen_Height Then ch_Back0_0_1_Py = 0
             Else
                 ch_Back0_0_1_Dx = 0
                 ch_Back0_0_1_Dy = 4 + m_Back_Speed_Level
@@ -68,7 +68,7 @@ Partial Public Class Form1
                     ch_Back0_0_1_Px = 0
                 End If
                 ch_Back0_0_1_Py = ch_Back0_0_1_Py + ch_Back0_0_1_Dy
-                If ch_Back0_0_1_Py >= B480 Then ch_Back0_0_1_Py = 0
+                If ch_Back0_0_1_Py >= Screen_Height Then ch_Back0_0_1_Py = 0
             End If
             If m_Back_No = 1 Then
                 If m_GameTime >= 2501 And m_GameTime <= 4100 Then
@@ -80,11 +80,11 @@ Partial Public Class Form1
                         ch_Back0_0_2_En_Px = 0
                     End If
                     ch_Back0_0_2_En_Py = ch_Back0_0_2_En_Py + ch_Back0_0_2_En_Dy
-                    ' Fires on every tick from B480 * 4 until the wrap at B480 * 8, not once per
-                    ' cycle, so InitTeki1_1_3En1_1 must tolerate repeated calls. The B480 * 8 wrap
+                    ' Fires on every tick from Screen_Height * 4 until the wrap at Screen_Height * 8, not once per
+                    ' cycle, so InitTeki1_1_3En1_1 must tolerate repeated calls. The Screen_Height * 8 wrap
                     ' makes this layer's cycle eight times longer than the others.
-                    If ch_Back0_0_2_En_Py >= B480 * 4 Then InitTeki1_1_3En1_1()
-                    If ch_Back0_0_2_En_Py >= B480 * 8 Then ch_Back0_0_2_En_Py = 0
+                    If ch_Back0_0_2_En_Py >= Screen_Height * 4 Then InitTeki1_1_3En1_1()
+                    If ch_Back0_0_2_En_Py >= Screen_Height * 8 Then ch_Back0_0_2_En_Py = 0
                 Else
                     ch_Back0_0_2_En_Dx = 0
                     ch_Back0_0_2_En_Dy = 5 + m_Back_Speed_Level
@@ -94,8 +94,8 @@ Partial Public Class Form1
                         ch_Back0_0_2_En_Px = 0
                     End If
                     ch_Back0_0_2_En_Py = ch_Back0_0_2_En_Py + ch_Back0_0_2_En_Dy
-                    If ch_Back0_0_2_En_Py >= B480 * 4 Then InitTeki1_1_3En1_1()
-                    If ch_Back0_0_2_En_Py >= B480 * 8 Then ch_Back0_0_2_En_Py = 0
+                    If ch_Back0_0_2_En_Py >= Screen_Height * 4 Then InitTeki1_1_3En1_1()
+                    If ch_Back0_0_2_En_Py >= Screen_Height * 8 Then ch_Back0_0_2_En_Py = 0
                 End If
             End If
             If m_Back_No = 2 Or m_Back_No = 7 Or m_Back_No = 8 Or m_Back_No = 9 Or m_Back_No = 10 Then
@@ -108,7 +108,7 @@ Partial Public Class Form1
                         ch_Back0_0_2_Px = 0
                     End If
                     ch_Back0_0_2_Py = ch_Back0_0_2_Py + ch_Back0_0_2_Dy
-                    If ch_Back0_0_2_Py >= B480 Then ch_Back0_0_2_Py = 0
+                    If ch_Back0_0_2_Py >= Screen_Height Then ch_Back0_0_2_Py = 0
                 Else
                     ch_Back0_0_2_Dx = 0
                     ch_Back0_0_2_Dy = 6 + m_Back_Speed_Level
@@ -118,7 +118,7 @@ Partial Public Class Form1
                         ch_Back0_0_2_Px = 0
                     End If
                     ch_Back0_0_2_Py = ch_Back0_0_2_Py + ch_Back0_0_2_Dy
-                    If ch_Back0_0_2_Py >= B480 Then ch_Back0_0_2_Py = 0
+                    If ch_Back0_0_2_Py >= Screen_Height Then ch_Back0_0_2_Py = 0
                 End If
             End If
             If m_Back_No = 9 Or m_Back_No = 10 Then
@@ -131,7 +131,7 @@ Partial Public Class Form1
                         ch_Back0_0_3_Sd_Px = 0
                     End If
                     ch_Back0_0_3_Sd_Py = ch_Back0_0_3_Sd_Py + ch_Back0_0_3_Sd_Dy
-                    If ch_Back0_0_3_Sd_Py >= B480 Then ch_Back0_0_3_Sd_Py = 0
+                    If ch_Back0_0_3_Sd_Py >= Screen_Height Then ch_Back0_0_3_Sd_Py = 0
                 Else
                     ch_Back0_0_3_Sd_Dx = 0
                     ch_Back0_0_3_Sd_Dy = 7 + m_Back_Speed_Level
@@ -141,7 +141,7 @@ Partial Public Class Form1
                         ch_Back0_0_3_Sd_Px = 0
                     End If
                     ch_Back0_0_3_Sd_Py = ch_Back0_0_3_Sd_Py + ch_Back0_0_3_Sd_Dy
-                    If ch_Back0_0_3_Sd_Py >= B480 Then ch_Back0_0_3_Sd_Py = 0
+                    If ch_Back0_0_3_Sd_Py >= Screen_Height Then ch_Back0_0_3_Sd_Py = 0
                 End If
             End If
             If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 7 Or m_Back_No = 8 Or m_Back_No = 9 Or m_Back_No = 10 Then
@@ -154,7 +154,7 @@ Partial Public Class Form1
                         ch_Back0_0_3_Px = 0
                     End If
                     ch_Back0_0_3_Py = ch_Back0_0_3_Py + ch_Back0_0_3_Dy
-                    If ch_Back0_0_3_Py >= B480 Then ch_Back0_0_3_Py = 0
+                    If ch_Back0_0_3_Py >= Screen_Height Then ch_Back0_0_3_Py = 0
                 Else
                     ch_Back0_0_3_Dx = 0
                     ch_Back0_0_3_Dy = 8 + m_Back_Speed_Level
@@ -164,7 +164,7 @@ Partial Public Class Form1
                         ch_Back0_0_3_Px = 0
                     End If
                     ch_Back0_0_3_Py = ch_Back0_0_3_Py + ch_Back0_0_3_Dy
-                    If ch_Back0_0_3_Py >= B480 Then ch_Back0_0_3_Py = 0
+                    If ch_Back0_0_3_Py >= Screen_Height Then ch_Back0_0_3_Py = 0
                 End If
             End If
             If m_Filter_On = 1 Then
@@ -176,14 +176,14 @@ Partial Public Class Form1
                     If m_Back_No >= 1 Or m_Back_No = 40 Then ch_Back0_0_9_Px = 0
                     If m_Back_No = 20 Or m_Back_No = 30 Or m_Back_No = 50 Or m_Back_No = 60 Or m_Back_No = 70 Then ch_Back0_0_9_Px = 0
                     ch_Back0_0_9_Py = ch_Back0_0_9_Py + ch_Back0_0_9_Dy
-                    If ch_Back0_0_9_Py >= B480 Then ch_Back0_0_9_Py = 0
+                    If ch_Back0_0_9_Py >= Screen_Height Then ch_Back0_0_9_Py = 0
                 Else
                     ch_Back0_0_9_Dx = 0
                     ch_Back0_0_9_Dy = 20
                     If m_Back_No >= 1 Or m_Back_No = 40 Then ch_Back0_0_9_Px = 0
                     If m_Back_No = 20 Or m_Back_No = 30 Or m_Back_No = 50 Or m_Back_No = 60 Or m_Back_No = 70 Then ch_Back0_0_9_Px = 0
                     ch_Back0_0_9_Py = ch_Back0_0_9_Py + ch_Back0_0_9_Dy
-                    If ch_Back0_0_9_Py >= B480 Then ch_Back0_0_9_Py = 0
+                    If ch_Back0_0_9_Py >= Screen_Height Then ch_Back0_0_9_Py = 0
                 End If
             End If
         End If
@@ -198,14 +198,14 @@ Partial Public Class Form1
         If ch_Jiki1_1_Active = 1 Then
             If m_GameTime = 201 Then
                 If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Or m_Back_No = 9 Then
-                    ' Centers a 50-px-wide ship. The right clamp below uses the same B270 - 50.
-                    ' For example, if B270 were 270, Px would be 110.
-                    ch_Jiki1_1_Px = CInt((B270 - 50) / 2)
-                    ch_Jiki1_1_Py = B480 + 800
+                    ' Centers a 50-px-wide ship. The right clamp below uses the same Screen_Width - 50.
+                    ' For example, if Screen_Width were 270, Px would be 110.
+                    ch_Jiki1_1_Px = CInt((Screen_Width - 50) / 2)
+                    ch_Jiki1_1_Py = Screen_Height + 800
                 End If
                 If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
-                    ch_Jiki1_1_Px = CInt((B270 - 50) / 2)
-                    ch_Jiki1_1_Py = B480 + 800
+                    ch_Jiki1_1_Px = CInt((Screen_Width - 50) / 2)
+                    ch_Jiki1_1_Py = Screen_Height + 800
                 End If
             End If
             If m_GameTime >= 202 And m_GameTime <= 290 Then
@@ -248,20 +248,20 @@ Partial Public Class Form1
         If ch_Jiki1_1_Sy1_2 <= 0 Then ch_Jiki1_1_Sy1_2 = 0
         If m_GameTime >= 221 Then
             If ch_Jiki1_1_Px <= 0 Then ch_Jiki1_1_Px = 0
-            If ch_Jiki1_1_Px >= B270 - 50 Then ch_Jiki1_1_Px = B270 - 50
+            If ch_Jiki1_1_Px >= Screen_Width - 50 Then ch_Jiki1_1_Px = Screen_Width - 50
             If m_GameTime >= 221 And m_GameTime <= 3900 Then
                 ' The ship can never rise above y = 360 during normal play. During the entry climb
                 ' this also stops the ship once it reaches 360.
                 If ch_Jiki1_1_Py <= 360 Then ch_Jiki1_1_Py = 360
             End If
             If m_GameTime >= 0 And m_GameTime <= 290 Then
-                ' During the entry, this clamp pulls the ship up from B480 + 800 to at most B480 +
+                ' During the entry, this clamp pulls the ship up from Screen_Height + 800 to at most Screen_Height +
                 ' 320 on tick 221. That is the first tick the clamps run, so the visible climb
                 ' starts from there.
-                If ch_Jiki1_1_Py >= B480 + 320 Then ch_Jiki1_1_Py = B480 + 320
+                If ch_Jiki1_1_Py >= Screen_Height + 320 Then ch_Jiki1_1_Py = Screen_Height + 320
             End If
             If m_GameTime >= 291 Then
-                If ch_Jiki1_1_Py >= B480 - 60 Then ch_Jiki1_1_Py = B480 - 60
+                If ch_Jiki1_1_Py >= Screen_Height - 60 Then ch_Jiki1_1_Py = Screen_Height - 60
             End If
         End If
         ' A 20-tick cycle. BkfCnt rises by one on counter values 1 through 10, then falls by one
@@ -326,7 +326,7 @@ Partial Public Class Form1
                 If ch_Jiki1_1_Bakuhatuen1_1_0_dy(j) = 0 Then ch_Jiki1_1_Bakuhatuen1_1_0_dy(j) = -20
                 ' A piece counts as gone once it is more than 100 px outside the playfield on any
                 ' side. It is then parked and its slot freed.
-                If ch_Jiki1_1_Bakuhatuen1_1_0_x(j) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_x(j) >= B270 + 100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(j) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(j) >= B480 + 100 Then
+                If ch_Jiki1_1_Bakuhatuen1_1_0_x(j) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_x(j) >= Screen_Width + 100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(j) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(j) >= Screen_Height + 100 Then
                     ch_Jiki1_1_Bakuhatuen1_1_0_x(j) = -2550
                     ch_Jiki1_1_Bakuhatuen1_1_0_y(j) = -3550
                     ch_Jiki1_1_Bakuhatuen1_1_0_active(j) = 0

@@ -338,13 +338,13 @@ Partial Public Class Form1
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 45 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 47 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = 4.71238898038469 - 40 * (46 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         End If
                         ' Homing aims from the shot's centre (Px + 15, Py + 15) at the point x =
-                        ' B270 / 2, y = -1000. Atan2 gives the angle from that point to the shot,
+                        ' Screen_Width / 2, y = -1000. Atan2 gives the angle from that point to the shot,
                         ' and adding π turns it round to face the point. For example, a centre 100
-                        ' right of B270 / 2 at y = 500 gives Atan2(1500, 100) ≈ 1.504, so Dr ≈
+                        ' right of Screen_Width / 2 at y = 500 gives Atan2(1500, 100) ≈ 1.504, so Dr ≈
                         ' 4.646. The shot then moves about 2.1 left and 31.9 up per call. The
                         ' angle is recomputed every call from the current position, so the path
                         ' curves gradually toward the middle.
-                        If ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= 6 And ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= 40 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = System.Math.PI + System.Math.Atan2(ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - -1000, ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - B270 / 2)
+                        If ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= 6 And ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= 40 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = System.Math.PI + System.Math.Atan2(ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - -1000, ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - Screen_Width / 2)
                         ' After this reset the three phases repeat every 61 calls for as long as
                         ' the slot stays active.
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= 61 Then
@@ -373,7 +373,7 @@ Partial Public Class Form1
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 42 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 44 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = 4.71238898038469 - 100 * (43 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 45 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 47 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = 4.71238898038469 - 100 * (46 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         End If
-                        If ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= 6 And ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= 40 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = System.Math.PI + System.Math.Atan2(ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - -1000, ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - B270 / 2)
+                        If ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= 6 And ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= 40 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = System.Math.PI + System.Math.Atan2(ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - -1000, ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - Screen_Width / 2)
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= 61 Then
                             ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = 0
                         End If
@@ -413,7 +413,7 @@ Partial Public Class Form1
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 70 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 74 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = 4.71238898038469 - 40 * (72 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 75 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 79 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = 4.71238898038469 - 40 * (77 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         End If
-                        If ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= 6 And ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= 40 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = System.Math.PI + System.Math.Atan2(ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - -1000, ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - B270 / 2)
+                        If ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= 6 And ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= 40 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = System.Math.PI + System.Math.Atan2(ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - -1000, ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - Screen_Width / 2)
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= 61 Then
                             ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = 0
                         End If
@@ -440,7 +440,7 @@ Partial Public Class Form1
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 70 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 74 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = 4.71238898038469 - 100 * (72 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 75 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 79 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = 4.71238898038469 - 100 * (77 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         End If
-                        If ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= 6 And ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= 40 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = System.Math.PI + System.Math.Atan2(ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - -1000, ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - B270 / 2)
+                        If ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= 6 And ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= 40 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = System.Math.PI + System.Math.Atan2(ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - -1000, ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 15 - Screen_Width / 2)
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= 61 Then
                             ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = 0
                         End If
@@ -458,9 +458,9 @@ Partial Public Class Form1
 
                 'ショットが場外・範囲外に出たとき
                 If ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= -240 Or
-                ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= B270 + 240 Or
+                ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= Screen_Width + 240 Or
                 ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= -100 Or
-                ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= B480 + 100 Then
+                ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) >= Screen_Height + 100 Then
 
                     ' The field check allows 240 units beyond each side and 100 above and below.
                     ' Parking the shot at -5550 keeps it out of the enemy tests later in this
@@ -474,7 +474,7 @@ Partial Public Class Form1
                 'ショットが敵に当たったとき
                 For ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2 = 0 To ch_Teki1_1_MAX
 
-                    ' Enemies 0 to 54 are only hit while their y is between 190 and B480 -
+                    ' Enemies 0 to 54 are only hit while their y is between 190 and Screen_Height -
                     ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX. A hit here does not clear Active, so the
                     ' shot flies on. It can mark several enemies, and the same enemy again on each
                     ' call while they overlap.
@@ -483,7 +483,7 @@ Partial Public Class Form1
                         ' box, 30 wide by 60 tall, from its own (Px, Py). For example, an enemy at
                         ' x = 100 is reached by shots with Px from 70 to 130.
                         If ch_Teki1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2) >= 190 And
-                        ch_Teki1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2) <= B480 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX And
+                        ch_Teki1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2) <= Screen_Height - ch_Jiki1_1_Bakuhatuen1_1_0_MAX And
                         (ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 30 >= ch_Teki1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2) And
                         ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= ch_Teki1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2) + 30 And
                         ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 30 >= ch_Teki1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2) And
@@ -565,11 +565,11 @@ Partial Public Class Form1
                     ' shot cleared earlier in this call is still tested at its current position,
                     ' or at -5550 if it left the field.
                     For ch_Jbk1_2_Shot1_1_3Wt1_1_Ct3 = 0 To 16
-                        ' A part counts only when its y is at least B480 - 500. The x window
+                        ' A part counts only when its y is at least Screen_Height - 500. The x window
                         ' reaches 10 units further left than the enemy test. For example, a part
                         ' at x = 100 is reached by Px from 60 to 130. Vertically the part box is
                         ' 40 tall.
-                        If ch_Teki1_1_M_Val1_1_0_y(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2, ch_Jbk1_2_Shot1_1_3Wt1_1_Ct3) >= B480 - 500 And
+                        If ch_Teki1_1_M_Val1_1_0_y(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2, ch_Jbk1_2_Shot1_1_3Wt1_1_Ct3) >= Screen_Height - 500 And
                         ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 30 >= ch_Teki1_1_M_Val1_1_0_x(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2, ch_Jbk1_2_Shot1_1_3Wt1_1_Ct3) - 10 And
                         ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= ch_Teki1_1_M_Val1_1_0_x(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2, ch_Jbk1_2_Shot1_1_3Wt1_1_Ct3) + 30 And
                         ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 30 >= ch_Teki1_1_M_Val1_1_0_y(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2, ch_Jbk1_2_Shot1_1_3Wt1_1_Ct3) And
@@ -586,7 +586,7 @@ Partial Public Class Form1
                 ' flags.
                 For ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2 = 0 To ch_Teki1_1_MAX
                     For ch_Jbk1_2_Shot1_1_3Wt1_1_Ct3 = 0 To 16
-                        If ch_Teki1_1_M_Val1_1_1_y(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2, ch_Jbk1_2_Shot1_1_3Wt1_1_Ct3) >= B480 - 500 And
+                        If ch_Teki1_1_M_Val1_1_1_y(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2, ch_Jbk1_2_Shot1_1_3Wt1_1_Ct3) >= Screen_Height - 500 And
                         ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 30 >= ch_Teki1_1_M_Val1_1_1_x(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2, ch_Jbk1_2_Shot1_1_3Wt1_1_Ct3) - 10 And
                         ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= ch_Teki1_1_M_Val1_1_1_x(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2, ch_Jbk1_2_Shot1_1_3Wt1_1_Ct3) + 30 And
                         ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 30 >= ch_Teki1_1_M_Val1_1_1_y(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2, ch_Jbk1_2_Shot1_1_3Wt1_1_Ct3) And

@@ -423,13 +423,13 @@ Partial Public Class Form1
                         End If
                         If ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) >= 6 And ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) <= 40 Then
                             ' For steering frames 6 to 40, the bullet turns toward a point at x =
-                            ' B270 / 2 and y = -1000, far above the top edge. Atan2 of the
+                            ' Screen_Width / 2 and y = -1000, far above the top edge. Atan2 of the
                             ' bullet-centre offset (Px + 15, Py + 15) from that point, plus pi,
                             ' gives the angle pointing toward it. For example, a bullet centred at
-                            ' x = B270 / 2 with Py = 485 gives Atan2(1500, 0) = pi / 2, plus pi =
+                            ' x = Screen_Width / 2 with Py = 485 gives Atan2(1500, 0) = pi / 2, plus pi =
                             ' 3pi / 2, which is straight up. Bullets right of centre get an angle
                             ' between pi and 3pi / 2, so they drift left as they rise.
-                            ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (180 * Math.PI / 180) + Math.Atan2((ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + 15 - (-1000)), ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 15 - ((B270) / 2))
+                            ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (180 * Math.PI / 180) + Math.Atan2((ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + 15 - (-1000)), ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 15 - ((Screen_Width) / 2))
                         End If
                         ' Once Drt reaches 61 it goes back to 0. The next frame counts it to 1, so
                         ' the spread angle from the first five frames is applied again and the
@@ -494,9 +494,9 @@ Partial Public Class Form1
                             End If
                         End If
                         ' This is the same homing rule as the even-stage branch: it turns toward
-                        ' (B270 / 2, -1000) from the bullet centre.
+                        ' (Screen_Width / 2, -1000) from the bullet centre.
                         If ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) >= 6 And ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) <= 40 Then
-                            ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (180 * Math.PI / 180) + Math.Atan2((ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + 15 - (-1000)), ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 15 - ((B270) / 2))
+                            ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (180 * Math.PI / 180) + Math.Atan2((ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + 15 - (-1000)), ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 15 - ((Screen_Width) / 2))
                         End If
                         If ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) >= 61 Then
                             ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) = 0
@@ -574,7 +574,7 @@ Partial Public Class Form1
                         End If
                         ' Ship 3 on odd stages uses the same homing target as ship 2.
                         If ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) >= 6 And ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) <= 40 Then
-                            ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (180 * Math.PI / 180) + Math.Atan2((ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + 15 - (-1000)), ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 15 - ((B270) / 2))
+                            ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (180 * Math.PI / 180) + Math.Atan2((ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + 15 - (-1000)), ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 15 - ((Screen_Width) / 2))
                         End If
                         If ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) >= 61 Then
                             ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) = 0
@@ -635,7 +635,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) >= 6 And ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) <= 40 Then
-                            ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (180 * Math.PI / 180) + Math.Atan2((ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + 15 - (-1000)), ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 15 - ((B270) / 2))
+                            ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (180 * Math.PI / 180) + Math.Atan2((ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + 15 - (-1000)), ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 15 - ((Screen_Width) / 2))
                         End If
                         If ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) >= 61 Then
                             ch_Jbk1_2_Shot1_1_3Wt1_2_Drt(k) = 0
@@ -651,7 +651,7 @@ Partial Public Class Form1
                 ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) = ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + ch_Jbk1_2_Shot1_1_3Wt1_2_Dx(k) * Math.Cos(ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k))
                 ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) = ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + ch_Jbk1_2_Shot1_1_3Wt1_2_Dy(k) * Math.Sin(ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k))
                 '画面隅での消去
-                If (ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) <= (0 - (240)) Or ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) >= B270 + 240 Or ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) <= (0 - (100)) Or ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) >= B480 + 100) Then
+                If (ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) <= (0 - (240)) Or ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) >= Screen_Width + 240 Or ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) <= (0 - (100)) Or ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) >= Screen_Height + 100) Then
                     ' The slot is parked at -5550 on both axes as well as deactivated. The
                     ' collision checks below still run for it in this same frame.
                     ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) = 0 - (5550)
@@ -661,13 +661,13 @@ Partial Public Class Form1
                 'enemy1_1
                 For i = 0 To (ch_Teki1_1_MAX)
                     ' Enemies 0 to 54 do not consume the bullet, so it passes through and can hit
-                    ' more. They are only checked between y = 190 and B480 minus
+                    ' more. They are only checked between y = 190 and Screen_Height minus
                     ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX.
                     If i >= 0 And i <= 54 Then
                         ' Hit box: the bullet is 30 by 30 at (Px, Py) and the enemy is 30 wide by
                         ' 60 tall. The edge tests use >= and <=, so boxes that only touch count as
                         ' a hit.
-                        If ch_Teki1_1_Py(i) >= 190 And ch_Teki1_1_Py(i) <= (B480 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX) And (ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 30 >= ch_Teki1_1_Px(i) And ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) <= ch_Teki1_1_Px(i) + 30 And ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + 30 >= ch_Teki1_1_Py(i) And ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) <= ch_Teki1_1_Py(i) + 60) Then
+                        If ch_Teki1_1_Py(i) >= 190 And ch_Teki1_1_Py(i) <= (Screen_Height - ch_Jiki1_1_Bakuhatuen1_1_0_MAX) And (ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 30 >= ch_Teki1_1_Px(i) And ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) <= ch_Teki1_1_Px(i) + 30 And ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + 30 >= ch_Teki1_1_Py(i) And ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) <= ch_Teki1_1_Py(i) + 60) Then
                             ' With m_Laser_On = 1, enemies 0 to 54 are destroyed only in the range
                             ' 31 to 36. The others are hit but not destroyed.
                             If m_Laser_On = 0 Then
@@ -715,9 +715,9 @@ Partial Public Class Form1
                 ' missiles.
                 For j = 0 To (ch_Teki1_1_MAX)
                     For jj = 0 To 16
-                        ' Only missiles at y >= B480 - 500 are tested. Those higher up are
+                        ' Only missiles at y >= Screen_Height - 500 are tested. Those higher up are
                         ' ignored.
-                        If ch_Teki1_1_M_Val1_1_0_y(j, jj) >= B480 - (500) Then
+                        If ch_Teki1_1_M_Val1_1_0_y(j, jj) >= Screen_Height - (500) Then
                             ' The missile box reaches 10 units left of its x and 30 to the right,
                             ' making it 40 wide and 40 tall.
                             If ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 30 >= ch_Teki1_1_M_Val1_1_0_x(j, jj) - 10 And ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) <= ch_Teki1_1_M_Val1_1_0_x(j, jj) + 30 Then
@@ -732,7 +732,7 @@ Partial Public Class Form1
                 ' the first.
                 For j = 0 To (ch_Teki1_1_MAX)
                     For jj = 0 To 16
-                        If ch_Teki1_1_M_Val1_1_1_y(j, jj) >= B480 - (500) Then
+                        If ch_Teki1_1_M_Val1_1_1_y(j, jj) >= Screen_Height - (500) Then
                             If ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 30 >= ch_Teki1_1_M_Val1_1_1_x(j, jj) - 10 And ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) <= ch_Teki1_1_M_Val1_1_1_x(j, jj) + 30 Then
                                 If ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + 30 >= ch_Teki1_1_M_Val1_1_1_y(j, jj) And ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) <= ch_Teki1_1_M_Val1_1_1_y(j, jj) + 40 Then
                                     ch_Teki1_1_M_Val1_1_1_bonbon(j, jj) = 1

@@ -543,17 +543,17 @@ Partial Public Class Form1
                         End If
 
 
-                        ' Homing phase. The aim point is (B270 / 2, -1000), horizontally centred
+                        ' Homing phase. The aim point is (Screen_Width / 2, -1000), horizontally centred
                         ' and 1000 pixels above the top. The +15 measures from the centre of the
                         ' bullet's 30-pixel box. Atan2 gives the angle from the target to the
                         ' bullet, and adding π turns it around. For example, a bullet whose centre
-                        ' is at x = B270 / 2 gives Atan2(positive, 0) = π/2, and π/2 + π = 3π/2,
+                        ' is at x = Screen_Width / 2 gives Atan2(positive, 0) = π/2, and π/2 + π = 3π/2,
                         ' which is straight up.
                         If ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) >= 6 And _
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) <= 40 Then _
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = Math.PI + _
                             Math.Atan2(ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), _
-                            ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) + 15 - B270 / 2)
+                            ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) + 15 - Screen_Width / 2)
 
                         ' The reset happens after the phase checks, so the next call increments to
                         ' 1 and the spread phase repeats. Calls 41 to 60 change no angle.
@@ -626,7 +626,7 @@ Partial Public Class Form1
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) <= 40 Then _
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = Math.PI + _
                             Math.Atan2(ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), _
-                            ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) + 15 - B270 / 2)
+                            ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) + 15 - Screen_Width / 2)
 
 
                         ' Same 61-call cycle reset as for even backgrounds.
@@ -718,7 +718,7 @@ Partial Public Class Form1
                         If ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) >= 6 And _
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) <= 40 Then _
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = Math.PI + _
-                            Math.Atan2(ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) + 15 - B270 / 2)
+                            Math.Atan2(ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) + 15 - Screen_Width / 2)
 
                         If ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) >= 61 Then _
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) = 0
@@ -787,7 +787,7 @@ Partial Public Class Form1
                         If ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) >= 6 And _
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) <= 40 Then _
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = Math.PI + _
-                            Math.Atan2(ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) + 15 - B270 / 2)
+                            Math.Atan2(ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) + 15 - Screen_Width / 2)
 
                         If ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) >= 61 Then _
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) = 0
@@ -807,10 +807,10 @@ Partial Public Class Form1
                     ch_Jbk1_3_Shot1_1_3Wt1_1_Dy(i) * Math.Sin( _
                     ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i))
 
-                ' A bullet is dropped once it is 240 pixels past either side of B270, or 100
-                ' pixels past the top or past B480. The margins are wider sideways, where the
+                ' A bullet is dropped once it is 240 pixels past either side of Screen_Width, or 100
+                ' pixels past the top or past Screen_Height. The margins are wider sideways, where the
                 ' spread angles send bullets.
-                If ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) <= -240 Or ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) >= B270 + 240 Or ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) <= -100 Or ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) >= B480 + 100 Then
+                If ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) <= -240 Or ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) >= Screen_Width + 240 Or ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) <= -100 Or ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) >= Screen_Height + 100 Then
 
                     ' The position is parked far off screen along with clearing Active. Later
                     ' checks in this same pass still run, but none can match at this position.
@@ -829,8 +829,8 @@ Partial Public Class Form1
                     If ii >= 0 And ii <= 54 Then
 
                         ' Enemies count only inside a vertical band that starts at y = 190 and
-                        ' ends ch_Jiki1_1_Bakuhatuen1_1_0_MAX above B480.
-                        If ch_Teki1_1_Py(ii) >= 190 And ch_Teki1_1_Py(ii) <= B480 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
+                        ' ends ch_Jiki1_1_Bakuhatuen1_1_0_MAX above Screen_Height.
+                        If ch_Teki1_1_Py(ii) >= 190 And ch_Teki1_1_Py(ii) <= Screen_Height - ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
 
                             ' Overlap test between the bullet's 30 × 30 box at (Px, Py) and the
                             ' enemy's 30-wide, 60-tall box. The bullet stays active here, so it
@@ -898,12 +898,12 @@ Partial Public Class Form1
                 Dim iii As Integer
                 Dim jjj As Integer
                 ' Each enemy has 17 missiles, 0 to 16, in this set. Only missiles at or below y =
-                ' B480 - 500 are tested.
+                ' Screen_Height - 500 are tested.
                 For iii = 0 To ch_Teki1_1_MAX
 
                     For jjj = 0 To 16
 
-                        If ch_Teki1_1_M_Val1_1_0_y(iii, jjj) >= B480 - 500 Then
+                        If ch_Teki1_1_M_Val1_1_0_y(iii, jjj) >= Screen_Height - 500 Then
 
                             ' The missile box runs from x - 10 to x + 30, which is wider to the
                             ' left, and from y to y + 40.
@@ -928,7 +928,7 @@ Partial Public Class Form1
 
                     For jjj1 = 0 To 16
 
-                        If ch_Teki1_1_M_Val1_1_1_y(iii1, jjj1) >= B480 - 500 Then
+                        If ch_Teki1_1_M_Val1_1_1_y(iii1, jjj1) >= Screen_Height - 500 Then
 
                             If ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_1_x(iii1, jjj1) - 10 And ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) <= ch_Teki1_1_M_Val1_1_1_x(iii1, jjj1) + 30 And ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) + 30 >= ch_Teki1_1_M_Val1_1_1_y(iii1, jjj1) And ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) <= ch_Teki1_1_M_Val1_1_1_y(iii1, jjj1) + 40 Then
 

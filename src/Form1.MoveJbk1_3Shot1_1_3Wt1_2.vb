@@ -218,13 +218,13 @@ Partial Public Class Form1
                             If i >= 45 And i <= 47 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (40 * ((46) - i))
                         End If
                         If ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) >= 6 And ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) <= 40 Then
-                            ' Atan2 gives the heading of the vector from the target point (B270 /
+                            ' Atan2 gives the heading of the vector from the target point (Screen_Width /
                             ' 2, -1000) to the shot centre, and adding pi turns it round to point
                             ' from the shot toward the target. The +15 moves from the corner to
                             ' the centre of the 30 by 30 box. For example, a shot centred at x =
-                            ' B270 / 2 gives Atan2(positive, 0) = pi/2; plus pi that is 3pi/2,
+                            ' Screen_Width / 2 gives Atan2(positive, 0) = pi/2; plus pi that is 3pi/2,
                             ' whose sine is -1, so y drops by 32 per frame.
-                            ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Math.PI + Math.Atan2((ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 15) - (-1000), (ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 15) - (B270 / 2))
+                            ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Math.PI + Math.Atan2((ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 15) - (-1000), (ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 15) - (Screen_Width / 2))
                         End If
                         ' Without this reset the timer would run past 60 and the shot would keep
                         ' its last heading for the rest of its flight.
@@ -254,7 +254,7 @@ Partial Public Class Form1
                             If i >= 45 And i <= 47 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((46) - i))
                         End If
                         If ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) >= 6 And ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) <= 40 Then
-                            ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Math.PI + Math.Atan2((ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 15) - (-1000), (ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 15) - (B270 / 2))
+                            ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Math.PI + Math.Atan2((ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 15) - (-1000), (ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 15) - (Screen_Width / 2))
                         End If
                         If ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) >= 61 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) = 0
                     End If
@@ -293,7 +293,7 @@ Partial Public Class Form1
                             If i >= 75 And i <= 79 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (40 * ((77) - i))
                         End If
                         If ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) >= 6 And ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) <= 40 Then
-                            ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Math.PI + Math.Atan2((ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 15) - (-1000), (ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 15) - (B270 / 2))
+                            ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Math.PI + Math.Atan2((ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 15) - (-1000), (ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 15) - (Screen_Width / 2))
                         End If
                         If ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) >= 61 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) = 0
                     End If
@@ -320,7 +320,7 @@ Partial Public Class Form1
                             If i >= 75 And i <= 79 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((77) - i))
                         End If
                         If ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) >= 6 And ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) <= 40 Then
-                            ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Math.PI + Math.Atan2((ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 15) - (-1000), (ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 15) - (B270 / 2))
+                            ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Math.PI + Math.Atan2((ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 15) - (-1000), (ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 15) - (Screen_Width / 2))
                         End If
                         If ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) >= 61 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(i) = 0
                     End If
@@ -334,7 +334,7 @@ Partial Public Class Form1
                 ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) += (ch_Jbk1_3_Shot1_1_3Wt1_2_Dy(i) * Math.Sin(ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i)))
 
                 '行動範囲外--
-                If ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) <= -240 Or ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) >= B270 + 240 Or ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) <= -100 Or ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) >= B480 + 100 Then
+                If ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) <= -240 Or ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) >= Screen_Width + 240 Or ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) <= -100 Or ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) >= Screen_Height + 100 Then
                     ' The hit tests below still run for this slot in the same pass. Parking it far
                     ' off keeps it from matching any enemy there, because those tests need the
                     ' enemy's y to be at least 190.
@@ -348,10 +348,10 @@ Partial Public Class Form1
                 ' Every enemy from 0 to ch_Teki1_1_MAX inclusive is tested. The shot box is 30 by
                 ' 30 from its corner, and the enemy box is 30 wide and 60 tall.
                 While ti <= ch_Teki1_1_MAX
-                    ' Enemies 0 to 54 can only be hit while their y lies between 190 and B480 -
+                    ' Enemies 0 to 54 can only be hit while their y lies between 190 and Screen_Height -
                     ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX.
                     If ti >= 0 And ti <= 54 Then
-                        If ch_Teki1_1_Py(ti) >= 190 And ch_Teki1_1_Py(ti) <= B480 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX And ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 30 >= ch_Teki1_1_Px(ti) And ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) <= ch_Teki1_1_Px(ti) + 30 And ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 30 >= ch_Teki1_1_Py(ti) And ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) <= ch_Teki1_1_Py(ti) + 60 Then
+                        If ch_Teki1_1_Py(ti) >= 190 And ch_Teki1_1_Py(ti) <= Screen_Height - ch_Jiki1_1_Bakuhatuen1_1_0_MAX And ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 30 >= ch_Teki1_1_Px(ti) And ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) <= ch_Teki1_1_Px(ti) + 30 And ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 30 >= ch_Teki1_1_Py(ti) And ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) <= ch_Teki1_1_Py(ti) + 60 Then
                             ' The shot is not used up by these enemies and keeps flying through,
                             ' so it can mark several of them in one pass.
                             If m_Laser_On = 0 Then ch_Teki1_1_BonBon(ti) = 1
@@ -396,9 +396,9 @@ Partial Public Class Form1
                 While tij <= ch_Teki1_1_MAX
                     Dim ty As Integer = 0
                     While ty <= 16
-                        ' Only missiles with y at least B480 - 500 are tested, and each enemy has
+                        ' Only missiles with y at least Screen_Height - 500 are tested, and each enemy has
                         ' 17 missile slots, 0 to 16.
-                        If ch_Teki1_1_M_Val1_1_0_y(tij, ty) >= B480 - 500 Then
+                        If ch_Teki1_1_M_Val1_1_0_y(tij, ty) >= Screen_Height - 500 Then
                             ' The missile box runs from 10 left of its x to 30 right of it, and 40
                             ' down from its y. A missile hit marks the missile but leaves the shot
                             ' active.
@@ -417,7 +417,7 @@ Partial Public Class Form1
                 While tj <= ch_Teki1_1_MAX
                     Dim ty As Integer = 0
                     While ty <= 16
-                        If ch_Teki1_1_M_Val1_1_1_y(tj, ty) >= B480 - 500 Then
+                        If ch_Teki1_1_M_Val1_1_1_y(tj, ty) >= Screen_Height - 500 Then
                             If ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_1_x(tj, ty) - 10 And ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) <= ch_Teki1_1_M_Val1_1_1_x(tj, ty) + 30 And ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 30 >= ch_Teki1_1_M_Val1_1_1_y(tj, ty) And ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) <= ch_Teki1_1_M_Val1_1_1_y(tj, ty) + 40 Then
                                 ch_Teki1_1_M_Val1_1_1_bonbon(tj, ty) = 1
                             End If

@@ -309,12 +309,12 @@ Partial Public Class Form1
                             If i >= 45 And i <= 47 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = 4.71238898038469 - ((40) * (46 - i))
                         End If
                         ' Call counts 6 to 40 of each Drt cycle steer the shot toward a point 1000
-                        ' pixels above the top edge at x = B270 / 2. Adding 15 to Px and Py takes
+                        ' pixels above the top edge at x = Screen_Width / 2. Adding 15 to Px and Py takes
                         ' the centre of the shot's 30-pixel hit box. Adding Math.PI to Atan2 of
                         ' (shot minus target) turns that into the direction from the shot to the
-                        ' target. Example: a shot centred at x = B270 / 2 gives dx = 0 and dy > 0,
+                        ' target. Example: a shot centred at x = Screen_Width / 2 gives dx = 0 and dy > 0,
                         ' so Atan2 = π/2 and Dr = 3π/2, straight up.
-                        If ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) >= 6 And ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) <= 40 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Math.PI + Math.Atan2(ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15 - (B270 / 2))
+                        If ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) >= 6 And ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) <= 40 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Math.PI + Math.Atan2(ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15 - (Screen_Width / 2))
                         ' From count 41 to 60 Dr keeps the last steered value. At 61 the counter
                         ' goes back to 0, so the next call sees 1 and the fixed spread angle is
                         ' applied again.
@@ -342,7 +342,7 @@ Partial Public Class Form1
                         End If
                         ' Same steering toward the point above the top centre as on odd stages.
                         ' Only the opening spread angle differs.
-                        If ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) >= 6 And ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) <= 40 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Math.PI + Math.Atan2(ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15 - (B270 / 2))
+                        If ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) >= 6 And ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) <= 40 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Math.PI + Math.Atan2(ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15 - (Screen_Width / 2))
                         If ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) >= 61 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) = 0
                     End If
 
@@ -378,7 +378,7 @@ Partial Public Class Form1
                         End If
                         ' Steering here works as for ship type 2: counts 6 to 40 aim at the point
                         ' above the top centre, and 61 restarts the cycle.
-                        If ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) >= 6 And ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) <= 40 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Math.PI + Math.Atan2(ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15 - (B270 / 2))
+                        If ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) >= 6 And ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) <= 40 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Math.PI + Math.Atan2(ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15 - (Screen_Width / 2))
                         If ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) >= 61 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) = 0
                     End If
                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
@@ -401,7 +401,7 @@ Partial Public Class Form1
                             If i >= 70 And i <= 74 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = 4.71238898038469 - ((100) * (72 - i))
                             If i >= 75 And i <= 79 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = 4.71238898038469 - ((100) * (77 - i))
                         End If
-                        If ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) >= 6 And ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) <= 40 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Math.PI + Math.Atan2(ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15 - (B270 / 2))
+                        If ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) >= 6 And ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) <= 40 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Math.PI + Math.Atan2(ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15 - (-1000), ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15 - (Screen_Width / 2))
                         If ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) >= 61 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(i) = 0
                     End If
                 End If
@@ -417,8 +417,8 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) += ch_Jiki1_1_Shot1_1_3Wt1_1_Dy(i) * Math.Sin(ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i))
 
                 ' A shot is removed only well outside the playfield: 240 pixels beyond either side
-                ' of the 0 to B270 range, or 100 beyond the top or B480.
-                If ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) <= -240 Or ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) >= B270 + 240 Or ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) <= -100 Or ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) >= B480 + 100 Then
+                ' of the 0 to Screen_Width range, or 100 beyond the top or Screen_Height.
+                If ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) <= -240 Or ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) >= Screen_Width + 240 Or ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) <= -100 Or ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) >= Screen_Height + 100 Then
                     ' The removed shot is parked far off-screen before the hit tests below, which
                     ' still run in this same pass. Enemy tests need an enemy y of 190 or more, so
                     ' a shot at -5550 cannot overlap one.
@@ -431,11 +431,11 @@ Partial Public Class Form1
                 'BONBONとの当たり判定
                 For i1 As Integer = 0 To ch_Teki1_1_MAX
                     If i1 >= 0 And i1 <= 54 Then
-                        ' Enemies 0 to 54 are hit only while their y lies between 190 and B480
+                        ' Enemies 0 to 54 are hit only while their y lies between 190 and Screen_Height
                         ' minus ch_Jiki1_1_Bakuhatuen1_1_0_MAX. The shot's 30 × 30 box is tested
                         ' against a 30-wide, 60-tall enemy box. The shot stays active, so it
                         ' passes through and can hit more enemies.
-                        If ch_Teki1_1_Py(i1) >= 190 And ch_Teki1_1_Py(i1) <= B480 - ch_Jiki1_1_Bakuhatuen1_1_0_MAX And (ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 30 >= ch_Teki1_1_Px(i1) And ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) <= ch_Teki1_1_Px(i1) + 30 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 30 >= ch_Teki1_1_Py(i1) And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) <= ch_Teki1_1_Py(i1) + 60) Then
+                        If ch_Teki1_1_Py(i1) >= 190 And ch_Teki1_1_Py(i1) <= Screen_Height - ch_Jiki1_1_Bakuhatuen1_1_0_MAX And (ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 30 >= ch_Teki1_1_Px(i1) And ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) <= ch_Teki1_1_Px(i1) + 30 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 30 >= ch_Teki1_1_Py(i1) And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) <= ch_Teki1_1_Py(i1) + 60) Then
                             ' With m_Laser_On = 1 only enemies 31 to 36 are marked. Stb is set for
                             ' every overlap either way.
                             If m_Laser_On = 0 Then ch_Teki1_1_BonBon(i1) = 1
@@ -476,10 +476,10 @@ Partial Public Class Form1
                 For i1 As Integer = 0 To ch_Teki1_1_MAX
                     For i2 As Integer = 0 To 16
                         ' Each enemy has 17 shield parts in this set. A part is tested only when
-                        ' its y is at least B480 - 500, and its box reaches 10 pixels left of its
+                        ' its y is at least Screen_Height - 500, and its box reaches 10 pixels left of its
                         ' x and 40 pixels down. Shield hits mark the part but never consume the
                         ' shot.
-                        If ch_Teki1_1_M_Val1_1_0_y(i1, i2) >= B480 - 500 And ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_0_x(i1, i2) - 10 And ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) <= ch_Teki1_1_M_Val1_1_0_x(i1, i2) + 30 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 30 >= ch_Teki1_1_M_Val1_1_0_y(i1, i2) And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) <= ch_Teki1_1_M_Val1_1_0_y(i1, i2) + 40 Then
+                        If ch_Teki1_1_M_Val1_1_0_y(i1, i2) >= Screen_Height - 500 And ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_0_x(i1, i2) - 10 And ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) <= ch_Teki1_1_M_Val1_1_0_x(i1, i2) + 30 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 30 >= ch_Teki1_1_M_Val1_1_0_y(i1, i2) And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) <= ch_Teki1_1_M_Val1_1_0_y(i1, i2) + 40 Then
                             ch_Teki1_1_M_Val1_1_0_bonbon(i1, i2) = 1
                         End If
                     Next i2
@@ -491,7 +491,7 @@ Partial Public Class Form1
                     For i2 As Integer = 0 To 16
                         ' The second shield set follows the same rule: 17 parts per enemy, the
                         ' same box and y limit, and the shot is not consumed.
-                        If ch_Teki1_1_M_Val1_1_1_y(i1, i2) >= B480 - 500 And ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_1_x(i1, i2) - 10 And ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) <= ch_Teki1_1_M_Val1_1_1_x(i1, i2) + 30 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 30 >= ch_Teki1_1_M_Val1_1_1_y(i1, i2) And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) <= ch_Teki1_1_M_Val1_1_1_y(i1, i2) + 40 Then
+                        If ch_Teki1_1_M_Val1_1_1_y(i1, i2) >= Screen_Height - 500 And ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 30 >= ch_Teki1_1_M_Val1_1_1_x(i1, i2) - 10 And ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) <= ch_Teki1_1_M_Val1_1_1_x(i1, i2) + 30 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 30 >= ch_Teki1_1_M_Val1_1_1_y(i1, i2) And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) <= ch_Teki1_1_M_Val1_1_1_y(i1, i2) + 40 Then
                             ch_Teki1_1_M_Val1_1_1_bonbon(i1, i2) = 1
                         End If
                     Next i2

@@ -75,14 +75,14 @@ Partial Public Class Form1
         If ti1_1 >= 126 And ti1_1 <= 165 Then
             If m_Back_No >= 100 And m_Back_No <= 700 Then
 
-                ' X is set outright each frame and moves opposite to the player. Example with B270
+                ' X is set outright each frame and moves opposite to the player. Example with Screen_Width
                 ' = 270 and player X = 100: 120 - 150 - 100 + 250 = 120. Slots 146-165 use +150
                 ' instead, so the two groups stay 300 apart.
                 If ti1_1 >= 126 And ti1_1 <= 145 Then
-                    ch_Teki1_1_Px(ti1_1) = ((B270 - 30) / 2) - 150 - ch_Jiki1_1_Px + 250
+                    ch_Teki1_1_Px(ti1_1) = ((Screen_Width - 30) / 2) - 150 - ch_Jiki1_1_Px + 250
                 End If
                 If ti1_1 >= 146 And ti1_1 <= 165 Then
-                    ch_Teki1_1_Px(ti1_1) = ((B270 - 30) / 2) + 150 - ch_Jiki1_1_Px + 250
+                    ch_Teki1_1_Px(ti1_1) = ((Screen_Width - 30) / 2) + 150 - ch_Jiki1_1_Px + 250
                 End If
                 ch_Teki1_1_Py(ti1_1) += ch_Teki1_1_Dy(ti1_1)
 
@@ -249,15 +249,15 @@ Partial Public Class Form1
                     If m_GameTime >= 201 And m_GameTime <= 1000 Then
                         ch_Teki1_1_Dx(ti1_1) = 240
                         ch_Teki1_1_Dy(ti1_1) = 240
-                        ' The orbit centre is (En_Px + 260, En_Py - 2 * B480 + 260).
+                        ' The orbit centre is (En_Px + 260, En_Py - 2 * Screen_Height + 260).
                         ch_Teki1_1_Px(ti1_1) = ch_Back0_0_2_En_Px + 260 + ch_Teki1_1_Dx(ti1_1) * Math.Cos(((-2 * (ti1_1 - 208 - 1)) * Math.PI / 180) + 0 + (ch_Teki1_1_Mr1_1(ti1_1) * Math.PI / 180))
-                        ch_Teki1_1_Py(ti1_1) = ch_Back0_0_2_En_Py - (B480 * 2) + 260 + ch_Teki1_1_Dy(ti1_1) * Math.Sin(((-2 * (ti1_1 - 208 - 1)) * Math.PI / 180) + 0 + (ch_Teki1_1_Mr1_1(ti1_1) * Math.PI / 180))
+                        ch_Teki1_1_Py(ti1_1) = ch_Back0_0_2_En_Py - (Screen_Height * 2) + 260 + ch_Teki1_1_Dy(ti1_1) * Math.Sin(((-2 * (ti1_1 - 208 - 1)) * Math.PI / 180) + 0 + (ch_Teki1_1_Mr1_1(ti1_1) * Math.PI / 180))
                     End If
                     If m_GameTime >= 1001 And m_GameTime <= 4400 Then
                         ch_Teki1_1_Dx(ti1_1) = 240
                         ch_Teki1_1_Dy(ti1_1) = 240
                         ch_Teki1_1_Px(ti1_1) = ch_Back0_0_2_En_Px + 260 + ch_Teki1_1_Dx(ti1_1) * Math.Cos(((-24 * (ti1_1 - 208 - 1)) * Math.PI / 180) + 0 + (ch_Teki1_1_Mr1_1(ti1_1) * Math.PI / 180))
-                        ch_Teki1_1_Py(ti1_1) = ch_Back0_0_2_En_Py - (B480 * 2) + 260 + ch_Teki1_1_Dy(ti1_1) * Math.Sin(((-24 * (ti1_1 - 208 - 1)) * Math.PI / 180) + 0 + (ch_Teki1_1_Mr1_1(ti1_1) * Math.PI / 180))
+                        ch_Teki1_1_Py(ti1_1) = ch_Back0_0_2_En_Py - (Screen_Height * 2) + 260 + ch_Teki1_1_Dy(ti1_1) * Math.Sin(((-24 * (ti1_1 - 208 - 1)) * Math.PI / 180) + 0 + (ch_Teki1_1_Mr1_1(ti1_1) * Math.PI / 180))
                     End If
                 End If
                 ' Slots 211-213 use the same orbit but start only at time 2001. The extra pi
@@ -271,7 +271,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Dx(ti1_1) = 240
                         ch_Teki1_1_Dy(ti1_1) = 240
                         ch_Teki1_1_Px(ti1_1) = ch_Back0_0_2_En_Px + 260 + ch_Teki1_1_Dx(ti1_1) * Math.Cos(((-24 * (ti1_1 - 211 - 1)) * Math.PI / 180) + 0 + (Math.PI) + (ch_Teki1_1_Mr1_1(ti1_1) * Math.PI / 180))
-                        ch_Teki1_1_Py(ti1_1) = ch_Back0_0_2_En_Py - (B480 * 2) + 260 + ch_Teki1_1_Dy(ti1_1) * Math.Sin(((-24 * (ti1_1 - 211 - 1)) * Math.PI / 180) + 0 + (Math.PI) + (ch_Teki1_1_Mr1_1(ti1_1) * Math.PI / 180))
+                        ch_Teki1_1_Py(ti1_1) = ch_Back0_0_2_En_Py - (Screen_Height * 2) + 260 + ch_Teki1_1_Dy(ti1_1) * Math.Sin(((-24 * (ti1_1 - 211 - 1)) * Math.PI / 180) + 0 + (Math.PI) + (ch_Teki1_1_Mr1_1(ti1_1) * Math.PI / 180))
                     End If
                 End If
 
@@ -754,10 +754,10 @@ Partial Public Class Form1
 
             End If
         End If
-        ' A slot beyond these limits is parked at X = (B270 - 30) / 2, Y = Er6550 and marked
+        ' A slot beyond these limits is parked at X = (Screen_Width - 30) / 2, Y = Er6550 and marked
         ' inactive. The top limit of -2600 is far wider than the 600 margins on the sides.
-        If ch_Teki1_1_Px(ti1_1) <= 0 - 600 Or ch_Teki1_1_Px(ti1_1) >= B270 + 600 Or ch_Teki1_1_Py(ti1_1) <= 0 - 2600 Or ch_Teki1_1_Px(ti1_1) >= B480 + 470 Then
-            ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2
+        If ch_Teki1_1_Px(ti1_1) <= 0 - 600 Or ch_Teki1_1_Px(ti1_1) >= Screen_Width + 600 Or ch_Teki1_1_Py(ti1_1) <= 0 - 2600 Or ch_Teki1_1_Px(ti1_1) >= Screen_Height + 470 Then
+            ch_Teki1_1_Px(ti1_1) = (Screen_Width - 30) / 2
             ch_Teki1_1_Py(ti1_1) = Er6550
             ch_Teki1_1_Active(ti1_1) = 0
         End If

@@ -70,9 +70,9 @@ Partial Public Class Form1
 						sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(J, bl_Teki1_1_Ray0_0_ww0_0_St(J)) = ch_Teki1_1_Ray0_0_ww0_0_y(J) + 1
 						bl_Teki1_1_Ray0_0_ww0_0_Dr(J, bl_Teki1_1_Ray0_0_ww0_0_St(J)) = PI
 						' Dr2 is the heading from the segment toward a point far below the middle
-						' of the screen (B270 / 2, B480 + 3500). Dr starts at PI, so the first
+						' of the screen (Screen_Width / 2, Screen_Height + 3500). Dr starts at PI, so the first
 						' heading Dr + Dr2 points the opposite way, away from that point.
-						bl_Teki1_1_Ray0_0_ww0_0_Dr2(J, bl_Teki1_1_Ray0_0_ww0_0_St(J)) = Atan2((B480 + 3500) - sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(J, bl_Teki1_1_Ray0_0_ww0_0_St(J)), B270 / 2 - sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(J, bl_Teki1_1_Ray0_0_ww0_0_St(J)))
+						bl_Teki1_1_Ray0_0_ww0_0_Dr2(J, bl_Teki1_1_Ray0_0_ww0_0_St(J)) = Atan2((Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(J, bl_Teki1_1_Ray0_0_ww0_0_St(J)), Screen_Width / 2 - sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(J, bl_Teki1_1_Ray0_0_ww0_0_St(J)))
 						' 57.29577951308232 is 180 / PI, so rot is in degrees while Dr, Dr2, dx
 						' and dy work in radians.
 						bl_Teki1_1_Ray0_0_ww0_0_D_Mt(J, bl_Teki1_1_Ray0_0_ww0_0_St(J)) = (bl_Teki1_1_Ray0_0_ww0_0_Dr(J, bl_Teki1_1_Ray0_0_ww0_0_St(J)) + bl_Teki1_1_Ray0_0_ww0_0_Dr2(J, bl_Teki1_1_Ray0_0_ww0_0_St(J))) * 57.29577951308232
@@ -102,7 +102,7 @@ Partial Public Class Form1
 							bl_Teki1_1_Ray0_0_ww0_0_Dr(I, J) = bl_Teki1_1_Ray0_0_ww0_0_Dr(I, J) + -0.14959965017094254
 						End If
 						'ウエーブSTOP 
-						bl_Teki1_1_Ray0_0_ww0_0_Dr2(I, J) = Atan2((B480 + 3500) - sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(I, J), B270 / 2 - sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(I, J))
+						bl_Teki1_1_Ray0_0_ww0_0_Dr2(I, J) = Atan2((Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(I, J), Screen_Width / 2 - sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(I, J))
 						bl_Teki1_1_Ray0_0_ww0_0_D_Mt(I, J) = (bl_Teki1_1_Ray0_0_ww0_0_Dr(I, J) + bl_Teki1_1_Ray0_0_ww0_0_Dr2(I, J)) * 57.29577951308232
 						sp_bl_1y_Teki1_1_Ray0_0_ww0_0_rot(I, J) = bl_Teki1_1_Ray0_0_ww0_0_D_Mt(I, J)
 						If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Or m_Back_No = 9 Then
@@ -124,7 +124,7 @@ Partial Public Class Form1
 							bl_Teki1_1_Ray0_0_ww0_0_Dr(I, J) = bl_Teki1_1_Ray0_0_ww0_0_Dr(I, J) + -0.06981317007977318
 						End If
 						'ウエーブSTOP 
-						bl_Teki1_1_Ray0_0_ww0_0_Dr2(I, J) = Atan2((B480 + 3500) - sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(I, J), B270 / 2 - sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(I, J))
+						bl_Teki1_1_Ray0_0_ww0_0_Dr2(I, J) = Atan2((Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(I, J), Screen_Width / 2 - sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(I, J))
 						bl_Teki1_1_Ray0_0_ww0_0_D_Mt(I, J) = (bl_Teki1_1_Ray0_0_ww0_0_Dr(I, J) + bl_Teki1_1_Ray0_0_ww0_0_Dr2(I, J)) * 57.29577951308232
 						sp_bl_1y_Teki1_1_Ray0_0_ww0_0_rot(I, J) = bl_Teki1_1_Ray0_0_ww0_0_D_Mt(I, J)
 						If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Or m_Back_No = 9 Then
@@ -141,10 +141,10 @@ Partial Public Class Form1
 					If J >= 1 And J <= 0 + 16 Then
 						' Only segments 1 to 16 are tested, against a margin of 1800 around the
 						' screen. A segment that leaves is hidden with active = 2.
-						If sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(I, J) > B270 + 1800 Or sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(I, J) < -1800 Or sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(I, J) > B480 + 1800 Or sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(I, J) < -1800 Then
+						If sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(I, J) > Screen_Width + 1800 Or sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(I, J) < -1800 Or sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(I, J) > Screen_Height + 1800 Or sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(I, J) < -1800 Then
 							sp_bl_1y_Teki1_1_Ray0_0_ww0_0_active(I, J) = 2
 							sp_bl_1y_Teki1_1_Ray0_0_ww0_0_rot(I, J) = 0
-							If sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(I, 0 + 19) > B270 + 1800 Or sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(I, 0 + 19) < -1800 Or sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(I, 0 + 19) > B480 + 1800 Or sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(I, 0 + 19) < -1800 Then
+							If sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(I, 0 + 19) > Screen_Width + 1800 Or sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(I, 0 + 19) < -1800 Or sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(I, 0 + 19) > Screen_Height + 1800 Or sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(I, 0 + 19) < -1800 Then
 								sp_bl_1y_Teki1_1_Ray0_0_ww0_0_active(I, 0 + 19) = 2
 								bl_Teki1_1_Ray0_0_ww0_0_Set_Active(I) = 2
 								bl_Teki1_1_Ray0_0_ww0_0_St(I) = -1000

@@ -107,10 +107,10 @@ Partial Public Class Form1
                                 ' back.
                                 bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv)) = (180 / 180) * Math.PI
                                 ' This aim point only sets the first rot, because the movement
-                                ' loop recomputes Dr2 every tick against B480 + 3500. Atan2 takes
+                                ' loop recomputes Dr2 every tick against Screen_Height + 3500. Atan2 takes
                                 ' y first and screen y grows downward, so a point below gives an
                                 ' angle between 0 and pi.
-                                bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv)) = Math.Atan2((B480 + 1500) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv)), (B270 / 2) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv)))
+                                bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv)) = Math.Atan2((Screen_Height + 1500) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv)), (Screen_Width / 2) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv)))
                                 ' Heading in degrees for drawing. For example, Dr = pi and Dr2 =
                                 ' pi/2 give 270.
                                 bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(i, vv, bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv)) = (bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv)) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv))) * (180 / Math.PI)
@@ -157,10 +157,10 @@ Partial Public Class Form1
                                     End If
                                 End If
 
-                                ' The target sits halfway across B270 and 3500 below B480.
+                                ' The target sits halfway across Screen_Width and 3500 below Screen_Height.
                                 ' Recomputing it each tick keeps the segment bending toward it as
                                 ' it moves.
-                                bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px) = Math.Atan2((B480 + 3500) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px), (B270 / 2) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px))
+                                bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px) = Math.Atan2((Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px), (Screen_Width / 2) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px))
                                 bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(i, vv, px) = (bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px)) * (180 / Math.PI)
 
                                 sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_rot(i, vv, px) = bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(i, vv, px)
@@ -208,7 +208,7 @@ Partial Public Class Form1
                                     End If
                                 End If
 
-                                bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px) = Math.Atan2((B480 + 3500) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px), (B270 / 2) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px))
+                                bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px) = Math.Atan2((Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px), (Screen_Width / 2) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px))
                                 bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(i, vv, px) = (bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px)) * (180 / Math.PI)
 
                                 sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_rot(i, vv, px) = bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(i, vv, px)
@@ -231,12 +231,12 @@ Partial Public Class Form1
                             If px >= 1 And px <= 16 Then
                                 ' The margin is 1800 beyond each edge, so a segment can travel far
                                 ' off screen before it is switched off.
-                                If sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px) > (B270 + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px) < -1800 Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px) > (B480 + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px) < -1800 Then
+                                If sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px) > (Screen_Width + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px) < -1800 Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px) > (Screen_Height + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px) < -1800 Then
                                     sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active(i, vv, px) = 2
                                     sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_rot(i, vv, px) = 0
                                     ' The strand is retired only once its last segment is out of
                                     ' bounds too. Segments still inside keep it running.
-                                    If sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) > (B270 + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -1800 Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) > (B480 + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -1800 Then
+                                    If sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) > (Screen_Width + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -1800 Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) > (Screen_Height + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -1800 Then
                                         sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) = 2
                                         ' Set_Active 2 keeps the arming loop, which needs 0, from
                                         ' reusing this strand. St = -1000 puts it far outside

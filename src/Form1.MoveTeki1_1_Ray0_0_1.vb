@@ -133,9 +133,9 @@ Partial Public Class Form1
 								sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j)) = ch_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j) + 1
 								' Dr starts at pi, which turns the heading half a circle away from
 								' Dr2. Dr2 aims at the point centred across the field and 1500
-								' below B480, so each segment first flies away from that point.
+								' below Screen_Height, so each segment first flies away from that point.
 								bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j)) = Math.PI
-								bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr2(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j)) = System.Math.Atan2(B480 + 1500 - sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j)), B270 / 2 - sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j)))
+								bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr2(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j)) = System.Math.Atan2(Screen_Height + 1500 - sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j)), Screen_Width / 2 - sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j)))
 								bl_Teki1_1_Ray0_0_1_ww0_0_1_D_Mt(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j)) = (bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j)) + bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr2(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j))) * (180 / Math.PI)
 								sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_rot(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j)) = bl_Teki1_1_Ray0_0_1_ww0_0_1_D_Mt(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j))
 								bl_Teki1_1_Ray0_0_1_ww0_0_1_dx(i, j, bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j)) = 0
@@ -184,7 +184,7 @@ Partial Public Class Form1
 									End If
 								End If
 								
-								bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr2(i, j, wj) = System.Math.Atan2(B480 + 3500 - sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, wj), B270 / 2 - sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, wj))
+								bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr2(i, j, wj) = System.Math.Atan2(Screen_Height + 3500 - sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, wj), Screen_Width / 2 - sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, wj))
 								bl_Teki1_1_Ray0_0_1_ww0_0_1_D_Mt(i, j, wj) = (bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr(i, j, wj) + bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr2(i, j, wj)) * (180 / Math.PI)
 								sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_rot(i, j, wj) = bl_Teki1_1_Ray0_0_1_ww0_0_1_D_Mt(i, j, wj)
 								
@@ -224,7 +224,7 @@ Partial Public Class Form1
 									bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr(i, j, wj) = bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr(i, j, wj) + ((4 + (j - 4)) * Math.PI / 180)
 								End If
 								
-								bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr2(i, j, wj) = System.Math.Atan2(B480 + 3500 - sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, wj), B270 / 2 - sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, wj))
+								bl_Teki1_1_Ray0_0_1_ww0_0_1_Dr2(i, j, wj) = System.Math.Atan2(Screen_Height + 3500 - sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, wj), Screen_Width / 2 - sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, wj))
 								
 								If (m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10) Then
 									If (j >= 0 And j <= 3) Then
@@ -251,7 +251,7 @@ Partial Public Class Form1
 							' position here.
 							If (wj >= 1 And wj <= 16) Then
 								
-								If (sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, wj) > B270 + 800 Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, wj) < -800 Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, wj) > B480 + 200) Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, wj) < -200 Then
+								If (sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, wj) > Screen_Width + 800 Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, wj) < -800 Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, wj) > Screen_Height + 200) Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, wj) < -200 Then
 									
 									sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_active(i, j, wj) = 2
 									sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, wj) = -8550
@@ -266,7 +266,7 @@ Partial Public Class Form1
 									
 									' The last trail segment is switched off only here, after an
 									' earlier segment has left the area.
-									If (sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) > B270 + 800 Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -800 Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) > B480 + 200) Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -200 Then
+									If (sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Width + 800 Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -800 Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Height + 200) Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -200 Then
 										sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_active(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) = 2
 										
 										

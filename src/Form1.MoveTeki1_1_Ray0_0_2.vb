@@ -112,12 +112,12 @@ Partial Public Class Form1
                             If bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j) >= 0 And bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j) <= 20 Then
                                 sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j)) = ch_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j) + 1.0
                                 sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j)) = ch_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j) + 1.0
-                                ' Heading is Dr + Dr2. Dr2 points at an aim point centred on B270
-                                ' and 1500 below B480. Because Dr starts at π, the segment first
+                                ' Heading is Dr + Dr2. Dr2 points at an aim point centred on Screen_Width
+                                ' and 1500 below Screen_Height. Because Dr starts at π, the segment first
                                 ' faces directly away from that point. The heading is kept in
                                 ' degrees in rot.
                                 bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j)) = Math.PI
-                                bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr2(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j)) = Math.Atan2(CDbl(B480 + 1500) - sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j)), (B270 / 2) - sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j)))
+                                bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr2(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j)) = Math.Atan2(CDbl(Screen_Height + 1500) - sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j)), (Screen_Width / 2) - sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j)))
                                 bl_Teki1_1_Ray0_0_2_ww0_0_2_D_Mt(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j)) = (bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j)) + bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr2(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j))) * (180 / Math.PI)
                                 sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_rot(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j)) = bl_Teki1_1_Ray0_0_2_ww0_0_2_D_Mt(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j))
                                 bl_Teki1_1_Ray0_0_2_ww0_0_2_dx(i, j, bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j)) = 0
@@ -151,9 +151,9 @@ Partial Public Class Form1
                                     If j >= 0 And j <= 4 Then bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr(i, j, k) += -Math.PI / 21
                                     If j >= 5 And j <= 9 Then bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr(i, j, k) += Math.PI / 21
                                 End If
-                                ' From here on the aim point is 3500 below B480, not the 1500 used
+                                ' From here on the aim point is 3500 below Screen_Height, not the 1500 used
                                 ' at launch.
-                                bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr2(i, j, k) = Math.Atan2(CDbl(B480 + 3500) - sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, k), (B270 / 2) - sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, k))
+                                bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr2(i, j, k) = Math.Atan2(CDbl(Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, k), (Screen_Width / 2) - sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, k))
                                 bl_Teki1_1_Ray0_0_2_ww0_0_2_D_Mt(i, j, k) = (bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr(i, j, k) + bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr2(i, j, k)) * (180 / Math.PI)
                                 sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_rot(i, j, k) = bl_Teki1_1_Ray0_0_2_ww0_0_2_D_Mt(i, j, k)
                                 ' Step size grows with the lane. Lane 0 moves 20 along x and 18
@@ -178,7 +178,7 @@ Partial Public Class Form1
                             If bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j) >= 21 + k Then
                                 If j >= 0 And j <= 4 Then bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr(i, j, k) += -(4 + j) * Math.PI / 180
                                 If j >= 5 And j <= 9 Then bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr(i, j, k) += (4 + (j - 5)) * Math.PI / 180
-                                bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr2(i, j, k) = Math.Atan2(CDbl(B480 + 3500) - sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, k), (B270 / 2) - sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, k))
+                                bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr2(i, j, k) = Math.Atan2(CDbl(Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, k), (Screen_Width / 2) - sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, k))
                                 If m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
                                     If j >= 0 And j <= 4 Then bl_Teki1_1_Ray0_0_2_ww0_0_2_dx(i, j, k) = 48 * Math.Cos(bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr(i, j, k) + bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr2(i, j, k))
                                     If j >= 0 And j <= 4 Then bl_Teki1_1_Ray0_0_2_ww0_0_2_dy(i, j, k) = 48 * Math.Sin(bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr(i, j, k) + bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr2(i, j, k))
@@ -194,7 +194,7 @@ Partial Public Class Form1
                             ' leave 800 spare on each side and 200 above and below. Segment 0 and
                             ' those past 16 are not tested here.
                             If k >= 1 And k <= 16 Then
-                                If sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, k) > B270 + 800 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, k) < -800 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, k) > B480 + 200 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, k) < -200 Then
+                                If sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, k) > Screen_Width + 800 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, k) < -800 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, k) > Screen_Height + 200 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, k) < -200 Then
                                     sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_active(i, j, k) = 2
                                     ' The retired segment is moved far outside the tested bounds.
                                     sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, k) = -8550
@@ -207,7 +207,7 @@ Partial Public Class Form1
                                     bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j) = 1000
                                     ' The last segment is tested only when one of segments 1 to 16
                                     ' leaves in the same pass.
-                                    If sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) > B270 + 800 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -800 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) > B480 + 200 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -200 Then
+                                    If sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Width + 800 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -800 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Height + 200 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -200 Then
                                         sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_active(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) = 2
                                         bl_Teki1_1_Ray0_0_2_ww0_0_2_Set_Active(i, j) = 2
                                         bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j) = 1000

@@ -90,12 +90,12 @@ Partial Public Class Form1
                             sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht)) = ch_Teki1_1_Ray0_1_ww0_0_x(cht) + 1
                             sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht)) = ch_Teki1_1_Ray0_1_ww0_0_y(cht) + 1
                             bl_Teki1_1_Ray0_1_ww0_0_Dr(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht)) = Math.PI
-                            ' Dr2 is the angle from the segment to the point x = B270 / 2, y =
-                            ' B480 + 3500. "/" gives a Double, so an odd B270 keeps its half.
+                            ' Dr2 is the angle from the segment to the point x = Screen_Width / 2, y =
+                            ' Screen_Height + 3500. "/" gives a Double, so an odd Screen_Width keeps its half.
                             ' Adding Dr = π points the first step away from that point. D_Mt turns
                             ' the sum into degrees: with Dr = π and the point straight below (Dr2
                             ' = π/2), rot is 270.
-                            bl_Teki1_1_Ray0_1_ww0_0_Dr2(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht)) = Math.Atan2((B480 + 3500) - sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht)), ((B270 / 2) - sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht))))
+                            bl_Teki1_1_Ray0_1_ww0_0_Dr2(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht)) = Math.Atan2((Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht)), ((Screen_Width / 2) - sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht))))
                             bl_Teki1_1_Ray0_1_ww0_0_D_Mt(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht)) = (bl_Teki1_1_Ray0_1_ww0_0_Dr(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht)) + bl_Teki1_1_Ray0_1_ww0_0_Dr2(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht))) * (180 / Math.PI)
                             sp_bl_1y_Teki1_1_Ray0_1_ww0_0_rot(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht)) = bl_Teki1_1_Ray0_1_ww0_0_D_Mt(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht))
                             bl_Teki1_1_Ray0_1_ww0_0_dx(cht, bl_Teki1_1_Ray0_1_ww0_0_St(cht)) = 0
@@ -134,7 +134,7 @@ Partial Public Class Form1
                                 bl_Teki1_1_Ray0_1_ww0_0_Dr(ch2, tbl_ray) = bl_Teki1_1_Ray0_1_ww0_0_Dr(ch2, tbl_ray) + 0.14959965017094254
                             End If
 
-                            bl_Teki1_1_Ray0_1_ww0_0_Dr2(ch2, tbl_ray) = Math.Atan2((B480 + 3500) - sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, tbl_ray), ((B270 / 2) - sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, tbl_ray)))
+                            bl_Teki1_1_Ray0_1_ww0_0_Dr2(ch2, tbl_ray) = Math.Atan2((Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, tbl_ray), ((Screen_Width / 2) - sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, tbl_ray)))
                             bl_Teki1_1_Ray0_1_ww0_0_D_Mt(ch2, tbl_ray) = (bl_Teki1_1_Ray0_1_ww0_0_Dr(ch2, tbl_ray) + bl_Teki1_1_Ray0_1_ww0_0_Dr2(ch2, tbl_ray)) * (180 / Math.PI)
                             sp_bl_1y_Teki1_1_Ray0_1_ww0_0_rot(ch2, tbl_ray) = bl_Teki1_1_Ray0_1_ww0_0_D_Mt(ch2, tbl_ray)
                             ' For m_Back_No outside 1 to 10 neither branch runs, and dx and dy
@@ -170,7 +170,7 @@ Partial Public Class Form1
 
                                 bl_Teki1_1_Ray0_1_ww0_0_Dr(ch2, tbl_ray) = bl_Teki1_1_Ray0_1_ww0_0_Dr(ch2, tbl_ray) + -0.06981317007977318
                             End If
-                            bl_Teki1_1_Ray0_1_ww0_0_Dr2(ch2, tbl_ray) = Math.Atan2((B480 + 3500) - sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, tbl_ray), ((B270 / 2) - sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, tbl_ray)))
+                            bl_Teki1_1_Ray0_1_ww0_0_Dr2(ch2, tbl_ray) = Math.Atan2((Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, tbl_ray), ((Screen_Width / 2) - sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, tbl_ray)))
                             bl_Teki1_1_Ray0_1_ww0_0_D_Mt(ch2, tbl_ray) = (bl_Teki1_1_Ray0_1_ww0_0_Dr(ch2, tbl_ray) + bl_Teki1_1_Ray0_1_ww0_0_Dr2(ch2, tbl_ray)) * (180 / Math.PI)
                             sp_bl_1y_Teki1_1_Ray0_1_ww0_0_rot(ch2, tbl_ray) = bl_Teki1_1_Ray0_1_ww0_0_D_Mt(ch2, tbl_ray)
                             If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Or m_Back_No = 9 Then
@@ -187,10 +187,10 @@ Partial Public Class Form1
                         ' Only segments 1 to 16 are tested here. Segments 0 and 17 to 19 are never
                         ' switched off on their own.
                         If tbl_ray >= 1 And tbl_ray <= 16 Then
-                            ' x must stay between -1800 and B270 + 1800, and y between -1800 and
-                            ' B480 + 1800. Outside that range the segment gets active = 2 and a
+                            ' x must stay between -1800 and Screen_Width + 1800, and y between -1800 and
+                            ' Screen_Height + 1800. Outside that range the segment gets active = 2 and a
                             ' zero rotation.
-                            If sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, tbl_ray) > B270 + 1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, tbl_ray) < -1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, tbl_ray) > B480 + 1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, tbl_ray) < -1800 Then
+                            If sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, tbl_ray) > Screen_Width + 1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, tbl_ray) < -1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, tbl_ray) > Screen_Height + 1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, tbl_ray) < -1800 Then
                                 sp_bl_1y_Teki1_1_Ray0_1_ww0_0_active(ch2, tbl_ray) = 2
                                 sp_bl_1y_Teki1_1_Ray0_1_ww0_0_rot(ch2, tbl_ray) = 0
                                 ' The whole beam is retired only when a segment from 1 to 16 and
@@ -198,7 +198,7 @@ Partial Public Class Form1
                                 ' blocks relaunch, because launching needs 0. St = -1000 fails
                                 ' both phase tests, so the remaining segments of this enemy stop
                                 ' moving, including later ones in this same pass.
-                                If (sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) > B270 + 1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) > B480 + 1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -1800) Then
+                                If (sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Width + 1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Height + 1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -1800) Then
                                     sp_bl_1y_Teki1_1_Ray0_1_ww0_0_active(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) = 2
                                     bl_Teki1_1_Ray0_1_ww0_0_Set_Active(ch2) = 2
                                     bl_Teki1_1_Ray0_1_ww0_0_St(ch2) = -1000

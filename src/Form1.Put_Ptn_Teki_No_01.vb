@@ -17,40 +17,40 @@ Partial Public Class Form1
             If m_Back_No = 3 Or m_Back_No = 4 Or m_Back_No = 5 Then
 
                 If m_GameTime = 230 Then
-                     ' The x value is the playfield centre line. With B270 = 480 it is (480 - 30)
-                     ' / 2 = 225. Because / is floating division, an odd B270 gives a half value,
+                     ' The x value is the playfield centre line. With Screen_Width = 480 it is (480 - 30)
+                     ' / 2 = 225. Because / is floating division, an odd Screen_Width gives a half value,
                      ' for example 481 gives 225.5.
-                     PutTeki1_1p(166, ((B270 - 30) / 2), -380, 0, 6)
+                     PutTeki1_1p(166, ((Screen_Width - 30) / 2), -380, 0, 6)
                  End If
                  If m_GameTime = 280 Then
-                     PutTeki1_1p(167, ((B270 - 30) / 2), -380, 0, 6)
+                     PutTeki1_1p(167, ((Screen_Width - 30) / 2), -380, 0, 6)
                  End If
                  If m_GameTime = 330 Then
-                     PutTeki1_1p(168, ((B270 - 30) / 2), -380, 0, 6)
+                     PutTeki1_1p(168, ((Screen_Width - 30) / 2), -380, 0, 6)
                  End If
             End If
 
             If m_GameTime = 340 Then
-                PutTeki1_1p(2, ((B270 - 30) / 2), -350, 0, 4)
+                PutTeki1_1p(2, ((Screen_Width - 30) / 2), -350, 0, 4)
             End If
             If m_GameTime = 370 Then
-                ' Pairs sit at equal offsets either side of the centre line. With B270 = 480 this
+                ' Pairs sit at equal offsets either side of the centre line. With Screen_Width = 480 this
                 ' gives 225 - 80 = 145 and 225 + 80 = 305.
-                PutTeki1_1p(0, ((B270 - 30) / 2 - 80), -350, 0, 4)
-                PutTeki1_1p(1, ((B270 - 30) / 2 + 80), -350, 0, 4)
+                PutTeki1_1p(0, ((Screen_Width - 30) / 2 - 80), -350, 0, 4)
+                PutTeki1_1p(1, ((Screen_Width - 30) / 2 + 80), -350, 0, 4)
             End If
             If m_GameTime = 430 Then
-                PutTeki1_1p(3, ((B270 - 30) / 2 - 100), -350, 0, 4)
-                PutTeki1_1p(4, ((B270 - 30) / 2 + 100), -350, 0, 4)
+                PutTeki1_1p(3, ((Screen_Width - 30) / 2 - 100), -350, 0, 4)
+                PutTeki1_1p(4, ((Screen_Width - 30) / 2 + 100), -350, 0, 4)
             End If
             If m_GameTime = 590 Then
-                PutTeki1_1p(5, ((B270 - 30) / 2 - 130), -350, 0, 4)
-                PutTeki1_1p(6, ((B270 - 30) / 2 + 130), -350, 0, 4)
+                PutTeki1_1p(5, ((Screen_Width - 30) / 2 - 130), -350, 0, 4)
+                PutTeki1_1p(6, ((Screen_Width - 30) / 2 + 130), -350, 0, 4)
             End If
 
             If m_GameTime = 790 Then
-                ' Side entries start at x = -90 on the left, and the mirror entries start at B270
-                ' + 60 on the right (540 when B270 = 480).
+                ' Side entries start at x = -90 on the left, and the mirror entries start at Screen_Width
+                ' + 60 on the right (540 when Screen_Width = 480).
                 PutTeki1_1p(7, (-90), 60, 0, 0)
             End If
             If m_GameTime = 820 Then
@@ -63,61 +63,61 @@ Partial Public Class Form1
                 PutTeki1_1p(10, (-90), 60, 0, 0)
             End If
             If m_GameTime = 990 Then
-                PutTeki1_1p(11, (B270 + 60), 60, 0, 0)
+                PutTeki1_1p(11, (Screen_Width + 60), 60, 0, 0)
             End If
             If m_GameTime = 1020 Then
-                PutTeki1_1p(12, (B270 + 60), 60, 0, 0)
+                PutTeki1_1p(12, (Screen_Width + 60), 60, 0, 0)
             End If
             If m_GameTime = 1050 Then
-                PutTeki1_1p(13, (B270 + 60), 60, 0, 0)
+                PutTeki1_1p(13, (Screen_Width + 60), 60, 0, 0)
             End If
             If m_GameTime = 1080 Then
-                PutTeki1_1p(14, (B270 + 60), 60, 0, 0)
+                PutTeki1_1p(14, (Screen_Width + 60), 60, 0, 0)
             End If
 
             ' These checks are separate Ifs and not ElseIf, so one tick can run several blocks. At
             ' 1050, first argument 13 and the pair 127 and 147 are all placed, in the listed
             ' order.
             If m_GameTime = 1000 Then
-                PutTeki1_1p(126, ((B270 - 30) / 2 - 68), -330, 0, 3)
-                PutTeki1_1p(146, ((B270 - 30) / 2 + 68), -330, 0, 3)
+                PutTeki1_1p(126, ((Screen_Width - 30) / 2 - 68), -330, 0, 3)
+                PutTeki1_1p(146, ((Screen_Width - 30) / 2 + 68), -330, 0, 3)
             End If
             If m_GameTime = 1050 Then
-                PutTeki1_1p(127, ((B270 - 30) / 2 - 68), -330, 0, 3)
-                PutTeki1_1p(147, ((B270 - 30) / 2 + 68), -330, 0, 3)
+                PutTeki1_1p(127, ((Screen_Width - 30) / 2 - 68), -330, 0, 3)
+                PutTeki1_1p(147, ((Screen_Width - 30) / 2 + 68), -330, 0, 3)
             End If
             If m_GameTime = 1100 Then
-                PutTeki1_1p(128, ((B270 - 30) / 2 - 68), -330, 0, 3)
-                PutTeki1_1p(148, ((B270 - 30) / 2 + 68), -330, 0, 3)
+                PutTeki1_1p(128, ((Screen_Width - 30) / 2 - 68), -330, 0, 3)
+                PutTeki1_1p(148, ((Screen_Width - 30) / 2 + 68), -330, 0, 3)
             End If
             If m_GameTime = 1150 Then
-                PutTeki1_1p(129, ((B270 - 30) / 2 - 68), -330, 0, 3)
-                PutTeki1_1p(149, ((B270 - 30) / 2 + 68), -330, 0, 3)
+                PutTeki1_1p(129, ((Screen_Width - 30) / 2 - 68), -330, 0, 3)
+                PutTeki1_1p(149, ((Screen_Width - 30) / 2 + 68), -330, 0, 3)
             End If
             If m_GameTime = 1200 Then
-                PutTeki1_1p(130, ((B270 - 30) / 2 - 68), -330, 0, 3)
-                PutTeki1_1p(150, ((B270 - 30) / 2 + 68), -330, 0, 3)
+                PutTeki1_1p(130, ((Screen_Width - 30) / 2 - 68), -330, 0, 3)
+                PutTeki1_1p(150, ((Screen_Width - 30) / 2 + 68), -330, 0, 3)
             End If
 
             If m_GameTime = 1350 Then
-                PutTeki1_1p(15, ((B270 - 30) / 2), -550, 5, 5)
+                PutTeki1_1p(15, ((Screen_Width - 30) / 2), -550, 5, 5)
             End If
             If m_GameTime = 1550 Then
-                PutTeki1_1p(16, ((B270 - 30) / 2 - 160), -550, 5, 5)
+                PutTeki1_1p(16, ((Screen_Width - 30) / 2 - 160), -550, 5, 5)
             End If
             If m_GameTime = 1750 Then
-                PutTeki1_1p(17, ((B270 - 30) / 2 + 160), -550, 5, 5)
+                PutTeki1_1p(17, ((Screen_Width - 30) / 2 + 160), -550, 5, 5)
             End If
 
             If m_Back_No = 3 Or m_Back_No = 4 Or m_Back_No = 5 Then
                 If m_GameTime = 1900 Then
-                    PutTeki1_1p(169, ((B270 - 30) / 2), -380, 0, 6)
+                    PutTeki1_1p(169, ((Screen_Width - 30) / 2), -380, 0, 6)
                 End If
                 If m_GameTime = 1940 Then
-                    PutTeki1_1p(170, ((B270 - 30) / 2), -380, 0, 6)
+                    PutTeki1_1p(170, ((Screen_Width - 30) / 2), -380, 0, 6)
                 End If
                 If m_GameTime = 1980 Then
-                    PutTeki1_1p(171, ((B270 - 30) / 2), -380, 0, 6)
+                    PutTeki1_1p(171, ((Screen_Width - 30) / 2), -380, 0, 6)
                 End If
             End If
 
@@ -127,45 +127,45 @@ Partial Public Class Form1
             ' 21 sits at centre + 20 on odd backgrounds and at the exact centre on even ones.
             If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Then
                 If m_GameTime = 1800 Then
-                    PutTeki1_1p(21, ((B270 - 30) / 2 + 20), -330, 0, 4)
+                    PutTeki1_1p(21, ((Screen_Width - 30) / 2 + 20), -330, 0, 4)
                 End If
                 If m_GameTime = 1850 Then
-                    PutTeki1_1p(22, ((B270 - 30) / 2 - 60), -360, 0, 4)
-                    PutTeki1_1p(23, ((B270 - 30) / 2 + 60), -360, 0, 4)
+                    PutTeki1_1p(22, ((Screen_Width - 30) / 2 - 60), -360, 0, 4)
+                    PutTeki1_1p(23, ((Screen_Width - 30) / 2 + 60), -360, 0, 4)
                 End If
                 ' On background 3 or 5 this tick also places 169 from the block above, so two
                 ' blocks fire at 1900.
                 If m_GameTime = 1900 Then
-                    PutTeki1_1p(24, ((B270 - 30) / 2 - 80), -370, 0, 4)
-                    PutTeki1_1p(25, ((B270 - 30) / 2 + 80), -370, 0, 4)
+                    PutTeki1_1p(24, ((Screen_Width - 30) / 2 - 80), -370, 0, 4)
+                    PutTeki1_1p(25, ((Screen_Width - 30) / 2 + 80), -370, 0, 4)
                 End If
                 If m_GameTime = 1950 Then
-                    PutTeki1_1p(26, ((B270 - 30) / 2 - 100), -380, 0, 4)
-                    PutTeki1_1p(27, ((B270 - 30) / 2 + 100), -380, 0, 4)
+                    PutTeki1_1p(26, ((Screen_Width - 30) / 2 - 100), -380, 0, 4)
+                    PutTeki1_1p(27, ((Screen_Width - 30) / 2 + 100), -380, 0, 4)
                 End If
 
             End If
             If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Then
                 If m_GameTime = 1800 Then
-                    PutTeki1_1p(26, ((B270 - 30) / 2 - 100), -380, 0, 4)
-                    PutTeki1_1p(27, ((B270 - 30) / 2 + 100), -380, 0, 4)
+                    PutTeki1_1p(26, ((Screen_Width - 30) / 2 - 100), -380, 0, 4)
+                    PutTeki1_1p(27, ((Screen_Width - 30) / 2 + 100), -380, 0, 4)
                 End If
                 If m_GameTime = 1850 Then
-                    PutTeki1_1p(24, ((B270 - 30) / 2 - 80), -370, 0, 4)
-                    PutTeki1_1p(25, ((B270 - 30) / 2 + 80), -370, 0, 4)
+                    PutTeki1_1p(24, ((Screen_Width - 30) / 2 - 80), -370, 0, 4)
+                    PutTeki1_1p(25, ((Screen_Width - 30) / 2 + 80), -370, 0, 4)
                 End If
                 If m_GameTime = 1900 Then
-                    PutTeki1_1p(22, ((B270 - 30) / 2 - 60), -360, 0, 4)
-                    PutTeki1_1p(23, ((B270 - 30) / 2 + 60), -360, 0, 4)
+                    PutTeki1_1p(22, ((Screen_Width - 30) / 2 - 60), -360, 0, 4)
+                    PutTeki1_1p(23, ((Screen_Width - 30) / 2 + 60), -360, 0, 4)
                 End If
                 If m_GameTime = 1950 Then
-                    PutTeki1_1p(21, ((B270 - 30) / 2), -330, 0, 4)
+                    PutTeki1_1p(21, ((Screen_Width - 30) / 2), -330, 0, 4)
                 End If
 
             End If
 
             If m_GameTime = 2310 Then
-                PutTeki1_1p(33, ((B270 - 30) / 2), -210, 4, 4)
+                PutTeki1_1p(33, ((Screen_Width - 30) / 2), -210, 4, 4)
             End If
             If m_GameTime = 2390 Then
             End If
@@ -187,85 +187,85 @@ Partial Public Class Form1
                 PutTeki1_1p(10, (-90), 60, 0, 0)
             End If
             If m_GameTime = 2480 Then
-                PutTeki1_1p(11, (B270 + 60), 60, 0, 0)
+                PutTeki1_1p(11, (Screen_Width + 60), 60, 0, 0)
             End If
             If m_GameTime = 2500 Then
-                PutTeki1_1p(12, (B270 + 60), 60, 0, 0)
+                PutTeki1_1p(12, (Screen_Width + 60), 60, 0, 0)
             End If
             If m_GameTime = 2520 Then
-                PutTeki1_1p(13, (B270 + 60), 60, 0, 0)
+                PutTeki1_1p(13, (Screen_Width + 60), 60, 0, 0)
             End If
             If m_GameTime = 2540 Then
-                PutTeki1_1p(14, (B270 + 60), 60, 0, 0)
+                PutTeki1_1p(14, (Screen_Width + 60), 60, 0, 0)
             End If
 
             If m_GameTime = 2000 Then
-                PutTeki1_1p(136, ((B270 - 30) / 2 - 68), -330, 0, 3)
-                PutTeki1_1p(156, ((B270 - 30) / 2 + 68), -330, 0, 3)
+                PutTeki1_1p(136, ((Screen_Width - 30) / 2 - 68), -330, 0, 3)
+                PutTeki1_1p(156, ((Screen_Width - 30) / 2 + 68), -330, 0, 3)
             End If
             If m_GameTime = 2050 Then
-                PutTeki1_1p(137, ((B270 - 30) / 2 - 68), -330, 0, 3)
-                PutTeki1_1p(157, ((B270 - 30) / 2 + 68), -330, 0, 3)
+                PutTeki1_1p(137, ((Screen_Width - 30) / 2 - 68), -330, 0, 3)
+                PutTeki1_1p(157, ((Screen_Width - 30) / 2 + 68), -330, 0, 3)
             End If
             If m_GameTime = 2100 Then
-                PutTeki1_1p(138, ((B270 - 30) / 2 - 68), -330, 0, 3)
-                PutTeki1_1p(158, ((B270 - 30) / 2 + 68), -330, 0, 3)
+                PutTeki1_1p(138, ((Screen_Width - 30) / 2 - 68), -330, 0, 3)
+                PutTeki1_1p(158, ((Screen_Width - 30) / 2 + 68), -330, 0, 3)
             End If
             If m_GameTime = 2150 Then
-                PutTeki1_1p(139, ((B270 - 30) / 2 - 68), -330, 0, 3)
-                PutTeki1_1p(159, ((B270 - 30) / 2 + 68), -330, 0, 3)
+                PutTeki1_1p(139, ((Screen_Width - 30) / 2 - 68), -330, 0, 3)
+                PutTeki1_1p(159, ((Screen_Width - 30) / 2 + 68), -330, 0, 3)
             End If
             If m_GameTime = 2200 Then
-                PutTeki1_1p(140, ((B270 - 30) / 2 - 68), -330, 0, 3)
+                PutTeki1_1p(140, ((Screen_Width - 30) / 2 - 68), -330, 0, 3)
                 ' The first argument comes from this constant, so changing
                 ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX (160) also changes which enemy is placed here.
-                PutTeki1_1p(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ((B270 - 30) / 2 + 68), -330, 0, 3)
+                PutTeki1_1p(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ((Screen_Width - 30) / 2 + 68), -330, 0, 3)
             End If
 
             If m_GameTime = 2390 Then
                 PutTeki1_1p(116, (-191), 40, 0, 0)
                 ' The outer side spawns start 101 further out than the plain side ones: -191 on
-                ' the left, and B270 + 161 on the right (641 when B270 = 480).
-                PutTeki1_1p(121, (B270 + 60 + 101), 40, 0, 0)
+                ' the left, and Screen_Width + 161 on the right (641 when Screen_Width = 480).
+                PutTeki1_1p(121, (Screen_Width + 60 + 101), 40, 0, 0)
             End If
             If m_GameTime = 2430 Then
                 PutTeki1_1p(117, (-191), 40, 0, 0)
-                PutTeki1_1p(122, (B270 + 60 + 101), 40, 0, 0)
+                PutTeki1_1p(122, (Screen_Width + 60 + 101), 40, 0, 0)
             End If
             If m_GameTime = 2470 Then
                 PutTeki1_1p(118, (-191), 40, 0, 0)
-                PutTeki1_1p(123, (B270 + 60 + 101), 40, 0, 0)
+                PutTeki1_1p(123, (Screen_Width + 60 + 101), 40, 0, 0)
             End If
             If m_GameTime = 2510 Then
                 ' The first argument comes from ch_Teki1_1_V1_6_Val0_0_0_MAX (119), so changing
                 ' that constant changes this spawn.
                 PutTeki1_1p(ch_Teki1_1_V1_6_Val0_0_0_MAX, (-191), 40, 0, 0)
-                PutTeki1_1p(124, (B270 + 60 + 101), 40, 0, 0)
+                PutTeki1_1p(124, (Screen_Width + 60 + 101), 40, 0, 0)
             End If
             If m_GameTime = 2550 Then
                 PutTeki1_1p(120, (-191), 40, 0, 0)
-                PutTeki1_1p(125, (B270 + 60 + 101), 40, 0, 0)
+                PutTeki1_1p(125, (Screen_Width + 60 + 101), 40, 0, 0)
             End If
 
             ' At 2650 two separate blocks fire, placing 52 at the centre and then 50 and 51 at the
             ' sides.
             If m_GameTime = 2650 Then
-                PutTeki1_1p(52, ((B270 - 30) / 2), -380, 4, 4)
+                PutTeki1_1p(52, ((Screen_Width - 30) / 2), -380, 4, 4)
             End If
             If m_GameTime = 2650 Then
                 PutTeki1_1p(50, (-191), 40, 0, 0)
-                PutTeki1_1p(51, (B270 + 60 + 101), 40, 0, 0)
+                PutTeki1_1p(51, (Screen_Width + 60 + 101), 40, 0, 0)
             End If
 
             If m_Back_No = 3 Or m_Back_No = 4 Or m_Back_No = 5 Then
                 If m_GameTime = 2790 Then
-                    PutTeki1_1p(172, ((B270 - 30) / 2), -380, 0, 6)
+                    PutTeki1_1p(172, ((Screen_Width - 30) / 2), -380, 0, 6)
                 End If
                 If m_GameTime = 2820 Then
-                    PutTeki1_1p(173, ((B270 - 30) / 2), -380, 0, 6)
+                    PutTeki1_1p(173, ((Screen_Width - 30) / 2), -380, 0, 6)
                 End If
                 If m_GameTime = 2850 Then
-                    PutTeki1_1p(174, ((B270 - 30) / 2), -380, 0, 6)
+                    PutTeki1_1p(174, ((Screen_Width - 30) / 2), -380, 0, 6)
                 End If
             End If
 
@@ -274,69 +274,69 @@ Partial Public Class Form1
             ' at y = -550.
             If m_Back_No = 1 Then
                 If m_GameTime = 2760 Then
-                    PutTeki1_1p(42, ((B270 - 30) / 2), -350, 0, 4)
+                    PutTeki1_1p(42, ((Screen_Width - 30) / 2), -350, 0, 4)
                 End If
                 If m_GameTime = 2810 Then
-                    PutTeki1_1p(40, ((B270 - 30) / 2 - 130), -350, 0, 4)
-                    PutTeki1_1p(41, ((B270 - 30) / 2 + 130), -350, 0, 4)
+                    PutTeki1_1p(40, ((Screen_Width - 30) / 2 - 130), -350, 0, 4)
+                    PutTeki1_1p(41, ((Screen_Width - 30) / 2 + 130), -350, 0, 4)
                 End If
             End If
 
             If m_Back_No = 2 Then
                 If m_GameTime = 2760 Then
-                    PutTeki1_1p(40, ((B270 - 30) / 2 - 130), -350, 0, 4)
-                    PutTeki1_1p(41, ((B270 - 30) / 2 + 130), -350, 0, 4)
+                    PutTeki1_1p(40, ((Screen_Width - 30) / 2 - 130), -350, 0, 4)
+                    PutTeki1_1p(41, ((Screen_Width - 30) / 2 + 130), -350, 0, 4)
                 End If
                 If m_GameTime = 2810 Then
-                    PutTeki1_1p(42, ((B270 - 30) / 2 - 170), -350, 0, 4)
-                    PutTeki1_1p(43, ((B270 - 30) / 2 + 170), -350, 0, 4)
+                    PutTeki1_1p(42, ((Screen_Width - 30) / 2 - 170), -350, 0, 4)
+                    PutTeki1_1p(43, ((Screen_Width - 30) / 2 + 170), -350, 0, 4)
                 End If
             End If
             If m_Back_No = 3 Then
                 If m_GameTime = 2760 Then
-                    PutTeki1_1p(42, ((B270 - 30) / 2), -350, 0, 5)
+                    PutTeki1_1p(42, ((Screen_Width - 30) / 2), -350, 0, 5)
                 End If
                 If m_GameTime = 2810 Then
-                    PutTeki1_1p(40, ((B270 - 30) / 2 - 140), -450, 0, 5)
-                    PutTeki1_1p(41, ((B270 - 30) / 2 + 140), -450, 0, 5)
+                    PutTeki1_1p(40, ((Screen_Width - 30) / 2 - 140), -450, 0, 5)
+                    PutTeki1_1p(41, ((Screen_Width - 30) / 2 + 140), -450, 0, 5)
                 End If
             End If
             If m_Back_No = 4 Then
                 If m_GameTime = 2750 Then
-                    PutTeki1_1p(42, ((B270 - 30) / 2), -550, 0, 5)
+                    PutTeki1_1p(42, ((Screen_Width - 30) / 2), -550, 0, 5)
                 End If
                 If m_GameTime = 2790 Then
-                    PutTeki1_1p(40, ((B270 - 30) / 2 - 170), -550, 0, 5)
-                    PutTeki1_1p(41, ((B270 - 30) / 2 + 170), -550, 0, 5)
+                    PutTeki1_1p(40, ((Screen_Width - 30) / 2 - 170), -550, 0, 5)
+                    PutTeki1_1p(41, ((Screen_Width - 30) / 2 + 170), -550, 0, 5)
                 End If
             End If
             If m_Back_No = 5 Then
                 If m_GameTime = 2750 Then
-                    PutTeki1_1p(42, ((B270 - 30) / 2), -550, 0, 5)
+                    PutTeki1_1p(42, ((Screen_Width - 30) / 2), -550, 0, 5)
                 End If
                 If m_GameTime = 2790 Then
-                    PutTeki1_1p(40, ((B270 - 30) / 2 - 170), -550, 0, 5)
-                    PutTeki1_1p(41, ((B270 - 30) / 2 + 170), -550, 0, 5)
+                    PutTeki1_1p(40, ((Screen_Width - 30) / 2 - 170), -550, 0, 5)
+                    PutTeki1_1p(41, ((Screen_Width - 30) / 2 + 170), -550, 0, 5)
                 End If
             End If
 
             If m_Back_No = 6 Then
                 If m_GameTime = 2760 Then
-                    PutTeki1_1p(40, ((B270 - 30) / 2 - 130), -450, 0, 5)
-                    PutTeki1_1p(41, ((B270 - 30) / 2 + 130), -450, 0, 5)
+                    PutTeki1_1p(40, ((Screen_Width - 30) / 2 - 130), -450, 0, 5)
+                    PutTeki1_1p(41, ((Screen_Width - 30) / 2 + 130), -450, 0, 5)
                 End If
                 If m_GameTime = 2810 Then
-                    PutTeki1_1p(42, ((B270 - 30) / 2 - 170), -450, 0, 5)
-                    PutTeki1_1p(43, ((B270 - 30) / 2 + 170), -450, 0, 5)
+                    PutTeki1_1p(42, ((Screen_Width - 30) / 2 - 170), -450, 0, 5)
+                    PutTeki1_1p(43, ((Screen_Width - 30) / 2 + 170), -450, 0, 5)
                 End If
 
             End If
             If m_GameTime = 2850 Then
-                PutTeki1_1p(54, ((B270 - 30) / 2), -510, 4, 4)
+                PutTeki1_1p(54, ((Screen_Width - 30) / 2), -510, 4, 4)
             End If
 
             If m_GameTime = 3130 Then
-                PutTeki1_1p(55, ((B270 - 30) / 2), -510, 4, 4)
+                PutTeki1_1p(55, ((Screen_Width - 30) / 2), -510, 4, 4)
             End If
 
         End If
@@ -347,16 +347,16 @@ Partial Public Class Form1
 
 
             If m_GameTime = 1350 Then
-                PutTeki1_1p(40, ((B270 - 30) / 2 - 130), -350, 0, 4)
-                PutTeki1_1p(41, ((B270 - 30) / 2 + 130), -350, 0, 4)
+                PutTeki1_1p(40, ((Screen_Width - 30) / 2 - 130), -350, 0, 4)
+                PutTeki1_1p(41, ((Screen_Width - 30) / 2 + 130), -350, 0, 4)
             End If
             If m_GameTime = 1400 Then
-                PutTeki1_1p(42, ((B270 - 30) / 2 - 170), -350, 0, 4)
-                PutTeki1_1p(43, ((B270 - 30) / 2 + 170), -350, 0, 4)
+                PutTeki1_1p(42, ((Screen_Width - 30) / 2 - 170), -350, 0, 4)
+                PutTeki1_1p(43, ((Screen_Width - 30) / 2 + 170), -350, 0, 4)
             End If
 
             If m_GameTime = 1450 Then
-                PutTeki1_1p(54, ((B270 - 30) / 2), -510, 4, 4)
+                PutTeki1_1p(54, ((Screen_Width - 30) / 2), -510, 4, 4)
             End If
         End If
 

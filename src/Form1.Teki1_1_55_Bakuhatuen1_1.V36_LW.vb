@@ -50,9 +50,9 @@ Partial Public Class Form1
                 If ch_Teki1_1_55_Bakuhatuen1_1_0_dx(i) = 0 Then ch_Teki1_1_55_Bakuhatuen1_1_0_dx(i) = 0
                 ' This runs after the move, so a zero dy becomes -20 only from the next frame on.
                 If ch_Teki1_1_55_Bakuhatuen1_1_0_dy(i) = 0 Then ch_Teki1_1_55_Bakuhatuen1_1_0_dy(i) = -20                        'ＢＯＮＢＯＮ１個バ－ジョン移動量-20
-                ' Particles are culled 100 pixels outside the B270 by B480 field and parked at the
+                ' Particles are culled 100 pixels outside the Screen_Width by Screen_Height field and parked at the
                 ' same point Init uses.
-                If ch_Teki1_1_55_Bakuhatuen1_1_0_x(i) <= -100 Or ch_Teki1_1_55_Bakuhatuen1_1_0_x(i) >= B270 + 100 Or ch_Teki1_1_55_Bakuhatuen1_1_0_y(i) <= -100 Or ch_Teki1_1_55_Bakuhatuen1_1_0_y(i) >= B480 + 100 Then
+                If ch_Teki1_1_55_Bakuhatuen1_1_0_x(i) <= -100 Or ch_Teki1_1_55_Bakuhatuen1_1_0_x(i) >= Screen_Width + 100 Or ch_Teki1_1_55_Bakuhatuen1_1_0_y(i) <= -100 Or ch_Teki1_1_55_Bakuhatuen1_1_0_y(i) >= Screen_Height + 100 Then
                     ch_Teki1_1_55_Bakuhatuen1_1_0_x(i) = -2550                                    '１－１多段爆発エフェクト画面外に出た時、消去位置を設定する
                     ch_Teki1_1_55_Bakuhatuen1_1_0_y(i) = -3550
                     ch_Teki1_1_55_Bakuhatuen1_1_0_active(i) = 0
@@ -91,7 +91,7 @@ Partial Public Class Form1
                 ch_Teki1_1_55_Bakuhatuen1_1_1_y(i) += ch_Teki1_1_55_Bakuhatuen1_1_1_dy(i) + cRandom1.Next(20) - cRandom1.Next(20)
                 If ch_Teki1_1_55_Bakuhatuen1_1_1_dx(i) = 0 Then ch_Teki1_1_55_Bakuhatuen1_1_1_dx(i) = 0
                 If ch_Teki1_1_55_Bakuhatuen1_1_1_dy(i) = 0 Then ch_Teki1_1_55_Bakuhatuen1_1_1_dy(i) = -20                        'ＢＯＮＢＯＮ１個バ－ジョン移動量-20
-                If ch_Teki1_1_55_Bakuhatuen1_1_1_x(i) <= -100 Or ch_Teki1_1_55_Bakuhatuen1_1_1_x(i) >= B270 + 100 Or ch_Teki1_1_55_Bakuhatuen1_1_1_y(i) <= -100 Or ch_Teki1_1_55_Bakuhatuen1_1_1_y(i) >= B480 + 100 Then
+                If ch_Teki1_1_55_Bakuhatuen1_1_1_x(i) <= -100 Or ch_Teki1_1_55_Bakuhatuen1_1_1_x(i) >= Screen_Width + 100 Or ch_Teki1_1_55_Bakuhatuen1_1_1_y(i) <= -100 Or ch_Teki1_1_55_Bakuhatuen1_1_1_y(i) >= Screen_Height + 100 Then
                     ch_Teki1_1_55_Bakuhatuen1_1_1_x(i) = -2550                                    '１－１多段爆発エフェクト画面外に出た時、消去位置を設定する
                     ch_Teki1_1_55_Bakuhatuen1_1_1_y(i) = -3550
                     ch_Teki1_1_55_Bakuhatuen1_1_1_active(i) = 0
@@ -102,10 +102,10 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_55_V36_LW_Val0_0_0()
         Dim i As Integer
         For i = 0 To 35
-            ch_Teki1_1_55_V36_LW_Val0_0_0_x(i) = B270 + 2550
-            ' The "/" is floating division; with B480 = 480 the parked y is 235, and the parked x
+            ch_Teki1_1_55_V36_LW_Val0_0_0_x(i) = Screen_Width + 2550
+            ' The "/" is floating division; with Screen_Height = 480 the parked y is 235, and the parked x
             ' lies past the 1000-pixel cull margin.
-            ch_Teki1_1_55_V36_LW_Val0_0_0_y(i) = (B480 - 10) / 2
+            ch_Teki1_1_55_V36_LW_Val0_0_0_y(i) = (Screen_Height - 10) / 2
             ch_Teki1_1_55_V36_LW_Val0_0_0_dx(i) = 0
             ch_Teki1_1_55_V36_LW_Val0_0_0_dy(i) = 0
             ch_Teki1_1_55_V36_LW_Val0_0_0_dr(i) = 0
@@ -237,11 +237,11 @@ Partial Public Class Form1
                 ' The cull margin is 1000 pixels, far wider than the particles' 100, so a curving
                 ' bomb can leave the screen and come back before it is reset.
                 If ch_Teki1_1_55_V36_LW_Val0_0_0_x(i) <= -1000 Or _
-                    ch_Teki1_1_55_V36_LW_Val0_0_0_x(i) >= B270 + 1000 Or _
+                    ch_Teki1_1_55_V36_LW_Val0_0_0_x(i) >= Screen_Width + 1000 Or _
                     ch_Teki1_1_55_V36_LW_Val0_0_0_y(i) <= -1000 Or _
-                    ch_Teki1_1_55_V36_LW_Val0_0_0_y(i) >= B480 + 1000 Then
-                    ch_Teki1_1_55_V36_LW_Val0_0_0_x(i) = B270 + 2550
-                    ch_Teki1_1_55_V36_LW_Val0_0_0_y(i) = (B480 - 10) / 2
+                    ch_Teki1_1_55_V36_LW_Val0_0_0_y(i) >= Screen_Height + 1000 Then
+                    ch_Teki1_1_55_V36_LW_Val0_0_0_x(i) = Screen_Width + 2550
+                    ch_Teki1_1_55_V36_LW_Val0_0_0_y(i) = (Screen_Height - 10) / 2
                     ch_Teki1_1_55_V36_LW_Val0_0_0_dx(i) = 0
                     ch_Teki1_1_55_V36_LW_Val0_0_0_dy(i) = 0
                     ch_Teki1_1_55_V36_LW_Val0_0_0_active(i) = 0
@@ -271,8 +271,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_55_V36_LW_Val0_0_1()
         Dim i As Integer
         For i = 0 To 35
-            ch_Teki1_1_55_V36_LW_Val0_0_1_x(i) = B270 + 2550
-            ch_Teki1_1_55_V36_LW_Val0_0_1_y(i) = (B480 - 10) / 2
+            ch_Teki1_1_55_V36_LW_Val0_0_1_x(i) = Screen_Width + 2550
+            ch_Teki1_1_55_V36_LW_Val0_0_1_y(i) = (Screen_Height - 10) / 2
             ch_Teki1_1_55_V36_LW_Val0_0_1_dx(i) = 0
             ch_Teki1_1_55_V36_LW_Val0_0_1_dy(i) = 0
             ch_Teki1_1_55_V36_LW_Val0_0_1_dr(i) = 0

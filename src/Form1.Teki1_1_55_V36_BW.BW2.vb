@@ -7,8 +7,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_55_V36_BW_Val0_0_1()    'SUB
         Dim jj As Integer
         For jj = 0 To 35
-            ch_Teki1_1_55_V36_BW_Val0_0_1_x(jj) = B270 + 2550     '座標位置(X)
-            ch_Teki1_1_55_V36_BW_Val0_0_1_y(jj) = CInt((B480 - 10) / 2)     '座標位置(Y)
+            ch_Teki1_1_55_V36_BW_Val0_0_1_x(jj) = Screen_Width + 2550     '座標位置(X)
+            ch_Teki1_1_55_V36_BW_Val0_0_1_y(jj) = CInt((Screen_Height - 10) / 2)     '座標位置(Y)
             ch_Teki1_1_55_V36_BW_Val0_0_1_dx(jj) = 0      '移動量(X)
             ch_Teki1_1_55_V36_BW_Val0_0_1_dy(jj) = 0      '移動量(Y)
             ch_Teki1_1_55_V36_BW_Val0_0_1_dr(jj) = 0   '移動方向   Rad
@@ -25,7 +25,7 @@ Partial Public Class Form1
         ' A slot still in flight is left alone, so a launch whose slot has not been recycled yet
         ' is skipped for that cycle.
         If ch_Teki1_1_55_V36_BW_Val0_0_1_active(Kazu1) = 0 Then    'ACTIVEチェック
-            ' For any m_Back_No other than 1 or 3 the position is left as parked, with x at B270 +
+            ' For any m_Back_No other than 1 or 3 the position is left as parked, with x at Screen_Width +
             ' 2550. That is already past the recycle bound, and one step moves x by at most 24, so
             ' Move frees the bullet on its first step.
             If m_Back_No = 1 Then
@@ -131,17 +131,17 @@ Partial Public Class Form1
                 ' -23.
                 ch_Teki1_1_55_V36_BW_Val0_0_1_x(jj) = ch_Teki1_1_55_V36_BW_Val0_0_1_x(jj) + CInt(ch_Teki1_1_55_V36_BW_Val0_0_1_dx(jj) * Math.Cos(0 + ch_Teki1_1_55_V36_BW_Val0_0_1_dr(jj)))
                 ch_Teki1_1_55_V36_BW_Val0_0_1_y(jj) = ch_Teki1_1_55_V36_BW_Val0_0_1_y(jj) + CInt(ch_Teki1_1_55_V36_BW_Val0_0_1_dy(jj) * Math.Sin(0 + ch_Teki1_1_55_V36_BW_Val0_0_1_dr(jj)))
-                ' A bullet is gone only once it is 1000 beyond the field of 0 to B270 by 0 to
-                ' B480. It is then parked as in Init and left free for Put to reuse.
-                If ch_Teki1_1_55_V36_BW_Val0_0_1_x(jj) <= -1000 Or ch_Teki1_1_55_V36_BW_Val0_0_1_x(jj) >= B270 + 1000 Or ch_Teki1_1_55_V36_BW_Val0_0_1_y(jj) <= -1000 Or ch_Teki1_1_55_V36_BW_Val0_0_1_y(jj) >= B480 + 1000 Then
-                    ch_Teki1_1_55_V36_BW_Val0_0_1_x(jj) = B270 + 2550     '座標位置(X)
-                    ch_Teki1_1_55_V36_BW_Val0_0_1_y(jj) = CInt((B480 - 10) / 2)     '座標位置(Y)
+                ' A bullet is gone only once it is 1000 beyond the field of 0 to Screen_Width by 0 to
+                ' Screen_Height. It is then parked as in Init and left free for Put to reuse.
+                If ch_Teki1_1_55_V36_BW_Val0_0_1_x(jj) <= -1000 Or ch_Teki1_1_55_V36_BW_Val0_0_1_x(jj) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_BW_Val0_0_1_y(jj) <= -1000 Or ch_Teki1_1_55_V36_BW_Val0_0_1_y(jj) >= Screen_Height + 1000 Then
+                    ch_Teki1_1_55_V36_BW_Val0_0_1_x(jj) = Screen_Width + 2550     '座標位置(X)
+                    ch_Teki1_1_55_V36_BW_Val0_0_1_y(jj) = CInt((Screen_Height - 10) / 2)     '座標位置(Y)
                     ch_Teki1_1_55_V36_BW_Val0_0_1_dx(jj) = 0      '移動量(X)
                     ch_Teki1_1_55_V36_BW_Val0_0_1_dy(jj) = 0      '移動量(Y)
                     ch_Teki1_1_55_V36_BW_Val0_0_1_active(jj) = 0        'ActiveFlag
                 End If
                 ' The hit test runs after the recycle step, so a bullet freed this tick is tested
-                ' at its parking spot, B270 + 2550.
+                ' at its parking spot, Screen_Width + 2550.
                 If ch_Teki1_1_55_V36_BW_Val0_0_1_x(jj) > 0 Then
                     ' Once BonBon is 1 and Active is not 1, this test is skipped, so such a hit is
                     ' recorded only once. A hit does not deactivate the bullet; it keeps moving.
@@ -163,8 +163,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_55_V36_BW2_Val0_0_0()    'SUB
         Dim jj As Integer
         For jj = 0 To 71
-            ch_Teki1_1_55_V36_BW2_Val0_0_0_x(jj) = B270 + 2550     '座標位置(X)
-            ch_Teki1_1_55_V36_BW2_Val0_0_0_y(jj) = CInt((B480 - 10) / 2)     '座標位置(Y)
+            ch_Teki1_1_55_V36_BW2_Val0_0_0_x(jj) = Screen_Width + 2550     '座標位置(X)
+            ch_Teki1_1_55_V36_BW2_Val0_0_0_y(jj) = CInt((Screen_Height - 10) / 2)     '座標位置(Y)
             ch_Teki1_1_55_V36_BW2_Val0_0_0_dx(jj) = 0      '移動量(X)
             ch_Teki1_1_55_V36_BW2_Val0_0_0_dy(jj) = 0      '移動量(Y)
             ch_Teki1_1_55_V36_BW2_Val0_0_0_dr(jj) = 0   '移動方向   Rad
@@ -267,9 +267,9 @@ Partial Public Class Form1
                 If ch_Teki1_1_55_V36_BW2_Val0_0_0_drt(jj) >= 101 Then ch_Teki1_1_55_V36_BW2_Val0_0_0_drt(jj) = 102
                 ch_Teki1_1_55_V36_BW2_Val0_0_0_x(jj) = ch_Teki1_1_55_V36_BW2_Val0_0_0_x(jj) + CInt(ch_Teki1_1_55_V36_BW2_Val0_0_0_dx(jj) * Math.Cos(0 + ch_Teki1_1_55_V36_BW2_Val0_0_0_dr(jj)))
                 ch_Teki1_1_55_V36_BW2_Val0_0_0_y(jj) = ch_Teki1_1_55_V36_BW2_Val0_0_0_y(jj) + CInt(ch_Teki1_1_55_V36_BW2_Val0_0_0_dy(jj) * Math.Sin(0 + ch_Teki1_1_55_V36_BW2_Val0_0_0_dr(jj)))
-                If ch_Teki1_1_55_V36_BW2_Val0_0_0_x(jj) <= -1000 Or ch_Teki1_1_55_V36_BW2_Val0_0_0_x(jj) >= B270 + 1000 Or ch_Teki1_1_55_V36_BW2_Val0_0_0_y(jj) <= -1000 Or ch_Teki1_1_55_V36_BW2_Val0_0_0_y(jj) >= B480 + 1000 Then
-                    ch_Teki1_1_55_V36_BW2_Val0_0_0_x(jj) = B270 + 2550     '座標位置(X)
-                    ch_Teki1_1_55_V36_BW2_Val0_0_0_y(jj) = CInt((B480 - 10) / 2)     '座標位置(Y)
+                If ch_Teki1_1_55_V36_BW2_Val0_0_0_x(jj) <= -1000 Or ch_Teki1_1_55_V36_BW2_Val0_0_0_x(jj) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_BW2_Val0_0_0_y(jj) <= -1000 Or ch_Teki1_1_55_V36_BW2_Val0_0_0_y(jj) >= Screen_Height + 1000 Then
+                    ch_Teki1_1_55_V36_BW2_Val0_0_0_x(jj) = Screen_Width + 2550     '座標位置(X)
+                    ch_Teki1_1_55_V36_BW2_Val0_0_0_y(jj) = CInt((Screen_Height - 10) / 2)     '座標位置(Y)
                     ch_Teki1_1_55_V36_BW2_Val0_0_0_dx(jj) = 0      '移動量(X)
                     ch_Teki1_1_55_V36_BW2_Val0_0_0_dy(jj) = 0      '移動量(Y)
                     ch_Teki1_1_55_V36_BW2_Val0_0_0_active(jj) = 0        'ActiveFlag

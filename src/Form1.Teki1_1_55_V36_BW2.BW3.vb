@@ -11,12 +11,12 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_55_V36_BW2_Val0_0_1()
         Dim i As Integer
         For i = 0 To 71
-            ' Parks the slot far to the right, past the cull limit at B270 + 1000, away from the
+            ' Parks the slot far to the right, past the cull limit at Screen_Width + 1000, away from the
             ' play area.
-            ch_Teki1_1_55_V36_BW2_Val0_0_1_x(i) = B270 + 2550 '' ちょっとずらしてる
-            ' The division gives a Double; if B480 - 10 is odd, the half is rounded to even when
+            ch_Teki1_1_55_V36_BW2_Val0_0_1_x(i) = Screen_Width + 2550 '' ちょっとずらしてる
+            ' The division gives a Double; if Screen_Height - 10 is odd, the half is rounded to even when
             ' stored.
-            ch_Teki1_1_55_V36_BW2_Val0_0_1_y(i) = (B480 - 10) / 2
+            ch_Teki1_1_55_V36_BW2_Val0_0_1_y(i) = (Screen_Height - 10) / 2
             ch_Teki1_1_55_V36_BW2_Val0_0_1_dx(i) = 0
             ch_Teki1_1_55_V36_BW2_Val0_0_1_dy(i) = 0
             ch_Teki1_1_55_V36_BW2_Val0_0_1_dr(i) = 0.0#
@@ -274,12 +274,12 @@ Partial Public Class Form1
                 ch_Teki1_1_55_V36_BW2_Val0_0_1_x(i) = ch_Teki1_1_55_V36_BW2_Val0_0_1_x(i) + CInt(ch_Teki1_1_55_V36_BW2_Val0_0_1_dx(i) * Math.Cos(0 + ch_Teki1_1_55_V36_BW2_Val0_0_1_dr(i)))
                 ch_Teki1_1_55_V36_BW2_Val0_0_1_y(i) = ch_Teki1_1_55_V36_BW2_Val0_0_1_y(i) + CInt(ch_Teki1_1_55_V36_BW2_Val0_0_1_dy(i) * Math.Sin(0 + ch_Teki1_1_55_V36_BW2_Val0_0_1_dr(i)))
 
-                ' Bullets are dropped only 1000 px beyond 0..B270 and 0..B480, so a bullet may
+                ' Bullets are dropped only 1000 px beyond 0..Screen_Width and 0..Screen_Height, so a bullet may
                 ' leave the form and curve back in. dr and drt are left as they are here; Put sets
                 ' them again on the next fire.
-                If ch_Teki1_1_55_V36_BW2_Val0_0_1_x(i) <= -1000 Or ch_Teki1_1_55_V36_BW2_Val0_0_1_x(i) >= B270 + 1000 Or ch_Teki1_1_55_V36_BW2_Val0_0_1_y(i) <= -1000 Or ch_Teki1_1_55_V36_BW2_Val0_0_1_y(i) >= B480 + 1000 Then
-                    ch_Teki1_1_55_V36_BW2_Val0_0_1_x(i) = B270 + 2550 '' ちょっとずらしてる
-                    ch_Teki1_1_55_V36_BW2_Val0_0_1_y(i) = (B480 - 10) / 2
+                If ch_Teki1_1_55_V36_BW2_Val0_0_1_x(i) <= -1000 Or ch_Teki1_1_55_V36_BW2_Val0_0_1_x(i) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_BW2_Val0_0_1_y(i) <= -1000 Or ch_Teki1_1_55_V36_BW2_Val0_0_1_y(i) >= Screen_Height + 1000 Then
+                    ch_Teki1_1_55_V36_BW2_Val0_0_1_x(i) = Screen_Width + 2550 '' ちょっとずらしてる
+                    ch_Teki1_1_55_V36_BW2_Val0_0_1_y(i) = (Screen_Height - 10) / 2
                     ch_Teki1_1_55_V36_BW2_Val0_0_1_dx(i) = 0
                     ch_Teki1_1_55_V36_BW2_Val0_0_1_dy(i) = 0
                     ch_Teki1_1_55_V36_BW2_Val0_0_1_active(i) = 0
@@ -309,8 +309,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_55_V36_BW3_Val0_0_0()
         Dim i As Integer
         For i = 0 To 107
-            ch_Teki1_1_55_V36_BW3_Val0_0_0_x(i) = B270 + 2550 '' ちょっとずらしてる
-            ch_Teki1_1_55_V36_BW3_Val0_0_0_y(i) = (B480 - 10) / 2
+            ch_Teki1_1_55_V36_BW3_Val0_0_0_x(i) = Screen_Width + 2550 '' ちょっとずらしてる
+            ch_Teki1_1_55_V36_BW3_Val0_0_0_y(i) = (Screen_Height - 10) / 2
             ch_Teki1_1_55_V36_BW3_Val0_0_0_dx(i) = 0
             ch_Teki1_1_55_V36_BW3_Val0_0_0_dy(i) = 0
             ch_Teki1_1_55_V36_BW3_Val0_0_0_dr(i) = 0.0#

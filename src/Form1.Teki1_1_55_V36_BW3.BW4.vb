@@ -293,13 +293,13 @@ Partial Public Class Form1
 				ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) += CInt(ch_Teki1_1_55_V36_BW3_Val0_0_1_dx(i) * Math.Cos(0.0# + ch_Teki1_1_55_V36_BW3_Val0_0_1_dr(i)))
 				ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) += CInt(ch_Teki1_1_55_V36_BW3_Val0_0_1_dy(i) * Math.Sin(0.0# + ch_Teki1_1_55_V36_BW3_Val0_0_1_dr(i)))
 
-				' There is a 1000-pixel margin beyond 0, B270 and B480 before a bullet is retired,
+				' There is a 1000-pixel margin beyond 0, Screen_Width and Screen_Height before a bullet is retired,
 				' so curving bullets may leave view and return.
-				If ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) <= -1000 Or ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) >= B270 + 1000 Or ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) <= -1000 Or ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) >= B480 + 1000 Then
+				If ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) <= -1000 Or ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) <= -1000 Or ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) >= Screen_Height + 1000 Then
 					' Retired bullets are parked at the same spot used by
 					' InitTeki1_1_55_V36_BW4_Val0_0_0 and marked inactive.
-					ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) = B270 + 30 * 85
-					ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) = CInt((B480 - 10) / 2)
+					ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) = Screen_Width + 30 * 85
+					ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) = CInt((Screen_Height - 10) / 2)
 					ch_Teki1_1_55_V36_BW3_Val0_0_1_dx(i) = 0
 					ch_Teki1_1_55_V36_BW3_Val0_0_1_dy(i) = 0
 					ch_Teki1_1_55_V36_BW3_Val0_0_1_active(i) = 0
@@ -330,10 +330,10 @@ Partial Public Class Form1
 		Dim i As Integer
 
 		For i = 0 To 12 * 12 - 1
-			ch_Teki1_1_55_V36_BW4_Val0_0_0_x(i) = B270 + 30 * 85
-			' CInt rounds half to even. For example, B480 = 480 gives 235, and B480 = 481 gives
+			ch_Teki1_1_55_V36_BW4_Val0_0_0_x(i) = Screen_Width + 30 * 85
+			' CInt rounds half to even. For example, Screen_Height = 480 gives 235, and Screen_Height = 481 gives
 			' 235.5, which rounds to 236.
-			ch_Teki1_1_55_V36_BW4_Val0_0_0_y(i) = CInt((B480 - 10) / 2)
+			ch_Teki1_1_55_V36_BW4_Val0_0_0_y(i) = CInt((Screen_Height - 10) / 2)
 			ch_Teki1_1_55_V36_BW4_Val0_0_0_dx(i) = 0
 			ch_Teki1_1_55_V36_BW4_Val0_0_0_dy(i) = 0
 			ch_Teki1_1_55_V36_BW4_Val0_0_0_dr(i) = 0

@@ -224,13 +224,13 @@ Partial Public Class Form1
                     ' becomes a step of 2.
                     ch_Teki1_1_55_V36_BW3_Val0_0_0_x(Kazu1) = ch_Teki1_1_55_V36_BW3_Val0_0_0_x(Kazu1) + CInt(ch_Teki1_1_55_V36_BW3_Val0_0_0_dx(Kazu1) * Math.Cos(0 + ch_Teki1_1_55_V36_BW3_Val0_0_0_dr(Kazu1)))
                     ch_Teki1_1_55_V36_BW3_Val0_0_0_y(Kazu1) = ch_Teki1_1_55_V36_BW3_Val0_0_0_y(Kazu1) + CInt(ch_Teki1_1_55_V36_BW3_Val0_0_0_dy(Kazu1) * Math.Sin(0 + ch_Teki1_1_55_V36_BW3_Val0_0_0_dr(Kazu1)))
-                    ' A bullet is retired only once it is 1000 pixels beyond the B270 by B480
+                    ' A bullet is retired only once it is 1000 pixels beyond the Screen_Width by Screen_Height
                     ' area. It is then parked with zero speed and marked inactive.
-                    If ch_Teki1_1_55_V36_BW3_Val0_0_0_x(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW3_Val0_0_0_x(Kazu1) >= B270 + 1000 Or ch_Teki1_1_55_V36_BW3_Val0_0_0_y(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW3_Val0_0_0_y(Kazu1) >= B480 + 1000 Then
-                        ch_Teki1_1_55_V36_BW3_Val0_0_0_x(Kazu1) = B270 + 2550
+                    If ch_Teki1_1_55_V36_BW3_Val0_0_0_x(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW3_Val0_0_0_x(Kazu1) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_BW3_Val0_0_0_y(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW3_Val0_0_0_y(Kazu1) >= Screen_Height + 1000 Then
+                        ch_Teki1_1_55_V36_BW3_Val0_0_0_x(Kazu1) = Screen_Width + 2550
                         ' The division yields a Double that is rounded into the Integer; for
-                        ' example, B480 = 480 gives 235.
-                        ch_Teki1_1_55_V36_BW3_Val0_0_0_y(Kazu1) = (B480 - 10) / 2
+                        ' example, Screen_Height = 480 gives 235.
+                        ch_Teki1_1_55_V36_BW3_Val0_0_0_y(Kazu1) = (Screen_Height - 10) / 2
                         ch_Teki1_1_55_V36_BW3_Val0_0_0_dx(Kazu1) = 0
                         ch_Teki1_1_55_V36_BW3_Val0_0_0_dy(Kazu1) = 0
                         ch_Teki1_1_55_V36_BW3_Val0_0_0_active(Kazu1) = 0
@@ -262,8 +262,8 @@ Partial Public Class Form1
         Dim i As Integer
 
         For i = 0 To 107
-            ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) = B270 + 2550
-            ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) = (B480 - 10) / 2
+            ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) = Screen_Width + 2550
+            ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) = (Screen_Height - 10) / 2
             ch_Teki1_1_55_V36_BW3_Val0_0_1_dx(i) = 0
             ch_Teki1_1_55_V36_BW3_Val0_0_1_dy(i) = 0
             ch_Teki1_1_55_V36_BW3_Val0_0_1_dr(i) = 0

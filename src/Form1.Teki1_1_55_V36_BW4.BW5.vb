@@ -261,14 +261,14 @@ Partial Public Class Form1
                 ' of a pixel is lost. dx and dy scale the two axes separately.
                 ch_Teki1_1_55_V36_BW4_Val0_0_1_x(Kazu1) += ch_Teki1_1_55_V36_BW4_Val0_0_1_dx(Kazu1) * Math.Cos(0 + ch_Teki1_1_55_V36_BW4_Val0_0_1_dr(Kazu1))
                 ch_Teki1_1_55_V36_BW4_Val0_0_1_y(Kazu1) += ch_Teki1_1_55_V36_BW4_Val0_0_1_dy(Kazu1) * Math.Sin(0 + ch_Teki1_1_55_V36_BW4_Val0_0_1_dr(Kazu1))
-                ' A margin of 1000 beyond B270 and B480 lets a curving bullet swing well outside
+                ' A margin of 1000 beyond Screen_Width and Screen_Height lets a curving bullet swing well outside
                 ' the visible area and come back before it is dropped.
-                If ch_Teki1_1_55_V36_BW4_Val0_0_1_x(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW4_Val0_0_1_x(Kazu1) >= B270 + 1000 Or ch_Teki1_1_55_V36_BW4_Val0_0_1_y(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW4_Val0_0_1_y(Kazu1) >= B480 + 1000 Then '画面外なら、
-                    ' The parked point lies to the right of the 1000 margin. With B480 = 480, the
+                If ch_Teki1_1_55_V36_BW4_Val0_0_1_x(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW4_Val0_0_1_x(Kazu1) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_BW4_Val0_0_1_y(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW4_Val0_0_1_y(Kazu1) >= Screen_Height + 1000 Then '画面外なら、
+                    ' The parked point lies to the right of the 1000 margin. With Screen_Height = 480, the
                     ' y value is (480 - 10) / 2 = 235. Setting active to 0 keeps the slot from
                     ' moving again until it is placed anew.
-                    ch_Teki1_1_55_V36_BW4_Val0_0_1_x(Kazu1) = B270 + 2550 '行方不明にする〜
-                    ch_Teki1_1_55_V36_BW4_Val0_0_1_y(Kazu1) = (B480 - 10) / 2
+                    ch_Teki1_1_55_V36_BW4_Val0_0_1_x(Kazu1) = Screen_Width + 2550 '行方不明にする〜
+                    ch_Teki1_1_55_V36_BW4_Val0_0_1_y(Kazu1) = (Screen_Height - 10) / 2
                     ch_Teki1_1_55_V36_BW4_Val0_0_1_dx(Kazu1) = 0
                     ch_Teki1_1_55_V36_BW4_Val0_0_1_dy(Kazu1) = 0
                     ch_Teki1_1_55_V36_BW4_Val0_0_1_active(Kazu1) = 0
@@ -300,8 +300,8 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_55_V36_BW5_Val0_0_0()
         For Kazu1 As Integer = 0 To 179
-            ch_Teki1_1_55_V36_BW5_Val0_0_0_x(Kazu1) = B270 + 2550
-            ch_Teki1_1_55_V36_BW5_Val0_0_0_y(Kazu1) = (B480 - 10) / 2
+            ch_Teki1_1_55_V36_BW5_Val0_0_0_x(Kazu1) = Screen_Width + 2550
+            ch_Teki1_1_55_V36_BW5_Val0_0_0_y(Kazu1) = (Screen_Height - 10) / 2
             ch_Teki1_1_55_V36_BW5_Val0_0_0_dx(Kazu1) = 0
             ch_Teki1_1_55_V36_BW5_Val0_0_0_dy(Kazu1) = 0
             ch_Teki1_1_55_V36_BW5_Val0_0_0_dr(Kazu1) = 0

@@ -307,21 +307,21 @@ Partial Public Class Form1
                 ' CInt rounds to the nearest integer (halves go to even), so a step smaller than
                 ' 0.5 px is lost. With dy = 24 and sin = 0.01, the y step is 0.
                 ch_Teki1_1_55_V36_BW4_Val0_0_0_y(i) += CInt(ch_Teki1_1_55_V36_BW4_Val0_0_0_dy(i) * Math.Sin(Math.PI * 0 / 180 + ch_Teki1_1_55_V36_BW4_Val0_0_0_dr(i)))
-                ' A bullet is dropped only once it is 1000 px beyond the 0..B270 or 0..B480 range.
+                ' A bullet is dropped only once it is 1000 px beyond the 0..Screen_Width or 0..Screen_Height range.
                 ' It is parked at the same position the Init routine uses, with zero speed.
                 If ch_Teki1_1_55_V36_BW4_Val0_0_0_x(i) <= -1000 Or _
-                   ch_Teki1_1_55_V36_BW4_Val0_0_0_x(i) >= B270 + 1000 Or _
+                   ch_Teki1_1_55_V36_BW4_Val0_0_0_x(i) >= Screen_Width + 1000 Or _
                     ch_Teki1_1_55_V36_BW4_Val0_0_0_y(i) <= -1000 Or _
-                    ch_Teki1_1_55_V36_BW4_Val0_0_0_y(i) >= B480 + 1000 Then
-                    ch_Teki1_1_55_V36_BW4_Val0_0_0_x(i) = B270 + 2550
-                    ch_Teki1_1_55_V36_BW4_Val0_0_0_y(i) = CInt((B480 - 10) / 2)
+                    ch_Teki1_1_55_V36_BW4_Val0_0_0_y(i) >= Screen_Height + 1000 Then
+                    ch_Teki1_1_55_V36_BW4_Val0_0_0_x(i) = Screen_Width + 2550
+                    ch_Teki1_1_55_V36_BW4_Val0_0_0_y(i) = CInt((Screen_Height - 10) / 2)
                     ch_Teki1_1_55_V36_BW4_Val0_0_0_dx(i) = 0
                     ch_Teki1_1_55_V36_BW4_Val0_0_0_dy(i) = 0
                     ch_Teki1_1_55_V36_BW4_Val0_0_0_active(i) = 0
                 End If
 
                 ' The hit test still runs for a bullet parked in this same tick, but its parked x
-                ' is far to the right of B270.
+                ' is far to the right of Screen_Width.
                 If ch_Teki1_1_55_V36_BW4_Val0_0_0_x(i) > 0 Then
                     ' A hit registers while the ship's active flag is 1 or BonBon is still 0.
                     If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
@@ -349,8 +349,8 @@ Partial Public Class Form1
         Dim i As Integer = 0
 
         Do
-            ch_Teki1_1_55_V36_BW4_Val0_0_1_x(i) = B270 + 2550
-            ch_Teki1_1_55_V36_BW4_Val0_0_1_y(i) = CInt((B480 - 10) / 2)
+            ch_Teki1_1_55_V36_BW4_Val0_0_1_x(i) = Screen_Width + 2550
+            ch_Teki1_1_55_V36_BW4_Val0_0_1_y(i) = CInt((Screen_Height - 10) / 2)
             ch_Teki1_1_55_V36_BW4_Val0_0_1_dx(i) = 0
             ch_Teki1_1_55_V36_BW4_Val0_0_1_dy(i) = 0
             ch_Teki1_1_55_V36_BW4_Val0_0_1_dr(i) = 0

@@ -458,19 +458,19 @@ Partial Public Class Form1
                 ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) += (ch_Teki1_1_55_V36_BW5_Val0_0_0_dy(i)) * Math.Sin((0) + ch_Teki1_1_55_V36_BW5_Val0_0_0_dr(i))
 
 
-                ' Allows a 1000-unit margin on every side of 0..B270 by 0..B480 before a bullet is
+                ' Allows a 1000-unit margin on every side of 0..Screen_Width by 0..Screen_Height before a bullet is
                 ' dropped.
                 If (ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) <= -1000) Or _
-                   (ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) >= (B270 + 1000)) Or _
+                   (ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) >= (Screen_Width + 1000)) Or _
                    (ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) <= -1000) Or _
-                   (ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) >= (B480 + 1000)) Then
+                   (ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) >= (Screen_Height + 1000)) Then
 
-                    ' The parked x is past B270 + 1000. Because active is also cleared, the slot
+                    ' The parked x is past Screen_Width + 1000. Because active is also cleared, the slot
                     ' is skipped until it is placed again.
-                    ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) = (B270 + 2550)
-                    ' The "/" here yields a Double that is rounded to Integer. For example, B480 =
+                    ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) = (Screen_Width + 2550)
+                    ' The "/" here yields a Double that is rounded to Integer. For example, Screen_Height =
                     ' 480 gives 235.
-                    ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) = ((B480 - 10) / 2)
+                    ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) = ((Screen_Height - 10) / 2)
                     ch_Teki1_1_55_V36_BW5_Val0_0_0_dx(i) = 0 'X移動量-->0
                     ch_Teki1_1_55_V36_BW5_Val0_0_0_dy(i) = 0 'Y移動量-->0
                     ch_Teki1_1_55_V36_BW5_Val0_0_0_active(i) = 0
@@ -521,8 +521,8 @@ Partial Public Class Form1
         For i As Integer = 0 To 179
 
             ' Uses the same parked position as the reset in MoveTeki1_1_55_V36_BW5_Val0_0_0.
-            ch_Teki1_1_55_V36_BW5_Val0_0_1_x(i) = (B270 + 2550)
-            ch_Teki1_1_55_V36_BW5_Val0_0_1_y(i) = ((B480 - 10) / 2)
+            ch_Teki1_1_55_V36_BW5_Val0_0_1_x(i) = (Screen_Width + 2550)
+            ch_Teki1_1_55_V36_BW5_Val0_0_1_y(i) = ((Screen_Height - 10) / 2)
             ch_Teki1_1_55_V36_BW5_Val0_0_1_dx(i) = 0
             ch_Teki1_1_55_V36_BW5_Val0_0_1_dy(i) = 0
             ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(i) = 0

@@ -519,15 +519,15 @@ Partial Public Class Form1
 
 				ch_Teki1_1_55_V36_BW5_Val0_0_1_y(Kazu1) = ch_Teki1_1_55_V36_BW5_Val0_0_1_y(Kazu1) + CInt(ch_Teki1_1_55_V36_BW5_Val0_0_1_dy(Kazu1) * Math.Sin(0 + ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(Kazu1)))
 
-				' The margin is 1000 beyond 0 and beyond B270 and B480, so a curving shot may
+				' The margin is 1000 beyond 0 and beyond Screen_Width and Screen_Height, so a curving shot may
 				' leave view and come back before it is retired.
-				If ch_Teki1_1_55_V36_BW5_Val0_0_1_x(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW5_Val0_0_1_x(Kazu1) >= B270 + 1000 Or ch_Teki1_1_55_V36_BW5_Val0_0_1_y(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW5_Val0_0_1_y(Kazu1) >= B480 + 1000 Then
+				If ch_Teki1_1_55_V36_BW5_Val0_0_1_x(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW5_Val0_0_1_x(Kazu1) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_BW5_Val0_0_1_y(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW5_Val0_0_1_y(Kazu1) >= Screen_Height + 1000 Then
 
 
 					' A retired slot is parked far to the right with zero speed. Because active is
 					' 0, PutTeki1_1_55_V36_BW5_Val0_0_1 may reuse it.
-					ch_Teki1_1_55_V36_BW5_Val0_0_1_x(Kazu1) = B270 + 2550
-					ch_Teki1_1_55_V36_BW5_Val0_0_1_y(Kazu1) = (B480 - 10) / 2
+					ch_Teki1_1_55_V36_BW5_Val0_0_1_x(Kazu1) = Screen_Width + 2550
+					ch_Teki1_1_55_V36_BW5_Val0_0_1_y(Kazu1) = (Screen_Height - 10) / 2
 					ch_Teki1_1_55_V36_BW5_Val0_0_1_dx(Kazu1) = 0
 					ch_Teki1_1_55_V36_BW5_Val0_0_1_dy(Kazu1) = 0
 					ch_Teki1_1_55_V36_BW5_Val0_0_1_active(Kazu1) = 0

@@ -351,16 +351,16 @@ Partial Public Class Form1
                 ' under half a pixel is lost: dx = 1 at a cosine of 0.4 adds nothing.
                 ch_Teki1_1_55_V36_BW6_Val0_0_1_x(I) += ch_Teki1_1_55_V36_BW6_Val0_0_1_dx(I) * Math.Cos((0 * ((Math.PI * 2) / 360)) + ch_Teki1_1_55_V36_BW6_Val0_0_1_dr(I))
                 ch_Teki1_1_55_V36_BW6_Val0_0_1_y(I) += ch_Teki1_1_55_V36_BW6_Val0_0_1_dy(I) * Math.Sin((0 * ((Math.PI * 2) / 360)) + ch_Teki1_1_55_V36_BW6_Val0_0_1_dr(I))
-                ' A bullet is dropped only once it is 1000 pixels beyond an edge of the B270 by
-                ' B480 area. A path that leaves the area briefly and curls back therefore stays
+                ' A bullet is dropped only once it is 1000 pixels beyond an edge of the Screen_Width by
+                ' Screen_Height area. A path that leaves the area briefly and curls back therefore stays
                 ' live.
-                If ch_Teki1_1_55_V36_BW6_Val0_0_1_x(I) <= -1000 Or ch_Teki1_1_55_V36_BW6_Val0_0_1_x(I) >= B270 + 1000 Or ch_Teki1_1_55_V36_BW6_Val0_0_1_y(I) <= -1000 Or ch_Teki1_1_55_V36_BW6_Val0_0_1_y(I) >= B480 + 1000 Then
-                    ' A parked slot sits at B270 + 2550 with zero speed and active cleared, so
+                If ch_Teki1_1_55_V36_BW6_Val0_0_1_x(I) <= -1000 Or ch_Teki1_1_55_V36_BW6_Val0_0_1_x(I) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_BW6_Val0_0_1_y(I) <= -1000 Or ch_Teki1_1_55_V36_BW6_Val0_0_1_y(I) >= Screen_Height + 1000 Then
+                    ' A parked slot sits at Screen_Width + 2550 with zero speed and active cleared, so
                     ' later passes skip it.
-                    ch_Teki1_1_55_V36_BW6_Val0_0_1_x(I) = B270 + 2550
-                    ' / is floating division and the result is rounded into the Integer. With B480
+                    ch_Teki1_1_55_V36_BW6_Val0_0_1_x(I) = Screen_Width + 2550
+                    ' / is floating division and the result is rounded into the Integer. With Screen_Height
                     ' = 480 this gives 235.
-                    ch_Teki1_1_55_V36_BW6_Val0_0_1_y(I) = (B480 - 10) / 2
+                    ch_Teki1_1_55_V36_BW6_Val0_0_1_y(I) = (Screen_Height - 10) / 2
                     ch_Teki1_1_55_V36_BW6_Val0_0_1_dx(I) = 0
                     ch_Teki1_1_55_V36_BW6_Val0_0_1_dy(I) = 0
                     ch_Teki1_1_55_V36_BW6_Val0_0_1_active(I) = 0
@@ -388,7 +388,7 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' Draws the chosen ship's selection picture stretched over the whole B270 by B480 canvas.
+    ''' Draws the chosen ship's selection picture stretched over the whole Screen_Width by Screen_Height canvas.
     ''' </summary>
     Public Sub DisplayJikiSelect1_1(ByVal CanvasWork As Bitmap)
         ' The picture shows for m_GameTime 101 through 200, which is 100 steps. Outside that range
@@ -399,21 +399,21 @@ Partial Public Class Form1
             If m_Jiki_No = 1 Then
                 Dim G As Graphics
                 G = Graphics.FromImage(CanvasWork)
-                G.DrawImage(PicJikiSelect01_02.Image, 0, 0, B270, B480)
+                G.DrawImage(PicJikiSelect01_02.Image, 0, 0, Screen_Width, Screen_Height)
                 G.Dispose()
                 G = Nothing
             End If
             If m_Jiki_No = 2 Then
                 Dim G As Graphics
                 G = Graphics.FromImage(CanvasWork)
-                G.DrawImage(PicJikiSelect01_01.Image, 0, 0, B270, B480)
+                G.DrawImage(PicJikiSelect01_01.Image, 0, 0, Screen_Width, Screen_Height)
                 G.Dispose()
                 G = Nothing
             End If
             If m_Jiki_No = 3 Then
                 Dim G As Graphics
                 G = Graphics.FromImage(CanvasWork)
-                G.DrawImage(PicJikiSelect01_03.Image, 0, 0, B270, B480)
+                G.DrawImage(PicJikiSelect01_03.Image, 0, 0, Screen_Width, Screen_Height)
                 G.Dispose()
                 G = Nothing
             End If

@@ -31,12 +31,12 @@ Partial Public Class Form1
                 ch_Teki1_1_55_V36_BW6_Val0_0_0_y(Kazu1) += CInt(ch_Teki1_1_55_V36_BW6_Val0_0_0_dy(Kazu1) * Math.Sin(0 + ch_Teki1_1_55_V36_BW6_Val0_0_0_dr(Kazu1)))
                 ' The 1000-pixel margin lets curving bullets swing well outside the field before
                 ' they are retired.
-                If ch_Teki1_1_55_V36_BW6_Val0_0_0_x(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW6_Val0_0_0_x(Kazu1) >= B270 + 1000 _
-                 Or ch_Teki1_1_55_V36_BW6_Val0_0_0_y(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW6_Val0_0_0_y(Kazu1) >= B480 + 1000 Then
-                    ' Retired bullets wait at B270 + 2550, far to the right. The hit test below
+                If ch_Teki1_1_55_V36_BW6_Val0_0_0_x(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW6_Val0_0_0_x(Kazu1) >= Screen_Width + 1000 _
+                 Or ch_Teki1_1_55_V36_BW6_Val0_0_0_y(Kazu1) <= -1000 Or ch_Teki1_1_55_V36_BW6_Val0_0_0_y(Kazu1) >= Screen_Height + 1000 Then
+                    ' Retired bullets wait at Screen_Width + 2550, far to the right. The hit test below
                     ' still runs this frame at that spot.
-                    ch_Teki1_1_55_V36_BW6_Val0_0_0_x(Kazu1) = B270 + 2550
-                    ch_Teki1_1_55_V36_BW6_Val0_0_0_y(Kazu1) = CInt((B480 - 10) / 2)
+                    ch_Teki1_1_55_V36_BW6_Val0_0_0_x(Kazu1) = Screen_Width + 2550
+                    ch_Teki1_1_55_V36_BW6_Val0_0_0_y(Kazu1) = CInt((Screen_Height - 10) / 2)
                     ch_Teki1_1_55_V36_BW6_Val0_0_0_dx(Kazu1) = 0
                     ch_Teki1_1_55_V36_BW6_Val0_0_0_dy(Kazu1) = 0
                     ch_Teki1_1_55_V36_BW6_Val0_0_0_active(Kazu1) = 0
@@ -63,8 +63,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_55_V36_BW6_Val0_0_1()
         Dim Kazu1 As Integer
         For Kazu1 = 0 To 215
-            ch_Teki1_1_55_V36_BW6_Val0_0_1_x(Kazu1) = B270 + 2550
-            ch_Teki1_1_55_V36_BW6_Val0_0_1_y(Kazu1) = CInt((B480 - 10) / 2)
+            ch_Teki1_1_55_V36_BW6_Val0_0_1_x(Kazu1) = Screen_Width + 2550
+            ch_Teki1_1_55_V36_BW6_Val0_0_1_y(Kazu1) = CInt((Screen_Height - 10) / 2)
             ch_Teki1_1_55_V36_BW6_Val0_0_1_dx(Kazu1) = 0
             ch_Teki1_1_55_V36_BW6_Val0_0_1_dy(Kazu1) = 0
             ch_Teki1_1_55_V36_BW6_Val0_0_1_dr(Kazu1) = 0

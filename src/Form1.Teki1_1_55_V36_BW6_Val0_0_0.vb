@@ -14,11 +14,11 @@ Partial Public Class Form1
     Sub InitTeki1_1_55_V36_BW6_Val0_0_0()
         Dim i As Integer
         For i = 0 To 215
-            ch_Teki1_1_55_V36_BW6_Val0_0_0_x(i) = B270 + 2550 'X座標
+            ch_Teki1_1_55_V36_BW6_Val0_0_0_x(i) = Screen_Width + 2550 'X座標
             ' This is floating division, and with Option Strict Off the result is rounded to
-            ' Integer on assignment. For example, B480 = 480 gives 235, and B480 = 481 gives
+            ' Integer on assignment. For example, Screen_Height = 480 gives 235, and Screen_Height = 481 gives
             ' 235.5, which rounds to even: 236.
-            ch_Teki1_1_55_V36_BW6_Val0_0_0_y(i) = ((B480 - 10) / 2) 'Y座標
+            ch_Teki1_1_55_V36_BW6_Val0_0_0_y(i) = ((Screen_Height - 10) / 2) 'Y座標
             ch_Teki1_1_55_V36_BW6_Val0_0_0_dx(i) = 0 'X増分
             ch_Teki1_1_55_V36_BW6_Val0_0_0_dy(i) = 0 'Y増分
             ch_Teki1_1_55_V36_BW6_Val0_0_0_dr(i) = 0 '回転角度

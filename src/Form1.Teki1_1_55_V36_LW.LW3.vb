@@ -61,12 +61,12 @@ Partial Public Class Form1
                 ch_Teki1_1_55_V36_LW_Val0_0_1_y(LL1) += ch_Teki1_1_55_V36_LW_Val0_0_1_dy(LL1) * System.Math.Sin(180 * PAI / 180 + ch_Teki1_1_55_V36_LW_Val0_0_1_dr(LL1))
 
                 '画面外に出た時の処理
-                If ch_Teki1_1_55_V36_LW_Val0_0_1_x(LL1) <= -1000 Or ch_Teki1_1_55_V36_LW_Val0_0_1_x(LL1) >= B270 + 1000 Or ch_Teki1_1_55_V36_LW_Val0_0_1_y(LL1) <= -1000 Or ch_Teki1_1_55_V36_LW_Val0_0_1_y(LL1) >= B480 + 1000 Then
+                If ch_Teki1_1_55_V36_LW_Val0_0_1_x(LL1) <= -1000 Or ch_Teki1_1_55_V36_LW_Val0_0_1_x(LL1) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_LW_Val0_0_1_y(LL1) <= -1000 Or ch_Teki1_1_55_V36_LW_Val0_0_1_y(LL1) >= Screen_Height + 1000 Then
                     ' Slots are parked only 1000 beyond an edge, so a bullet that curves back can
-                    ' re-enter first. A parked slot sits at B270 + 2550, past the right bound,
+                    ' re-enter first. A parked slot sits at Screen_Width + 2550, past the right bound,
                     ' with no speed and inactive, the same state Init gives it.
-                    ch_Teki1_1_55_V36_LW_Val0_0_1_x(LL1) = B270 + 2550
-                    ch_Teki1_1_55_V36_LW_Val0_0_1_y(LL1) = (B480 - 10) / 2
+                    ch_Teki1_1_55_V36_LW_Val0_0_1_x(LL1) = Screen_Width + 2550
+                    ch_Teki1_1_55_V36_LW_Val0_0_1_y(LL1) = (Screen_Height - 10) / 2
                     ch_Teki1_1_55_V36_LW_Val0_0_1_dx(LL1) = 0
                     ch_Teki1_1_55_V36_LW_Val0_0_1_dy(LL1) = 0
                     ch_Teki1_1_55_V36_LW_Val0_0_1_active(LL1) = 0
@@ -105,8 +105,8 @@ Partial Public Class Form1
 
         ' The 108 slots form three lanes of 36: 0 to 35, 36 to 71 and 72 to 107.
         For LL1 = 0 To 107
-            ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) = B270 + 2550
-            ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) = (B480 - 10) / 2
+            ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) = Screen_Width + 2550
+            ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) = (Screen_Height - 10) / 2
             ch_Teki1_1_55_V36_LW3_Val0_0_0_dx(LL1) = 0
             ch_Teki1_1_55_V36_LW3_Val0_0_0_dy(LL1) = 0
             ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(LL1) = 0
@@ -442,9 +442,9 @@ Partial Public Class Form1
                 ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) += ch_Teki1_1_55_V36_LW3_Val0_0_0_dy(LL1) * System.Math.Sin(180 * PAI / 180 + ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(LL1))
 
                 '画面外に出た時の処理
-                If ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) <= -1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) >= B270 + 1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) <= -1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) >= B480 + 1000 Then
-                    ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) = B270 + 2550
-                    ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) = (B480 - 10) / 2
+                If ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) <= -1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) <= -1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) >= Screen_Height + 1000 Then
+                    ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) = Screen_Width + 2550
+                    ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) = (Screen_Height - 10) / 2
                     ch_Teki1_1_55_V36_LW3_Val0_0_0_dx(LL1) = 0
                     ch_Teki1_1_55_V36_LW3_Val0_0_0_dy(LL1) = 0
                     ch_Teki1_1_55_V36_LW3_Val0_0_0_active(LL1) = 0
@@ -476,8 +476,8 @@ Partial Public Class Form1
         Dim LL1 As Integer
 
         For LL1 = 0 To 107
-            ch_Teki1_1_55_V36_LW3_Val0_0_1_x(LL1) = B270 + 2550
-            ch_Teki1_1_55_V36_LW3_Val0_0_1_y(LL1) = (B480 - 10) / 2
+            ch_Teki1_1_55_V36_LW3_Val0_0_1_x(LL1) = Screen_Width + 2550
+            ch_Teki1_1_55_V36_LW3_Val0_0_1_y(LL1) = (Screen_Height - 10) / 2
             ch_Teki1_1_55_V36_LW3_Val0_0_1_dx(LL1) = 0
             ch_Teki1_1_55_V36_LW3_Val0_0_1_dy(LL1) = 0
             ch_Teki1_1_55_V36_LW3_Val0_0_1_dr(LL1) = 0

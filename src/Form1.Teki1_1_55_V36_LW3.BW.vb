@@ -236,16 +236,16 @@ Partial Public Class Form1
                 ' to even. For example, a speed of 24 with a cosine of -0.309 moves -7.
                 ch_Teki1_1_55_V36_LW3_Val0_0_1_x(q) += CInt(ch_Teki1_1_55_V36_LW3_Val0_0_1_dx(q) * Math.Cos(Math.PI + ch_Teki1_1_55_V36_LW3_Val0_0_1_dr(q)))
                 ch_Teki1_1_55_V36_LW3_Val0_0_1_y(q) += CInt(ch_Teki1_1_55_V36_LW3_Val0_0_1_dy(q) * Math.Sin(Math.PI + ch_Teki1_1_55_V36_LW3_Val0_0_1_dr(q)))
-                ' A bullet is recycled only once it is 1000 units past an edge of the 0..B270 by
-                ' 0..B480 field. This leaves room for a curving path to leave the screen and
+                ' A bullet is recycled only once it is 1000 units past an edge of the 0..Screen_Width by
+                ' 0..Screen_Height field. This leaves room for a curving path to leave the screen and
                 ' re-enter.
-                If ch_Teki1_1_55_V36_LW3_Val0_0_1_x(q) <= -1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_1_x(q) >= B270 + 1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_1_y(q) <= -1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_1_y(q) >= B480 + 1000 Then
+                If ch_Teki1_1_55_V36_LW3_Val0_0_1_x(q) <= -1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_1_x(q) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_1_y(q) <= -1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_1_y(q) >= Screen_Height + 1000 Then
                     ' The park spot lies beyond the recycle bound. Zero speed and active 0 mark
                     ' the slot free for the next placement.
-                    ch_Teki1_1_55_V36_LW3_Val0_0_1_x(q) = B270 + 2550
+                    ch_Teki1_1_55_V36_LW3_Val0_0_1_x(q) = Screen_Width + 2550
                     ' / is floating division, and with Option Strict Off the result is rounded to
-                    ' Integer half to even. For example, B480 = 481 gives 235.5, stored as 236.
-                    ch_Teki1_1_55_V36_LW3_Val0_0_1_y(q) = (B480 - 10) / 2
+                    ' Integer half to even. For example, Screen_Height = 481 gives 235.5, stored as 236.
+                    ch_Teki1_1_55_V36_LW3_Val0_0_1_y(q) = (Screen_Height - 10) / 2
                     ch_Teki1_1_55_V36_LW3_Val0_0_1_dx(q) = 0
                     ch_Teki1_1_55_V36_LW3_Val0_0_1_dy(q) = 0
                     ch_Teki1_1_55_V36_LW3_Val0_0_1_active(q) = 0
@@ -276,8 +276,8 @@ Partial Public Class Form1
     ''' </summary>
     Sub InitTeki1_1_55_V36_BW_Val0_0_0()
         For q As Integer = 0 To 35
-            ch_Teki1_1_55_V36_BW_Val0_0_0_x(q) = B270 + 2550
-            ch_Teki1_1_55_V36_BW_Val0_0_0_y(q) = (B480 - 10) / 2
+            ch_Teki1_1_55_V36_BW_Val0_0_0_x(q) = Screen_Width + 2550
+            ch_Teki1_1_55_V36_BW_Val0_0_0_y(q) = (Screen_Height - 10) / 2
             ch_Teki1_1_55_V36_BW_Val0_0_0_dx(q) = 0
             ch_Teki1_1_55_V36_BW_Val0_0_0_dy(q) = 0
             ch_Teki1_1_55_V36_BW_Val0_0_0_dr(q) = 0
@@ -398,9 +398,9 @@ Partial Public Class Form1
                 ' so slow components can round to 0.
                 ch_Teki1_1_55_V36_BW_Val0_0_0_x(q) += CInt(ch_Teki1_1_55_V36_BW_Val0_0_0_dx(q) * Math.Cos(0 + ch_Teki1_1_55_V36_BW_Val0_0_0_dr(q)))
                 ch_Teki1_1_55_V36_BW_Val0_0_0_y(q) += CInt(ch_Teki1_1_55_V36_BW_Val0_0_0_dy(q) * Math.Sin(0 + ch_Teki1_1_55_V36_BW_Val0_0_0_dr(q)))
-                If ch_Teki1_1_55_V36_BW_Val0_0_0_x(q) <= -1000 Or ch_Teki1_1_55_V36_BW_Val0_0_0_x(q) >= B270 + 1000 Or ch_Teki1_1_55_V36_BW_Val0_0_0_y(q) <= -1000 Or ch_Teki1_1_55_V36_BW_Val0_0_0_y(q) >= B480 + 1000 Then
-                    ch_Teki1_1_55_V36_BW_Val0_0_0_x(q) = B270 + 2550
-                    ch_Teki1_1_55_V36_BW_Val0_0_0_y(q) = (B480 - 10) / 2
+                If ch_Teki1_1_55_V36_BW_Val0_0_0_x(q) <= -1000 Or ch_Teki1_1_55_V36_BW_Val0_0_0_x(q) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_BW_Val0_0_0_y(q) <= -1000 Or ch_Teki1_1_55_V36_BW_Val0_0_0_y(q) >= Screen_Height + 1000 Then
+                    ch_Teki1_1_55_V36_BW_Val0_0_0_x(q) = Screen_Width + 2550
+                    ch_Teki1_1_55_V36_BW_Val0_0_0_y(q) = (Screen_Height - 10) / 2
                     ch_Teki1_1_55_V36_BW_Val0_0_0_dx(q) = 0
                     ch_Teki1_1_55_V36_BW_Val0_0_0_dy(q) = 0
                     ch_Teki1_1_55_V36_BW_Val0_0_0_active(q) = 0

@@ -73,9 +73,9 @@ Partial Public Class Form1
                         ch_Teki1_1_Bakuhatuen1_1_0_dy(i, j) = 0 - 20
                     End If
 
-                    ' The 100 px margin beyond the B270 by B480 area lets debris finish leaving
+                    ' The 100 px margin beyond the Screen_Width by Screen_Height area lets debris finish leaving
                     ' the screen before its slot is freed.
-                    If (ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) <= 0 - 100) Or (ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) >= B270 + 100) Or (ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) <= 0 - 100) Or (ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) >= B480 + 100) Then
+                    If (ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) <= 0 - 100) Or (ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) >= Screen_Width + 100) Or (ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) <= 0 - 100) Or (ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) >= Screen_Height + 100) Then
                         ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) = -2550
                         ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) = -3550
                         ch_Teki1_1_Bakuhatuen1_1_0_active(i, j) = 0
@@ -100,8 +100,8 @@ Partial Public Class Form1
             j = 0
 
             Do
-                ch_Teki1_1_Hou_V1_5_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_Hou_V1_5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_Hou_V1_5_Val0_0_0_x(i, j) = Screen_Width + 2550
+                ch_Teki1_1_Hou_V1_5_Val0_0_0_y(i, j) = (Screen_Height - 10) / 2
                 ch_Teki1_1_Hou_V1_5_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_Hou_V1_5_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_Hou_V1_5_Val0_0_0_dr(i, j) = 0
@@ -226,9 +226,9 @@ Partial Public Class Form1
 
                     ' A bullet past these margins is parked to the right of the area and its slot
                     ' is freed for Put.
-                    If (ch_Teki1_1_Hou_V1_5_Val0_0_0_x(i, j) <= 0 - 130) Or (ch_Teki1_1_Hou_V1_5_Val0_0_0_x(i, j) >= B270 + 30) Or (ch_Teki1_1_Hou_V1_5_Val0_0_0_y(i, j) <= 0 - 60) Or (ch_Teki1_1_Hou_V1_5_Val0_0_0_y(i, j) >= B480 + 60) Then
-                        ch_Teki1_1_Hou_V1_5_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_Hou_V1_5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If (ch_Teki1_1_Hou_V1_5_Val0_0_0_x(i, j) <= 0 - 130) Or (ch_Teki1_1_Hou_V1_5_Val0_0_0_x(i, j) >= Screen_Width + 30) Or (ch_Teki1_1_Hou_V1_5_Val0_0_0_y(i, j) <= 0 - 60) Or (ch_Teki1_1_Hou_V1_5_Val0_0_0_y(i, j) >= Screen_Height + 60) Then
+                        ch_Teki1_1_Hou_V1_5_Val0_0_0_x(i, j) = Screen_Width + 2550
+                        ch_Teki1_1_Hou_V1_5_Val0_0_0_y(i, j) = (Screen_Height - 10) / 2
                         ch_Teki1_1_Hou_V1_5_Val0_0_0_active(i, j) = 0
                     End If
 
@@ -262,8 +262,8 @@ Partial Public Class Form1
             j = 0
 
             Do
-                ch_Teki1_1_Hou_V1_36_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_Hou_V1_36_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_Hou_V1_36_Val0_0_0_x(i, j) = Screen_Width + 2550
+                ch_Teki1_1_Hou_V1_36_Val0_0_0_y(i, j) = (Screen_Height - 10) / 2
                 ch_Teki1_1_Hou_V1_36_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_Hou_V1_36_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_Hou_V1_36_Val0_0_0_dr(i, j) = 0
@@ -405,9 +405,9 @@ Partial Public Class Form1
                     ch_Teki1_1_Hou_V1_36_Val0_0_0_x(i, j) += CInt(ch_Teki1_1_Hou_V1_36_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_Hou_V1_36_Val0_0_0_dr(i, j)))
                     ch_Teki1_1_Hou_V1_36_Val0_0_0_y(i, j) += CInt(ch_Teki1_1_Hou_V1_36_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_Hou_V1_36_Val0_0_0_dr(i, j)))
 
-                    If (ch_Teki1_1_Hou_V1_36_Val0_0_0_x(i, j) <= 0 - 130) Or (ch_Teki1_1_Hou_V1_36_Val0_0_0_x(i, j) >= B270 + 30) Or (ch_Teki1_1_Hou_V1_36_Val0_0_0_y(i, j) <= 0 - 60) Or (ch_Teki1_1_Hou_V1_36_Val0_0_0_y(i, j) >= B480 + 60) Then
-                        ch_Teki1_1_Hou_V1_36_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_Hou_V1_36_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If (ch_Teki1_1_Hou_V1_36_Val0_0_0_x(i, j) <= 0 - 130) Or (ch_Teki1_1_Hou_V1_36_Val0_0_0_x(i, j) >= Screen_Width + 30) Or (ch_Teki1_1_Hou_V1_36_Val0_0_0_y(i, j) <= 0 - 60) Or (ch_Teki1_1_Hou_V1_36_Val0_0_0_y(i, j) >= Screen_Height + 60) Then
+                        ch_Teki1_1_Hou_V1_36_Val0_0_0_x(i, j) = Screen_Width + 2550
+                        ch_Teki1_1_Hou_V1_36_Val0_0_0_y(i, j) = (Screen_Height - 10) / 2
                         ch_Teki1_1_Hou_V1_36_Val0_0_0_active(i, j) = 0
                     End If
 
@@ -438,8 +438,8 @@ Partial Public Class Form1
             j = 0
 
             Do
-                ch_Teki1_1_Hou_V1_36_Val0_0_1_x(i, j) = B270 + 2550
-                ch_Teki1_1_Hou_V1_36_Val0_0_1_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_Hou_V1_36_Val0_0_1_x(i, j) = Screen_Width + 2550
+                ch_Teki1_1_Hou_V1_36_Val0_0_1_y(i, j) = (Screen_Height - 10) / 2
                 ch_Teki1_1_Hou_V1_36_Val0_0_1_dx(i, j) = 0
                 ch_Teki1_1_Hou_V1_36_Val0_0_1_dy(i, j) = 0
                 ch_Teki1_1_Hou_V1_36_Val0_0_1_dr(i, j) = 0

@@ -200,15 +200,15 @@ Partial Public Class Form1
                     ' 6e-17, which rounds to 0.
                     ch_Teki1_1_Hou_V1_36_Val0_0_1_x(i, j) = ch_Teki1_1_Hou_V1_36_Val0_0_1_x(i, j) + CInt(ch_Teki1_1_Hou_V1_36_Val0_0_1_dx(i, j) * Math.Cos(ch_Teki1_1_Hou_V1_36_Val0_0_1_dr(i, j)))
                     ch_Teki1_1_Hou_V1_36_Val0_0_1_y(i, j) = ch_Teki1_1_Hou_V1_36_Val0_0_1_y(i, j) + CInt(ch_Teki1_1_Hou_V1_36_Val0_0_1_dy(i, j) * Math.Sin(ch_Teki1_1_Hou_V1_36_Val0_0_1_dr(i, j)))
-                    ' A bullet is dropped once x ≤ -130 or x ≥ B270 + 30, or y ≤ -60 or y ≥ B480 +
+                    ' A bullet is dropped once x ≤ -130 or x ≥ Screen_Width + 30, or y ≤ -60 or y ≥ Screen_Height +
                     ' 60.
-                    If ch_Teki1_1_Hou_V1_36_Val0_0_1_x(i, j) <= -10 - 120 Or ch_Teki1_1_Hou_V1_36_Val0_0_1_x(i, j) >= B270 + 30 Or ch_Teki1_1_Hou_V1_36_Val0_0_1_y(i, j) <= -30 - 30 Or ch_Teki1_1_Hou_V1_36_Val0_0_1_y(i, j) >= B480 + 30 + 30 Then
+                    If ch_Teki1_1_Hou_V1_36_Val0_0_1_x(i, j) <= -10 - 120 Or ch_Teki1_1_Hou_V1_36_Val0_0_1_x(i, j) >= Screen_Width + 30 Or ch_Teki1_1_Hou_V1_36_Val0_0_1_y(i, j) <= -30 - 30 Or ch_Teki1_1_Hou_V1_36_Val0_0_1_y(i, j) >= Screen_Height + 30 + 30 Then
                         ' The parked point lies far beyond the right removal edge and is the same
                         ' point the Init routines use.
-                        ch_Teki1_1_Hou_V1_36_Val0_0_1_x(i, j) = B270 + 255 * 10
+                        ch_Teki1_1_Hou_V1_36_Val0_0_1_x(i, j) = Screen_Width + 255 * 10
                         ' / is floating division, and the result is rounded to Integer on
-                        ' assignment with halves going to even. For example, B480 = 500 gives 245.
-                        ch_Teki1_1_Hou_V1_36_Val0_0_1_y(i, j) = (B480 - 10) / 2
+                        ' assignment with halves going to even. For example, Screen_Height = 500 gives 245.
+                        ch_Teki1_1_Hou_V1_36_Val0_0_1_y(i, j) = (Screen_Height - 10) / 2
                         ch_Teki1_1_Hou_V1_36_Val0_0_1_active(i, j) = 0
                     End If
                     'Teki1 Hou V1_36 Val0_0_1 Hit
@@ -242,8 +242,8 @@ Partial Public Class Form1
         ' firing count. The arrays must already be allocated with 246 rows and 5 columns.
         For i As Integer = 0 To ch_Teki1_1_MAX
             For j As Integer = 0 To 5 - 1
-                ch_Teki1_1_V1_5_Val0_0_0_x(i, j) = B270 + 255 * 10
-                ch_Teki1_1_V1_5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_V1_5_Val0_0_0_x(i, j) = Screen_Width + 255 * 10
+                ch_Teki1_1_V1_5_Val0_0_0_y(i, j) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V1_5_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_V1_5_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_V1_5_Val0_0_0_dr(i, j) = 0
@@ -347,9 +347,9 @@ Partial Public Class Form1
                     ' 36-shot move.
                     ch_Teki1_1_V1_5_Val0_0_0_x(i, j) = ch_Teki1_1_V1_5_Val0_0_0_x(i, j) + CInt(ch_Teki1_1_V1_5_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_V1_5_Val0_0_0_dr(i, j)))
                     ch_Teki1_1_V1_5_Val0_0_0_y(i, j) = ch_Teki1_1_V1_5_Val0_0_0_y(i, j) + CInt(ch_Teki1_1_V1_5_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V1_5_Val0_0_0_dr(i, j)))
-                    If ch_Teki1_1_V1_5_Val0_0_0_x(i, j) <= -10 - 120 Or ch_Teki1_1_V1_5_Val0_0_0_x(i, j) >= B270 + 30 Or ch_Teki1_1_V1_5_Val0_0_0_y(i, j) <= -30 - 30 Or ch_Teki1_1_V1_5_Val0_0_0_y(i, j) >= B480 + 30 + 30 Then
-                        ch_Teki1_1_V1_5_Val0_0_0_x(i, j) = B270 + 255 * 10
-                        ch_Teki1_1_V1_5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_V1_5_Val0_0_0_x(i, j) <= -10 - 120 Or ch_Teki1_1_V1_5_Val0_0_0_x(i, j) >= Screen_Width + 30 Or ch_Teki1_1_V1_5_Val0_0_0_y(i, j) <= -30 - 30 Or ch_Teki1_1_V1_5_Val0_0_0_y(i, j) >= Screen_Height + 30 + 30 Then
+                        ch_Teki1_1_V1_5_Val0_0_0_x(i, j) = Screen_Width + 255 * 10
+                        ch_Teki1_1_V1_5_Val0_0_0_y(i, j) = (Screen_Height - 10) / 2
                         ch_Teki1_1_V1_5_Val0_0_0_active(i, j) = 0
                     End If
                     'Teki1 V1_5 Val0_0_0 Hit
@@ -376,8 +376,8 @@ Partial Public Class Form1
         ' and 72 columns.
         For i As Integer = 0 To ch_Teki1_1_MAX
             For j As Integer = 0 To 72 - 1
-                ch_Teki1_1_V_En_Val1_1_0_x(i, j) = B270 + 255 * 10
-                ch_Teki1_1_V_En_Val1_1_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_V_En_Val1_1_0_x(i, j) = Screen_Width + 255 * 10
+                ch_Teki1_1_V_En_Val1_1_0_y(i, j) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V_En_Val1_1_0_dx(i, j) = 0
                 ch_Teki1_1_V_En_Val1_1_0_dy(i, j) = 0
                 ch_Teki1_1_V_En_Val1_1_0_dr(i, j) = 0

@@ -275,15 +275,15 @@ Partial Public Class Form1
 
                     '端に来た場合は消す
                     If ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or
-                       ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 30 Or
+                       ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) >= Screen_Width + 30 Or
                        ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or
-                       ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ' Parks the bullet 2550 px right of B270, the same parked position
+                       ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) >= Screen_Height + 60 Then
+                        ' Parks the bullet 2550 px right of Screen_Width, the same parked position
                         ' InitTeki1_1_V1_12_Val0_0_0 uses.
-                        ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ' "/" yields a Double and CInt rounds half to even; for example, B480 =
+                        ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+                        ' "/" yields a Double and CInt rounds half to even; for example, Screen_Height =
                         ' 480 gives 235.
-                        ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) = CInt((B480 - 10) / 2)
+                        ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) = CInt((Screen_Height - 10) / 2)
                         ch_Teki1_1_V1_10_Val0_0_0_active(Kazu0, Kazu1) = 0
                     End If
 
@@ -319,8 +319,8 @@ Partial Public Class Form1
     Sub InitTeki1_1_V1_12_Val0_0_0()
         For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
             For Kazu1 As Integer = 0 To ch_Teki1_1_V1_12_Val0_0_0_MAX
-                ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+                ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) = CInt((Screen_Height - 10) / 2)
                 ch_Teki1_1_V1_12_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V1_12_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 0

@@ -223,14 +223,14 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_10_cs_Val0_0_0_x(i, k) += CInt(ch_Teki1_1_V1_10_cs_Val0_0_0_dx(i, k) * System.Math.Cos(ch_Teki1_1_V1_10_cs_Val0_0_0_dr(i, k)))
                     ch_Teki1_1_V1_10_cs_Val0_0_0_y(i, k) += CInt(ch_Teki1_1_V1_10_cs_Val0_0_0_dy(i, k) * System.Math.Sin(ch_Teki1_1_V1_10_cs_Val0_0_0_dr(i, k)))
 
-                    ' The left and top margins are 34 pixels, the bottom margin is 34 past B480,
-                    ' and the right edge is only 4 past B270.
-                    If (ch_Teki1_1_V1_10_cs_Val0_0_0_x(i, k) <= -34) Or (ch_Teki1_1_V1_10_cs_Val0_0_0_x(i, k) >= B270 + 4) Or (ch_Teki1_1_V1_10_cs_Val0_0_0_y(i, k) <= -34) Or (ch_Teki1_1_V1_10_cs_Val0_0_0_y(i, k) >= B480 + 34) Then
+                    ' The left and top margins are 34 pixels, the bottom margin is 34 past Screen_Height,
+                    ' and the right edge is only 4 past Screen_Width.
+                    If (ch_Teki1_1_V1_10_cs_Val0_0_0_x(i, k) <= -34) Or (ch_Teki1_1_V1_10_cs_Val0_0_0_x(i, k) >= Screen_Width + 4) Or (ch_Teki1_1_V1_10_cs_Val0_0_0_y(i, k) <= -34) Or (ch_Teki1_1_V1_10_cs_Val0_0_0_y(i, k) >= Screen_Height + 34) Then
                         '画面外に出たら
-                        ch_Teki1_1_V1_10_cs_Val0_0_0_x(i, k) = B270 + 2550
+                        ch_Teki1_1_V1_10_cs_Val0_0_0_x(i, k) = Screen_Width + 2550
                         ' The / operator gives a Double, so CInt rounds the result. For example,
-                        ' B480 480 gives 235.
-                        ch_Teki1_1_V1_10_cs_Val0_0_0_y(i, k) = CInt((B480 - 10) / 2)
+                        ' Screen_Height 480 gives 235.
+                        ch_Teki1_1_V1_10_cs_Val0_0_0_y(i, k) = CInt((Screen_Height - 10) / 2)
                         ch_Teki1_1_V1_10_cs_Val0_0_0_active(i, k) = 0
                     End If
 
@@ -268,8 +268,8 @@ Partial Public Class Form1
 
 			For k = 0 To ch_Teki1_1_V1_6_Val0_0_0_MAX
 
-				ch_Teki1_1_V1_6_Val0_0_0_x(i, k) = B270 + 2550  'x 座標
-				ch_Teki1_1_V1_6_Val0_0_0_y(i, k) = CInt((B480 - 10)/2)  'y  座標
+				ch_Teki1_1_V1_6_Val0_0_0_x(i, k) = Screen_Width + 2550  'x 座標
+				ch_Teki1_1_V1_6_Val0_0_0_y(i, k) = CInt((Screen_Height - 10)/2)  'y  座標
 				ch_Teki1_1_V1_6_Val0_0_0_dx(i, k) = 0  'dx 増分
 				ch_Teki1_1_V1_6_Val0_0_0_dy(i, k) = 0  'dy 増分
 				ch_Teki1_1_V1_6_Val0_0_0_dr(i, k) = 0  'dr 角度

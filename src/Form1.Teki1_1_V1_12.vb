@@ -199,7 +199,7 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_12_Val0_0_0_x(a, b) += CInt(ch_Teki1_1_V1_12_Val0_0_0_dx(a, b) * Math.Cos(ch_Teki1_1_V1_12_Val0_0_0_dr(a, b)))
                     ch_Teki1_1_V1_12_Val0_0_0_y(a, b) += CInt(ch_Teki1_1_V1_12_Val0_0_0_dy(a, b) * Math.Sin(ch_Teki1_1_V1_12_Val0_0_0_dr(a, b)))
                     ' Past these bounds the slot is parked far to the right and freed for reuse.
-                    If ch_Teki1_1_V1_12_Val0_0_0_x(a, b) <= -130 Or ch_Teki1_1_V1_12_Val0_0_0_x(a, b) >= B270 + 30 Or ch_Teki1_1_V1_12_Val0_0_0_y(a, b) <= -60 Or ch_Teki1_1_V1_12_Val0_0_0_y(a, b) >= B480 + 60 Then ch_Teki1_1_V1_12_Val0_0_0_x(a, b) = B270 + 2550 : ch_Teki1_1_V1_12_Val0_0_0_y(a, b) = (B480 - 10) / 2 : ch_Teki1_1_V1_12_Val0_0_0_active(a, b) = 0
+                    If ch_Teki1_1_V1_12_Val0_0_0_x(a, b) <= -130 Or ch_Teki1_1_V1_12_Val0_0_0_x(a, b) >= Screen_Width + 30 Or ch_Teki1_1_V1_12_Val0_0_0_y(a, b) <= -60 Or ch_Teki1_1_V1_12_Val0_0_0_y(a, b) >= Screen_Height + 60 Then ch_Teki1_1_V1_12_Val0_0_0_x(a, b) = Screen_Width + 2550 : ch_Teki1_1_V1_12_Val0_0_0_y(a, b) = (Screen_Height - 10) / 2 : ch_Teki1_1_V1_12_Val0_0_0_active(a, b) = 0
                     ' Bullets at x of 0 or less never hit the player.
                     If ch_Teki1_1_V1_12_Val0_0_0_x(a, b) > 0 Then
                         ' The test is skipped only when the player is both inactive and already
@@ -225,7 +225,7 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_V1_16_Val0_0_0()
         For a As Integer = 0 To ch_Teki1_1_MAX
             For b As Integer = 0 To ch_Teki1_1_V1_16_Val0_0_0_MAX
-                ch_Teki1_1_V1_16_Val0_0_0_x(a, b) = B270 + 2550 : ch_Teki1_1_V1_16_Val0_0_0_y(a, b) = (B480 - 10) / 2 : ch_Teki1_1_V1_16_Val0_0_0_dx(a, b) = 0 : ch_Teki1_1_V1_16_Val0_0_0_dy(a, b) = 0 : ch_Teki1_1_V1_16_Val0_0_0_dr(a, b) = 0.0 : ch_Teki1_1_V1_16_Val0_0_0_drt(a, b) = 0 : ch_Teki1_1_V1_16_Val0_0_0_acnt(a, b) = 0 : ch_Teki1_1_V1_16_Val0_0_0_bonbon(a, b) = 0 : ch_Teki1_1_V1_16_Val0_0_0_bonbon_cnt(a, b) = 0 : ch_Teki1_1_V1_16_Val0_0_0_active(a, b) = 0
+                ch_Teki1_1_V1_16_Val0_0_0_x(a, b) = Screen_Width + 2550 : ch_Teki1_1_V1_16_Val0_0_0_y(a, b) = (Screen_Height - 10) / 2 : ch_Teki1_1_V1_16_Val0_0_0_dx(a, b) = 0 : ch_Teki1_1_V1_16_Val0_0_0_dy(a, b) = 0 : ch_Teki1_1_V1_16_Val0_0_0_dr(a, b) = 0.0 : ch_Teki1_1_V1_16_Val0_0_0_drt(a, b) = 0 : ch_Teki1_1_V1_16_Val0_0_0_acnt(a, b) = 0 : ch_Teki1_1_V1_16_Val0_0_0_bonbon(a, b) = 0 : ch_Teki1_1_V1_16_Val0_0_0_bonbon_cnt(a, b) = 0 : ch_Teki1_1_V1_16_Val0_0_0_active(a, b) = 0
             Next
             ch_Teki1_1_V1_16_Val0_0_0_cnt(a) = 0
         Next

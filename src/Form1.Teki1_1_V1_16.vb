@@ -401,12 +401,12 @@ Partial Public Class Form1
                     ' The margins are wider on the left (-130) than on the right (+30). This lets
                     ' left-muzzle bullets, which start 50 left of the enemy, live past the screen
                     ' edge.
-                    If ch_Teki1_1_V1_16_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V1_16_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 30 _
-                    Or ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
+                    If ch_Teki1_1_V1_16_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V1_16_Val0_0_0_x(Kazu0, Kazu1) >= Screen_Width + 30 _
+                    Or ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) >= Screen_Height + 60 Then
                         ' The slot is parked far off to the right and freed, matching the parked
                         ' position used by InitTeki1_1_V1_20_Val0_0_0.
-                        ch_Teki1_1_V1_16_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_V1_16_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+                        ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                         ch_Teki1_1_V1_16_Val0_0_0_active(Kazu0, Kazu1) = 0
                     End If
 
@@ -441,10 +441,10 @@ Partial Public Class Form1
         For Kazu0 = 0 To ch_Teki1_1_MAX
             Dim Kazu1 As Integer
             For Kazu1 = 0 To ch_Teki1_1_V1_20_Val0_0_0_MAX
-                ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ' (B480 - 10) / 2 is a Double and is rounded to Integer on assignment. For
-                ' example, B480 = 480 gives 235.
-                ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+                ' (Screen_Height - 10) / 2 is a Double and is rounded to Integer on assignment. For
+                ' example, Screen_Height = 480 gives 235.
+                ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V1_20_Val0_0_0_dx(Kazu0, Kazu1) = (0)
                 ch_Teki1_1_V1_20_Val0_0_0_dy(Kazu0, Kazu1) = (0)
                 ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 0 * Math.PI

@@ -251,13 +251,13 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_2_Val0_0_0_x(Kazu0, Kazu1) += CInt(ch_Teki1_1_V1_2_Val0_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V1_2_Val0_0_0_dr(Kazu0, Kazu1)))
                     ch_Teki1_1_V1_2_Val0_0_0_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_V1_2_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V1_2_Val0_0_0_dr(Kazu0, Kazu1)))
 
-                    ' A bullet is removed once it is 130 pixels past the left edge, 30 past B270,
-                    ' or 60 above 0 or below B480.
-                    If ch_Teki1_1_V1_2_Val0_0_0_x(Kazu0, Kazu1) <= 0 - 130 Or ch_Teki1_1_V1_2_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 30 Or ch_Teki1_1_V1_2_Val0_0_0_y(Kazu0, Kazu1) <= 0 - 120 / 2 Or ch_Teki1_1_V1_2_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 120 / 2 Then
-                        ' A removed bullet is parked at B270 + 2550 with its flag cleared. It
+                    ' A bullet is removed once it is 130 pixels past the left edge, 30 past Screen_Width,
+                    ' or 60 above 0 or below Screen_Height.
+                    If ch_Teki1_1_V1_2_Val0_0_0_x(Kazu0, Kazu1) <= 0 - 130 Or ch_Teki1_1_V1_2_Val0_0_0_x(Kazu0, Kazu1) >= Screen_Width + 30 Or ch_Teki1_1_V1_2_Val0_0_0_y(Kazu0, Kazu1) <= 0 - 120 / 2 Or ch_Teki1_1_V1_2_Val0_0_0_y(Kazu0, Kazu1) >= Screen_Height + 120 / 2 Then
+                        ' A removed bullet is parked at Screen_Width + 2550 with its flag cleared. It
                         ' still reaches the x > 0 guard and hit test below in this same frame.
-                        ch_Teki1_1_V1_2_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V1_2_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_V1_2_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+                        ch_Teki1_1_V1_2_Val0_0_0_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                         ch_Teki1_1_V1_2_Val0_0_0_active(Kazu0, Kazu1) = 0
                     End If
 
@@ -290,11 +290,11 @@ Partial Public Class Form1
         Dim i1 As Integer
         For i0 = 0 To ch_Teki1_1_MAX
             For i1 = 0 To 39
-                ch_Teki1_1_V1_4_ek_Val0_0_0_x(i0, i1) = B270 + 2550
-                ' (B480 - 10) / 2 is floating division. Storing it in an Integer rounds it, so a
+                ch_Teki1_1_V1_4_ek_Val0_0_0_x(i0, i1) = Screen_Width + 2550
+                ' (Screen_Height - 10) / 2 is floating division. Storing it in an Integer rounds it, so a
                 ' .5 result goes to the even neighbour. The same applies where bullets are parked
                 ' in Move.
-                ch_Teki1_1_V1_4_ek_Val0_0_0_y(i0, i1) = (B480 - 10) / 2
+                ch_Teki1_1_V1_4_ek_Val0_0_0_y(i0, i1) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V1_4_ek_Val0_0_0_dx(i0, i1) = 0
                 ch_Teki1_1_V1_4_ek_Val0_0_0_dy(i0, i1) = 0
                 ch_Teki1_1_V1_4_ek_Val0_0_0_dr(i0, i1) = 0.0!

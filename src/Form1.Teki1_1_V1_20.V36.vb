@@ -288,12 +288,12 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) += CInt(ch_Teki1_1_V1_20_Val0_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1)))
                     ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_V1_20_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1)))
 
-                    ' Leaving the band −130 to B270+30 across or −60 to B480+60 down parks the
+                    ' Leaving the band −130 to Screen_Width+30 across or −60 to Screen_Height+60 down parks the
                     ' shot at the off-screen spot InitTeki1_1_V36_Val0_0_0 also uses, and frees
                     ' the slot for the next Put.
-                    If ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 30 Or ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                    If ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) >= Screen_Width + 30 Or ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) >= Screen_Height + 60 Then
+                        ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+                        ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                         ch_Teki1_1_V1_20_Val0_0_0_active(Kazu0, Kazu1) = 0
                     End If
 
@@ -324,8 +324,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_V36_Val0_0_0()
         For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
             For Kazu1 As Integer = 0 To 35
-                ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+                ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V36_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1) = 0

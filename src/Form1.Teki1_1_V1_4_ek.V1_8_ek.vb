@@ -190,13 +190,13 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_4_ek_Val0_0_0_x(Kazu0, Kazu1) += CInt(ch_Teki1_1_V1_4_ek_Val0_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V1_4_ek_Val0_0_0_dr(Kazu0, Kazu1)))
                     ch_Teki1_1_V1_4_ek_Val0_0_0_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_V1_4_ek_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V1_4_ek_Val0_0_0_dr(Kazu0, Kazu1)))
                     '画面外に出たら消す
-                    If ch_Teki1_1_V1_4_ek_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V1_4_ek_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 30 Or ch_Teki1_1_V1_4_ek_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V1_4_ek_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
+                    If ch_Teki1_1_V1_4_ek_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V1_4_ek_Val0_0_0_x(Kazu0, Kazu1) >= Screen_Width + 30 Or ch_Teki1_1_V1_4_ek_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V1_4_ek_Val0_0_0_y(Kazu0, Kazu1) >= Screen_Height + 60 Then
                         ' A bullet that leaves the area is parked at the same point Init uses, so
                         ' a free slot looks like one never used.
-                        ch_Teki1_1_V1_4_ek_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
+                        ch_Teki1_1_V1_4_ek_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
                         ' This uses floating division and is rounded on assignment to Integer.
-                        ' B480 = 480 gives 235, and 481 gives 235.5, which rounds to 236.
-                        ch_Teki1_1_V1_4_ek_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ' Screen_Height = 480 gives 235, and 481 gives 235.5, which rounds to 236.
+                        ch_Teki1_1_V1_4_ek_Val0_0_0_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                         ch_Teki1_1_V1_4_ek_Val0_0_0_active(Kazu0, Kazu1) = 0
                     End If
 
@@ -229,8 +229,8 @@ Partial Public Class Form1
         For Kazu0 = 0 To ch_Teki1_1_MAX
             ' The second dimension of these arrays must hold at least 80 slots, 0..79.
             For Kazu1 = 0 To 79
-                ch_Teki1_1_V1_8_ek_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V1_8_ek_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V1_8_ek_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+                ch_Teki1_1_V1_8_ek_Val0_0_0_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V1_8_ek_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V1_8_ek_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = 0

@@ -367,15 +367,15 @@ Partial Public Class Form1
 					ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) + CInt(ch_Teki1_1_V1_6_Val0_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1)))
 					ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) + CInt(ch_Teki1_1_V1_6_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1)))
 					
-					' Margins are asymmetric: 130 to the left and 30 past B270 on x, 60 beyond
+					' Margins are asymmetric: 130 to the left and 30 past Screen_Width on x, 60 beyond
 					' each edge on y.
-					If ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 30 Or ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
+					If ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) >= Screen_Width + 30 Or ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) >= Screen_Height + 60 Then
 						' Parks the bullet far to the right and frees its slot. Inactive slots are
 						' skipped above, so the parked position never collides.
-						ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-						' "/" is floating division before CInt. For example, B480 = 481 gives
+						ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+						' "/" is floating division before CInt. For example, Screen_Height = 481 gives
 						' 235.5, which rounds to 236.
-						ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) = CInt((B480 - 10) / 2)
+						ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) = CInt((Screen_Height - 10) / 2)
 						ch_Teki1_1_V1_6_Val0_0_0_active(Kazu0, Kazu1) = 0
 					End If
 					
@@ -400,7 +400,7 @@ Partial Public Class Form1
 	End Sub
 	''' <summary>
 	''' Parks and clears every second-type bullet slot and zeroes each enemy's counter. The arrays
-	''' must already be sized to at least (245, 199), and B270 and B480 must be set first, since the
+	''' must already be sized to at least (245, 199), and Screen_Width and Screen_Height must be set first, since the
 	''' park position uses them.
 	''' </summary>
 	Public Sub InitTeki1_1_V1_10_Val0_0_0()
@@ -409,8 +409,8 @@ Partial Public Class Form1
 		
 		For Kazu0 = 0 To ch_Teki1_1_MAX
 			For Kazu1 = 0 To ch_Teki1_1_V1_10_Val0_0_0_MAX
-				ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-				ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) = CInt((B480 - 10) / 2)
+				ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+				ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) = CInt((Screen_Height - 10) / 2)
 				ch_Teki1_1_V1_10_Val0_0_0_dx(Kazu0, Kazu1) = 0
 				ch_Teki1_1_V1_10_Val0_0_0_dy(Kazu0, Kazu1) = 0
 				ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 0

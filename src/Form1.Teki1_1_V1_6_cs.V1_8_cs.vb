@@ -214,11 +214,11 @@ Partial Public Class Form1
                     ' curve.
                     ch_Teki1_1_V1_6_cs_Val0_0_0_x(a, b) += CInt(ch_Teki1_1_V1_6_cs_Val0_0_0_dx(a, b) * Math.Cos(ch_Teki1_1_V1_6_cs_Val0_0_0_dr(a, b)))
                     ch_Teki1_1_V1_6_cs_Val0_0_0_y(a, b) += CInt(ch_Teki1_1_V1_6_cs_Val0_0_0_dy(a, b) * Math.Sin(ch_Teki1_1_V1_6_cs_Val0_0_0_dr(a, b)))
-                    ' Once outside -34 to B270+4 horizontally or -34 to B480+34 vertically, the
+                    ' Once outside -34 to Screen_Width+4 horizontally or -34 to Screen_Height+34 vertically, the
                     ' slot is parked off to the right and freed for reuse.
-                    If ch_Teki1_1_V1_6_cs_Val0_0_0_x(a, b) <= -34 Or ch_Teki1_1_V1_6_cs_Val0_0_0_x(a, b) >= B270 + 4 Or ch_Teki1_1_V1_6_cs_Val0_0_0_y(a, b) <= -34 Or ch_Teki1_1_V1_6_cs_Val0_0_0_y(a, b) >= B480 + 34 Then
-                        ch_Teki1_1_V1_6_cs_Val0_0_0_x(a, b) = B270 + 2550
-                        ch_Teki1_1_V1_6_cs_Val0_0_0_y(a, b) = CInt((B480 - 10) / 2)
+                    If ch_Teki1_1_V1_6_cs_Val0_0_0_x(a, b) <= -34 Or ch_Teki1_1_V1_6_cs_Val0_0_0_x(a, b) >= Screen_Width + 4 Or ch_Teki1_1_V1_6_cs_Val0_0_0_y(a, b) <= -34 Or ch_Teki1_1_V1_6_cs_Val0_0_0_y(a, b) >= Screen_Height + 34 Then
+                        ch_Teki1_1_V1_6_cs_Val0_0_0_x(a, b) = Screen_Width + 2550
+                        ch_Teki1_1_V1_6_cs_Val0_0_0_y(a, b) = CInt((Screen_Height - 10) / 2)
                         ch_Teki1_1_V1_6_cs_Val0_0_0_active(a, b) = 0
                     End If
                     If ch_Teki1_1_V1_6_cs_Val0_0_0_x(a, b) > 0 Then
@@ -245,8 +245,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_V1_8_cs_Val0_0_0()
         For a As Integer = 0 To ch_Teki1_1_MAX
             For b As Integer = 0 To 79
-                ch_Teki1_1_V1_8_cs_Val0_0_0_x(a, b) = B270 + 2550
-                ch_Teki1_1_V1_8_cs_Val0_0_0_y(a, b) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_V1_8_cs_Val0_0_0_x(a, b) = Screen_Width + 2550
+                ch_Teki1_1_V1_8_cs_Val0_0_0_y(a, b) = CInt((Screen_Height - 10) / 2)
                 ch_Teki1_1_V1_8_cs_Val0_0_0_dx(a, b) = 0
                 ch_Teki1_1_V1_8_cs_Val0_0_0_dy(a, b) = 0
                 ch_Teki1_1_V1_8_cs_Val0_0_0_dr(a, b) = 0

@@ -205,15 +205,15 @@ Partial Public Class Form1
                     ' A bullet is retired 34 px past the left, top or bottom edge, but only 4 px
                     ' past the right edge.
                     If ch_Teki1_1_V1_8_cs_Val0_0_0_x(Kazu0, Kazu1) <= -34 Or
-                        ch_Teki1_1_V1_8_cs_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 4 Or
+                        ch_Teki1_1_V1_8_cs_Val0_0_0_x(Kazu0, Kazu1) >= Screen_Width + 4 Or
                         ch_Teki1_1_V1_8_cs_Val0_0_0_y(Kazu0, Kazu1) <= -34 Or
-                        ch_Teki1_1_V1_8_cs_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 34 Then
+                        ch_Teki1_1_V1_8_cs_Val0_0_0_y(Kazu0, Kazu1) >= Screen_Height + 34 Then
                         ' Retired bullets are parked far right of the board with active at 0, the
                         ' same place Init uses, so later frames skip them.
-                        ch_Teki1_1_V1_8_cs_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
+                        ch_Teki1_1_V1_8_cs_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
                         ' / is floating division and the result is rounded into the Integer. For
-                        ' example, B480 = 480 gives 235.
-                        ch_Teki1_1_V1_8_cs_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ' example, Screen_Height = 480 gives 235.
+                        ch_Teki1_1_V1_8_cs_Val0_0_0_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                         ch_Teki1_1_V1_8_cs_Val0_0_0_active(Kazu0, Kazu1) = 0
                     End If
 
@@ -250,8 +250,8 @@ Partial Public Class Form1
         Dim kk As Integer
         For k = 0 To ch_Teki1_1_MAX
             For kk = 0 To ch_Teki1_1_V1_10_cs_Val0_0_0_MAX
-                ch_Teki1_1_V1_10_cs_Val0_0_0_x(k, kk) = B270 + 2550
-                ch_Teki1_1_V1_10_cs_Val0_0_0_y(k, kk) = (B480 - 10) / 2
+                ch_Teki1_1_V1_10_cs_Val0_0_0_x(k, kk) = Screen_Width + 2550
+                ch_Teki1_1_V1_10_cs_Val0_0_0_y(k, kk) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V1_10_cs_Val0_0_0_dx(k, kk) = 0
                 ch_Teki1_1_V1_10_cs_Val0_0_0_dy(k, kk) = 0
                 ch_Teki1_1_V1_10_cs_Val0_0_0_dr(k, kk) = 0

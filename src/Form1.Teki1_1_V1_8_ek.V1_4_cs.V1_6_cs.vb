@@ -154,9 +154,9 @@ Partial Public Class Form1
                     ' Any shot past these bounds is parked off screen and freed. The bounds reach
                     ' further than the play area, so shots are removed only once fully out of
                     ' sight.
-                    If ch_Teki1_1_V1_8_ek_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_V1_8_ek_Val0_0_0_x(i, j) >= (B270) + 30 Or ch_Teki1_1_V1_8_ek_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V1_8_ek_Val0_0_0_y(i, j) >= (B480) + 60 Then
-                        ch_Teki1_1_V1_8_ek_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_V1_8_ek_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_V1_8_ek_Val0_0_0_x(i, j) <= -130 Or ch_Teki1_1_V1_8_ek_Val0_0_0_x(i, j) >= (Screen_Width) + 30 Or ch_Teki1_1_V1_8_ek_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V1_8_ek_Val0_0_0_y(i, j) >= (Screen_Height) + 60 Then
+                        ch_Teki1_1_V1_8_ek_Val0_0_0_x(i, j) = Screen_Width + 2550
+                        ch_Teki1_1_V1_8_ek_Val0_0_0_y(i, j) = (Screen_Height - 10) / 2
                         ch_Teki1_1_V1_8_ek_Val0_0_0_active(i, j) = 0
                     End If
                     ' The hit test runs after culling, so a shot freed on this frame is tested at
@@ -192,8 +192,8 @@ Partial Public Class Form1
             For j = 0 To 39
                 ' This parked position matches the one used when a shot is culled, so freed and
                 ' never-fired slots look the same.
-                ch_Teki1_1_V1_4_cs_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_V1_4_cs_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_V1_4_cs_Val0_0_0_x(i, j) = Screen_Width + 2550
+                ch_Teki1_1_V1_4_cs_Val0_0_0_y(i, j) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V1_4_cs_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_V1_4_cs_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_V1_4_cs_Val0_0_0_dr(i, j) = 0
@@ -349,9 +349,9 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_4_cs_Val0_0_0_x(i, j) += CInt(ch_Teki1_1_V1_4_cs_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_V1_4_cs_Val0_0_0_dr(i, j)))
                     ch_Teki1_1_V1_4_cs_Val0_0_0_y(i, j) += CInt(ch_Teki1_1_V1_4_cs_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V1_4_cs_Val0_0_0_dr(i, j)))
                     ' These cull bounds are tighter than the 80-slot pattern's.
-                    If ch_Teki1_1_V1_4_cs_Val0_0_0_x(i, j) <= -34 Or ch_Teki1_1_V1_4_cs_Val0_0_0_x(i, j) >= (B270) + 4 Or ch_Teki1_1_V1_4_cs_Val0_0_0_y(i, j) <= -34 Or ch_Teki1_1_V1_4_cs_Val0_0_0_y(i, j) >= (B480) + 34 Then
-                        ch_Teki1_1_V1_4_cs_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_V1_4_cs_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_V1_4_cs_Val0_0_0_x(i, j) <= -34 Or ch_Teki1_1_V1_4_cs_Val0_0_0_x(i, j) >= (Screen_Width) + 4 Or ch_Teki1_1_V1_4_cs_Val0_0_0_y(i, j) <= -34 Or ch_Teki1_1_V1_4_cs_Val0_0_0_y(i, j) >= (Screen_Height) + 34 Then
+                        ch_Teki1_1_V1_4_cs_Val0_0_0_x(i, j) = Screen_Width + 2550
+                        ch_Teki1_1_V1_4_cs_Val0_0_0_y(i, j) = (Screen_Height - 10) / 2
                         ch_Teki1_1_V1_4_cs_Val0_0_0_active(i, j) = 0
                     End If
                     If ch_Teki1_1_V1_4_cs_Val0_0_0_x(i, j) > 0 Then
@@ -374,8 +374,8 @@ Partial Public Class Form1
         Dim i, j As Integer
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To ch_Teki1_1_V1_6_cs_Val0_0_0_MAX
-                ch_Teki1_1_V1_6_cs_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_V1_6_cs_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_V1_6_cs_Val0_0_0_x(i, j) = Screen_Width + 2550
+                ch_Teki1_1_V1_6_cs_Val0_0_0_y(i, j) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V1_6_cs_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_V1_6_cs_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_V1_6_cs_Val0_0_0_dr(i, j) = 0

@@ -301,14 +301,14 @@ Partial Public Class Form1
                     ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_V36_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V36_Val0_0_0_dr(Kazu0, Kazu1)))
                     ' The margins are uneven: 130 past the left edge and 30 past the right, 60
                     ' above and below.
-                    If ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 30 Or _
-                    ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ' Parking far to the right keeps the slot outside every hit box; with B270
-                        ' 270 and B480 480 the bullet rests at (2820, 235).
-                        ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ' The / is floating division converted back to Integer, so an odd B480
+                    If ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) >= Screen_Width + 30 Or _
+                    ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) >= Screen_Height + 60 Then
+                        ' Parking far to the right keeps the slot outside every hit box; with Screen_Width
+                        ' 270 and Screen_Height 480 the bullet rests at (2820, 235).
+                        ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+                        ' The / is floating division converted back to Integer, so an odd Screen_Height
                         ' gives a .5 result that is rounded.
-                        ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                         ch_Teki1_1_V36_Val0_0_0_active(Kazu0, Kazu1) = 0
                     End If
 #Region "自機を当たり判定してアクティブにする"
@@ -348,8 +348,8 @@ Partial Public Class Form1
 
         For Kazu0 = 0 To ch_Teki1_1_MAX
             For Kazu1 = 0 To 35
-                ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = Screen_Width + 2550
+                ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V36_Val0_0_1_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_Val0_0_1_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1) = 0.0
@@ -425,10 +425,10 @@ Partial Public Class Form1
                 If ch_Teki1_1_V36_Val0_0_1_active(Kazu0, Kazu1) = 1 Then
                     ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) += CInt(ch_Teki1_1_V36_Val0_0_1_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1)))
                     ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_V36_Val0_0_1_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1)))
-                    If ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) >= B270 + 30 Or _
-                        ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                    If ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) <= -130 Or ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) >= Screen_Width + 30 Or _
+                        ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) >= Screen_Height + 60 Then
+                        ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = Screen_Width + 2550
+                        ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                         ch_Teki1_1_V36_Val0_0_1_active(Kazu0, Kazu1) = 0
                     End If
 #Region "自機を当たり判定してアクティブにする"
@@ -460,8 +460,8 @@ Partial Public Class Form1
         Dim Kazu1 As Integer
         For Kazu0 = 0 To ch_Teki1_1_MAX
             For Kazu1 = 0 To 107
-                ch_Teki1_1_V36_3_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V36_3_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V36_3_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+                ch_Teki1_1_V36_3_Val0_0_0_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V36_3_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_3_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_3_Val0_0_0_dr(Kazu0, Kazu1) = 0.0

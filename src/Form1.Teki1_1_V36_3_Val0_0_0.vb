@@ -271,10 +271,10 @@ Partial Public Class Form1
                     ' give x + 4. Steps smaller than 0.5 round to 0, so that axis does not move.
                     ch_Teki1_1_V36_3_Val0_0_0_x(i, Kazu1) += CInt(ch_Teki1_1_V36_3_Val0_0_0_dx(i, Kazu1) * Math.Cos(ch_Teki1_1_V36_3_Val0_0_0_dr(i, Kazu1)))
                     ch_Teki1_1_V36_3_Val0_0_0_y(i, Kazu1) += CInt(ch_Teki1_1_V36_3_Val0_0_0_dy(i, Kazu1) * Math.Sin(ch_Teki1_1_V36_3_Val0_0_0_dr(i, Kazu1)))
-                    ' Bullets are kept until they are 1000 beyond the 0..B270 by 0..B480 area, so
+                    ' Bullets are kept until they are 1000 beyond the 0..Screen_Width by 0..Screen_Height area, so
                     ' they can fly well off screen first. Removed bullets are parked far off
                     ' screen as well as set inactive.
-                    If ch_Teki1_1_V36_3_Val0_0_0_x(i, Kazu1) <= -1000 Or ch_Teki1_1_V36_3_Val0_0_0_x(i, Kazu1) >= B270 + 1000 Or ch_Teki1_1_V36_3_Val0_0_0_y(i, Kazu1) <= -1000 Or ch_Teki1_1_V36_3_Val0_0_0_y(i, Kazu1) >= B480 + 1000 Then
+                    If ch_Teki1_1_V36_3_Val0_0_0_x(i, Kazu1) <= -1000 Or ch_Teki1_1_V36_3_Val0_0_0_x(i, Kazu1) >= Screen_Width + 1000 Or ch_Teki1_1_V36_3_Val0_0_0_y(i, Kazu1) <= -1000 Or ch_Teki1_1_V36_3_Val0_0_0_y(i, Kazu1) >= Screen_Height + 1000 Then
                         ch_Teki1_1_V36_3_Val0_0_0_x(i, Kazu1) = -3550
                         ch_Teki1_1_V36_3_Val0_0_0_y(i, Kazu1) = -5550
                         ch_Teki1_1_V36_3_Val0_0_0_active(i, Kazu1) = 0
@@ -308,11 +308,11 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_V36_3_Val0_0_1()
         For i As Integer = 0 To ch_Teki1_1_MAX
             For Kazu1 As Integer = 0 To 107
-                ' B270 + 2550 is far to the right of the area.
-                ch_Teki1_1_V36_3_Val0_0_1_x(i, Kazu1) = B270 + 2550
-                ch_Teki1_1_V36_3_Val0_0_1_y(i, Kazu1) = B480 - 10
+                ' Screen_Width + 2550 is far to the right of the area.
+                ch_Teki1_1_V36_3_Val0_0_1_x(i, Kazu1) = Screen_Width + 2550
+                ch_Teki1_1_V36_3_Val0_0_1_y(i, Kazu1) = Screen_Height - 10
                 ' "/" yields a Double, which is stored back into the Integer rounded with halves
-                ' to even. For example, B480 = 480 gives 470 / 2 = 235, and B480 = 481 gives
+                ' to even. For example, Screen_Height = 480 gives 470 / 2 = 235, and Screen_Height = 481 gives
                 ' 235.5, stored as 236.
                 ch_Teki1_1_V36_3_Val0_0_1_y(i, Kazu1) /= 2
 

@@ -220,10 +220,10 @@ Partial Public Class Form1
                     ch_Teki1_1_V36_3_Val0_0_1_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_V36_3_Val0_0_1_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V36_3_Val0_0_1_dr(Kazu0, Kazu1)))
 
                     ' A bullet is retired only once it is 1000 px past an edge, measured against
-                    ' 0, B270 and B480. It is then parked at -3550,-5550, which lies beyond that
+                    ' 0, Screen_Width and Screen_Height. It is then parked at -3550,-5550, which lies beyond that
                     ' margin and fails the x > 0 test below, so it cannot score a hit in the same
                     ' frame.
-                    If ch_Teki1_1_V36_3_Val0_0_1_x(Kazu0, Kazu1) <= -1000 Or ch_Teki1_1_V36_3_Val0_0_1_x(Kazu0, Kazu1) >= B270 + 1000 Or ch_Teki1_1_V36_3_Val0_0_1_y(Kazu0, Kazu1) <= -1000 Or ch_Teki1_1_V36_3_Val0_0_1_y(Kazu0, Kazu1) >= B480 + 1000 Then
+                    If ch_Teki1_1_V36_3_Val0_0_1_x(Kazu0, Kazu1) <= -1000 Or ch_Teki1_1_V36_3_Val0_0_1_x(Kazu0, Kazu1) >= Screen_Width + 1000 Or ch_Teki1_1_V36_3_Val0_0_1_y(Kazu0, Kazu1) <= -1000 Or ch_Teki1_1_V36_3_Val0_0_1_y(Kazu0, Kazu1) >= Screen_Height + 1000 Then
                         ch_Teki1_1_V36_3_Val0_0_1_x(Kazu0, Kazu1) = -3550
                         ch_Teki1_1_V36_3_Val0_0_1_y(Kazu0, Kazu1) = -5550
                         ch_Teki1_1_V36_3_Val0_0_1_active(Kazu0, Kazu1) = 0
@@ -258,12 +258,12 @@ Partial Public Class Form1
         Dim Kazu1 As Integer
         For Kazu0 = 0 To ch_Teki1_1_MAX
             For Kazu1 = 0 To 143
-                ' Idle bullets sit 2550 px right of B270. That is past the 1000 px off-screen
+                ' Idle bullets sit 2550 px right of Screen_Width. That is past the 1000 px off-screen
                 ' margin used for the first set, and well to the right of the field.
-                ch_Teki1_1_V36_4_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ' The / operator yields a Double, which is rounded when stored. Example: B480 =
-                ' 480 gives 235; B480 = 481 gives 235.5, which becomes 236.
-                ch_Teki1_1_V36_4_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V36_4_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+                ' The / operator yields a Double, which is rounded when stored. Example: Screen_Height =
+                ' 480 gives 235; Screen_Height = 481 gives 235.5, which becomes 236.
+                ch_Teki1_1_V36_4_Val0_0_0_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V36_4_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_4_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_4_Val0_0_0_dr(Kazu0, Kazu1) = 0

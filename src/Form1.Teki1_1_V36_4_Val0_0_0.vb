@@ -399,9 +399,9 @@ Partial Public Class Form1
 					' which rounds to 0, so the bullet makes no progress on that axis.
 					ch_Teki1_1_V36_4_Val0_0_0_x(i, j) = ch_Teki1_1_V36_4_Val0_0_0_x(i, j) + CInt(ch_Teki1_1_V36_4_Val0_0_0_dx(i, j) * System.Math.Cos(ch_Teki1_1_V36_4_Val0_0_0_dr(i, j)))
 					ch_Teki1_1_V36_4_Val0_0_0_y(i, j) = ch_Teki1_1_V36_4_Val0_0_0_y(i, j) + CInt(ch_Teki1_1_V36_4_Val0_0_0_dy(i, j) * System.Math.Sin(ch_Teki1_1_V36_4_Val0_0_0_dr(i, j)))
-					' A bullet leaving the band 1000 pixels outside 0..B270 or 0..B480 is parked
+					' A bullet leaving the band 1000 pixels outside 0..Screen_Width or 0..Screen_Height is parked
 					' at a far negative position and deactivated.
-					If ch_Teki1_1_V36_4_Val0_0_0_x(i, j) <= -1000 Or ch_Teki1_1_V36_4_Val0_0_0_x(i, j) >= B270 + 1000 Or ch_Teki1_1_V36_4_Val0_0_0_y(i, j) <= -1000 Or ch_Teki1_1_V36_4_Val0_0_0_y(i, j) >= B480 + 1000 Then
+					If ch_Teki1_1_V36_4_Val0_0_0_x(i, j) <= -1000 Or ch_Teki1_1_V36_4_Val0_0_0_x(i, j) >= Screen_Width + 1000 Or ch_Teki1_1_V36_4_Val0_0_0_y(i, j) <= -1000 Or ch_Teki1_1_V36_4_Val0_0_0_y(i, j) >= Screen_Height + 1000 Then
 						ch_Teki1_1_V36_4_Val0_0_0_x(i, j) = -3550
 						ch_Teki1_1_V36_4_Val0_0_0_y(i, j) = -5550
 						ch_Teki1_1_V36_4_Val0_0_0_active(i, j) = 0
@@ -438,12 +438,12 @@ Partial Public Class Form1
 
 		For i = 0 To ch_Teki1_1_MAX
 			For j = 0 To 143
-				' The x position is set 2550 pixels past B270, which lies beyond the 1000-pixel
+				' The x position is set 2550 pixels past Screen_Width, which lies beyond the 1000-pixel
 				' removal margin used by the movement code.
-				ch_Teki1_1_V36_4_Val0_0_1_x(i, j) = B270 + 2550
-				' The y position is the vertical middle, less 5. For example, B480 = 480 gives
+				ch_Teki1_1_V36_4_Val0_0_1_x(i, j) = Screen_Width + 2550
+				' The y position is the vertical middle, less 5. For example, Screen_Height = 480 gives
 				' CInt(470 / 2) = 235.
-				ch_Teki1_1_V36_4_Val0_0_1_y(i, j) = CInt((B480 - 10) / 2)
+				ch_Teki1_1_V36_4_Val0_0_1_y(i, j) = CInt((Screen_Height - 10) / 2)
 				ch_Teki1_1_V36_4_Val0_0_1_dx(i, j) = 0
 				ch_Teki1_1_V36_4_Val0_0_1_dy(i, j) = 0
 				ch_Teki1_1_V36_4_Val0_0_1_dr(i, j) = 0

@@ -191,10 +191,10 @@ Partial Public Class Form1
                     ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) += CInt(ch_Teki1_1_V36_4_Val0_0_1_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1)))
                     ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_V36_4_Val0_0_1_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1)))
 
-                    ' A bullet is retired only once it is 1000 px beyond an edge of 0..B270 or
-                    ' 0..B480.
-                    If ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) <= 0 - 1000 Or ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) >= B270 + 1000 Or
-                       ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) <= 0 - 1000 Or ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) >= B480 + 1000 Then
+                    ' A bullet is retired only once it is 1000 px beyond an edge of 0..Screen_Width or
+                    ' 0..Screen_Height.
+                    If ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) <= 0 - 1000 Or ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) >= Screen_Width + 1000 Or
+                       ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) <= 0 - 1000 Or ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) >= Screen_Height + 1000 Then
 
                         ' Park far negative before clearing active. The hit test below needs x >
                         ' 0, so a bullet retired this frame cannot score. Any bullet at x <= 0
@@ -241,11 +241,11 @@ Partial Public Class Form1
 
         For Kazu0 = 0 To ch_Teki1_1_MAX
             For Kazu1 = 0 To 179
-                ' Idle x sits 2550 past B270.
-                ch_Teki1_1_V36_5_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ' (B480 - 10) / 2 is a Double and rounds half to even on store. For example, B480
+                ' Idle x sits 2550 past Screen_Width.
+                ch_Teki1_1_V36_5_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+                ' (Screen_Height - 10) / 2 is a Double and rounds half to even on store. For example, Screen_Height
                 ' = 481 gives 235.5, which becomes 236.
-                ch_Teki1_1_V36_5_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V36_5_Val0_0_0_y(Kazu0, Kazu1) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V36_5_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_5_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_5_Val0_0_0_dr(Kazu0, Kazu1) = 0

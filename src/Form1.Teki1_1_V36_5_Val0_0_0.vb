@@ -266,9 +266,9 @@ Partial Public Class Form1
                     ' 1. Small speeds can round to 0 on one axis.
                     ch_Teki1_1_V36_5_Val0_0_0_x(i, k) += CInt(ch_Teki1_1_V36_5_Val0_0_0_dx(i, k) * Math.Cos(ch_Teki1_1_V36_5_Val0_0_0_dr(i, k)))
                     ch_Teki1_1_V36_5_Val0_0_0_y(i, k) += CInt(ch_Teki1_1_V36_5_Val0_0_0_dy(i, k) * Math.Sin(ch_Teki1_1_V36_5_Val0_0_0_dr(i, k)))
-                    ' A bullet is dropped only once it is 1000 beyond any edge of the B270 by B480
+                    ' A bullet is dropped only once it is 1000 beyond any edge of the Screen_Width by Screen_Height
                     ' area, so it can drift off screen for a while before its slot is freed.
-                    If ch_Teki1_1_V36_5_Val0_0_0_x(i, k) <= -1000 Or ch_Teki1_1_V36_5_Val0_0_0_x(i, k) >= B270 + 1000 Or ch_Teki1_1_V36_5_Val0_0_0_y(i, k) <= -1000 Or ch_Teki1_1_V36_5_Val0_0_0_y(i, k) >= B480 + 1000 Then
+                    If ch_Teki1_1_V36_5_Val0_0_0_x(i, k) <= -1000 Or ch_Teki1_1_V36_5_Val0_0_0_x(i, k) >= Screen_Width + 1000 Or ch_Teki1_1_V36_5_Val0_0_0_y(i, k) <= -1000 Or ch_Teki1_1_V36_5_Val0_0_0_y(i, k) >= Screen_Height + 1000 Then
                         ' Parks the slot at fixed negative coordinates so it is far from the
                         ' hitbox.
                         ch_Teki1_1_V36_5_Val0_0_0_x(i, k) = -3550
@@ -305,12 +305,12 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_V36_5_Val0_0_1()
         For i = 0 To ch_Teki1_1_MAX
             For k = 0 To 179
-                ' Parks each slot 2550 past B270, outside the play area, until a bullet is placed
+                ' Parks each slot 2550 past Screen_Width, outside the play area, until a bullet is placed
                 ' there.
-                ch_Teki1_1_V36_5_Val0_0_1_x(i, k) = B270 + 2550
-                ' The division is floating point and CInt rounds half to even. B480 = 480 gives
-                ' 235, and B480 = 481 gives 235.5, which becomes 236.
-                ch_Teki1_1_V36_5_Val0_0_1_y(i, k) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_V36_5_Val0_0_1_x(i, k) = Screen_Width + 2550
+                ' The division is floating point and CInt rounds half to even. Screen_Height = 480 gives
+                ' 235, and Screen_Height = 481 gives 235.5, which becomes 236.
+                ch_Teki1_1_V36_5_Val0_0_1_y(i, k) = CInt((Screen_Height - 10) / 2)
                 ch_Teki1_1_V36_5_Val0_0_1_dx(i, k) = 0
                 ch_Teki1_1_V36_5_Val0_0_1_dy(i, k) = 0
                 ch_Teki1_1_V36_5_Val0_0_1_dr(i, k) = 0.0

@@ -96,9 +96,9 @@ Partial Public Class Form1
                     ' half a pixel becomes 0. CInt rounds halves to even.
                     ch_Teki1_1_V36_5_Val0_0_1_x(Kazu0, Kazu1) += CInt(ch_Teki1_1_V36_5_Val0_0_1_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V36_5_Val0_0_1_dr(Kazu0, Kazu1)))
                     ch_Teki1_1_V36_5_Val0_0_1_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_V36_5_Val0_0_1_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V36_5_Val0_0_1_dr(Kazu0, Kazu1)))
-                    ' A bullet is removed only once it is 1000 past any edge of the B270 by B480
+                    ' A bullet is removed only once it is 1000 past any edge of the Screen_Width by Screen_Height
                     ' area, so its slot stays taken for a while after it leaves view.
-                    If (ch_Teki1_1_V36_5_Val0_0_1_x(Kazu0, Kazu1) <= -1000 Or ch_Teki1_1_V36_5_Val0_0_1_x(Kazu0, Kazu1) >= B270 + 1000 Or ch_Teki1_1_V36_5_Val0_0_1_y(Kazu0, Kazu1) <= -1000 Or ch_Teki1_1_V36_5_Val0_0_1_y(Kazu0, Kazu1) >= B480 + 1000) Then
+                    If (ch_Teki1_1_V36_5_Val0_0_1_x(Kazu0, Kazu1) <= -1000 Or ch_Teki1_1_V36_5_Val0_0_1_x(Kazu0, Kazu1) >= Screen_Width + 1000 Or ch_Teki1_1_V36_5_Val0_0_1_y(Kazu0, Kazu1) <= -1000 Or ch_Teki1_1_V36_5_Val0_0_1_y(Kazu0, Kazu1) >= Screen_Height + 1000) Then
                         ' The parked x is negative, so the x > 0 test just below skips the hit
                         ' check for a bullet removed in this same pass.
                         ch_Teki1_1_V36_5_Val0_0_1_x(Kazu0, Kazu1) = -3550
@@ -132,12 +132,12 @@ Partial Public Class Form1
     Sub InitTeki1_1_V36_6_Val0_0_0()
         For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
             For Kazu1 As Integer = 0 To 179 + 36
-                ' The slot is parked 2550 past B270 and left inactive, so it neither moves nor
+                ' The slot is parked 2550 past Screen_Width and left inactive, so it neither moves nor
                 ' hits until it is placed again.
-                ch_Teki1_1_V36_6_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ' "/" gives a Double and CInt rounds halves to even. For example, B480 = 480 gives
-                ' 235, and B480 = 481 gives 235.5, which rounds to 236.
-                ch_Teki1_1_V36_6_Val0_0_0_y(Kazu0, Kazu1) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_V36_6_Val0_0_0_x(Kazu0, Kazu1) = Screen_Width + 2550
+                ' "/" gives a Double and CInt rounds halves to even. For example, Screen_Height = 480 gives
+                ' 235, and Screen_Height = 481 gives 235.5, which rounds to 236.
+                ch_Teki1_1_V36_6_Val0_0_0_y(Kazu0, Kazu1) = CInt((Screen_Height - 10) / 2)
                 ch_Teki1_1_V36_6_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_6_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V36_6_Val0_0_0_dr(Kazu0, Kazu1) = 0

@@ -264,8 +264,8 @@ Partial Public Class Form1
 					' rounds halves to even.
 					ch_Teki1_1_V36_6_Val0_0_0_x(j, i) = ch_Teki1_1_V36_6_Val0_0_0_x(j, i) + CInt(ch_Teki1_1_V36_6_Val0_0_0_dx(j, i) * System.Math.Cos(ch_Teki1_1_V36_6_Val0_0_0_dr(j, i)))
 					ch_Teki1_1_V36_6_Val0_0_0_y(j, i) = ch_Teki1_1_V36_6_Val0_0_0_y(j, i) + CInt(ch_Teki1_1_V36_6_Val0_0_0_dy(j, i) * System.Math.Sin(ch_Teki1_1_V36_6_Val0_0_0_dr(j, i)))
-					' A bullet is kept until it is 1000 beyond any edge of the B270 by B480 field.
-					If ch_Teki1_1_V36_6_Val0_0_0_x(j, i) <= -1000 Or ch_Teki1_1_V36_6_Val0_0_0_x(j, i) >= B270 + 1000 Or ch_Teki1_1_V36_6_Val0_0_0_y(j, i) <= -1000 Or ch_Teki1_1_V36_6_Val0_0_0_y(j, i) >= B480 + 1000 Then 
+					' A bullet is kept until it is 1000 beyond any edge of the Screen_Width by Screen_Height field.
+					If ch_Teki1_1_V36_6_Val0_0_0_x(j, i) <= -1000 Or ch_Teki1_1_V36_6_Val0_0_0_x(j, i) >= Screen_Width + 1000 Or ch_Teki1_1_V36_6_Val0_0_0_y(j, i) <= -1000 Or ch_Teki1_1_V36_6_Val0_0_0_y(j, i) >= Screen_Height + 1000 Then 
 						' These parking coordinates are negative, so the x > 0 test below keeps
 						' removed bullets out of the hit check.
 						ch_Teki1_1_V36_6_Val0_0_0_x(j, i) = -3550
@@ -297,10 +297,10 @@ Partial Public Class Form1
 		Dim i As Integer
 		For j = 0 To ch_Teki1_1_MAX
 			For i = 0 To 215
-				ch_Teki1_1_V36_6_Val0_0_1_x(j, i) = B270 + 2550
+				ch_Teki1_1_V36_6_Val0_0_1_x(j, i) = Screen_Width + 2550
 				' The division yields a Double, which is rounded to Integer under Option Strict
-				' Off; B480 = 480 gives 235.
-				ch_Teki1_1_V36_6_Val0_0_1_y(j, i) = (B480 - 10) / 2
+				' Off; Screen_Height = 480 gives 235.
+				ch_Teki1_1_V36_6_Val0_0_1_y(j, i) = (Screen_Height - 10) / 2
 				ch_Teki1_1_V36_6_Val0_0_1_dx(j, i) = 0
 				ch_Teki1_1_V36_6_Val0_0_1_dy(j, i) = 0
 				ch_Teki1_1_V36_6_Val0_0_1_dr(j, i) = 0

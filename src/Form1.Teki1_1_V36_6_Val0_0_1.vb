@@ -191,7 +191,7 @@ Partial Public Class Form1
                     ' A shot is dropped only once it is 1000 or more past the field edge, so it
                     ' can travel well off screen before its slot is freed. It is parked at (−3550,
                     ' −5550) with active = 0 so that Put can reuse the slot.
-                    If ch_Teki1_1_V36_6_Val0_0_1_x(Kazu0, Kazu1) <= -1000 Or ch_Teki1_1_V36_6_Val0_0_1_x(Kazu0, Kazu1) >= B270 + 1000 Or ch_Teki1_1_V36_6_Val0_0_1_y(Kazu0, Kazu1) <= -1000 Or ch_Teki1_1_V36_6_Val0_0_1_y(Kazu0, Kazu1) >= B480 + 1000 Then
+                    If ch_Teki1_1_V36_6_Val0_0_1_x(Kazu0, Kazu1) <= -1000 Or ch_Teki1_1_V36_6_Val0_0_1_x(Kazu0, Kazu1) >= Screen_Width + 1000 Or ch_Teki1_1_V36_6_Val0_0_1_y(Kazu0, Kazu1) <= -1000 Or ch_Teki1_1_V36_6_Val0_0_1_y(Kazu0, Kazu1) >= Screen_Height + 1000 Then
                         ch_Teki1_1_V36_6_Val0_0_1_x(Kazu0, Kazu1) = -5000 + 1450
                         ch_Teki1_1_V36_6_Val0_0_1_y(Kazu0, Kazu1) = -3000 - 2550
                         ch_Teki1_1_V36_6_Val0_0_1_active(Kazu0, Kazu1) = 0

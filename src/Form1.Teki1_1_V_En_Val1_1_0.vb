@@ -492,14 +492,14 @@ Partial Public Class Form1
                     ch_Teki1_1_V_En_Val1_1_0_y(ti, tj) += CInt(ch_Teki1_1_V_En_Val1_1_0_dy(ti, tj) * Math.Sin(ch_Teki1_1_V_En_Val1_1_0_dr(ti, tj)))
 
                     '‰æ–ÊŠO‚Å‚ ‚é‚©
-                    If ch_Teki1_1_V_En_Val1_1_0_x(ti, tj) <= -130 Or ch_Teki1_1_V_En_Val1_1_0_x(ti, tj) >= B270 + 30 Or ch_Teki1_1_V_En_Val1_1_0_y(ti, tj) <= -60 Or ch_Teki1_1_V_En_Val1_1_0_y(ti, tj) >= B480 + 60 Then
+                    If ch_Teki1_1_V_En_Val1_1_0_x(ti, tj) <= -130 Or ch_Teki1_1_V_En_Val1_1_0_x(ti, tj) >= Screen_Width + 30 Or ch_Teki1_1_V_En_Val1_1_0_y(ti, tj) <= -60 Or ch_Teki1_1_V_En_Val1_1_0_y(ti, tj) >= Screen_Height + 60 Then
 
-                        ' Bounds are 130 past the left edge, 60 above the top, B270 + 30 on the
-                        ' right and B480 + 60 at the bottom. A cleared bullet is parked 2550 to
-                        ' the right of B270 with zero speed and marked inactive.
-                        ch_Teki1_1_V_En_Val1_1_0_x(ti, tj) = B270 + (255 * 10)
+                        ' Bounds are 130 past the left edge, 60 above the top, Screen_Width + 30 on the
+                        ' right and Screen_Height + 60 at the bottom. A cleared bullet is parked 2550 to
+                        ' the right of Screen_Width with zero speed and marked inactive.
+                        ch_Teki1_1_V_En_Val1_1_0_x(ti, tj) = Screen_Width + (255 * 10)
                         ' / yields a Double and CInt rounds it; with 480 this gives 235.
-                        ch_Teki1_1_V_En_Val1_1_0_y(ti, tj) = CInt((B480 - 10) / 2)
+                        ch_Teki1_1_V_En_Val1_1_0_y(ti, tj) = CInt((Screen_Height - 10) / 2)
                         ch_Teki1_1_V_En_Val1_1_0_dx(ti, tj) = 0
                         ch_Teki1_1_V_En_Val1_1_0_dy(ti, tj) = 0
                         ch_Teki1_1_V_En_Val1_1_0_active(ti, tj) = 0
@@ -550,8 +550,8 @@ Partial Public Class Form1
         For ti = 0 To ch_Teki1_1_MAX
             For tj = 0 To 71
 
-                ch_Teki1_1_V_En_Val1_1_1_x(ti, tj) = B270 + (255 * 10)
-                ch_Teki1_1_V_En_Val1_1_1_y(ti, tj) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_V_En_Val1_1_1_x(ti, tj) = Screen_Width + (255 * 10)
+                ch_Teki1_1_V_En_Val1_1_1_y(ti, tj) = CInt((Screen_Height - 10) / 2)
                 ch_Teki1_1_V_En_Val1_1_1_dx(ti, tj) = 0
                 ch_Teki1_1_V_En_Val1_1_1_dy(ti, tj) = 0
                 ch_Teki1_1_V_En_Val1_1_1_dr(ti, tj) = 0

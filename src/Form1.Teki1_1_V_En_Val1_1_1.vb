@@ -400,14 +400,14 @@ Partial Public Class Form1
                     ' The margins are uneven: 130 on the left but 30 on the right, and 60 at the
                     ' top and bottom. A bullet that goes past them is parked and made inactive.
                     If ch_Teki1_1_V_En_Val1_1_1_x(i, j) <= 0 - 130 Or _
-                       ch_Teki1_1_V_En_Val1_1_1_x(i, j) >= B270 + 30 Or _
+                       ch_Teki1_1_V_En_Val1_1_1_x(i, j) >= Screen_Width + 30 Or _
                        ch_Teki1_1_V_En_Val1_1_1_y(i, j) <= 0 - 60 Or _
-                       ch_Teki1_1_V_En_Val1_1_1_y(i, j) >= B480 + 60 Then
+                       ch_Teki1_1_V_En_Val1_1_1_y(i, j) >= Screen_Height + 60 Then
                         ' Parking values match the ones in InitTeki1_1_V1_2_Val0_0_0. For example,
-                        ' B480 = 480 gives y = 235, because the division is floating and the
+                        ' Screen_Height = 480 gives y = 235, because the division is floating and the
                         ' result is converted back to Integer.
-                        ch_Teki1_1_V_En_Val1_1_1_x(i, j) = B270 + 30 * 85
-                        ch_Teki1_1_V_En_Val1_1_1_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_V_En_Val1_1_1_x(i, j) = Screen_Width + 30 * 85
+                        ch_Teki1_1_V_En_Val1_1_1_y(i, j) = (Screen_Height - 10) / 2
                         ch_Teki1_1_V_En_Val1_1_1_dx(i, j) = 0
                         ch_Teki1_1_V_En_Val1_1_1_dy(i, j) = 0
                         ch_Teki1_1_V_En_Val1_1_1_active(i, j) = 0
@@ -451,8 +451,8 @@ Partial Public Class Form1
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To ch_Teki1_1_V1_2_Val0_0_0_MAX
 
-                ch_Teki1_1_V1_2_Val0_0_0_x(i, j) = B270 + 30 * 85
-                ch_Teki1_1_V1_2_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_V1_2_Val0_0_0_x(i, j) = Screen_Width + 30 * 85
+                ch_Teki1_1_V1_2_Val0_0_0_y(i, j) = (Screen_Height - 10) / 2
                 ch_Teki1_1_V1_2_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_V1_2_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_V1_2_Val0_0_0_dr(i, j) = 0

@@ -12,7 +12,7 @@ Partial Public Class Form1
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
 
-        Dim BITMAP1 As New Bitmap(B270, B480) ' 型宣言
+        Dim BITMAP1 As New Bitmap(Screen_Width, Screen_Height) ' 型宣言
 
         ' This runs once per stage. Each stage change resets the clock to 0 or -400, and the clock
         ' passes through 1 only once on the way up: two ticks after a reset to 0, or 401 ticks
@@ -150,7 +150,7 @@ Partial Public Class Form1
         Dim oldImage As Image = PicOnScreen1.Image
         PicOnScreen1.Image = BITMAP1
         ' RotateFlip turns the bitmap that was just assigned, in place. A 90 degree turn swaps its
-        ' width and height, so the box shows a B480-wide, B270-high frame.
+        ' width and height, so the box shows a Screen_Height-wide, Screen_Width-high frame.
         If igs1_1 = 2 Then
             PicOnScreen1.Image.RotateFlip(System.Drawing.RotateFlipType.Rotate90FlipNone)
         End If
@@ -197,7 +197,7 @@ Partial Public Class Form1
                 ' 3800), and only then is it combined with the helper's vertical position.
                 ' Removing the outer parentheses would let the second window bypass the position
                 ' test.
-                If (m_GameTime >= 201 And m_GameTime <= 520 Or m_GameTime >= 2801 And m_GameTime <= 3800) And (ch_Jbk1_1_Py >= -30 And ch_Jbk1_1_Py <= (B480 + 30)) Then
+                If (m_GameTime >= 201 And m_GameTime <= 520 Or m_GameTime >= 2801 And m_GameTime <= 3800) And (ch_Jbk1_1_Py >= -30 And ch_Jbk1_1_Py <= (Screen_Height + 30)) Then
                     ' The helper's odd-stage pattern runs in stages 1, 3, 5, 7 and 9, and also in
                     ' 10. Stage 10 also appears in the even-stage list below, so it gets both
                     ' helper patterns.
@@ -219,7 +219,7 @@ Partial Public Class Form1
             If m_Game_Level >= 0 Then
                 ' Each odd stage adds its own second helper pattern: BW2 in stage 3, BW3 in 5, BW4
                 ' in 7 and BW5 in 9. They fire only in the early window from 201 to 520.
-                If m_GameTime >= 201 And m_GameTime <= 520 And (ch_Jbk1_1_Py >= -30 And ch_Jbk1_1_Py <= (B480 + 30)) Then
+                If m_GameTime >= 201 And m_GameTime <= 520 And (ch_Jbk1_1_Py >= -30 And ch_Jbk1_1_Py <= (Screen_Height + 30)) Then
                     If m_Back_No = 3 Then
                         Call SetJbk1_1_BW2_Val0_0_0()
                         Call SetJbk1_1_BW2_Val0_0_1()
@@ -233,7 +233,7 @@ Partial Public Class Form1
             End If
 
             If m_Game_Level >= 0 Then
-                If m_GameTime >= 201 And m_GameTime <= 520 And (ch_Jbk1_1_Py >= -30 And ch_Jbk1_1_Py <= (B480 + 30)) Then
+                If m_GameTime >= 201 And m_GameTime <= 520 And (ch_Jbk1_1_Py >= -30 And ch_Jbk1_1_Py <= (Screen_Height + 30)) Then
                     If m_Back_No = 5 Then
                         Call SetJbk1_1_BW3_Val0_0_0()
                         Call SetJbk1_1_BW3_Val0_0_1()
@@ -246,7 +246,7 @@ Partial Public Class Form1
             End If
 
             If m_Game_Level >= 0 Then
-                If m_GameTime >= 201 And m_GameTime <= 520 And (ch_Jbk1_1_Py >= -30 And ch_Jbk1_1_Py <= (B480 + 30)) Then
+                If m_GameTime >= 201 And m_GameTime <= 520 And (ch_Jbk1_1_Py >= -30 And ch_Jbk1_1_Py <= (Screen_Height + 30)) Then
                     If m_Back_No = 7 Then
                         Call SetJbk1_1_BW4_Val0_0_0()
                         Call SetJbk1_1_BW4_Val0_0_1()
@@ -259,7 +259,7 @@ Partial Public Class Form1
             End If
 
             If m_Game_Level >= 0 Then
-                If m_GameTime >= 201 And m_GameTime <= 520 And (ch_Jbk1_1_Py >= -30 And ch_Jbk1_1_Py <= (B480 + 30)) Then
+                If m_GameTime >= 201 And m_GameTime <= 520 And (ch_Jbk1_1_Py >= -30 And ch_Jbk1_1_Py <= (Screen_Height + 30)) Then
                     If m_Back_No = 9 Then
                         Call SetJbk1_1_BW5_Val0_0_0()
                         Call SetJbk1_1_BW5_Val0_0_1()
@@ -287,7 +287,7 @@ Partial Public Class Form1
                     ' The player number chooses which of the three patterns this helper fires. All
                     ' three Move pairs still run every tick in these stages, so shots from any
                     ' pattern finish their paths.
-                    If m_GameTime >= 1401 And m_GameTime <= 4000 And (ch_Jbkf1_1_Py >= -30 And ch_Jbkf1_1_Py <= (B480 + 60)) Then
+                    If m_GameTime >= 1401 And m_GameTime <= 4000 And (ch_Jbkf1_1_Py >= -30 And ch_Jbkf1_1_Py <= (Screen_Height + 60)) Then
                         Call SetJbkf1_1_BW_Val0_0_0()
                         Call SetJbkf1_1_BW_Val0_0_1()
                     End If
@@ -300,7 +300,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
             If m_Game_Level >= 0 Then
                 If m_Jiki_No = 2 Then
-                    If m_GameTime >= 1401 And m_GameTime <= 4000 And (ch_Jbkf1_1_Py >= -30 And ch_Jbkf1_1_Py <= (B480 + 60)) Then
+                    If m_GameTime >= 1401 And m_GameTime <= 4000 And (ch_Jbkf1_1_Py >= -30 And ch_Jbkf1_1_Py <= (Screen_Height + 60)) Then
                         Call SetJbkf1_1_BW2_Val0_0_0()
                         Call SetJbkf1_1_BW2_Val0_0_1()
                     End If
@@ -313,7 +313,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
             If m_Game_Level >= 0 Then
                 If m_Jiki_No = 3 Then
-                    If m_GameTime >= 1401 And m_GameTime <= 4000 And (ch_Jbkf1_1_Py >= -30 And ch_Jbkf1_1_Py <= (B480 + 60)) Then
+                    If m_GameTime >= 1401 And m_GameTime <= 4000 And (ch_Jbkf1_1_Py >= -30 And ch_Jbkf1_1_Py <= (Screen_Height + 60)) Then
                         Call SetJbkf1_1_BW3_Val0_0_0()
                         Call SetJbkf1_1_BW3_Val0_0_1()
                     End If
@@ -514,13 +514,13 @@ Partial Public Class Form1
         ' only level 0.
         If m_Game_Level >= 1 Then
             Dim i As Integer
-            ' Only enemies in the middle band, at least 100 from the top and at most B480 - 100,
+            ' Only enemies in the middle band, at least 100 from the top and at most Screen_Height - 100,
             ' start this pattern. The loop bound is inclusive.
             For i = 0 To ch_Teki1_1_MAX
                 ' VB's And does not short-circuit, so ch_Teki1_1_Py(i) is read even when the clock
                 ' is outside the window. Every index these loops visit must therefore be valid on
                 ' every tick.
-                If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                     Call SetTeki1_1_V_En_Val1_1_0(i)
                 End If
             Next i
@@ -532,7 +532,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim i As Integer
             For i = 0 To ch_Teki1_1_MAX
-                If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                     Call SetTeki1_1_V_En_Val1_1_1(i)
 
                 End If
@@ -547,7 +547,7 @@ Partial Public Class Form1
                 For i = 0 To 125
                     ' A lower bound of -30 lets enemies still partly above the screen start this
                     ' pattern, unlike the 100 bound used elsewhere.
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_2_Val0_0_0(i)
                     End If
                 Next i
@@ -560,7 +560,7 @@ Partial Public Class Form1
             If m_Game_Level >= 1 Then
                 Dim i As Integer
                 For i = 0 To 125
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_4_ek_Val0_0_0(i)
                     End If
                 Next i
@@ -572,7 +572,7 @@ Partial Public Class Form1
             If m_Game_Level >= 1 Then
                 Dim i As Integer
                 For i = 0 To 125
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_8_ek_Val0_0_0(i)
 
                     End If
@@ -585,7 +585,7 @@ Partial Public Class Form1
             If m_Game_Level >= 1 Then
                 Dim i As Integer
                 For i = 0 To 125
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_4_cs_Val0_0_0(i)
 
                     End If
@@ -598,7 +598,7 @@ Partial Public Class Form1
             If m_Game_Level >= 1 Then
                 Dim i As Integer
                 For i = 0 To 125
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_6_cs_Val0_0_0(i)
                     End If
                 Next i
@@ -610,7 +610,7 @@ Partial Public Class Form1
             If m_Game_Level >= 1 Then
                 Dim i As Integer
                 For i = 0 To 125
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_8_cs_Val0_0_0(i)
                     End If
                 Next i
@@ -622,7 +622,7 @@ Partial Public Class Form1
             If m_Game_Level >= 1 Then
                 Dim i As Integer
                 For i = 0 To 125
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -30 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_10_cs_Val0_0_0(i)
                     End If
                 Next i
@@ -637,7 +637,7 @@ Partial Public Class Form1
                 ' This loop reads slots up to 213, so ch_Teki1_1_Py must hold at least 214
                 ' entries. The explicit MoveTeki1_1 list above also goes up to 213.
                 For i = 190 To 213
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_Hou_V1_5_Val0_0_0(i)
                     End If
                 Next i
@@ -652,12 +652,12 @@ Partial Public Class Form1
                 ' Slots 170 to 174 and 180 to 184 fire pattern _0; slots 175 to 179 and 185 to 189
                 ' fire pattern _1. Changing a range moves enemies from one pattern to the other.
                 For i = 170 To 174
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 40 And ch_Teki1_1_Py(i) <= (B480 - 40)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 40 And ch_Teki1_1_Py(i) <= (Screen_Height - 40)) Then
                         Call SetTeki1_1_Hou_V1_36_Val0_0_0(i)
                     End If
                 Next i
                 For i = 180 To 184
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 40 And ch_Teki1_1_Py(i) <= (B480 - 40)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 40 And ch_Teki1_1_Py(i) <= (Screen_Height - 40)) Then
                         Call SetTeki1_1_Hou_V1_36_Val0_0_0(i)
                     End If
                 Next i
@@ -669,12 +669,12 @@ Partial Public Class Form1
             If m_Game_Level >= 1 Then
                 Dim i As Integer
                 For i = 175 To 179
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 40 And ch_Teki1_1_Py(i) <= (B480 - 40)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 40 And ch_Teki1_1_Py(i) <= (Screen_Height - 40)) Then
                         Call SetTeki1_1_Hou_V1_36_Val0_0_1(i)
                     End If
                 Next i
                 For i = 185 To 189
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 40 And ch_Teki1_1_Py(i) <= (B480 - 40)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 40 And ch_Teki1_1_Py(i) <= (Screen_Height - 40)) Then
                         Call SetTeki1_1_Hou_V1_36_Val0_0_1(i)
                     End If
                 Next i
@@ -686,7 +686,7 @@ Partial Public Class Form1
             If m_Game_Level >= 1 Then
                 Dim i As Integer
                 For i = 0 To 14
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -20 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -20 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_5_Val0_0_0(i)
                     End If
                 Next i
@@ -699,7 +699,7 @@ Partial Public Class Form1
             If m_Game_Level >= 1 Then
                 Dim i As Integer
                 For i = 0 To 125
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -20 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= -20 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_6_Val0_0_0(i)
                     End If
                 Next i
@@ -715,7 +715,7 @@ Partial Public Class Form1
                 For i = 0 To 125
                     ' This is the same pattern as stage 1, but in stages 2 and 4 only enemies at
                     ' least 100 below the top fire it.
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_6_Val0_0_0(i)
                     End If
                 Next i
@@ -727,7 +727,7 @@ Partial Public Class Form1
             If m_Game_Level >= 1 Then
                 Dim i As Integer
                 For i = 0 To 125
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_10_Val0_0_0(i)
                     End If
                 Next i
@@ -742,7 +742,7 @@ Partial Public Class Form1
             If m_Game_Level >= 1 Then
                 Dim i As Integer
                 For i = 0 To 125
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_12_Val0_0_0(i)
                     End If
                 Next i
@@ -754,7 +754,7 @@ Partial Public Class Form1
             If m_Game_Level >= 1 Then
                 Dim i As Integer
                 For i = 0 To 125
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_16_Val0_0_0(i)
                     End If
                 Next i
@@ -766,7 +766,7 @@ Partial Public Class Form1
             If m_Game_Level >= 1 Then
                 Dim i As Integer
                 For i = 0 To 125
-                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3800 And (ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V1_20_Val0_0_0(i)
                     End If
                 Next i
@@ -781,7 +781,7 @@ Partial Public Class Form1
                     ' Two windows with a gap: 400 to 2600 and 3030 to 3800, giving a pause between
                     ' 2601 and 3029. The loop bound is ch_Jiki1_1_Bakuhatuen1_1_0_MAX, not
                     ' ch_Teki1_1_MAX.
-                    If ((m_GameTime >= 400 And m_GameTime <= 2600) Or (m_GameTime >= 3030 And m_GameTime <= 3800)) And (ch_Teki1_1_Py(i) >= 50 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If ((m_GameTime >= 400 And m_GameTime <= 2600) Or (m_GameTime >= 3030 And m_GameTime <= 3800)) And (ch_Teki1_1_Py(i) >= 50 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V36_Val0_0_0(i)
                     End If
                 Next i
@@ -799,7 +799,7 @@ Partial Public Class Form1
                 For i = 0 To 125
                     ' These late patterns fire only from 3030 to 3800, the same span as the slot
                     ' 55 patterns below.
-                    If ((m_GameTime >= 3030 And m_GameTime <= 3800)) And (ch_Teki1_1_Py(i) >= 50 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If ((m_GameTime >= 3030 And m_GameTime <= 3800)) And (ch_Teki1_1_Py(i) >= 50 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V36_3_Val0_0_0(i)
                     End If
                 Next i
@@ -814,7 +814,7 @@ Partial Public Class Form1
             If m_Game_Level >= 2 Then
                 Dim i As Integer
                 For i = 0 To ch_Jiki1_1_Bakuhatuen1_1_0_MAX
-                    If ((m_GameTime >= 400 And m_GameTime <= 3800)) And (ch_Teki1_1_Py(i) >= 50 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If ((m_GameTime >= 400 And m_GameTime <= 3800)) And (ch_Teki1_1_Py(i) >= 50 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V36_4_Val0_0_0(i)
                     End If
                 Next i
@@ -829,7 +829,7 @@ Partial Public Class Form1
             If m_Game_Level >= 2 Then
                 Dim i As Integer
                 For i = 0 To 125
-                    If ((m_GameTime >= 3030 And m_GameTime <= 3800)) And (ch_Teki1_1_Py(i) >= 50 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If ((m_GameTime >= 3030 And m_GameTime <= 3800)) And (ch_Teki1_1_Py(i) >= 50 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V36_5_Val0_0_0(i)
                     End If
                 Next i
@@ -844,7 +844,7 @@ Partial Public Class Form1
             If m_Game_Level >= 2 Then
                 Dim i As Integer
                 For i = 0 To 125
-                    If (m_GameTime >= 3030 And m_GameTime <= 3800) And (ch_Teki1_1_Py(i) >= 50 And ch_Teki1_1_Py(i) <= (B480 - 100)) Then
+                    If (m_GameTime >= 3030 And m_GameTime <= 3800) And (ch_Teki1_1_Py(i) >= 50 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V36_6_Val0_0_0(i)
                     End If
                 Next i
@@ -857,9 +857,9 @@ Partial Public Class Form1
 
         If m_Game_Level >= 1 Then
 
-            ' These patterns depend only on the position of slot 55, between 0 and B480 - 30. The
+            ' These patterns depend only on the position of slot 55, between 0 and Screen_Height - 30. The
             ' level 3 blocks below accept slot 55 from -30.
-            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= 0 And ch_Teki1_1_Py(55) <= (B480 - 30)) Then
+            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= 0 And ch_Teki1_1_Py(55) <= (Screen_Height - 30)) Then
 
                 If m_Back_No = 1 Then 'DEV 2枚増やしたため
 
@@ -876,7 +876,7 @@ Partial Public Class Form1
 
         If m_Game_Level >= 1 Then
 
-            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= 0 And ch_Teki1_1_Py(55) <= (B480 - 30)) Then
+            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= 0 And ch_Teki1_1_Py(55) <= (Screen_Height - 30)) Then
 
                 If m_Back_No = 2 Or m_Back_No = 3 Then 'DEV 2枚増やしたため
 
@@ -892,7 +892,7 @@ Partial Public Class Form1
 
         If m_Game_Level >= 3 Then
 
-            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= -30 And ch_Teki1_1_Py(55) <= (B480 - 30)) Then
+            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= -30 And ch_Teki1_1_Py(55) <= (Screen_Height - 30)) Then
 
                 ' Stages 3 and 5 each match two BW blocks (3 here and in LW3; 5 in BW2 and BW3),
                 ' so those stages fire more than one slot 55 pattern at once.
@@ -912,7 +912,7 @@ Partial Public Class Form1
 
         If m_Game_Level >= 3 Then
 
-            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= -30 And ch_Teki1_1_Py(55) <= (B480 - 30)) Then
+            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= -30 And ch_Teki1_1_Py(55) <= (Screen_Height - 30)) Then
 
                 If m_Back_No = 5 Then
 
@@ -930,7 +930,7 @@ Partial Public Class Form1
 
         If m_Game_Level >= 3 Then
 
-            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= -30 And ch_Teki1_1_Py(55) <= (B480 - 30)) Then
+            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= -30 And ch_Teki1_1_Py(55) <= (Screen_Height - 30)) Then
 
                 If m_Back_No = 4 Or m_Back_No = 5 Then
 
@@ -946,7 +946,7 @@ Partial Public Class Form1
 
         If m_Game_Level >= 3 Then
 
-            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= -30 And ch_Teki1_1_Py(55) <= (B480 - 30)) Then
+            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= -30 And ch_Teki1_1_Py(55) <= (Screen_Height - 30)) Then
 
                 If m_Back_No = 6 Then
 
@@ -961,7 +961,7 @@ Partial Public Class Form1
 
         If m_Game_Level >= 3 Then
 
-            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= -30 And ch_Teki1_1_Py(55) <= (B480 - 30)) Then
+            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= -30 And ch_Teki1_1_Py(55) <= (Screen_Height - 30)) Then
 
                 If m_Back_No = 7 Or m_Back_No = 8 Or m_Back_No = 9 Then
 
@@ -977,7 +977,7 @@ Partial Public Class Form1
 
         If m_Game_Level >= 3 Then
 
-            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= -30 And ch_Teki1_1_Py(55) <= (B480 - 30)) Then
+            If m_GameTime >= 3030 And m_GameTime <= 3800 And (ch_Teki1_1_Py(55) >= -30 And ch_Teki1_1_Py(55) <= (Screen_Height - 30)) Then
 
                 If m_Back_No = 10 Then
 

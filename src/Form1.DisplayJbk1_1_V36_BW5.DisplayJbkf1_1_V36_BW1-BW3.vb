@@ -31,7 +31,7 @@ Partial Public Class Form1
                         ' so the sprite is drawn unrotated. The pivot (x - 11 + 16, y - 11 + 16)
                         ' works out to (x + 5, y + 5). That is the centre of the 32x32 target
                         ' drawn at (x - 11, y - 11), so the burst spins in place.
-                        Brush.RotateAt(CInt((270 + ch_Jbk1_1_BW5_Val0_0_0_dr(ctr) * 180 / 3.141592653589793)), New Point(ch_Jbk1_1_BW5_Val0_0_0_x(ctr) - 11 + 16, ch_Jbk1_1_BW5_Val0_0_0_y(ctr) - 11 + 16))
+                        Brush.RotateAt(CInt((270 + ch_Jbk1_1_BW5_Val0_0_0_dr(ctr) * 180 / PI)), New Point(ch_Jbk1_1_BW5_Val0_0_0_x(ctr) - 11 + 16, ch_Jbk1_1_BW5_Val0_0_0_y(ctr) - 11 + 16))
                         ' A new Graphics starts with an identity transform, so one slot's rotation
                         ' never carries over to the next slot.
                         G = Graphics.FromImage(CanvasWork)
@@ -78,7 +78,7 @@ Partial Public Class Form1
                         Dim G1 As System.Drawing.Graphics
                         Dim rtn As System.Drawing.Drawing2D.Matrix
                         rtn = New System.Drawing.Drawing2D.Matrix
-                        rtn.RotateAt(CInt((270 + ch_Jbk1_1_BW5_Val0_0_1_dr(ctr) * 180 / 3.141592653589793)), New Point(ch_Jbk1_1_BW5_Val0_0_1_x(ctr) - 11 + 16, ch_Jbk1_1_BW5_Val0_0_1_y(ctr) - 11 + 16))
+                        rtn.RotateAt(CInt((270 + ch_Jbk1_1_BW5_Val0_0_1_dr(ctr) * 180 / PI)), New Point(ch_Jbk1_1_BW5_Val0_0_1_x(ctr) - 11 + 16, ch_Jbk1_1_BW5_Val0_0_1_y(ctr) - 11 + 16))
                         G1 = Graphics.FromImage(CanvasWork)
                         G1.Transform = rtn
                         G1.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbk1_1_BW5_Val0_0_1_x(ctr) - 11, ch_Jbk1_1_BW5_Val0_0_1_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(32, 0), New Size(32, 32)), GraphicsUnit.Pixel)
@@ -117,7 +117,7 @@ Partial Public Class Form1
                     ' comparison, which does no harm because none of them has side effects.
                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
                         Brush = New System.Drawing.Drawing2D.Matrix
-                        Brush.RotateAt(CInt((270 + ch_Jbkf1_1_BW_Val0_0_0_dr(ctr) * 180 / 3.141592653589793)), New Point(ch_Jbkf1_1_BW_Val0_0_0_x(ctr) - 11 + 16, ch_Jbkf1_1_BW_Val0_0_0_y(ctr) - 11 + 16))
+                        Brush.RotateAt(CInt((270 + ch_Jbkf1_1_BW_Val0_0_0_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW_Val0_0_0_x(ctr) - 11 + 16, ch_Jbkf1_1_BW_Val0_0_0_y(ctr) - 11 + 16))
                         G = Graphics.FromImage(CanvasWork)
                         G.Transform = Brush
                         G.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW_Val0_0_0_x(ctr) - 11, ch_Jbkf1_1_BW_Val0_0_0_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(128, 0), New Size(32, 32)), GraphicsUnit.Pixel)
@@ -144,7 +144,7 @@ Partial Public Class Form1
                         Dim G1 As System.Drawing.Graphics
                         Dim rtn As System.Drawing.Drawing2D.Matrix
                         rtn = New System.Drawing.Drawing2D.Matrix
-                        rtn.RotateAt(CInt((270 + ch_Jbkf1_1_BW_Val0_0_1_dr(ctr) * 180 / 3.141592653589793)), New Point(ch_Jbkf1_1_BW_Val0_0_1_x(ctr) - 11 + 16, ch_Jbkf1_1_BW_Val0_0_1_y(ctr) - 11 + 16))
+                        rtn.RotateAt(CInt((270 + ch_Jbkf1_1_BW_Val0_0_1_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW_Val0_0_1_x(ctr) - 11 + 16, ch_Jbkf1_1_BW_Val0_0_1_y(ctr) - 11 + 16))
                         G1 = Graphics.FromImage(CanvasWork)
                         G1.Transform = rtn
                         G1.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW_Val0_0_1_x(ctr) - 11, ch_Jbkf1_1_BW_Val0_0_1_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(128, 0), New Size(32, 32)), GraphicsUnit.Pixel)
@@ -181,7 +181,7 @@ Partial Public Class Form1
                 If ch_Jbkf1_1_BW2_Val0_0_0_bonbon(ctr) = 0 Then
                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
                         Brush = New System.Drawing.Drawing2D.Matrix
-                        Brush.RotateAt(CInt((270 + ch_Jbkf1_1_BW2_Val0_0_0_dr(ctr) * 180 / 3.141592653589793)), New Point(ch_Jbkf1_1_BW2_Val0_0_0_x(ctr) - 11 + 16, ch_Jbkf1_1_BW2_Val0_0_0_y(ctr) - 11 + 16))
+                        Brush.RotateAt(CInt((270 + ch_Jbkf1_1_BW2_Val0_0_0_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW2_Val0_0_0_x(ctr) - 11 + 16, ch_Jbkf1_1_BW2_Val0_0_0_y(ctr) - 11 + 16))
                         G = Graphics.FromImage(CanvasWork)
                         G.Transform = Brush
                         ' The cell's left edge comes from ch_Jiki1_1_Bakuhatuen1_1_0_MAX. Changing
@@ -210,7 +210,7 @@ Partial Public Class Form1
                         Dim G1 As System.Drawing.Graphics
                         Dim rtn As System.Drawing.Drawing2D.Matrix
                         rtn = New System.Drawing.Drawing2D.Matrix
-                        rtn.RotateAt(CInt((270 + ch_Jbkf1_1_BW2_Val0_0_1_dr(ctr) * 180 / 3.141592653589793)), New Point(ch_Jbkf1_1_BW2_Val0_0_1_x(ctr) - 11 + 16, ch_Jbkf1_1_BW2_Val0_0_1_y(ctr) - 11 + 16))
+                        rtn.RotateAt(CInt((270 + ch_Jbkf1_1_BW2_Val0_0_1_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW2_Val0_0_1_x(ctr) - 11 + 16, ch_Jbkf1_1_BW2_Val0_0_1_y(ctr) - 11 + 16))
                         G1 = Graphics.FromImage(CanvasWork)
                         G1.Transform = rtn
                         G1.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_1_x(ctr) - 11, ch_Jbkf1_1_BW2_Val0_0_1_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
@@ -246,7 +246,7 @@ Partial Public Class Form1
                 If ch_Jbkf1_1_BW3_Val0_0_0_bonbon(ctr) = 0 Then
                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
                         Brush = New System.Drawing.Drawing2D.Matrix
-                        Brush.RotateAt(CInt((270 + ch_Jbkf1_1_BW3_Val0_0_0_dr(ctr) * 180 / 3.141592653589793)), New Point(ch_Jbkf1_1_BW3_Val0_0_0_x(ctr) - 11 + 16, ch_Jbkf1_1_BW3_Val0_0_0_y(ctr) - 11 + 16))
+                        Brush.RotateAt(CInt((270 + ch_Jbkf1_1_BW3_Val0_0_0_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW3_Val0_0_0_x(ctr) - 11 + 16, ch_Jbkf1_1_BW3_Val0_0_0_y(ctr) - 11 + 16))
                         G = Graphics.FromImage(CanvasWork)
                         G.Transform = Brush
                         G.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW3_Val0_0_0_x(ctr) - 11, ch_Jbkf1_1_BW3_Val0_0_0_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(96, 0), New Size(32, 32)), GraphicsUnit.Pixel)
@@ -273,7 +273,7 @@ Partial Public Class Form1
                         Dim G1 As System.Drawing.Graphics
                         Dim rtn As System.Drawing.Drawing2D.Matrix
                         rtn = New System.Drawing.Drawing2D.Matrix
-                        rtn.RotateAt(CInt((270 + ch_Jbkf1_1_BW3_Val0_0_1_dr(ctr) * 180 / 3.141592653589793)), New Point(ch_Jbkf1_1_BW3_Val0_0_1_x(ctr) - 11 + 16, ch_Jbkf1_1_BW3_Val0_0_1_y(ctr) - 11 + 16))
+                        rtn.RotateAt(CInt((270 + ch_Jbkf1_1_BW3_Val0_0_1_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW3_Val0_0_1_x(ctr) - 11 + 16, ch_Jbkf1_1_BW3_Val0_0_1_y(ctr) - 11 + 16))
                         G1 = Graphics.FromImage(CanvasWork)
                         G1.Transform = rtn
                         G1.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW3_Val0_0_1_x(ctr) - 11, ch_Jbkf1_1_BW3_Val0_0_1_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(96, 0), New Size(32, 32)), GraphicsUnit.Pixel)

@@ -37,7 +37,7 @@ Partial Public Class Form1
                             ' Dr is in radians. Adding pi / 2 and converting to degrees turns a
                             ' shot with Dr = 0 by 90 degrees, while Dr = -pi / 2 leaves it
                             ' upright. The pivot is 15 px right of and below (Px, Py).
-                            matrix.RotateAt(CSng((1.5707963267948966 + ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i)) * 180 / 3.141592653589793), New Point(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15, ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15))
+                            matrix.RotateAt(CSng((1.5707963267948966 + ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i)) * 180 / PI), New Point(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15, ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15))
                             GrDest = Graphics.FromImage(CanvasWork)
                             GrDest.Transform = matrix
                             ' The source strip is cut into 40 px wide frames. The single index
@@ -66,7 +66,7 @@ Partial Public Class Form1
                     For i = 0 To 79
                         If ch_Jiki1_1_Shot1_1_3Wt1_1_Active(i) = 1 Then
                             Dim matrix As New System.Drawing.Drawing2D.Matrix
-                            matrix.RotateAt(CSng((1.5707963267948966 + ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i)) * 180 / 3.141592653589793), New Point(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15, ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15))
+                            matrix.RotateAt(CSng((1.5707963267948966 + ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i)) * 180 / PI), New Point(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15, ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15))
                             GrDest = Graphics.FromImage(CanvasWork)
                             GrDest.Transform = matrix
                             ' Sz shrinks the 40 x 64 frame by Sz in both directions and moves its
@@ -91,7 +91,7 @@ Partial Public Class Form1
                     For i = 0 To 79
                         If ch_Jiki1_1_Shot1_1_3Wt1_1_Active(i) = 1 Then
                             Dim matrix As New System.Drawing.Drawing2D.Matrix
-                            matrix.RotateAt(CSng((1.5707963267948966 + ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i)) * 180 / 3.141592653589793), New Point(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15, ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15))
+                            matrix.RotateAt(CSng((1.5707963267948966 + ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i)) * 180 / PI), New Point(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15, ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15))
                             GrDest = Graphics.FromImage(CanvasWork)
                             GrDest.Transform = matrix
                             GrDest.DrawImage(PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(CInt(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) - 5 + 0.5 * ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i)), CInt(ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) - 5 + 0.5 * ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i))), New Size(40 - ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i), ch_Teki1_1_Bakuhatuen1_1_0_MAX - ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i))), New Rectangle(New Point(40 * ch_Jiki1_1_Shot1_1_3Wt1_1_No, 0), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
@@ -160,7 +160,7 @@ Partial Public Class Form1
                                 Dim matrix As New System.Drawing.Drawing2D.Matrix
                                 ' The direction is the sum of Dr and Dr2 in radians, converted to
                                 ' degrees with 90 added. Each segment turns about its own point.
-                                matrix.RotateAt(CSng(90 + (bl_Ray2_ww1_Dr(i, ii) + bl_Ray2_ww1_Dr2(i, ii)) * 180 / 3.141592653589793), New Point(CInt(sp_bl_1y_Ray2_ww1_x(i, ii)), CInt(sp_bl_1y_Ray2_ww1_y(i, ii))))
+                                matrix.RotateAt(CSng(90 + (bl_Ray2_ww1_Dr(i, ii) + bl_Ray2_ww1_Dr2(i, ii)) * 180 / PI), New Point(CInt(sp_bl_1y_Ray2_ww1_x(i, ii)), CInt(sp_bl_1y_Ray2_ww1_y(i, ii))))
                                 GrDest = Graphics.FromImage(CanvasWork)
                                 GrDest.Transform = matrix
                                 If ii = 1 Then
@@ -189,7 +189,7 @@ Partial Public Class Form1
                             End If
                             If m_Jiki_No = 2 Then
                                 Dim matrix As New System.Drawing.Drawing2D.Matrix
-                                matrix.RotateAt(CSng(90 + (bl_Ray2_ww1_Dr(i, ii) + bl_Ray2_ww1_Dr2(i, ii)) * 180 / 3.141592653589793), New Point(CInt(sp_bl_1y_Ray2_ww1_x(i, ii)), CInt(sp_bl_1y_Ray2_ww1_y(i, ii))))
+                                matrix.RotateAt(CSng(90 + (bl_Ray2_ww1_Dr(i, ii) + bl_Ray2_ww1_Dr2(i, ii)) * 180 / PI), New Point(CInt(sp_bl_1y_Ray2_ww1_x(i, ii)), CInt(sp_bl_1y_Ray2_ww1_y(i, ii))))
                                 GrDest = Graphics.FromImage(CanvasWork)
                                 GrDest.Transform = matrix
                                 If ii = 1 Then
@@ -210,7 +210,7 @@ Partial Public Class Form1
                             End If
                             If m_Jiki_No = 3 Then
                                 Dim matrix As New System.Drawing.Drawing2D.Matrix
-                                matrix.RotateAt(CSng(90 + (bl_Ray2_ww1_Dr(i, ii) + bl_Ray2_ww1_Dr2(i, ii)) * 180 / 3.141592653589793), New Point(CInt(sp_bl_1y_Ray2_ww1_x(i, ii)), CInt(sp_bl_1y_Ray2_ww1_y(i, ii))))
+                                matrix.RotateAt(CSng(90 + (bl_Ray2_ww1_Dr(i, ii) + bl_Ray2_ww1_Dr2(i, ii)) * 180 / PI), New Point(CInt(sp_bl_1y_Ray2_ww1_x(i, ii)), CInt(sp_bl_1y_Ray2_ww1_y(i, ii))))
                                 GrDest = Graphics.FromImage(CanvasWork)
                                 GrDest.Transform = matrix
                                 If ii = 1 Then

@@ -21,7 +21,7 @@ Partial Public Class Form1
                                 ' no turn. The pivot (x+15, y+15) is the centre of the 274x72
                                 ' rect placed at (x-122, y-21), so each sprite turns about its
                                 ' own centre.
-                                m1.RotateAt(CInt(-90 + ch_Lock_Layer_Ob_V6_Val0_0_0_dr(j) * 180 / 3.141592653589793), New Drawing.Point(ch_Lock_Layer_Ob_V6_Val0_0_0_x(j) - 122 + 137, ch_Lock_Layer_Ob_V6_Val0_0_0_y(j) - 21 + 36))
+                                m1.RotateAt(CInt(-90 + ch_Lock_Layer_Ob_V6_Val0_0_0_dr(j) * 180 / PI), New Drawing.Point(ch_Lock_Layer_Ob_V6_Val0_0_0_x(j) - 122 + 137, ch_Lock_Layer_Ob_V6_Val0_0_0_y(j) - 21 + 36))
                                 ' Each sprite gets its own Graphics, so one sprite's transform
                                 ' never carries over to the next.
                                 Dim gr1 As Drawing.Graphics = Drawing.Graphics.FromImage(CanvasWork)
@@ -43,7 +43,7 @@ Partial Public Class Form1
                         If ch_Lock_Layer_Ob_V6_Val0_0_1_bonbon(j) = 0 Then
                             If m_Back_No = 10 Then
                                 Dim m2 As New Drawing2D.Matrix
-                                m2.RotateAt(CInt(-90 + ch_Lock_Layer_Ob_V6_Val0_0_1_dr(j) * 180 / 3.141592653589793), New Drawing.Point(ch_Lock_Layer_Ob_V6_Val0_0_1_x(j) - 122 + 137, ch_Lock_Layer_Ob_V6_Val0_0_1_y(j) - 21 + 36))
+                                m2.RotateAt(CInt(-90 + ch_Lock_Layer_Ob_V6_Val0_0_1_dr(j) * 180 / PI), New Drawing.Point(ch_Lock_Layer_Ob_V6_Val0_0_1_x(j) - 122 + 137, ch_Lock_Layer_Ob_V6_Val0_0_1_y(j) - 21 + 36))
                                 Dim gr2 As Drawing.Graphics = Drawing.Graphics.FromImage(CanvasWork)
                                 gr2.Transform = m2
 

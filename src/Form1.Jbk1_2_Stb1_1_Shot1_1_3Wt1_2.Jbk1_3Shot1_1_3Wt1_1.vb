@@ -95,7 +95,7 @@ Partial Public Class Form1
         ch_Jbk1_3_Shot1_1_3Wt1_1_Dy(m_Suu) = 0
         ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(m_Suu) = 0
         ' This is 3π/2 radians.
-        ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(m_Suu) = 4.71238898038469
+        ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(m_Suu) = Pi3_2
         ch_Jbk1_3_Shot1_1_3Wt1_1_Stf(m_Suu) = 1
         ch_Jbk1_3_Shot1_1_3Wt1_1_Acnt(m_Suu) = 0
         ch_Jbk1_3_Shot1_1_3Wt1_1_Szt(m_Suu) = 0

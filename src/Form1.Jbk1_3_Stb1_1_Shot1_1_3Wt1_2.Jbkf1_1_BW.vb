@@ -566,7 +566,7 @@ Partial Public Class Form1
                 ' 24.
                 If (ch_Jbkf1_1_BW_Val0_0_0_drt(a) >= 1 And ch_Jbkf1_1_BW_Val0_0_0_drt(a) <= 10) Then
 
-                    ch_Jbkf1_1_BW_Val0_0_0_dr(a) += 0.1 * 3.1415926535897931
+                    ch_Jbkf1_1_BW_Val0_0_0_dr(a) += 0.1 * PI
 
                 End If
 
@@ -574,7 +574,7 @@ Partial Public Class Form1
                 ' the same as 20°, and it no longer changes after this.
                 If (ch_Jbkf1_1_BW_Val0_0_0_drt(a) >= 11 And ch_Jbkf1_1_BW_Val0_0_0_drt(a) <= 100) Then
 
-                    ch_Jbkf1_1_BW_Val0_0_0_dr(a) += 1 * 3.1415926535897931 / 180
+                    ch_Jbkf1_1_BW_Val0_0_0_dr(a) += 1 * PI / 180
 
                 End If
 
@@ -947,13 +947,13 @@ Partial Public Class Form1
                 ' 110°, 290° and 20° across the vertical axis.
                 If (ch_Jbkf1_1_BW_Val0_0_1_drt(a) >= 1 And ch_Jbkf1_1_BW_Val0_0_1_drt(a) <= 10) Then
 
-                    ch_Jbkf1_1_BW_Val0_0_1_dr(a) -= 0.1 * 3.1415926535897931
+                    ch_Jbkf1_1_BW_Val0_0_1_dr(a) -= 0.1 * PI
 
                 End If
 
                 If (ch_Jbkf1_1_BW_Val0_0_1_drt(a) >= 11 And ch_Jbkf1_1_BW_Val0_0_1_drt(a) <= 100) Then
 
-                    ch_Jbkf1_1_BW_Val0_0_1_dr(a) -= 1 * 3.1415926535897931 / 180
+                    ch_Jbkf1_1_BW_Val0_0_1_dr(a) -= 1 * PI / 180
 
                 End If
 

@@ -348,58 +348,58 @@ Partial Public Class Form1
                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 _
                         Or m_Back_No = 8 Then
 
-                        ' 4.71238898038469 is 3π/2. With screen y growing downward, Sin(3π/2) =
+                        ' Pi3_2 is 3π/2. With screen y growing downward, Sin(3π/2) =
                         ' -1, so this angle points straight up. In each triple the middle slot
                         ' gets offset 0. The outer two get -60 and +60 radians, which are equal
                         ' and opposite. For example, i = 0 gives 3π/2 - 60 and i = 2 gives 3π/2 +
                         ' 60. Cos and Sin are periodic, so the angle is not reduced to 0..2π.
                         If i >= 0 And i <= 2 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (1 - i)
+                            Pi3_2 - 60 * (1 - i)
 
                         If i >= 3 And i <= 5 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (4 - i)
+                            Pi3_2 - 60 * (4 - i)
 
                         If i >= 6 And i <= 8 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (7 - i)
+                            Pi3_2 - 60 * (7 - i)
 
                         If i >= 9 And i <= 11 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (10 - i)
+                            Pi3_2 - 60 * (10 - i)
 
                         If i >= 12 And i <= 14 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (13 - i)
+                            Pi3_2 - 60 * (13 - i)
 
                         If i >= 15 And i <= 17 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (16 - i)
+                            Pi3_2 - 60 * (16 - i)
 
                         If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i)
+                            Pi3_2 - 60 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i)
 
                         If i >= 21 And i <= 23 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (22 - i)
+                            Pi3_2 - 60 * (22 - i)
 
                         If i >= 24 And i <= 26 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (25 - i)
+                            Pi3_2 - 60 * (25 - i)
 
                         If i >= 27 And i <= 29 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (28 - i)
+                            Pi3_2 - 60 * (28 - i)
 
                         If i >= 30 And i <= 32 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (31 - i)
+                            Pi3_2 - 60 * (31 - i)
 
                         If i >= 33 And i <= 35 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (34 - i)
+                            Pi3_2 - 60 * (34 - i)
 
                         If i >= 36 And i <= 38 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (37 - i)
+                            Pi3_2 - 60 * (37 - i)
 
                         If i >= 39 And i <= 41 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (40 - i)
+                            Pi3_2 - 60 * (40 - i)
 
                         If i >= 42 And i <= 44 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (43 - i)
+                            Pi3_2 - 60 * (43 - i)
 
                         If i >= 45 And i <= 47 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 60 * (46 - i)
+                            Pi3_2 - 60 * (46 - i)
 
                     End If
 
@@ -412,52 +412,52 @@ Partial Public Class Form1
                         ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) += 1
 
                         If i >= 0 And i <= 2 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (1 - i)
+                            Pi3_2 - 100 * (1 - i)
 
                         If i >= 3 And i <= 5 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (4 - i)
+                            Pi3_2 - 100 * (4 - i)
 
                         If i >= 6 And i <= 8 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (7 - i)
+                            Pi3_2 - 100 * (7 - i)
 
                         If i >= 9 And i <= 11 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (10 - i)
+                            Pi3_2 - 100 * (10 - i)
 
                         If i >= 12 And i <= 14 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (13 - i)
+                            Pi3_2 - 100 * (13 - i)
 
                         If i >= 15 And i <= 17 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (16 - i)
+                            Pi3_2 - 100 * (16 - i)
 
                         If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i)
+                            Pi3_2 - 100 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i)
 
                         If i >= 21 And i <= 23 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (22 - i)
+                            Pi3_2 - 100 * (22 - i)
 
                         If i >= 24 And i <= 26 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (25 - i)
+                            Pi3_2 - 100 * (25 - i)
 
                         If i >= 27 And i <= 29 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (28 - i)
+                            Pi3_2 - 100 * (28 - i)
 
                         If i >= 30 And i <= 32 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (31 - i)
+                            Pi3_2 - 100 * (31 - i)
 
                         If i >= 33 And i <= 35 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (34 - i)
+                            Pi3_2 - 100 * (34 - i)
 
                         If i >= 36 And i <= 38 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (37 - i)
+                            Pi3_2 - 100 * (37 - i)
 
                         If i >= 39 And i <= 41 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (40 - i)
+                            Pi3_2 - 100 * (40 - i)
 
                         If i >= 42 And i <= 44 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (43 - i)
+                            Pi3_2 - 100 * (43 - i)
 
                         If i >= 45 And i <= 47 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            4.71238898038469 - 100 * (46 - i)
+                            Pi3_2 - 100 * (46 - i)
 
                     End If
 
@@ -493,52 +493,52 @@ Partial Public Class Form1
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) <= 5 Then
 
                             If i >= 0 And i <= 2 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (1 - i)
+                                Pi3_2 - 40 * (1 - i)
 
                             If i >= 3 And i <= 5 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (4 - i)
+                                Pi3_2 - 40 * (4 - i)
 
                             If i >= 6 And i <= 8 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (7 - i)
+                                Pi3_2 - 40 * (7 - i)
 
                             If i >= 9 And i <= 11 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (10 - i)
+                                Pi3_2 - 40 * (10 - i)
 
                             If i >= 12 And i <= 14 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (13 - i)
+                                Pi3_2 - 40 * (13 - i)
 
                             If i >= 15 And i <= 17 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (16 - i)
+                                Pi3_2 - 40 * (16 - i)
 
                             If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i)
+                                Pi3_2 - 40 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i)
 
                             If i >= 21 And i <= 23 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (22 - i)
+                                Pi3_2 - 40 * (22 - i)
 
                             If i >= 24 And i <= 26 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (25 - i)
+                                Pi3_2 - 40 * (25 - i)
 
                             If i >= 27 And i <= 29 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (28 - i)
+                                Pi3_2 - 40 * (28 - i)
 
                             If i >= 30 And i <= 32 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (31 - i)
+                                Pi3_2 - 40 * (31 - i)
 
                             If i >= 33 And i <= 35 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (34 - i)
+                                Pi3_2 - 40 * (34 - i)
 
                             If i >= 36 And i <= 38 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (37 - i)
+                                Pi3_2 - 40 * (37 - i)
 
                             If i >= 39 And i <= 41 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (40 - i)
+                                Pi3_2 - 40 * (40 - i)
 
                             If i >= 42 And i <= 44 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (43 - i)
+                                Pi3_2 - 40 * (43 - i)
 
                             If i >= 45 And i <= 47 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (46 - i)
+                                Pi3_2 - 40 * (46 - i)
 
                         End If
 
@@ -572,52 +572,52 @@ Partial Public Class Form1
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) <= 5 Then
 
                             If i >= 0 And i <= 2 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (1 - i)
+                                Pi3_2 - 100 * (1 - i)
 
                             If i >= 3 And i <= 5 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (4 - i)
+                                Pi3_2 - 100 * (4 - i)
 
                             If i >= 6 And i <= 8 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (7 - i)
+                                Pi3_2 - 100 * (7 - i)
 
                             If i >= 9 And i <= 11 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (10 - i)
+                                Pi3_2 - 100 * (10 - i)
 
                             If i >= 12 And i <= 14 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (13 - i)
+                                Pi3_2 - 100 * (13 - i)
 
                             If i >= 15 And i <= 17 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (16 - i)
+                                Pi3_2 - 100 * (16 - i)
 
                             If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i)
+                                Pi3_2 - 100 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i)
 
                             If i >= 21 And i <= 23 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (22 - i)
+                                Pi3_2 - 100 * (22 - i)
 
                             If i >= 24 And i <= 26 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (25 - i)
+                                Pi3_2 - 100 * (25 - i)
 
                             If i >= 27 And i <= 29 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (28 - i)
+                                Pi3_2 - 100 * (28 - i)
 
                             If i >= 30 And i <= 32 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (31 - i)
+                                Pi3_2 - 100 * (31 - i)
 
                             If i >= 33 And i <= 35 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (34 - i)
+                                Pi3_2 - 100 * (34 - i)
 
                             If i >= 36 And i <= 38 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (37 - i)
+                                Pi3_2 - 100 * (37 - i)
 
                             If i >= 39 And i <= 41 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (40 - i)
+                                Pi3_2 - 100 * (40 - i)
 
                             If i >= 42 And i <= 44 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (43 - i)
+                                Pi3_2 - 100 * (43 - i)
 
                             If i >= 45 And i <= 47 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (46 - i)
+                                Pi3_2 - 100 * (46 - i)
 
                         End If
 
@@ -663,54 +663,54 @@ Partial Public Class Form1
                         If ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) >= 1 And ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) <= 5 Then
 
                             If i >= 0 And i <= 4 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (2 - i)
+                                Pi3_2 - 40 * (2 - i)
 
                             If i >= 5 And i <= 9 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (7 - i)
+                                Pi3_2 - 40 * (7 - i)
 
                             If i >= 10 And i <= 14 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (12 - i)
+                                Pi3_2 - 40 * (12 - i)
 
                             ' Some group bounds are named values instead of literals. Each group
                             ' must still match the five slots its wave fires.
                             If i >= 15 And i <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (17 - i)
+                                Pi3_2 - 40 * (17 - i)
 
                             If i >= 20 And i <= 24 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (22 - i)
+                                Pi3_2 - 40 * (22 - i)
 
                             If i >= 25 And i <= 29 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (27 - i)
+                                Pi3_2 - 40 * (27 - i)
 
                             If i >= 30 And i <= 34 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (32 - i)
+                                Pi3_2 - 40 * (32 - i)
 
                             If i >= 35 And i <= 39 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (37 - i)
+                                Pi3_2 - 40 * (37 - i)
 
                             If i >= 40 And i <= 44 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (42 - i)
+                                Pi3_2 - 40 * (42 - i)
 
                             If i >= 45 And i <= 49 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (47 - i)
+                                Pi3_2 - 40 * (47 - i)
 
                             If i >= 50 And i <= 54 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (52 - i)
+                                Pi3_2 - 40 * (52 - i)
 
                             If i >= 55 And i <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (57 - i)
+                                Pi3_2 - 40 * (57 - i)
 
                             If i >= 60 And i <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (62 - i)
+                                Pi3_2 - 40 * (62 - i)
 
                             If i >= 65 And i <= 69 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (67 - i)
+                                Pi3_2 - 40 * (67 - i)
 
                             If i >= 70 And i <= 74 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (72 - i)
+                                Pi3_2 - 40 * (72 - i)
 
                             If i >= 75 And i <= 79 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 40 * (77 - i)
+                                Pi3_2 - 40 * (77 - i)
 
                         End If
 
@@ -734,52 +734,52 @@ Partial Public Class Form1
                         If ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) >= 1 And ch_Jbk1_3_Shot1_1_3Wt1_1_Drt(i) <= 5 Then
 
                             If i >= 0 And i <= 4 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (2 - i)
+                                Pi3_2 - 100 * (2 - i)
 
                             If i >= 5 And i <= 9 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (7 - i)
+                                Pi3_2 - 100 * (7 - i)
 
                             If i >= 10 And i <= 14 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (12 - i)
+                                Pi3_2 - 100 * (12 - i)
 
                             If i >= 15 And i <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (17 - i)
+                                Pi3_2 - 100 * (17 - i)
 
                             If i >= 20 And i <= 24 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (22 - i)
+                                Pi3_2 - 100 * (22 - i)
 
                             If i >= 25 And i <= 29 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (27 - i)
+                                Pi3_2 - 100 * (27 - i)
 
                             If i >= 30 And i <= 34 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (32 - i)
+                                Pi3_2 - 100 * (32 - i)
 
                             If i >= 35 And i <= 39 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (37 - i)
+                                Pi3_2 - 100 * (37 - i)
 
                             If i >= 40 And i <= 44 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (42 - i)
+                                Pi3_2 - 100 * (42 - i)
 
                             If i >= 45 And i <= 49 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (47 - i)
+                                Pi3_2 - 100 * (47 - i)
 
                             If i >= 50 And i <= 54 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (52 - i)
+                                Pi3_2 - 100 * (52 - i)
 
                             If i >= 55 And i <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (57 - i)
+                                Pi3_2 - 100 * (57 - i)
 
                             If i >= 60 And i <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (62 - i)
+                                Pi3_2 - 100 * (62 - i)
 
                             If i >= 65 And i <= 69 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (67 - i)
+                                Pi3_2 - 100 * (67 - i)
 
                             If i >= 70 And i <= 74 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (72 - i)
+                                Pi3_2 - 100 * (72 - i)
 
                             If i >= 75 And i <= 79 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                4.71238898038469 - 100 * (77 - i)
+                                Pi3_2 - 100 * (77 - i)
 
                         End If
 

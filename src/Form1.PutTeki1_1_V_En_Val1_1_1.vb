@@ -59,7 +59,7 @@ Partial Public Class Form1
 				' Nine bullets at 40 degrees each make one full ring: Kazu1 = 3 adds 120 degrees,
 				' about 2.094 rad.
 				If (((Kazu1 >= 0) And (Kazu1 <= 8))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * Kazu1) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * Kazu1) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
@@ -68,7 +68,7 @@ Partial Public Class Form1
 				' This group counts down from 320 to 0, so it covers the same nine directions as
 				' the group above in reverse order.
 				If (((Kazu1 >= 9) And (Kazu1 <= 17))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (17 - Kazu1)) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (17 - Kazu1)) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
@@ -76,14 +76,14 @@ Partial Public Class Form1
 				End If
 				' Offsets here run 0 to -320, which land on the same nine directions as 0 to 320.
 				If (((Kazu1 >= 18) And (Kazu1 <= 26))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (18 - Kazu1)) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (18 - Kazu1)) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Px + 25))
 				End If
 				If (((Kazu1 >= 27) And (Kazu1 <= 35))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (35 - Kazu1)) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (35 - Kazu1)) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
@@ -93,28 +93,28 @@ Partial Public Class Form1
 
 			If (m_Back_No = 3) Then
 				If (((Kazu1 >= 0) And (Kazu1 <= 8))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * Kazu1) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * Kazu1) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Px + 25))
 				End If
 				If (((Kazu1 >= 9) And (Kazu1 <= 17))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (17 - Kazu1)) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (17 - Kazu1)) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Px + 25))
 				End If
 				If (((Kazu1 >= 18) And (Kazu1 <= 26))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (18 - Kazu1)) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (18 - Kazu1)) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Px + 25))
 				End If
 				If (((Kazu1 >= 27) And (Kazu1 <= 35))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (35 - Kazu1)) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (35 - Kazu1)) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
@@ -122,7 +122,7 @@ Partial Public Class Form1
 				End If
 				' Stage 3 adds a fifth ring of nine, so bullets 0..44 are aimed.
 				If (((Kazu1 >= 36) And (Kazu1 <= 44))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (44 - Kazu1)) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (40 * (44 - Kazu1)) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
@@ -133,28 +133,28 @@ Partial Public Class Form1
 			If (m_Back_No = 5) Then
 				' Stages 5 and 7 use 18 bullets at 20 degrees per ring, four rings over 0..71.
 				If (((Kazu1 >= 0) And (Kazu1 <= 17))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * Kazu1) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * Kazu1) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Px + 25))
 				End If
 				If (((Kazu1 >= 18) And (Kazu1 <= 35))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * (35 - Kazu1)) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * (35 - Kazu1)) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Px + 25))
 				End If
 				If (((Kazu1 >= 36) And (Kazu1 <= 53))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * (53 - Kazu1)) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * (53 - Kazu1)) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Px + 25))
 				End If
 				If (((Kazu1 >= 54) And (Kazu1 <= 71))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * (71 - Kazu1)) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * (71 - Kazu1)) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
@@ -164,28 +164,28 @@ Partial Public Class Form1
 
 			If (m_Back_No = 7) Then
 				If (((Kazu1 >= 0) And (Kazu1 <= 17))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * Kazu1) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * Kazu1) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Px + 25))
 				End If
 				If (((Kazu1 >= 18) And (Kazu1 <= 35))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * (35 - Kazu1)) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * (35 - Kazu1)) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Px + 25))
 				End If
 				If (((Kazu1 >= 36) And (Kazu1 <= 53))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * (53 - Kazu1)) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * (53 - Kazu1)) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Px + 25))
 				End If
 				If (((Kazu1 >= 54) And (Kazu1 <= 71))) Then
-					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * (71 - Kazu1)) * 3.141592653589793 / 180 + Math.PI + Math.Atan2(
+					ch_Teki1_1_V_En_Val1_1_1_dr(Kazu0, Kazu1) = (20 * (71 - Kazu1)) * PI / 180 + Math.PI + Math.Atan2(
 					(ch_Teki1_1_V_En_Val1_1_1_y(Kazu0, Kazu1) + 5) _
 					- (ch_Jiki1_1_Py + 30),
 					(ch_Teki1_1_V_En_Val1_1_1_x(Kazu0, Kazu1) + 5) _

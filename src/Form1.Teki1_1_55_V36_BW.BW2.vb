@@ -44,9 +44,9 @@ Partial Public Class Form1
                 ch_Teki1_1_55_V36_BW_Val0_0_1_dx(Kazu1) = 24      '移動量(X)
                 ch_Teki1_1_55_V36_BW_Val0_0_1_dy(Kazu1) = 24      '移動量(Y)
             End If
-            ' 4.71238898038469 is 3π/2, that is 270°, where Sin is -1, so an unturned step would
+            ' Pi3_2 is 3π/2, that is 270°, where Sin is -1, so an unturned step would
             ' only decrease y.
-            If Kazu1 >= 0 And Kazu1 <= 35 Then ch_Teki1_1_55_V36_BW_Val0_0_1_dr(Kazu1) = 4.71238898038469   '移動方向   Rad
+            If Kazu1 >= 0 And Kazu1 <= 35 Then ch_Teki1_1_55_V36_BW_Val0_0_1_dr(Kazu1) = Pi3_2   '移動方向   Rad
             ch_Teki1_1_55_V36_BW_Val0_0_1_drt(Kazu1) = 0   '移動時間
             ch_Teki1_1_55_V36_BW_Val0_0_1_acnt(Kazu1) = 0  '動作パターン
             ch_Teki1_1_55_V36_BW_Val0_0_1_stf(Kazu1) = 0   '状態フラグ
@@ -197,7 +197,7 @@ Partial Public Class Form1
                 ' Slots 0 to 35 start at 285° (3π/2 plus 15°) and slots 36 to 71 at 270°, so each
                 ' launched pair leaves as two streams 15° apart.
                 If Kazu1 >= 0 And Kazu1 <= 35 Then ch_Teki1_1_55_V36_BW2_Val0_0_0_dr(Kazu1) = 4.97418836818384   '移動方向   Rad
-                If Kazu1 >= 36 And Kazu1 <= 71 Then ch_Teki1_1_55_V36_BW2_Val0_0_0_dr(Kazu1) = 4.71238898038469   '移動方向   Rad
+                If Kazu1 >= 36 And Kazu1 <= 71 Then ch_Teki1_1_55_V36_BW2_Val0_0_0_dr(Kazu1) = Pi3_2   '移動方向   Rad
             End If
             ch_Teki1_1_55_V36_BW2_Val0_0_0_drt(Kazu1) = 0   '移動時間
             ch_Teki1_1_55_V36_BW2_Val0_0_0_acnt(Kazu1) = 0  '動作パターン

@@ -391,7 +391,7 @@ Partial Public Class Form1
                 ch_Teki1_1_55_V36_BW4_Val0_0_1_dy(Kazu1) = 24
             End If
 
-            ' The four groups of 36 slots get four angles 10° apart. Since 4.71238898038469 is
+            ' The four groups of 36 slots get four angles 10° apart. Since Pi3_2 is
             ' 3π/2 (270°), where sin = -1, the middle lanes head toward smaller y.
             If m_Back_No = 6 Then
                 If Kazu1 >= 0 And Kazu1 <= 143 Then
@@ -401,7 +401,7 @@ Partial Public Class Form1
                         ch_Teki1_1_55_V36_BW4_Val0_0_1_dr(Kazu1) = 4.537856055185257
                     End If
                     If Kazu1 >= 36 And Kazu1 <= 71 Then
-                        ch_Teki1_1_55_V36_BW4_Val0_0_1_dr(Kazu1) = 4.71238898038469
+                        ch_Teki1_1_55_V36_BW4_Val0_0_1_dr(Kazu1) = Pi3_2
                     End If
                     If Kazu1 >= 72 And Kazu1 <= 107 Then
                         ch_Teki1_1_55_V36_BW4_Val0_0_1_dr(Kazu1) = 4.886921905584122

@@ -135,7 +135,7 @@ Partial Public Class Form1
 						ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(Kazu1) = 4.537856055185257
 					End If
 					If Kazu1 >= 36 And Kazu1 <= 71 Then
-						ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(Kazu1) = 4.71238898038469
+						ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(Kazu1) = Pi3_2
 					End If
 					If Kazu1 >= 72 And Kazu1 <= 107 Then
 						ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(Kazu1) = 4.886921905584122

@@ -95,7 +95,7 @@ Partial Public Class Form1
                         ch_Teki1_1_55_V36_BW6_Val0_0_0_dr(Kazu1) = 4.886921905584122
                     End If
                     If Kazu1 >= (36 * 2) And Kazu1 <= (36 * 3) - 1 Then
-                        ch_Teki1_1_55_V36_BW6_Val0_0_0_dr(Kazu1) = 4.71238898038469
+                        ch_Teki1_1_55_V36_BW6_Val0_0_0_dr(Kazu1) = Pi3_2
                     End If
                     If Kazu1 >= (36 * 3) And Kazu1 <= (36 * 4) - 1 Then
                         ch_Teki1_1_55_V36_BW6_Val0_0_0_dr(Kazu1) = 4.537856055185257

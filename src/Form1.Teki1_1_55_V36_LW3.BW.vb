@@ -318,7 +318,7 @@ Partial Public Class Form1
             End If
             ' Every slot gets the same speeds and starting heading, so bullets differ only by
             ' start point and placement time.
-            If Kazu1 >= 0 And Kazu1 <= 35 Then ch_Teki1_1_55_V36_BW_Val0_0_0_dr(Kazu1) = 4.71238898038469
+            If Kazu1 >= 0 And Kazu1 <= 35 Then ch_Teki1_1_55_V36_BW_Val0_0_0_dr(Kazu1) = Pi3_2
             ch_Teki1_1_55_V36_BW_Val0_0_0_drt(Kazu1) = 0
             ch_Teki1_1_55_V36_BW_Val0_0_0_acnt(Kazu1) = 0
             ch_Teki1_1_55_V36_BW_Val0_0_0_stf(Kazu1) = 0

@@ -18,12 +18,12 @@ Partial Public Class Form1
             ' The heading is 90° plus ch_Teki1_1_Rt1_6 degrees, converted to radians. With Rt1_6 =
             ' 0 the bullet moves straight down by 24 per tick, since y grows downward in Windows
             ' Forms.
-            If Kazu0 >= 175 And Kazu0 <= 179 Then ch_Teki1_1_Hou_V1_36_Val0_0_1_dr(Kazu0, Kazu1) = 90 * 3.141592653589793 / 180 + ch_Teki1_1_Rt1_6(Kazu0) * 3.141592653589793 / 180
+            If Kazu0 >= 175 And Kazu0 <= 179 Then ch_Teki1_1_Hou_V1_36_Val0_0_1_dr(Kazu0, Kazu1) = 90 * PI / 180 + ch_Teki1_1_Rt1_6(Kazu0) * PI / 180
             If Kazu0 >= 185 And Kazu0 <= 189 Then ch_Teki1_1_Hou_V1_36_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10
             If Kazu0 >= 185 And Kazu0 <= 189 Then ch_Teki1_1_Hou_V1_36_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10
             If Kazu0 >= 185 And Kazu0 <= 189 Then ch_Teki1_1_Hou_V1_36_Val0_0_1_dx(Kazu0, Kazu1) = 24
             If Kazu0 >= 185 And Kazu0 <= 189 Then ch_Teki1_1_Hou_V1_36_Val0_0_1_dy(Kazu0, Kazu1) = 24
-            If Kazu0 >= 185 And Kazu0 <= 189 Then ch_Teki1_1_Hou_V1_36_Val0_0_1_dr(Kazu0, Kazu1) = 90 * 3.141592653589793 / 180 + ch_Teki1_1_Rt1_6(Kazu0) * 3.141592653589793 / 180
+            If Kazu0 >= 185 And Kazu0 <= 189 Then ch_Teki1_1_Hou_V1_36_Val0_0_1_dr(Kazu0, Kazu1) = 90 * PI / 180 + ch_Teki1_1_Rt1_6(Kazu0) * PI / 180
 
             ' Clearing these on activation keeps state from the slot's previous use from carrying
             ' over.
@@ -281,7 +281,7 @@ Partial Public Class Form1
                 ' (115, 135); with the player at (90, 305) the aim point is (115, 335).
                 ' Atan2(-200, 0) = -π/2, plus π gives π/2, so each move adds 0 to x and 14 to y.
                 ' The heading is fixed here and is never re-aimed.
-                If Kazu1 >= 0 And Kazu1 <= 4 Then ch_Teki1_1_V1_5_Val0_0_0_dr(Kazu0, Kazu1) = 180 * 3.141592653589793 / 180 + Math.Atan2((ch_Teki1_1_V1_5_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V1_5_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25))
+                If Kazu1 >= 0 And Kazu1 <= 4 Then ch_Teki1_1_V1_5_Val0_0_0_dr(Kazu0, Kazu1) = 180 * PI / 180 + Math.Atan2((ch_Teki1_1_V1_5_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V1_5_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 25))
 
             End If
             ch_Teki1_1_V1_5_Val0_0_0_drt(Kazu0, Kazu1) = 0

@@ -36,84 +36,84 @@ Partial Public Class Form1
                     ' group's last index, so that slot gets +57°. In the 20-slot group 20 to 39,
                     ' slot 20 gets 57 − 6×19 = −57°, giving a fan from −57° to +57° around the aim
                     ' line, 6° apart.
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 20 And Kazu1 <= 39 Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 39) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 39) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 40 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 60 And Kazu1 <= 79 Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 79) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 79) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_V1_10_cs_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_10_cs_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_10_cs_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 100 And Kazu1 <= ch_Teki1_1_V1_6_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_6_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_6_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 120 And Kazu1 <= 139 Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 139) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 139) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 140 And Kazu1 <= 159 Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 159) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 159) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX And Kazu1 <= 179 Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 179) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 179) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
 
                 If Kazu1 >= 180 And Kazu1 <= ch_Teki1_1_V1_10_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_10_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_10_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 200 And Kazu1 <= 219 Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 219) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 219) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 220 And Kazu1 <= ch_Teki1_1_V1_12_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_12_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_12_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 240 And Kazu1 <= 259 Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 259) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 259) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 260 And Kazu1 <= 279 Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 279) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 279) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 280 And Kazu1 <= 299 Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 299) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 299) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 300 And Kazu1 <= ch_Teki1_1_V1_16_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_16_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_16_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 320 And Kazu1 <= 339 Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 339) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 339) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 340 And Kazu1 <= ch_Item1_1_55_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Item1_1_55_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Item1_1_55_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 360 And Kazu1 <= 379 Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 379) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 379) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 380 And Kazu1 <= ch_Teki1_1_V1_20_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_20_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_20_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
             End If
@@ -277,7 +277,7 @@ Partial Public Class Form1
                             ' put, since drt keeps climbing. It drops the fan offset and points
                             ' straight at the player, and only on stage 10.
                             If ch_Teki1_1_V1_20_Val0_0_0_drt(Kazu0, Kazu1) = 16 Then
-                                ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 3.141592653589793 + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                                ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                             End If
                         End If
                     End If

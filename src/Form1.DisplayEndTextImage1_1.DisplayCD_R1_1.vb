@@ -116,12 +116,12 @@ Partial Public Class Form1
                 ' pixels wide at 324 degrees. The next frame shows the full 430 pixels upright,
                 ' because 36 x 10 = 360.
                 If m_GameTime >= 4741 And m_GameTime <= 4750 Then
-                    Dim bmAfter As Drawing2D.Matrix = New Drawing2D.Matrix
-                    bmAfter.RotateAt(36 * (m_GameTime - 4741), New Point(276, 461))
+                    Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                    mtx.RotateAt(36 * (m_GameTime - 4741), New Point(276, 461))
                     Dim grPicCd_Im_0_3 As Graphics = Graphics.FromImage(CanvasWork)
                     ' A new Graphics is made for every draw. The rotation set here therefore
                     ' applies to this one image and never carries over to the draws after it.
-                    grPicCd_Im_0_3.Transform = bmAfter
+                    grPicCd_Im_0_3.Transform = mtx
                     ' The Double offsets here are narrowed to Integer with round-half-to-even. For
                     ' odd t the top-left can sit half a pixel off the centre; at t = 1, 254.5
                     ' becomes 254.
@@ -131,7 +131,7 @@ Partial Public Class Form1
                             New Rectangle(New Point(61, 246), New Size(430, 430)), _
                                  GraphicsUnit.Pixel)
                     grPicCd_Im_0_3.Dispose()
-                    bmAfter.Dispose()
+                    mtx.Dispose()
 
                 End If
 
@@ -148,17 +148,17 @@ Partial Public Class Form1
                 ' per frame while the size drops by 43, which keeps the centre at (276, 461). At
                 ' frame 4800 the panel is 43 pixels wide.
                 If m_GameTime >= 4791 And m_GameTime <= 4800 Then
-                    Dim bmAfter As Drawing2D.Matrix = New Drawing2D.Matrix
-                    bmAfter.RotateAt(36 * (m_GameTime - 4791), New Point(276, 461))
+                    Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                    mtx.RotateAt(36 * (m_GameTime - 4791), New Point(276, 461))
                     Dim grPicCd_Im_0_3 As Graphics = Graphics.FromImage(CanvasWork)
-                    grPicCd_Im_0_3.Transform = bmAfter
+                    grPicCd_Im_0_3.Transform = mtx
                     grPicCd_Im_0_3.DrawImage(Me.PicCd_Im_0_3.Image, _
                                  New Rectangle(New Point(61 + 0.5 * (43 * (m_GameTime - 4791)), 246 + 0.5 * (43 * (m_GameTime - 4791))), _
                                                New Size(430 - 43 * (m_GameTime - 4791), 430 - 43 * (m_GameTime - 4791))), _
                             New Rectangle(New Point(61, 246), New Size(430, 430)), _
                                  GraphicsUnit.Pixel)
                     grPicCd_Im_0_3.Dispose()
-                    bmAfter.Dispose()
+                    mtx.Dispose()
 
                 End If
             End If
@@ -285,17 +285,17 @@ Partial Public Class Form1
             ' panel again centred at (276, 461).
             If m_GameTime >= 4801 And m_GameTime <= 4900 Then
                 If m_GameTime >= 4841 And m_GameTime <= 4850 Then
-                    Dim bmAfter As Drawing2D.Matrix = New Drawing2D.Matrix
-                    bmAfter.RotateAt(36 * (m_GameTime - 4841), New Point(276, 461))
+                    Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                    mtx.RotateAt(36 * (m_GameTime - 4841), New Point(276, 461))
                     Dim grPicCd_Im_0_4 As Graphics = Graphics.FromImage(CanvasWork)
-                    grPicCd_Im_0_4.Transform = bmAfter
+                    grPicCd_Im_0_4.Transform = mtx
                     grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                                  New Rectangle(New Point(276 - 0.5 * (43 * (m_GameTime - 4841)), 461 - 0.5 * (43 * (m_GameTime - 4841))), _
                                                New Size(43 * (m_GameTime - 4841), 43 * (m_GameTime - 4841))), _
                             New Rectangle(New Point(61, 246), New Size(430, 430)), _
                                  GraphicsUnit.Pixel)
                     grPicCd_Im_0_4.Dispose()
-                    bmAfter.Dispose()
+                    mtx.Dispose()
 
                 End If
 
@@ -309,17 +309,17 @@ Partial Public Class Form1
                 End If
 
                 If m_GameTime >= 4891 And m_GameTime <= 4900 Then
-                    Dim bmAfter As Drawing2D.Matrix = New Drawing2D.Matrix
-                    bmAfter.RotateAt(36 * (m_GameTime - 4891), New Point(276, 461))
+                    Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                    mtx.RotateAt(36 * (m_GameTime - 4891), New Point(276, 461))
                     Dim grPicCd_Im_0_4 As Graphics = Graphics.FromImage(CanvasWork)
-                    grPicCd_Im_0_4.Transform = bmAfter
+                    grPicCd_Im_0_4.Transform = mtx
                     grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                                  New Rectangle(New Point(61 + 0.5 * (43 * (m_GameTime - 4891)), 246 + 0.5 * (43 * (m_GameTime - 4891))), _
                                                New Size(430 - 43 * (m_GameTime - 4891), 430 - 43 * (m_GameTime - 4891))), _
                             New Rectangle(New Point(61, 246), New Size(430, 430)), _
                                  GraphicsUnit.Pixel)
                     grPicCd_Im_0_4.Dispose()
-                    bmAfter.Dispose()
+                    mtx.Dispose()
 
                 End If
             End If
@@ -359,17 +359,17 @@ Partial Public Class Form1
             ' reaches its hold phase.
             If m_GameTime >= 4811 And m_GameTime <= 4820 Then
 
-                Dim bmAfter As Drawing2D.Matrix = New Drawing2D.Matrix
-                bmAfter.RotateAt(36 * (m_GameTime - 4811), New Point(125, 164))
+                Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                mtx.RotateAt(36 * (m_GameTime - 4811), New Point(125, 164))
                 Dim grPicCd_Im_0_4 As Graphics = Graphics.FromImage(CanvasWork)
-                grPicCd_Im_0_4.Transform = bmAfter
+                grPicCd_Im_0_4.Transform = mtx
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                              New Rectangle(New Point(125 - 0.5 * (13 * (m_GameTime - 4811)), 164 - 0.5 * (13 * (m_GameTime - 4811))), _
                                            New Size(13 * (m_GameTime - 4811), 13 * (m_GameTime - 4811))), _
                         New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
-                bmAfter.Dispose()
+                mtx.Dispose()
 
             End If
 
@@ -387,32 +387,32 @@ Partial Public Class Form1
             ' The shrink starts at full size and 0 degrees, which matches the hold that ended at
             ' frame 4890.
             If m_GameTime >= 4891 And m_GameTime <= 4900 Then
-                Dim bmAfter As Drawing2D.Matrix = New Drawing2D.Matrix
-                bmAfter.RotateAt(36 * (m_GameTime - 4891), New Point(125, 164))
+                Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                mtx.RotateAt(36 * (m_GameTime - 4891), New Point(125, 164))
                 Dim grPicCd_Im_0_4 As Graphics = Graphics.FromImage(CanvasWork)
-                grPicCd_Im_0_4.Transform = bmAfter
+                grPicCd_Im_0_4.Transform = mtx
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                              New Rectangle(New Point(60 + 0.5 * (13 * (m_GameTime - 4891)), 99 + 0.5 * (13 * (m_GameTime - 4891))), _
                                            New Size(130 - 13 * (m_GameTime - 4891), 130 - 13 * (m_GameTime - 4891))), _
                         New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
-                bmAfter.Dispose()
+                mtx.Dispose()
             End If
 
             If m_GameTime >= 4821 And m_GameTime <= 4830 Then
 
-                Dim bmAfter As Drawing2D.Matrix = New Drawing2D.Matrix
-                bmAfter.RotateAt(36 * (m_GameTime - 4821), New Point(276, 164))
+                Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                mtx.RotateAt(36 * (m_GameTime - 4821), New Point(276, 164))
                 Dim grPicCd_Im_0_4 As Graphics = Graphics.FromImage(CanvasWork)
-                grPicCd_Im_0_4.Transform = bmAfter
+                grPicCd_Im_0_4.Transform = mtx
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                              New Rectangle(New Point(276 - 0.5 * (13 * (m_GameTime - 4821)), 164 - 0.5 * (13 * (m_GameTime - 4821))), _
                                            New Size(13 * (m_GameTime - 4821), 13 * (m_GameTime - 4821))), _
                         New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
-                bmAfter.Dispose()
+                mtx.Dispose()
             End If
 
             If m_GameTime >= 4831 And m_GameTime <= 4890 Then
@@ -426,32 +426,32 @@ Partial Public Class Form1
 
             If m_GameTime >= 4891 And m_GameTime <= 4900 Then
 
-                Dim bmAfter As Drawing2D.Matrix = New Drawing2D.Matrix
-                bmAfter.RotateAt(36 * (m_GameTime - 4891), New Point(276, 164))
+                Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                mtx.RotateAt(36 * (m_GameTime - 4891), New Point(276, 164))
                 Dim grPicCd_Im_0_4 As Graphics = Graphics.FromImage(CanvasWork)
-                grPicCd_Im_0_4.Transform = bmAfter
+                grPicCd_Im_0_4.Transform = mtx
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                              New Rectangle(New Point(211 + 0.5 * (13 * (m_GameTime - 4891)), 99 + 0.5 * (13 * (m_GameTime - 4891))), _
                                            New Size(130 - 13 * (m_GameTime - 4891), 130 - 13 * (m_GameTime - 4891))), _
                         New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
-                bmAfter.Dispose()
+                mtx.Dispose()
             End If
 
             If m_GameTime >= 4831 And m_GameTime <= 4840 Then
 
-                Dim bmAfter As Drawing2D.Matrix = New Drawing2D.Matrix
-                bmAfter.RotateAt(36 * (m_GameTime - 4831), New Point(425, 164))
+                Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                mtx.RotateAt(36 * (m_GameTime - 4831), New Point(425, 164))
                 Dim grPicCd_Im_0_4 As Graphics = Graphics.FromImage(CanvasWork)
-                grPicCd_Im_0_4.Transform = bmAfter
+                grPicCd_Im_0_4.Transform = mtx
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                              New Rectangle(New Point(425 - 0.5 * (13 * (m_GameTime - 4831)), 164 - 0.5 * (13 * (m_GameTime - 4831))), _
                                            New Size(13 * (m_GameTime - 4831), 13 * (m_GameTime - 4831))), _
                         New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
-                bmAfter.Dispose()
+                mtx.Dispose()
             End If
 
             If m_GameTime >= 4841 And m_GameTime <= 4890 Then
@@ -465,17 +465,17 @@ Partial Public Class Form1
 
             If m_GameTime >= 4891 And m_GameTime <= 4900 Then
 
-                Dim bmAfter As Drawing2D.Matrix = New Drawing2D.Matrix
-                bmAfter.RotateAt(36 * (m_GameTime - 4891), New Point(425, 164))
+                Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                mtx.RotateAt(36 * (m_GameTime - 4891), New Point(425, 164))
                 Dim grPicCd_Im_0_4 As Graphics = Graphics.FromImage(CanvasWork)
-                grPicCd_Im_0_4.Transform = bmAfter
+                grPicCd_Im_0_4.Transform = mtx
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                              New Rectangle(New Point(360 + 0.5 * (13 * (m_GameTime - 4891)), 99 + 0.5 * (13 * (m_GameTime - 4891))), _
                                            New Size(130 - 13 * (m_GameTime - 4891), 130 - 13 * (m_GameTime - 4891))), _
                         New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
-                bmAfter.Dispose()
+                mtx.Dispose()
             End If
 
         End If

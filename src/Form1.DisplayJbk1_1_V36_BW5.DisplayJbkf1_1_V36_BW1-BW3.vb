@@ -9,7 +9,7 @@ Partial Public Class Form1
     Public Sub DisplayJbk1_1_V36_BW5_1_1(ByVal CanvasWork As Bitmap)
 
         Dim G As System.Drawing.Graphics
-        Dim Brush As System.Drawing.Drawing2D.Matrix
+        Dim matrix As System.Drawing.Drawing2D.Matrix
 
         '弾　表示(Jbk1_1_BW5_Val0_0_0)
         Dim ctr As Integer
@@ -23,7 +23,7 @@ Partial Public Class Form1
                     ' Bursts in this method are drawn only while m_Back_No is 9. On any other
                     ' stage the slot is skipped completely, including its one-time sparks.
                     If m_Back_No = 9 Then
-                        Brush = New System.Drawing.Drawing2D.Matrix
+                        matrix = New System.Drawing.Drawing2D.Matrix
                         ' The value in dr is treated as radians. Multiplying by 180/π turns it
                         ' into degrees, then 270 is added, so a direction of 0 gives a 270-degree
                         ' turn. CInt rounds to the nearest whole degree, so the rotation moves in
@@ -31,7 +31,7 @@ Partial Public Class Form1
                         ' so the sprite is drawn unrotated. The pivot (x - 11 + 16, y - 11 + 16)
                         ' works out to (x + 5, y + 5). That is the centre of the 32x32 target
                         ' drawn at (x - 11, y - 11), so the burst spins in place.
-                        Brush.RotateAt(CInt((270 + ch_Jbk1_1_BW5_Val0_0_0_dr(ctr) * 180 / PI)), New Point(ch_Jbk1_1_BW5_Val0_0_0_x(ctr) - 11 + 16, ch_Jbk1_1_BW5_Val0_0_0_y(ctr) - 11 + 16))
+                        matrix.RotateAt(CInt((270 + ch_Jbk1_1_BW5_Val0_0_0_dr(ctr) * 180 / PI)), New Point(ch_Jbk1_1_BW5_Val0_0_0_x(ctr) - 11 + 16, ch_Jbk1_1_BW5_Val0_0_0_y(ctr) - 11 + 16))
                         ' A new Graphics starts with an identity transform, so one slot's rotation
                         ' never carries over to the next slot.
                         G = Graphics.FromImage(CanvasWork)
@@ -39,7 +39,7 @@ Partial Public Class Form1
                         ' four sparks below turn about the same pivot as the burst. The transform
                         ' has to be set before the burst is drawn, or the burst comes out
                         ' unrotated.
-                        G.Transform = Brush
+                        G.Transform = matrix
                         ' The source rectangle takes the 32-pixel-wide cell that starts at x = 32
                         ' on the sheet. The other methods run the same code with x = 96, x = 128
                         ' or ch_Jiki1_1_Bakuhatuen1_1_0_MAX, so this offset alone decides which
@@ -62,7 +62,7 @@ Partial Public Class Form1
                             ch_Jbk1_1_BW5_Val0_0_0_stf(ctr) = 1
                         End If
                         G.Dispose()
-                        Brush.Dispose()
+                        matrix.Dispose()
                     End If
                 End If
             End If
@@ -76,11 +76,11 @@ Partial Public Class Form1
                 If ch_Jbk1_1_BW5_Val0_0_1_bonbon(ctr) = 0 Then
                     If m_Back_No = 9 Then
                         Dim G1 As System.Drawing.Graphics
-                        Dim rtn As System.Drawing.Drawing2D.Matrix
-                        rtn = New System.Drawing.Drawing2D.Matrix
-                        rtn.RotateAt(CInt((270 + ch_Jbk1_1_BW5_Val0_0_1_dr(ctr) * 180 / PI)), New Point(ch_Jbk1_1_BW5_Val0_0_1_x(ctr) - 11 + 16, ch_Jbk1_1_BW5_Val0_0_1_y(ctr) - 11 + 16))
+                        Dim matrix2 As System.Drawing.Drawing2D.Matrix
+                        matrix2 = New System.Drawing.Drawing2D.Matrix
+                        matrix2.RotateAt(CInt((270 + ch_Jbk1_1_BW5_Val0_0_1_dr(ctr) * 180 / PI)), New Point(ch_Jbk1_1_BW5_Val0_0_1_x(ctr) - 11 + 16, ch_Jbk1_1_BW5_Val0_0_1_y(ctr) - 11 + 16))
                         G1 = Graphics.FromImage(CanvasWork)
-                        G1.Transform = rtn
+                        G1.Transform = matrix2
                         G1.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbk1_1_BW5_Val0_0_1_x(ctr) - 11, ch_Jbk1_1_BW5_Val0_0_1_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(32, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Jbk1_1_BW5_Val0_0_1_stf(ctr) = 0 Then
                             G1.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbk1_1_BW5_Val0_0_1_x(ctr) - 5 - 16, ch_Jbk1_1_BW5_Val0_0_1_y(ctr) - 10 - 18), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -90,7 +90,7 @@ Partial Public Class Form1
                             ch_Jbk1_1_BW5_Val0_0_1_stf(ctr) = 1
                         End If
                         G1.Dispose()
-                        rtn.Dispose()
+                        matrix2.Dispose()
                     End If
                 End If
             End If
@@ -103,7 +103,7 @@ Partial Public Class Form1
     Public Sub DisplayJbkf1_1_V36_BW1_1(ByVal CanvasWork As Bitmap)
 
         Dim G As System.Drawing.Graphics
-        Dim Brush As System.Drawing.Drawing2D.Matrix
+        Dim matrix As System.Drawing.Drawing2D.Matrix
         Dim ctr As Integer
 
 
@@ -116,10 +116,10 @@ Partial Public Class Form1
                     ' Here a burst is drawn only on stages 2, 4, 6, 8 and 10. Or evaluates every
                     ' comparison, which does no harm because none of them has side effects.
                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
-                        Brush = New System.Drawing.Drawing2D.Matrix
-                        Brush.RotateAt(CInt((270 + ch_Jbkf1_1_BW_Val0_0_0_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW_Val0_0_0_x(ctr) - 11 + 16, ch_Jbkf1_1_BW_Val0_0_0_y(ctr) - 11 + 16))
+                        matrix = New System.Drawing.Drawing2D.Matrix
+                        matrix.RotateAt(CInt((270 + ch_Jbkf1_1_BW_Val0_0_0_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW_Val0_0_0_x(ctr) - 11 + 16, ch_Jbkf1_1_BW_Val0_0_0_y(ctr) - 11 + 16))
                         G = Graphics.FromImage(CanvasWork)
-                        G.Transform = Brush
+                        G.Transform = matrix
                         G.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW_Val0_0_0_x(ctr) - 11, ch_Jbkf1_1_BW_Val0_0_0_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(128, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Jbkf1_1_BW_Val0_0_0_stf(ctr) = 0 Then
                             G.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW_Val0_0_0_x(ctr) - 5 - 16, ch_Jbkf1_1_BW_Val0_0_0_y(ctr) - 10 - 18), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -129,7 +129,7 @@ Partial Public Class Form1
                             ch_Jbkf1_1_BW_Val0_0_0_stf(ctr) = 1
                         End If
                         G.Dispose()
-                        Brush.Dispose()
+                        matrix.Dispose()
                     End If
                 End If
             End If
@@ -142,11 +142,11 @@ Partial Public Class Form1
                 If ch_Jbkf1_1_BW_Val0_0_1_bonbon(ctr) = 0 Then
                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
                         Dim G1 As System.Drawing.Graphics
-                        Dim rtn As System.Drawing.Drawing2D.Matrix
-                        rtn = New System.Drawing.Drawing2D.Matrix
-                        rtn.RotateAt(CInt((270 + ch_Jbkf1_1_BW_Val0_0_1_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW_Val0_0_1_x(ctr) - 11 + 16, ch_Jbkf1_1_BW_Val0_0_1_y(ctr) - 11 + 16))
+                        Dim matrix2 As System.Drawing.Drawing2D.Matrix
+                        matrix2 = New System.Drawing.Drawing2D.Matrix
+                        matrix2.RotateAt(CInt((270 + ch_Jbkf1_1_BW_Val0_0_1_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW_Val0_0_1_x(ctr) - 11 + 16, ch_Jbkf1_1_BW_Val0_0_1_y(ctr) - 11 + 16))
                         G1 = Graphics.FromImage(CanvasWork)
-                        G1.Transform = rtn
+                        G1.Transform = matrix2
                         G1.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW_Val0_0_1_x(ctr) - 11, ch_Jbkf1_1_BW_Val0_0_1_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(128, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Jbkf1_1_BW_Val0_0_1_stf(ctr) = 0 Then
                             G1.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW_Val0_0_1_x(ctr) - 5 - 16, ch_Jbkf1_1_BW_Val0_0_1_y(ctr) - 10 - 18), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -156,7 +156,7 @@ Partial Public Class Form1
                             ch_Jbkf1_1_BW_Val0_0_1_stf(ctr) = 1
                         End If
                         G1.Dispose()
-                        rtn.Dispose()
+                        matrix2.Dispose()
                     End If
                 End If
             End If
@@ -170,7 +170,7 @@ Partial Public Class Form1
     Public Sub DisplayJbkf1_1_V36_BW2_1_1(ByVal CanvasWork As Bitmap)
 
         Dim G As System.Drawing.Graphics
-        Dim Brush As System.Drawing.Drawing2D.Matrix
+        Dim matrix As System.Drawing.Drawing2D.Matrix
         Dim ctr As Integer
 
         '弾　表示(Jbkf1_1_BW2_Val0_0_0)
@@ -180,10 +180,10 @@ Partial Public Class Form1
             If ch_Jbkf1_1_BW2_Val0_0_0_active(ctr) = 1 Then
                 If ch_Jbkf1_1_BW2_Val0_0_0_bonbon(ctr) = 0 Then
                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
-                        Brush = New System.Drawing.Drawing2D.Matrix
-                        Brush.RotateAt(CInt((270 + ch_Jbkf1_1_BW2_Val0_0_0_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW2_Val0_0_0_x(ctr) - 11 + 16, ch_Jbkf1_1_BW2_Val0_0_0_y(ctr) - 11 + 16))
+                        matrix = New System.Drawing.Drawing2D.Matrix
+                        matrix.RotateAt(CInt((270 + ch_Jbkf1_1_BW2_Val0_0_0_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW2_Val0_0_0_x(ctr) - 11 + 16, ch_Jbkf1_1_BW2_Val0_0_0_y(ctr) - 11 + 16))
                         G = Graphics.FromImage(CanvasWork)
-                        G.Transform = Brush
+                        G.Transform = matrix
                         ' The cell's left edge comes from ch_Jiki1_1_Bakuhatuen1_1_0_MAX. Changing
                         ' that value also moves the cell this burst is read from.
                         G.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_0_x(ctr) - 11, ch_Jbkf1_1_BW2_Val0_0_0_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
@@ -195,7 +195,7 @@ Partial Public Class Form1
                             ch_Jbkf1_1_BW2_Val0_0_0_stf(ctr) = 1
                         End If
                         G.Dispose()
-                        Brush.Dispose()
+                        matrix.Dispose()
                     End If
                 End If
             End If
@@ -208,11 +208,11 @@ Partial Public Class Form1
                 If ch_Jbkf1_1_BW2_Val0_0_1_bonbon(ctr) = 0 Then
                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
                         Dim G1 As System.Drawing.Graphics
-                        Dim rtn As System.Drawing.Drawing2D.Matrix
-                        rtn = New System.Drawing.Drawing2D.Matrix
-                        rtn.RotateAt(CInt((270 + ch_Jbkf1_1_BW2_Val0_0_1_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW2_Val0_0_1_x(ctr) - 11 + 16, ch_Jbkf1_1_BW2_Val0_0_1_y(ctr) - 11 + 16))
+                        Dim matrix2 As System.Drawing.Drawing2D.Matrix
+                        matrix2 = New System.Drawing.Drawing2D.Matrix
+                        matrix2.RotateAt(CInt((270 + ch_Jbkf1_1_BW2_Val0_0_1_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW2_Val0_0_1_x(ctr) - 11 + 16, ch_Jbkf1_1_BW2_Val0_0_1_y(ctr) - 11 + 16))
                         G1 = Graphics.FromImage(CanvasWork)
-                        G1.Transform = rtn
+                        G1.Transform = matrix2
                         G1.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_1_x(ctr) - 11, ch_Jbkf1_1_BW2_Val0_0_1_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Jbkf1_1_BW2_Val0_0_1_stf(ctr) = 0 Then
                             G1.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_1_x(ctr) - 5 - 16, ch_Jbkf1_1_BW2_Val0_0_1_y(ctr) - 10 - 18), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -222,7 +222,7 @@ Partial Public Class Form1
                             ch_Jbkf1_1_BW2_Val0_0_1_stf(ctr) = 1
                         End If
                         G1.Dispose()
-                        rtn.Dispose()
+                        matrix2.Dispose()
                     End If
                 End If
             End If
@@ -235,7 +235,7 @@ Partial Public Class Form1
     Public Sub DisplayJbkf1_1_V36_BW3_1_1(ByVal CanvasWork As Bitmap)
 
         Dim G As System.Drawing.Graphics
-        Dim Brush As System.Drawing.Drawing2D.Matrix
+        Dim matrix As System.Drawing.Drawing2D.Matrix
         Dim ctr As Integer
 
         '弾　表示(Jbkf1_1_BW3_Val0_0_0)
@@ -245,10 +245,10 @@ Partial Public Class Form1
             If ch_Jbkf1_1_BW3_Val0_0_0_active(ctr) = 1 Then
                 If ch_Jbkf1_1_BW3_Val0_0_0_bonbon(ctr) = 0 Then
                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
-                        Brush = New System.Drawing.Drawing2D.Matrix
-                        Brush.RotateAt(CInt((270 + ch_Jbkf1_1_BW3_Val0_0_0_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW3_Val0_0_0_x(ctr) - 11 + 16, ch_Jbkf1_1_BW3_Val0_0_0_y(ctr) - 11 + 16))
+                        matrix = New System.Drawing.Drawing2D.Matrix
+                        matrix.RotateAt(CInt((270 + ch_Jbkf1_1_BW3_Val0_0_0_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW3_Val0_0_0_x(ctr) - 11 + 16, ch_Jbkf1_1_BW3_Val0_0_0_y(ctr) - 11 + 16))
                         G = Graphics.FromImage(CanvasWork)
-                        G.Transform = Brush
+                        G.Transform = matrix
                         G.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW3_Val0_0_0_x(ctr) - 11, ch_Jbkf1_1_BW3_Val0_0_0_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(96, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Jbkf1_1_BW3_Val0_0_0_stf(ctr) = 0 Then
                             G.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW3_Val0_0_0_x(ctr) - 5 - 16, ch_Jbkf1_1_BW3_Val0_0_0_y(ctr) - 10 - 18), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -258,7 +258,7 @@ Partial Public Class Form1
                             ch_Jbkf1_1_BW3_Val0_0_0_stf(ctr) = 1
                         End If
                         G.Dispose()
-                        Brush.Dispose()
+                        matrix.Dispose()
                     End If
                 End If
             End If
@@ -271,11 +271,11 @@ Partial Public Class Form1
                 If ch_Jbkf1_1_BW3_Val0_0_1_bonbon(ctr) = 0 Then
                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
                         Dim G1 As System.Drawing.Graphics
-                        Dim rtn As System.Drawing.Drawing2D.Matrix
-                        rtn = New System.Drawing.Drawing2D.Matrix
-                        rtn.RotateAt(CInt((270 + ch_Jbkf1_1_BW3_Val0_0_1_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW3_Val0_0_1_x(ctr) - 11 + 16, ch_Jbkf1_1_BW3_Val0_0_1_y(ctr) - 11 + 16))
+                        Dim matrix2 As System.Drawing.Drawing2D.Matrix
+                        matrix2 = New System.Drawing.Drawing2D.Matrix
+                        matrix2.RotateAt(CInt((270 + ch_Jbkf1_1_BW3_Val0_0_1_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW3_Val0_0_1_x(ctr) - 11 + 16, ch_Jbkf1_1_BW3_Val0_0_1_y(ctr) - 11 + 16))
                         G1 = Graphics.FromImage(CanvasWork)
-                        G1.Transform = rtn
+                        G1.Transform = matrix2
                         G1.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW3_Val0_0_1_x(ctr) - 11, ch_Jbkf1_1_BW3_Val0_0_1_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(96, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Jbkf1_1_BW3_Val0_0_1_stf(ctr) = 0 Then
                             G1.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW3_Val0_0_1_x(ctr) - 5 - 16, ch_Jbkf1_1_BW3_Val0_0_1_y(ctr) - 10 - 18), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -285,7 +285,7 @@ Partial Public Class Form1
                             ch_Jbkf1_1_BW3_Val0_0_1_stf(ctr) = 1
                         End If
                         G1.Dispose()
-                        rtn.Dispose()
+                        matrix2.Dispose()
                     End If
                 End If
             End If

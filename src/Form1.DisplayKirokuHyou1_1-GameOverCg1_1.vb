@@ -253,23 +253,23 @@ Partial Public Class Form1
 
             If m_GameTime >= (4170 + CutTime) And m_GameTime <= (4270 + CutTime) Then
                 Dim gr As Graphics
-                Dim MAX As New Drawing2D.Matrix
+                Dim mtx As New Drawing2D.Matrix
 
                 ' 3.6 degrees a frame over the 101 frames 8160 to 8260 (4170 + 3990 to 4270 +
                 ' 3990) turns the banner from 0 to 360, so its last spin frame is upright and
                 ' matches the still image drawn from the next frame.
-                MAX.RotateAt(3.6 * (m_GameTime - (4170 + CutTime)), New Point(Screen_Width / 2, Screen_Height / 2))
+                mtx.RotateAt(3.6 * (m_GameTime - (4170 + CutTime)), New Point(Screen_Width / 2, Screen_Height / 2))
 
                 gr = Graphics.FromImage(CanvasWork)
 
                 ' The rotation is set only on this Graphics object, so other drawing on the canvas
                 ' is not turned.
-                gr.Transform = MAX
+                gr.Transform = mtx
 
 
                 gr.DrawImage(PicOverAll1_1.Image, New Rectangle((Screen_Width - 550) / 2, (Screen_Height - 240) / 2, 550, 240), New Rectangle(0, 0, 550, 240), System.Drawing.GraphicsUnit.Pixel)
                 gr.Dispose()
-                MAX.Dispose()
+                mtx.Dispose()
 
 
             End If

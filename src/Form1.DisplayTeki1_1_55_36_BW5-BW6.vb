@@ -22,18 +22,18 @@ Partial Public Class Form1
                     ' one branch runs per craft. Stages outside 7 to 9 draw nothing for this
                     ' formation.
                     If m_Back_No = 7 Then
-                        Dim bitmap019 As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
+                        Dim m As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
                         ' The rotation is 270 degrees plus the heading dr converted from radians.
                         ' CInt rounds it to a whole degree, and an exact half goes to the even
                         ' number. For example, dr = π/2 gives 270 + 90 = 360, and dr = 0 gives
                         ' 270. If dr is NaN, or so large that the degrees leave the Integer range,
                         ' CInt throws OverflowException. The pivot x - 11 + 16 equals x + 5, the
                         ' centre of the 32x32 box drawn from x - 11, so the craft turns in place.
-                        bitmap019.RotateAt(CType(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_0_dr(i) * 180 / Math.PI), Single), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 11 + 16))
+                        m.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_0_dr(i) * 180 / Math.PI), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 11 + 16))
                         ' A new Graphics is made for each craft, so one craft's rotation never
                         ' carries over to the next.
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                        g.Transform = bitmap019
+                        g.Transform = m
                         ' The source is the 32x32 cell starting at x = 64, the value of
                         ' ch_Teki1_1_Bakuhatuen1_1_0_MAX. Changing that constant changes the stage
                         ' 7 sprite.
@@ -53,13 +53,13 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_BW5_Val0_0_0_stf(i) = 1
                         End If
                         g.Dispose()
-                        bitmap019.Dispose()
+                        m.Dispose()
                     End If
                     If m_Back_No = 8 Then
-                        Dim bitmap020 As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
-                        bitmap020.RotateAt(CType(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_0_dr(i) * 180 / Math.PI), Single), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 11 + 16))
+                        Dim m As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
+                        m.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_0_dr(i) * 180 / Math.PI), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 11 + 16))
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                        g.Transform = bitmap020
+                        g.Transform = m
                         ' Stage 8 takes its cell at x = 160 from ch_Jiki1_1_Bakuhatuen1_1_0_MAX,
                         ' so that constant also selects a sprite here.
                         g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 11, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
@@ -71,13 +71,13 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_BW5_Val0_0_0_stf(i) = 1
                         End If
                         g.Dispose()
-                        bitmap020.Dispose()
+                        m.Dispose()
                     End If
                     If m_Back_No = 9 Then
-                        Dim bitmap021 As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
-                        bitmap021.RotateAt(CType(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_0_dr(i) * 180 / Math.PI), Single), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 11 + 16))
+                        Dim m As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
+                        m.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_0_dr(i) * 180 / Math.PI), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 11 + 16))
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                        g.Transform = bitmap021
+                        g.Transform = m
                         ' Stage 9 uses the fixed cell at x = 96.
                         g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 11, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(96, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Teki1_1_55_V36_BW5_Val0_0_0_stf(i) = 0 Then
@@ -88,7 +88,7 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_BW5_Val0_0_0_stf(i) = 1
                         End If
                         g.Dispose()
-                        bitmap021.Dispose()
+                        m.Dispose()
                     End If
                 End If
             End If
@@ -104,10 +104,10 @@ Partial Public Class Form1
             If ch_Teki1_1_55_V36_BW5_Val0_0_1_active(r) = 1 Then
                 If ch_Teki1_1_55_V36_BW5_Val0_0_1_bonbon(r) = 0 Then
                     If m_Back_No = 7 Then
-                        Dim bitmap019 As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
-                        bitmap019.RotateAt(CType(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(r) * 180 / Math.PI), Single), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11 + 16))
+                        Dim m As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
+                        m.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(r) * 180 / Math.PI), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11 + 16))
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                        g.Transform = bitmap019
+                        g.Transform = m
                         g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Teki1_1_55_V36_BW5_Val0_0_1_stf(r) = 0 Then
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 5 - 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -117,13 +117,13 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_BW5_Val0_0_1_stf(r) = 1
                         End If
                         g.Dispose()
-                        bitmap019.Dispose()
+                        m.Dispose()
                     End If
                     If m_Back_No = 8 Then
-                        Dim bitmap020 As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
-                        bitmap020.RotateAt(CType(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(r) * 180 / Math.PI), Single), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11 + 16))
+                        Dim m As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
+                        m.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(r) * 180 / Math.PI), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11 + 16))
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                        g.Transform = bitmap020
+                        g.Transform = m
                         g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Teki1_1_55_V36_BW5_Val0_0_1_stf(r) = 0 Then
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 5 - 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -133,13 +133,13 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_BW5_Val0_0_1_stf(r) = 1
                         End If
                         g.Dispose()
-                        bitmap020.Dispose()
+                        m.Dispose()
                     End If
                     If m_Back_No = 9 Then
-                        Dim bitmap021 As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
-                        bitmap021.RotateAt(CType(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(r) * 180 / Math.PI), Single), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11 + 16))
+                        Dim m As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
+                        m.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(r) * 180 / Math.PI), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11 + 16))
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                        g.Transform = bitmap021
+                        g.Transform = m
                         g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11), New Size(32, 32)), New Rectangle(New Point(96, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Teki1_1_55_V36_BW5_Val0_0_1_stf(r) = 0 Then
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 5 - 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -149,7 +149,7 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_BW5_Val0_0_1_stf(r) = 1
                         End If
                         g.Dispose()
-                        bitmap021.Dispose()
+                        m.Dispose()
                     End If
                 End If
             End If
@@ -169,10 +169,10 @@ Partial Public Class Form1
             If ch_Teki1_1_55_V36_BW6_Val0_0_0_active(i) = 1 Then
                 If ch_Teki1_1_55_V36_BW6_Val0_0_0_bonbon(i) = 0 Then
                     If m_Back_No = 10 Then
-                        Dim bitmap019 As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
-                        bitmap019.RotateAt(CType(CInt(270 + ch_Teki1_1_55_V36_BW6_Val0_0_0_dr(i) * 180 / Math.PI), Single), New Point(ch_Teki1_1_55_V36_BW6_Val0_0_0_x(i) - 11 + 16, ch_Teki1_1_55_V36_BW6_Val0_0_0_y(i) - 11 + 16))
+                        Dim m As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
+                        m.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW6_Val0_0_0_dr(i) * 180 / Math.PI), New Point(ch_Teki1_1_55_V36_BW6_Val0_0_0_x(i) - 11 + 16, ch_Teki1_1_55_V36_BW6_Val0_0_0_y(i) - 11 + 16))
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                        g.Transform = bitmap019
+                        g.Transform = m
                         ' Stage 10 uses the cell at x = 128 with the same 32x32 size and centre
                         ' pivot as the BW5 crafts.
                         g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW6_Val0_0_0_x(i) - 11, ch_Teki1_1_55_V36_BW6_Val0_0_0_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(128, 0), New Size(32, 32)), GraphicsUnit.Pixel)
@@ -186,7 +186,7 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_BW6_Val0_0_0_stf(i) = 1
                         End If
                         g.Dispose()
-                        bitmap019.Dispose()
+                        m.Dispose()
                     End If
                 End If
             End If
@@ -200,10 +200,10 @@ Partial Public Class Form1
             If ch_Teki1_1_55_V36_BW6_Val0_0_1_active(r) = 1 Then
                 If ch_Teki1_1_55_V36_BW6_Val0_0_1_bonbon(r) = 0 Then
                     If m_Back_No = 10 Then
-                        Dim bitmap019 As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
-                        bitmap019.RotateAt(CType(CInt(270 + ch_Teki1_1_55_V36_BW6_Val0_0_1_dr(r) * 180 / Math.PI), Single), New Point(ch_Teki1_1_55_V36_BW6_Val0_0_1_x(r) - 11 + 16, ch_Teki1_1_55_V36_BW6_Val0_0_1_y(r) - 11 + 16))
+                        Dim m As Drawing.Drawing2D.Matrix = New Drawing.Drawing2D.Matrix
+                        m.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW6_Val0_0_1_dr(r) * 180 / Math.PI), New Point(ch_Teki1_1_55_V36_BW6_Val0_0_1_x(r) - 11 + 16, ch_Teki1_1_55_V36_BW6_Val0_0_1_y(r) - 11 + 16))
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                        g.Transform = bitmap019
+                        g.Transform = m
                         g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW6_Val0_0_1_x(r) - 11, ch_Teki1_1_55_V36_BW6_Val0_0_1_y(r) - 11), New Size(32, 32)), New Rectangle(New Point(128, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Teki1_1_55_V36_BW6_Val0_0_1_stf(r) = 0 Then
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW6_Val0_0_1_x(r) - 5 - 16, ch_Teki1_1_55_V36_BW6_Val0_0_1_y(r) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -213,7 +213,7 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_BW6_Val0_0_1_stf(r) = 1
                         End If
                         g.Dispose()
-                        bitmap019.Dispose()
+                        m.Dispose()
                     End If
                 End If
             End If

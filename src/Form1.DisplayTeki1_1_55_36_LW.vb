@@ -13,20 +13,20 @@ Partial Public Class Form1
         For loopA As Integer = 0 To 36 - 1
             If ch_Teki1_1_55_V36_LW_Val0_0_0_active(loopA) = 1 Then
                 If ch_Teki1_1_55_V36_LW_Val0_0_0_bonbon(loopA) = 0 Then
-                    Dim objPath As System.Drawing.Drawing2D.Matrix
+                    Dim objMtx As System.Drawing.Drawing2D.Matrix
                     Dim objGr As System.Drawing.Graphics
                     '1-1面
                     If m_Back_No = 1 Then
-                        objPath = New System.Drawing.Drawing2D.Matrix
+                        objMtx = New System.Drawing.Drawing2D.Matrix
                         ' dr is in radians. It becomes whole degrees plus 90, so dr = 0 turns the
                         ' sprite 90 degrees, and dr = 0.5 gives CInt(118.65) = 119. The pivot x -
                         ' 11 + 16 = x + 5 is the centre of the 32 x 32 box drawn at (x - 11, y -
                         ' 11), so the sprite spins in place.
-                        objPath.RotateAt(CInt(90.0R + ch_Teki1_1_55_V36_LW_Val0_0_0_dr(loopA) * 180.0R / Math.PI), New Point(ch_Teki1_1_55_V36_LW_Val0_0_0_x(loopA) - 11 + 16, ch_Teki1_1_55_V36_LW_Val0_0_0_y(loopA) - 11 + 16))
+                        objMtx.RotateAt(CInt(90.0R + ch_Teki1_1_55_V36_LW_Val0_0_0_dr(loopA) * 180.0R / Math.PI), New Point(ch_Teki1_1_55_V36_LW_Val0_0_0_x(loopA) - 11 + 16, ch_Teki1_1_55_V36_LW_Val0_0_0_y(loopA) - 11 + 16))
                         ' Each enemy gets a new Graphics, so one enemy's rotation never carries
                         ' over to the next.
                         objGr = Graphics.FromImage(CanvasWork)
-                        objGr.Transform = objPath
+                        objGr.Transform = objMtx
                         ' Stage 1 takes the 32 x 32 cell at x = 128 of the sheet, the fifth cell
                         ' in the row.
                         objGr.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_LW_Val0_0_0_x(loopA) - 11, ch_Teki1_1_55_V36_LW_Val0_0_0_y(loopA) - 11), New Size(32, 32)), New Rectangle(New Point(128, 0), New Size(32, 32)), GraphicsUnit.Pixel)
@@ -44,7 +44,7 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_LW_Val0_0_0_stf(loopA) = 1
                         End If
                         objGr.Dispose()
-                        objPath.Dispose()
+                        objMtx.Dispose()
                     End If
                 End If
             End If
@@ -54,16 +54,16 @@ Partial Public Class Form1
         For loopA As Integer = 0 To 36 - 1
             If ch_Teki1_1_55_V36_LW_Val0_0_1_active(loopA) = 1 Then
                 If ch_Teki1_1_55_V36_LW_Val0_0_1_bonbon(loopA) = 0 Then
-                    Dim objPath As System.Drawing.Drawing2D.Matrix
+                    Dim objMtx As System.Drawing.Drawing2D.Matrix
                     Dim objGr As System.Drawing.Graphics
                     '1-1面
                     If m_Back_No = 1 Then
-                        objPath = New System.Drawing.Drawing2D.Matrix
+                        objMtx = New System.Drawing.Drawing2D.Matrix
                         ' Same rotation as the first loop: radians to degrees plus 90, about the
                         ' sprite centre (x + 5, y + 5).
-                        objPath.RotateAt(CInt(90.0R + ch_Teki1_1_55_V36_LW_Val0_0_1_dr(loopA) * 180.0R / Math.PI), New Point(ch_Teki1_1_55_V36_LW_Val0_0_1_x(loopA) - 11 + 16, ch_Teki1_1_55_V36_LW_Val0_0_1_y(loopA) - 11 + 16))
+                        objMtx.RotateAt(CInt(90.0R + ch_Teki1_1_55_V36_LW_Val0_0_1_dr(loopA) * 180.0R / Math.PI), New Point(ch_Teki1_1_55_V36_LW_Val0_0_1_x(loopA) - 11 + 16, ch_Teki1_1_55_V36_LW_Val0_0_1_y(loopA) - 11 + 16))
                         objGr = Graphics.FromImage(CanvasWork)
-                        objGr.Transform = objPath
+                        objGr.Transform = objMtx
                         objGr.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_LW_Val0_0_1_x(loopA) - 11, ch_Teki1_1_55_V36_LW_Val0_0_1_y(loopA) - 11), New Size(32, 32)), New Rectangle(New Point(128, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         '軌跡残し
                         '未処理
@@ -75,7 +75,7 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_LW_Val0_0_1_stf(loopA) = 1
                         End If
                         objGr.Dispose()
-                        objPath.Dispose()
+                        objMtx.Dispose()
                     End If
                 End If
             End If
@@ -90,14 +90,14 @@ Partial Public Class Form1
         For loopA As Integer = 0 To 108 - 1
             If ch_Teki1_1_55_V36_LW3_Val0_0_0_active(loopA) = 1 Then
                 If ch_Teki1_1_55_V36_LW3_Val0_0_0_bonbon(loopA) = 0 Then
-                    Dim objPath As System.Drawing.Drawing2D.Matrix
+                    Dim objMtx As System.Drawing.Drawing2D.Matrix
                     Dim objGr As System.Drawing.Graphics
                     '2-1面
                     If m_Back_No = 2 Then
-                        objPath = New System.Drawing.Drawing2D.Matrix
-                        objPath.RotateAt(CInt(90.0R + ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(loopA) * 180.0R / Math.PI), New Point(ch_Teki1_1_55_V36_LW3_Val0_0_0_x(loopA) - 11 + 16, ch_Teki1_1_55_V36_LW3_Val0_0_0_y(loopA) - 11 + 16))
+                        objMtx = New System.Drawing.Drawing2D.Matrix
+                        objMtx.RotateAt(CInt(90.0R + ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(loopA) * 180.0R / Math.PI), New Point(ch_Teki1_1_55_V36_LW3_Val0_0_0_x(loopA) - 11 + 16, ch_Teki1_1_55_V36_LW3_Val0_0_0_y(loopA) - 11 + 16))
                         objGr = Graphics.FromImage(CanvasWork)
-                        objGr.Transform = objPath
+                        objGr.Transform = objMtx
                         ' Stage 2 takes the cell at x = 96, the fourth in the row.
                         objGr.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_LW3_Val0_0_0_x(loopA) - 11, ch_Teki1_1_55_V36_LW3_Val0_0_0_y(loopA) - 11), New Size(32, 32)), New Rectangle(New Point(96, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         '軌跡残し
@@ -110,16 +110,16 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_LW3_Val0_0_0_stf(loopA) = 1
                         End If
                         objGr.Dispose()
-                        objPath.Dispose()
+                        objMtx.Dispose()
                     End If
                     '3-1面
                     If m_Back_No = 3 Then
-                        objPath = New System.Drawing.Drawing2D.Matrix
+                        objMtx = New System.Drawing.Drawing2D.Matrix
                         ' Same rotation and pivot as the stage 2 block; only the source cell
                         ' differs.
-                        objPath.RotateAt(CInt(90.0R + ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(loopA) * 180.0R / Math.PI), New Point(ch_Teki1_1_55_V36_LW3_Val0_0_0_x(loopA) - 11 + 16, ch_Teki1_1_55_V36_LW3_Val0_0_0_y(loopA) - 11 + 16))
+                        objMtx.RotateAt(CInt(90.0R + ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(loopA) * 180.0R / Math.PI), New Point(ch_Teki1_1_55_V36_LW3_Val0_0_0_x(loopA) - 11 + 16, ch_Teki1_1_55_V36_LW3_Val0_0_0_y(loopA) - 11 + 16))
                         objGr = Graphics.FromImage(CanvasWork)
-                        objGr.Transform = objPath
+                        objGr.Transform = objMtx
                         ' This constant equals 64 and serves here as a pixel offset, the third
                         ' 32-pixel cell in the row. Changing the constant moves this source
                         ' rectangle too.
@@ -134,7 +134,7 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_LW3_Val0_0_0_stf(loopA) = 1
                         End If
                         objGr.Dispose()
-                        objPath.Dispose()
+                        objMtx.Dispose()
                     End If
                 End If
             End If
@@ -143,14 +143,14 @@ Partial Public Class Form1
         For loopA As Integer = 0 To 108 - 1
             If ch_Teki1_1_55_V36_LW3_Val0_0_1_active(loopA) = 1 Then
                 If ch_Teki1_1_55_V36_LW3_Val0_0_1_bonbon(loopA) = 0 Then
-                    Dim objPath As System.Drawing.Drawing2D.Matrix
+                    Dim objMtx As System.Drawing.Drawing2D.Matrix
                     Dim objGr As System.Drawing.Graphics
                     '2-1面
                     If m_Back_No = 2 Then
-                        objPath = New System.Drawing.Drawing2D.Matrix
-                        objPath.RotateAt(CInt(90.0R + ch_Teki1_1_55_V36_LW3_Val0_0_1_dr(loopA) * 180.0R / Math.PI), New Point(ch_Teki1_1_55_V36_LW3_Val0_0_1_x(loopA) - 11 + 16, ch_Teki1_1_55_V36_LW3_Val0_0_1_y(loopA) - 11 + 16))
+                        objMtx = New System.Drawing.Drawing2D.Matrix
+                        objMtx.RotateAt(CInt(90.0R + ch_Teki1_1_55_V36_LW3_Val0_0_1_dr(loopA) * 180.0R / Math.PI), New Point(ch_Teki1_1_55_V36_LW3_Val0_0_1_x(loopA) - 11 + 16, ch_Teki1_1_55_V36_LW3_Val0_0_1_y(loopA) - 11 + 16))
                         objGr = Graphics.FromImage(CanvasWork)
-                        objGr.Transform = objPath
+                        objGr.Transform = objMtx
                         objGr.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_LW3_Val0_0_1_x(loopA) - 11, ch_Teki1_1_55_V36_LW3_Val0_0_1_y(loopA) - 11), New Size(32, 32)), New Rectangle(New Point(96, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         '軌跡残し
                         '未処理
@@ -162,14 +162,14 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_LW3_Val0_0_1_stf(loopA) = 1
                         End If
                         objGr.Dispose()
-                        objPath.Dispose()
+                        objMtx.Dispose()
                     End If
                     '3-1面
                     If m_Back_No = 3 Then
-                        objPath = New System.Drawing.Drawing2D.Matrix
-                        objPath.RotateAt(CInt(90.0R + ch_Teki1_1_55_V36_LW3_Val0_0_1_dr(loopA) * 180.0R / Math.PI), New Point(ch_Teki1_1_55_V36_LW3_Val0_0_1_x(loopA) - 11 + 16, ch_Teki1_1_55_V36_LW3_Val0_0_1_y(loopA) - 11 + 16))
+                        objMtx = New System.Drawing.Drawing2D.Matrix
+                        objMtx.RotateAt(CInt(90.0R + ch_Teki1_1_55_V36_LW3_Val0_0_1_dr(loopA) * 180.0R / Math.PI), New Point(ch_Teki1_1_55_V36_LW3_Val0_0_1_x(loopA) - 11 + 16, ch_Teki1_1_55_V36_LW3_Val0_0_1_y(loopA) - 11 + 16))
                         objGr = Graphics.FromImage(CanvasWork)
-                        objGr.Transform = objPath
+                        objGr.Transform = objMtx
                         objGr.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_LW3_Val0_0_1_x(loopA) - 11, ch_Teki1_1_55_V36_LW3_Val0_0_1_y(loopA) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         '軌跡残し
                         '未処理
@@ -181,7 +181,7 @@ Partial Public Class Form1
                             ch_Teki1_1_55_V36_LW3_Val0_0_1_stf(loopA) = 1
                         End If
                         objGr.Dispose()
-                        objPath.Dispose()
+                        objMtx.Dispose()
                     End If
                 End If
             End If

@@ -46,19 +46,19 @@ Partial Public Class Form1
             If m_GameTime >= (4170 + Step110_time) And m_GameTime <= (4270 + Step110_time) Then
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く
                 '色がある左上４個
-                Dim cyx5 As Matrix = New Matrix()
+                Dim mtx As Matrix = New Matrix()
                 ' 3.6 degrees per tick over 100 ticks makes exactly -360 degrees, so the half ends
                 ' upright and matches the next hold phase. The pivot Screen_Width / 4 equals the half's
                 ' centre only when Screen_Width is 548.
-                cyx5.RotateAt(-3.6 * (m_GameTime - (4170 + Step110_time)), New Point((Screen_Width) / 4, (Screen_Height) / 2))
+                mtx.RotateAt(-3.6 * (m_GameTime - (4170 + Step110_time)), New Point((Screen_Width) / 4, (Screen_Height) / 2))
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                 ' The transform belongs to this new Graphics alone, so it does not rotate any
                 ' later draw.
-                g1.Transform = cyx5
+                g1.Transform = mtx
                 g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((Screen_Width - 274) / 2 - 137), (Screen_Height - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(0, 0), New Size(274, 240)), GraphicsUnit.Pixel)
                 g1.Dispose()
-                cyx5.Dispose()
+                mtx.Dispose()
             End If
             If m_GameTime >= (4271 + Step110_time) And m_GameTime <= (4310 + Step110_time) Then
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く
@@ -99,16 +99,16 @@ Partial Public Class Form1
             If m_GameTime >= (4170 + Step110_time) And m_GameTime <= (4270 + Step110_time) Then
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く
                 '色がある右下４個
-                Dim cyx5 As Matrix = New Matrix()
+                Dim mtx As Matrix = New Matrix()
                 ' The right half turns the opposite way. Its pivot Screen_Width * 3 / 4 equals its centre
                 ' Screen_Width / 2 + 137 only when Screen_Width is 548.
-                cyx5.RotateAt(3.6 * (m_GameTime - (4170 + Step110_time)), New Point((Screen_Width) * 3 / 4, (Screen_Height) / 2))
+                mtx.RotateAt(3.6 * (m_GameTime - (4170 + Step110_time)), New Point((Screen_Width) * 3 / 4, (Screen_Height) / 2))
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
-                g1.Transform = cyx5
+                g1.Transform = mtx
                 g1.DrawImage(PicNextEnd1_1.Image, New Rectangle(New Point(((Screen_Width - 274) / 2 + 137), (Screen_Height - 240) / 2), New Size(274, 240)), _
                     New Rectangle(New Point(274, 0), New Size(274, 240)), GraphicsUnit.Pixel)
                 g1.Dispose()
-                cyx5.Dispose()
+                mtx.Dispose()
             End If
             If m_GameTime >= (4271 + Step110_time) And m_GameTime <= (4310 + Step110_time) Then
                 '色を付けた４個くらいの破片が　その後パタパタとクルクル回りながら落ちて行く

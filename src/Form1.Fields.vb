@@ -107,13 +107,13 @@ Partial Public Class Form1
     '-------------------
     '相手爆発:終了動作処理フラグ
     '-------------------
-    Dim igs1_1 As Integer = -1
+    Dim Screen_Layout_No As Integer = -1
     ''' <summary>
-    ''' igs1_1 starts at -1, which lies outside every zero-based index range in this class. The
-    ''' other two start at 0 and 1.
+    ''' Screen_Layout_No starts at -1, which lies outside every zero-based index range in this
+    ''' class. The other two start at 0 and 1.
     ''' </summary>
     Dim igs_max1_1 As Integer = 0
-    Dim iwfs1_1 As Integer = 0
+    Dim Form_Click_Cnt As Integer = 0
     Dim D2_1D As Integer = 1
 
 

@@ -162,52 +162,52 @@ Partial Public Class Form1
     End Sub
 
     Sub MoveJbk1_1_BW2_Val0_0_1()
-        Dim Debug1 As Integer
+        Dim cnt As Integer
 
         ' drt counts frames since launch and drives a fixed curve: frames 1 to 10 turn by -π/10
         ' each (half a turn in all), frames 11 to 100 turn by -π/180 each (another quarter turn).
         ' After that the heading no longer changes.
-        For Debug1 = 0 To 71
-            If ch_Jbk1_1_BW2_Val0_0_1_active(Debug1) = 1 Then
-                ch_Jbk1_1_BW2_Val0_0_1_drt(Debug1) += 1
-                If ch_Jbk1_1_BW2_Val0_0_1_drt(Debug1) >= 1 And ch_Jbk1_1_BW2_Val0_0_1_drt(Debug1) <= 10 Then
-                    ch_Jbk1_1_BW2_Val0_0_1_dr(Debug1) -= Math.PI / 10
+        For cnt = 0 To 71
+            If ch_Jbk1_1_BW2_Val0_0_1_active(cnt) = 1 Then
+                ch_Jbk1_1_BW2_Val0_0_1_drt(cnt) += 1
+                If ch_Jbk1_1_BW2_Val0_0_1_drt(cnt) >= 1 And ch_Jbk1_1_BW2_Val0_0_1_drt(cnt) <= 10 Then
+                    ch_Jbk1_1_BW2_Val0_0_1_dr(cnt) -= Math.PI / 10
                 End If
-                If ch_Jbk1_1_BW2_Val0_0_1_drt(Debug1) >= 11 And ch_Jbk1_1_BW2_Val0_0_1_drt(Debug1) <= 100 Then
-                    ch_Jbk1_1_BW2_Val0_0_1_dr(Debug1) -= Math.PI / 180
+                If ch_Jbk1_1_BW2_Val0_0_1_drt(cnt) >= 11 And ch_Jbk1_1_BW2_Val0_0_1_drt(cnt) <= 100 Then
+                    ch_Jbk1_1_BW2_Val0_0_1_dr(cnt) -= Math.PI / 180
                 End If
                 ' Pinning drt at 102 keeps it outside both turning ranges for good, so the bullet
                 ' flies straight and the counter can never overflow, however long the bullet
                 ' lives.
-                If ch_Jbk1_1_BW2_Val0_0_1_drt(Debug1) >= 101 Then
-                    ch_Jbk1_1_BW2_Val0_0_1_drt(Debug1) = 102
+                If ch_Jbk1_1_BW2_Val0_0_1_drt(cnt) >= 101 Then
+                    ch_Jbk1_1_BW2_Val0_0_1_drt(cnt) = 102
                 End If
 
                 ' CInt rounds to the nearest whole number, so with dx = dy = 24 a heading of π/2
                 ' gives cos ≈ 6e-17, which rounds to 0. The bullet then moves 0 in x and +24 in y.
-                ch_Jbk1_1_BW2_Val0_0_1_x(Debug1) += CInt(ch_Jbk1_1_BW2_Val0_0_1_dx(Debug1) * Math.Cos(0 + ch_Jbk1_1_BW2_Val0_0_1_dr(Debug1)))
-                ch_Jbk1_1_BW2_Val0_0_1_y(Debug1) += CInt(ch_Jbk1_1_BW2_Val0_0_1_dy(Debug1) * Math.Sin(0 + ch_Jbk1_1_BW2_Val0_0_1_dr(Debug1)))
+                ch_Jbk1_1_BW2_Val0_0_1_x(cnt) += CInt(ch_Jbk1_1_BW2_Val0_0_1_dx(cnt) * Math.Cos(0 + ch_Jbk1_1_BW2_Val0_0_1_dr(cnt)))
+                ch_Jbk1_1_BW2_Val0_0_1_y(cnt) += CInt(ch_Jbk1_1_BW2_Val0_0_1_dy(cnt) * Math.Sin(0 + ch_Jbk1_1_BW2_Val0_0_1_dr(cnt)))
 
                 ' The field keeps a 1000-unit margin on every side, so a bullet that has curved
                 ' far out still has room to come back before it is parked.
-                If ch_Jbk1_1_BW2_Val0_0_1_x(Debug1) <= -1000 Or ch_Jbk1_1_BW2_Val0_0_1_x(Debug1) >= Screen_Width + 1000 Or ch_Jbk1_1_BW2_Val0_0_1_y(Debug1) <= -1000 Or ch_Jbk1_1_BW2_Val0_0_1_y(Debug1) >= Screen_Height + 1000 Then
+                If ch_Jbk1_1_BW2_Val0_0_1_x(cnt) <= -1000 Or ch_Jbk1_1_BW2_Val0_0_1_x(cnt) >= Screen_Width + 1000 Or ch_Jbk1_1_BW2_Val0_0_1_y(cnt) <= -1000 Or ch_Jbk1_1_BW2_Val0_0_1_y(cnt) >= Screen_Height + 1000 Then
                     ' A parked bullet sits at Screen_Width + 2550 and half of Screen_Height - 10, with zero speed.
                     ' Clearing active frees the slot for the next launch.
-                    ch_Jbk1_1_BW2_Val0_0_1_x(Debug1) = Screen_Width + 2550
-                    ch_Jbk1_1_BW2_Val0_0_1_y(Debug1) = CInt((Screen_Height - 10) / 2)
-                    ch_Jbk1_1_BW2_Val0_0_1_dx(Debug1) = 0
-                    ch_Jbk1_1_BW2_Val0_0_1_dy(Debug1) = 0
-                    ch_Jbk1_1_BW2_Val0_0_1_active(Debug1) = 0
+                    ch_Jbk1_1_BW2_Val0_0_1_x(cnt) = Screen_Width + 2550
+                    ch_Jbk1_1_BW2_Val0_0_1_y(cnt) = CInt((Screen_Height - 10) / 2)
+                    ch_Jbk1_1_BW2_Val0_0_1_dx(cnt) = 0
+                    ch_Jbk1_1_BW2_Val0_0_1_dy(cnt) = 0
+                    ch_Jbk1_1_BW2_Val0_0_1_active(cnt) = 0
                 End If
                 ' The hit test runs in the same frame even for a bullet just parked above. It only
                 ' sets the player's hit flag. The bullet itself stays active and keeps flying.
-                If ch_Jbk1_1_BW2_Val0_0_1_x(Debug1) > 0 Then
+                If ch_Jbk1_1_BW2_Val0_0_1_x(cnt) > 0 Then
                     ' The test is skipped only when the player is inactive and already hit.
                     If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
                         ' The hit box is inclusive: x from Px + 20 to Px + 30 (11 units wide) and
                         ' y from Py + 30 to Py + 60 (31 units tall).
-                        If ((ch_Jbk1_1_BW2_Val0_0_1_x(Debug1) >= ch_Jiki1_1_Px + 20 And ch_Jbk1_1_BW2_Val0_0_1_x(Debug1) <= ch_Jiki1_1_Px + 30)) Then
-                            If (ch_Jbk1_1_BW2_Val0_0_1_y(Debug1) >= ch_Jiki1_1_Py + 30 And ch_Jbk1_1_BW2_Val0_0_1_y(Debug1) <= ch_Jiki1_1_Py + 60) Then
+                        If ((ch_Jbk1_1_BW2_Val0_0_1_x(cnt) >= ch_Jiki1_1_Px + 20 And ch_Jbk1_1_BW2_Val0_0_1_x(cnt) <= ch_Jiki1_1_Px + 30)) Then
+                            If (ch_Jbk1_1_BW2_Val0_0_1_y(cnt) >= ch_Jiki1_1_Py + 30 And ch_Jbk1_1_BW2_Val0_0_1_y(cnt) <= ch_Jiki1_1_Py + 60) Then
                                 ch_Jiki1_1_BonBon = 1
                             End If
                         End If
@@ -224,20 +224,20 @@ Partial Public Class Form1
     ''' so the next wave begins from tick 1.
     ''' </summary>
     Sub InitJbk1_1_BW3_Val0_0_0()
-        Dim Debug1 As Integer
+        Dim cnt As Integer
 
-        For Debug1 = 0 To 107
-            ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) = Screen_Width + 2550
-            ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) = CInt((Screen_Height - 10) / 2)
-            ch_Jbk1_1_BW3_Val0_0_0_dx(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_0_dy(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_0_dr(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_0_drt(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_0_acnt(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_0_stf(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_0_bonbon(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_0_bonbon_cnt(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_0_active(Debug1) = 0
+        For cnt = 0 To 107
+            ch_Jbk1_1_BW3_Val0_0_0_x(cnt) = Screen_Width + 2550
+            ch_Jbk1_1_BW3_Val0_0_0_y(cnt) = CInt((Screen_Height - 10) / 2)
+            ch_Jbk1_1_BW3_Val0_0_0_dx(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_0_dy(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_0_dr(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_0_drt(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_0_acnt(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_0_stf(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_0_bonbon(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_0_bonbon_cnt(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_0_active(cnt) = 0
         Next
         ch_Jbk1_1_BW3_Val0_0_0_cnt = 0
     End Sub
@@ -485,44 +485,44 @@ Partial Public Class Form1
     End Sub
 
     Sub MoveJbk1_1_BW3_Val0_0_0()
-        Dim Debug1 As Integer
+        Dim cnt As Integer
 
         ' The curve turns the opposite way from the pair wave: +π over frames 1 to 10, then +π/2
         ' over frames 11 to 100.
-        For Debug1 = 0 To 107
-            If ch_Jbk1_1_BW3_Val0_0_0_active(Debug1) = 1 Then
-                ch_Jbk1_1_BW3_Val0_0_0_drt(Debug1) += 1
+        For cnt = 0 To 107
+            If ch_Jbk1_1_BW3_Val0_0_0_active(cnt) = 1 Then
+                ch_Jbk1_1_BW3_Val0_0_0_drt(cnt) += 1
                 ' Worked example for group 0, which starts at π/2 and moves +24 in y. After frame
                 ' 10 its heading is 3π/2 (moving -24 in y). After frame 100 it is 2π (moving +24
                 ' in x), and it then flies straight.
-                If ch_Jbk1_1_BW3_Val0_0_0_drt(Debug1) >= 1 And ch_Jbk1_1_BW3_Val0_0_0_drt(Debug1) <= 10 Then
-                    ch_Jbk1_1_BW3_Val0_0_0_dr(Debug1) += Math.PI / 10
+                If ch_Jbk1_1_BW3_Val0_0_0_drt(cnt) >= 1 And ch_Jbk1_1_BW3_Val0_0_0_drt(cnt) <= 10 Then
+                    ch_Jbk1_1_BW3_Val0_0_0_dr(cnt) += Math.PI / 10
                 End If
-                If ch_Jbk1_1_BW3_Val0_0_0_drt(Debug1) >= 11 And ch_Jbk1_1_BW3_Val0_0_0_drt(Debug1) <= 100 Then
-                    ch_Jbk1_1_BW3_Val0_0_0_dr(Debug1) += Math.PI / 180
+                If ch_Jbk1_1_BW3_Val0_0_0_drt(cnt) >= 11 And ch_Jbk1_1_BW3_Val0_0_0_drt(cnt) <= 100 Then
+                    ch_Jbk1_1_BW3_Val0_0_0_dr(cnt) += Math.PI / 180
                 End If
-                If ch_Jbk1_1_BW3_Val0_0_0_drt(Debug1) >= 101 Then
-                    ch_Jbk1_1_BW3_Val0_0_0_drt(Debug1) = 102
+                If ch_Jbk1_1_BW3_Val0_0_0_drt(cnt) >= 101 Then
+                    ch_Jbk1_1_BW3_Val0_0_0_drt(cnt) = 102
                 End If
 
-                ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) += CInt(ch_Jbk1_1_BW3_Val0_0_0_dx(Debug1) * Math.Cos(0 + ch_Jbk1_1_BW3_Val0_0_0_dr(Debug1)))
-                ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) += CInt(ch_Jbk1_1_BW3_Val0_0_0_dy(Debug1) * Math.Sin(0 + ch_Jbk1_1_BW3_Val0_0_0_dr(Debug1)))
+                ch_Jbk1_1_BW3_Val0_0_0_x(cnt) += CInt(ch_Jbk1_1_BW3_Val0_0_0_dx(cnt) * Math.Cos(0 + ch_Jbk1_1_BW3_Val0_0_0_dr(cnt)))
+                ch_Jbk1_1_BW3_Val0_0_0_y(cnt) += CInt(ch_Jbk1_1_BW3_Val0_0_0_dy(cnt) * Math.Sin(0 + ch_Jbk1_1_BW3_Val0_0_0_dr(cnt)))
 
                 ' The bounds and parking are the same as in the pair wave, so both waves park
                 ' bullets at the same spot.
-                If ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) <= -1000 Or ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) >= Screen_Width + 1000 Or ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) <= -1000 Or ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) >= Screen_Height + 1000 Then
-                    ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) = Screen_Width + 2550
-                    ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) = CInt((Screen_Height - 10) / 2)
-                    ch_Jbk1_1_BW3_Val0_0_0_dx(Debug1) = 0
-                    ch_Jbk1_1_BW3_Val0_0_0_dy(Debug1) = 0
-                    ch_Jbk1_1_BW3_Val0_0_0_active(Debug1) = 0
+                If ch_Jbk1_1_BW3_Val0_0_0_x(cnt) <= -1000 Or ch_Jbk1_1_BW3_Val0_0_0_x(cnt) >= Screen_Width + 1000 Or ch_Jbk1_1_BW3_Val0_0_0_y(cnt) <= -1000 Or ch_Jbk1_1_BW3_Val0_0_0_y(cnt) >= Screen_Height + 1000 Then
+                    ch_Jbk1_1_BW3_Val0_0_0_x(cnt) = Screen_Width + 2550
+                    ch_Jbk1_1_BW3_Val0_0_0_y(cnt) = CInt((Screen_Height - 10) / 2)
+                    ch_Jbk1_1_BW3_Val0_0_0_dx(cnt) = 0
+                    ch_Jbk1_1_BW3_Val0_0_0_dy(cnt) = 0
+                    ch_Jbk1_1_BW3_Val0_0_0_active(cnt) = 0
                 End If
                 ' The hit rules match the pair wave: an 11 by 31 box offset from Px, Py, checked
                 ' only for x > 0, and only setting the hit flag.
-                If ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) > 0 Then
+                If ch_Jbk1_1_BW3_Val0_0_0_x(cnt) > 0 Then
                     If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
-                        If ((ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) >= ch_Jiki1_1_Px + 20 And ch_Jbk1_1_BW3_Val0_0_0_x(Debug1) <= ch_Jiki1_1_Px + 30)) Then
-                            If (ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) >= ch_Jiki1_1_Py + 30 And ch_Jbk1_1_BW3_Val0_0_0_y(Debug1) <= ch_Jiki1_1_Py + 60) Then
+                        If ((ch_Jbk1_1_BW3_Val0_0_0_x(cnt) >= ch_Jiki1_1_Px + 20 And ch_Jbk1_1_BW3_Val0_0_0_x(cnt) <= ch_Jiki1_1_Px + 30)) Then
+                            If (ch_Jbk1_1_BW3_Val0_0_0_y(cnt) >= ch_Jiki1_1_Py + 30 And ch_Jbk1_1_BW3_Val0_0_0_y(cnt) <= ch_Jiki1_1_Py + 60) Then
                                 ch_Jiki1_1_BonBon = 1
                             End If
                         End If
@@ -537,20 +537,20 @@ Partial Public Class Form1
     ''' with its own spawn counter.
     ''' </summary>
     Sub InitJbk1_1_BW3_Val0_0_1()
-        Dim Debug1 As Integer
+        Dim cnt As Integer
 
-        For Debug1 = 0 To 107
-            ch_Jbk1_1_BW3_Val0_0_1_x(Debug1) = Screen_Width + 2550
-            ch_Jbk1_1_BW3_Val0_0_1_y(Debug1) = CInt((Screen_Height - 10) / 2)
-            ch_Jbk1_1_BW3_Val0_0_1_dx(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_1_dy(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_1_dr(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_1_drt(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_1_acnt(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_1_stf(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_1_bonbon(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_1_bonbon_cnt(Debug1) = 0
-            ch_Jbk1_1_BW3_Val0_0_1_active(Debug1) = 0
+        For cnt = 0 To 107
+            ch_Jbk1_1_BW3_Val0_0_1_x(cnt) = Screen_Width + 2550
+            ch_Jbk1_1_BW3_Val0_0_1_y(cnt) = CInt((Screen_Height - 10) / 2)
+            ch_Jbk1_1_BW3_Val0_0_1_dx(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_1_dy(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_1_dr(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_1_drt(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_1_acnt(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_1_stf(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_1_bonbon(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_1_bonbon_cnt(cnt) = 0
+            ch_Jbk1_1_BW3_Val0_0_1_active(cnt) = 0
         Next
         ch_Jbk1_1_BW3_Val0_0_1_cnt = 0
     End Sub

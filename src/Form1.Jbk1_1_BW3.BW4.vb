@@ -242,55 +242,55 @@ Partial Public Class Form1
     ''' Advances all 108 slots by one tick and skips inactive ones.
     ''' </summary>
     Sub MoveJbk1_1_BW3_Val0_0_1()
-        Dim AKn1 As Integer
-        For AKn1 = 0 To 107
-            If ch_Jbk1_1_BW3_Val0_0_1_active(AKn1) = 1 Then
-                ch_Jbk1_1_BW3_Val0_0_1_drt(AKn1) += 1
+        Dim cnt As Integer
+        For cnt = 0 To 107
+            If ch_Jbk1_1_BW3_Val0_0_1_active(cnt) = 1 Then
+                ch_Jbk1_1_BW3_Val0_0_1_drt(cnt) += 1
                 ' The turn runs in two phases keyed on drt. Ticks 1 to 10 each subtract 0.1π, a
                 ' half turn in all. Ticks 11 to 100 each subtract one degree, a further 90
                 ' degrees. A shot launched at π/2 faces -π/2 after tick 10 and -π after tick 100.
-                If 1 <= ch_Jbk1_1_BW3_Val0_0_1_drt(AKn1) And _
-                   ch_Jbk1_1_BW3_Val0_0_1_drt(AKn1) <= 10 Then
-                    ch_Jbk1_1_BW3_Val0_0_1_dr(AKn1) -= 0.1 * Math.PI
+                If 1 <= ch_Jbk1_1_BW3_Val0_0_1_drt(cnt) And _
+                   ch_Jbk1_1_BW3_Val0_0_1_drt(cnt) <= 10 Then
+                    ch_Jbk1_1_BW3_Val0_0_1_dr(cnt) -= 0.1 * Math.PI
                 End If
-                If 11 <= ch_Jbk1_1_BW3_Val0_0_1_drt(AKn1) And _
-                   ch_Jbk1_1_BW3_Val0_0_1_drt(AKn1) <= 100 Then
-                    ch_Jbk1_1_BW3_Val0_0_1_dr(AKn1) -= (Math.PI / 180)
+                If 11 <= ch_Jbk1_1_BW3_Val0_0_1_drt(cnt) And _
+                   ch_Jbk1_1_BW3_Val0_0_1_drt(cnt) <= 100 Then
+                    ch_Jbk1_1_BW3_Val0_0_1_dr(cnt) -= (Math.PI / 180)
                 End If
                 ' Pinning drt at 102 ends the curve after tick 100 and keeps the counter from
                 ' growing without bound. Each tick lifts it to 103 and it is pinned again.
-                If 101 <= ch_Jbk1_1_BW3_Val0_0_1_drt(AKn1) Then
-                    ch_Jbk1_1_BW3_Val0_0_1_drt(AKn1) = 102
+                If 101 <= ch_Jbk1_1_BW3_Val0_0_1_drt(cnt) Then
+                    ch_Jbk1_1_BW3_Val0_0_1_drt(cnt) = 102
                 End If
                 ' CInt rounds to the nearest integer, with halves going to even. A step of 24 at
                 ' π/2 gives x += 0 and y += 24, and small components can round to zero.
-                ch_Jbk1_1_BW3_Val0_0_1_x(AKn1) += _
-                    CInt(ch_Jbk1_1_BW3_Val0_0_1_dx(AKn1) * Math.Cos(0 + ch_Jbk1_1_BW3_Val0_0_1_dr(AKn1)))
-                ch_Jbk1_1_BW3_Val0_0_1_y(AKn1) += _
-                    CInt(ch_Jbk1_1_BW3_Val0_0_1_dy(AKn1) * Math.Sin(0 + ch_Jbk1_1_BW3_Val0_0_1_dr(AKn1)))
+                ch_Jbk1_1_BW3_Val0_0_1_x(cnt) += _
+                    CInt(ch_Jbk1_1_BW3_Val0_0_1_dx(cnt) * Math.Cos(0 + ch_Jbk1_1_BW3_Val0_0_1_dr(cnt)))
+                ch_Jbk1_1_BW3_Val0_0_1_y(cnt) += _
+                    CInt(ch_Jbk1_1_BW3_Val0_0_1_dy(cnt) * Math.Sin(0 + ch_Jbk1_1_BW3_Val0_0_1_dr(cnt)))
                 ' Screen_Width and Screen_Height bound the field here, with a 1000-unit margin on each side. A shot
                 ' outside it is parked and its slot is freed for PutJbk1_1_BW3_Val0_0_1.
-                If ch_Jbk1_1_BW3_Val0_0_1_x(AKn1) <= -1000 Or Me.Screen_Width + 1000 <= ch_Jbk1_1_BW3_Val0_0_1_x(AKn1) Or _
-                   ch_Jbk1_1_BW3_Val0_0_1_y(AKn1) <= -1000 Or Me.Screen_Height + 1000 <= ch_Jbk1_1_BW3_Val0_0_1_y(AKn1) Then
+                If ch_Jbk1_1_BW3_Val0_0_1_x(cnt) <= -1000 Or Me.Screen_Width + 1000 <= ch_Jbk1_1_BW3_Val0_0_1_x(cnt) Or _
+                   ch_Jbk1_1_BW3_Val0_0_1_y(cnt) <= -1000 Or Me.Screen_Height + 1000 <= ch_Jbk1_1_BW3_Val0_0_1_y(cnt) Then
                     ' This is the same park spot InitJbk1_1_BW4_Val0_0_0 uses. With Screen_Height = 480 the
                     ' parked y is 235.
-                    ch_Jbk1_1_BW3_Val0_0_1_x(AKn1) = Me.Screen_Width + 2550
-                    ch_Jbk1_1_BW3_Val0_0_1_y(AKn1) = CInt((Me.Screen_Height - 10) / 2)
-                    ch_Jbk1_1_BW3_Val0_0_1_dx(AKn1) = 0
-                    ch_Jbk1_1_BW3_Val0_0_1_dy(AKn1) = 0
-                    ch_Jbk1_1_BW3_Val0_0_1_active(AKn1) = 0
+                    ch_Jbk1_1_BW3_Val0_0_1_x(cnt) = Me.Screen_Width + 2550
+                    ch_Jbk1_1_BW3_Val0_0_1_y(cnt) = CInt((Me.Screen_Height - 10) / 2)
+                    ch_Jbk1_1_BW3_Val0_0_1_dx(cnt) = 0
+                    ch_Jbk1_1_BW3_Val0_0_1_dy(cnt) = 0
+                    ch_Jbk1_1_BW3_Val0_0_1_active(cnt) = 0
                 End If
                 ' This test runs on the position after the move, including a shot parked earlier
                 ' in this same tick.
-                If 0 < ch_Jbk1_1_BW3_Val0_0_1_x(AKn1) Then
+                If 0 < ch_Jbk1_1_BW3_Val0_0_1_x(cnt) Then
                     If ch_Jiki1_1_Active = 1 Or _
                        ch_Jiki1_1_BonBon = 0 Then
                         ' The hit zone spans Px+20 to Px+30 across and Py+30 to Py+60 down, with
                         ' inclusive bounds. The shot stays active after a hit and keeps flying.
-                        If ch_Jbk1_1_BW3_Val0_0_1_x(AKn1) >= ch_Jiki1_1_Px + 20 And _
-                           ch_Jbk1_1_BW3_Val0_0_1_x(AKn1) <= ch_Jiki1_1_Px + 30 Then
-                            If ch_Jbk1_1_BW3_Val0_0_1_y(AKn1) >= ch_Jiki1_1_Py + 30 And _
-                               ch_Jbk1_1_BW3_Val0_0_1_y(AKn1) <= ch_Jiki1_1_Py + 60 Then
+                        If ch_Jbk1_1_BW3_Val0_0_1_x(cnt) >= ch_Jiki1_1_Px + 20 And _
+                           ch_Jbk1_1_BW3_Val0_0_1_x(cnt) <= ch_Jiki1_1_Px + 30 Then
+                            If ch_Jbk1_1_BW3_Val0_0_1_y(cnt) >= ch_Jiki1_1_Py + 30 And _
+                               ch_Jbk1_1_BW3_Val0_0_1_y(cnt) <= ch_Jiki1_1_Py + 60 Then
                                 ch_Jiki1_1_BonBon = 1
                             End If
                         End If
@@ -305,19 +305,19 @@ Partial Public Class Form1
     ''' already hold at least 144 elements.
     ''' </summary>
     Sub InitJbk1_1_BW4_Val0_0_0()
-        Dim AKn1 As Integer
-        For AKn1 = 0 To 144 - 1
-            ch_Jbk1_1_BW4_Val0_0_0_x(AKn1) = Me.Screen_Width + 2550
-            ch_Jbk1_1_BW4_Val0_0_0_y(AKn1) = CInt((Me.Screen_Height - 10) / 2)
-            ch_Jbk1_1_BW4_Val0_0_0_dx(AKn1) = 0
-            ch_Jbk1_1_BW4_Val0_0_0_dy(AKn1) = 0
-            ch_Jbk1_1_BW4_Val0_0_0_dr(AKn1) = 0
-            ch_Jbk1_1_BW4_Val0_0_0_drt(AKn1) = 0
-            ch_Jbk1_1_BW4_Val0_0_0_acnt(AKn1) = 0
-            ch_Jbk1_1_BW4_Val0_0_0_stf(AKn1) = 0
-            ch_Jbk1_1_BW4_Val0_0_0_bonbon(AKn1) = 0
-            ch_Jbk1_1_BW4_Val0_0_0_bonbon_cnt(AKn1) = 0
-            ch_Jbk1_1_BW4_Val0_0_0_active(AKn1) = 0
+        Dim cnt As Integer
+        For cnt = 0 To 144 - 1
+            ch_Jbk1_1_BW4_Val0_0_0_x(cnt) = Me.Screen_Width + 2550
+            ch_Jbk1_1_BW4_Val0_0_0_y(cnt) = CInt((Me.Screen_Height - 10) / 2)
+            ch_Jbk1_1_BW4_Val0_0_0_dx(cnt) = 0
+            ch_Jbk1_1_BW4_Val0_0_0_dy(cnt) = 0
+            ch_Jbk1_1_BW4_Val0_0_0_dr(cnt) = 0
+            ch_Jbk1_1_BW4_Val0_0_0_drt(cnt) = 0
+            ch_Jbk1_1_BW4_Val0_0_0_acnt(cnt) = 0
+            ch_Jbk1_1_BW4_Val0_0_0_stf(cnt) = 0
+            ch_Jbk1_1_BW4_Val0_0_0_bonbon(cnt) = 0
+            ch_Jbk1_1_BW4_Val0_0_0_bonbon_cnt(cnt) = 0
+            ch_Jbk1_1_BW4_Val0_0_0_active(cnt) = 0
         Next
         ch_Jbk1_1_BW4_Val0_0_0_cnt = 0
     End Sub

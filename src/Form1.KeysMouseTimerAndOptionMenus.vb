@@ -2,9 +2,10 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Arrow keys set a velocity that stays until the matching key is released. When igs1_1 = 2 the
-    ''' play area is turned on its side, so each arrow moves the ship along the other axis. KeyUp
-    ''' clears the same axis, so a change to the mapping here must also be made there.
+    ''' Arrow keys set a velocity that stays until the matching key is released. When
+    ''' Screen_Layout_No = 2 the play area is turned on its side, so each arrow moves the ship along
+    ''' the other axis. KeyUp clears the same axis, so a change to the mapping here must also be made
+    ''' there.
     ''' </summary>
     Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
@@ -15,7 +16,7 @@ Partial Public Class Form1
                 ' In the sideways layout Up moves the ship left and Down moves it right. The step
                 ' is 8 + ch_Item1_1_Jiki1_1_Speed + m_Jiki_Speed_Level per tick: item speed 2 and
                 ' level 1 give 11.
-                If igs1_1 = 2 Then
+                If Screen_Layout_No = 2 Then
                     ch_Jiki1_1_Dx = -(8 + ch_Item1_1_Jiki1_1_Speed + m_Jiki_Speed_Level)  '左へ移動（キャラの初期の速さ）
 
                     ' These counters only grow while they are between 0 and 20, so they stop at 22
@@ -39,7 +40,7 @@ Partial Public Class Form1
 
             Case Keys.Down
 
-                If igs1_1 = 2 Then
+                If Screen_Layout_No = 2 Then
                     ch_Jiki1_1_Dx = 8 + ch_Item1_1_Jiki1_1_Speed + m_Jiki_Speed_Level  '右へ移動（キャラの初期の速さ）
 
                     If (ch_Jiki1_1_Sx1_1 >= 0) And (ch_Jiki1_1_Sx1_1 <= 20) Then
@@ -57,7 +58,7 @@ Partial Public Class Form1
 
             Case Keys.Left
 
-                If igs1_1 = 2 Then
+                If Screen_Layout_No = 2 Then
                     ' In the sideways layout Left moves the ship down and Right moves it up.
                     ch_Jiki1_1_Dy = 8 + ch_Item1_1_Jiki1_1_Speed + m_Jiki_Speed_Level  '下へ移動（キャラの初期の速さ）
                 Else
@@ -76,7 +77,7 @@ Partial Public Class Form1
 
             Case Keys.Right
 
-                If igs1_1 = 2 Then
+                If Screen_Layout_No = 2 Then
                     ch_Jiki1_1_Dy = -(8 + ch_Item1_1_Jiki1_1_Speed + m_Jiki_Speed_Level)  '上へ移動（キャラの初期の速さ）
                 Else
                     ch_Jiki1_1_Dx = 8 + ch_Item1_1_Jiki1_1_Speed + m_Jiki_Speed_Level  '右へ移動（キャラの初期の速さ）
@@ -270,8 +271,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This releases only the axis its key set in KeyDown, under the same igs1_1 = 2 remapping. A
-    ''' key pressed while the layout changes can clear a different axis from the one it set.
+    ''' This releases only the axis its key set in KeyDown, under the same Screen_Layout_No = 2
+    ''' remapping. A key pressed while the layout changes can clear a different axis from the one it
+    ''' set.
     ''' </summary>
     Private Sub Form1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
 
@@ -279,7 +281,7 @@ Partial Public Class Form1
 
             Case Keys.Up
 
-                If igs1_1 = 2 Then
+                If Screen_Layout_No = 2 Then
                     ch_Jiki1_1_Dx = 0  'コントロールキーに指を離してキーボードのキーから、
                 Else
                     ch_Jiki1_1_Dy = 0  'コントロールキーに指を離してキーボードのキーから、
@@ -287,7 +289,7 @@ Partial Public Class Form1
 
             Case Keys.Down
 
-                If igs1_1 = 2 Then
+                If Screen_Layout_No = 2 Then
                     ch_Jiki1_1_Dx = 0  'コントロールキーに指を離してキーボードのキーから、
                 Else
                     ch_Jiki1_1_Dy = 0  'コントロールキーに指を離してキーボードのキーから、
@@ -295,7 +297,7 @@ Partial Public Class Form1
 
             Case Keys.Left
 
-                If igs1_1 = 2 Then
+                If Screen_Layout_No = 2 Then
                     ch_Jiki1_1_Dy = 0  'コントロールキーに指を離してキーボードのキーから、
                 Else
                     ch_Jiki1_1_Dx = 0  'コントロールキーに指を離してキーボードのキーから、
@@ -303,7 +305,7 @@ Partial Public Class Form1
 
             Case Keys.Right
 
-                If igs1_1 = 2 Then
+                If Screen_Layout_No = 2 Then
                     ch_Jiki1_1_Dy = 0  'コントロールキーに指を離してキーボードのキーから、
                 Else
                     ch_Jiki1_1_Dx = 0  'コントロールキーに指を離してキーボードのキーから、
@@ -333,7 +335,7 @@ Partial Public Class Form1
             If m_GameTime >= 291 And m_GameTime <= 3900 Then
                 ' In the sideways layout the pointer's Y sets Px, and its X is reversed to set Py.
                 ' With Height 550, Py = 665 - e.X, so e.X 0 gives 665 and e.X 720 gives -55.
-                If igs1_1 = 2 Then
+                If Screen_Layout_No = 2 Then
                     ch_Jiki1_1_Px = e.Y - 25
                     ch_Jiki1_1_Py = -e.X - 50 + PicOnScreen1.Height + 165
                 Else
@@ -426,14 +428,14 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub PicOnScreen1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicOnScreen1.DoubleClick
 
-        igs1_1 += 1
-        If igs1_1 = 0 Then
+        Screen_Layout_No += 1
+        If Screen_Layout_No = 0 Then
             Me.Size = New Size(566, 740)
             PicOnScreen1.Left = 0
             PicOnScreen1.Top = 0
             PicOnScreen1.Size = New Size(550, 720)
         End If
-        If igs1_1 = 1 Then
+        If Screen_Layout_No = 1 Then
             Me.Left = 0
             Me.Top = 0
             Me.Size = New Size(1290, 758)
@@ -441,7 +443,7 @@ Partial Public Class Form1
             PicOnScreen1.Top = 0
             PicOnScreen1.Size = New Size(550, 720)
         End If
-        If igs1_1 = 2 Then
+        If Screen_Layout_No = 2 Then
             Me.Left = 0
             Me.Top = 0
             Me.Size = New Size(1290, 758)
@@ -449,7 +451,7 @@ Partial Public Class Form1
             PicOnScreen1.Top = 85
             PicOnScreen1.Size = New Size(720, 550)
         End If
-        If igs1_1 = 3 Then
+        If Screen_Layout_No = 3 Then
             Me.Left = 0
             Me.Top = 0
             Me.Size = New Size(1290, 758)
@@ -457,13 +459,13 @@ Partial Public Class Form1
             PicOnScreen1.Top = 0
             PicOnScreen1.Size = New Size(550, 720)
         End If
-        If igs1_1 = 4 Then
+        If Screen_Layout_No = 4 Then
             Me.Size = New Size(566, 740)
             PicOnScreen1.Left = 0
             PicOnScreen1.Top = 0
             PicOnScreen1.Size = New Size(550, 720)
         End If
-        If igs1_1 = 5 Then
+        If Screen_Layout_No = 5 Then
             Me.Size = New Size(1290, 758)
             PicOnScreen1.Left = 90
             PicOnScreen1.Top = 0
@@ -474,8 +476,8 @@ Partial Public Class Form1
         End If
         ' The value 6 applies no layout and is set to -1, so the next double-click gives 0. One
         ' double-click in every seven changes nothing on screen.
-        If igs1_1 >= 6 Then
-            igs1_1 = -1
+        If Screen_Layout_No >= 6 Then
+            Screen_Layout_No = -1
         End If
 
     End Sub
@@ -487,21 +489,21 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Form1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
 
-        iwfs1_1 += 1
-        If iwfs1_1 = 1 Then
+        Form_Click_Cnt += 1
+        If Form_Click_Cnt = 1 Then
             Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         End If
-        If iwfs1_1 = 2 Then
+        If Form_Click_Cnt = 2 Then
             Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Sizable
         End If
-        If iwfs1_1 = 3 Then
+        If Form_Click_Cnt = 3 Then
             Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         End If
-        If iwfs1_1 = 4 Then
+        If Form_Click_Cnt = 4 Then
             Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Sizable
         End If
-        If iwfs1_1 >= 5 Then
-            iwfs1_1 = 0
+        If Form_Click_Cnt >= 5 Then
+            Form_Click_Cnt = 0
         End If
 
     End Sub

@@ -272,8 +272,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub NormalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NormalToolStripMenuItem.Click
         If NormalToolStripMenuItem.Checked Then
-            ' igs1_1 is set to 1, 2 or 5 by these three handlers; no other code is set here.
-            igs1_1 = 1
+            ' Screen_Layout_No is set to 1, 2 or 5 by these three handlers; no other code is set here.
+            Screen_Layout_No = 1
             Me.Left = 0
             Me.Top = 0
             Me.Size = New System.Drawing.Size(1290, 758)
@@ -290,7 +290,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub YokoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YokoToolStripMenuItem.Click
         If YokoToolStripMenuItem.Checked Then
-            igs1_1 = 2
+            Screen_Layout_No = 2
             Me.Left = 0
             Me.Top = 0
             Me.Size = New System.Drawing.Size(1290, 758)
@@ -309,7 +309,7 @@ Partial Public Class Form1
         If DualScreenToolStripMenuItem.Checked Then
             ' Unlike the other two layouts, this one does not move the form to 0,0; the form stays
             ' wherever it is.
-            igs1_1 = 5
+            Screen_Layout_No = 5
             Me.Size = New System.Drawing.Size(1290, 758)
             PicOnScreen1.Left = 90
             PicOnScreen1.Top = 0

@@ -11,30 +11,30 @@ Partial Public Class Form1
     Public Sub MoveTeki1_1_55_V36_LW_Val0_0_1()
         ' Moves the 36 slots of this volley once per call. Each active slot turns, moves, is
         ' parked once far off screen, and is then tested against the player's ship.
-        Dim LL1 As Integer
+        Dim cnt As Integer
 
         ' Only slots 0 to 35 are walked, so this volley uses at most 36 slots.
-        For LL1 = 0 To 35
+        For cnt = 0 To 35
             '出現している時のみ動く
-            If ch_Teki1_1_55_V36_LW_Val0_0_1_active(LL1) = 1 Then
+            If ch_Teki1_1_55_V36_LW_Val0_0_1_active(cnt) = 1 Then
                 '時間で変化する場合
-                ch_Teki1_1_55_V36_LW_Val0_0_1_drt(LL1) += 1
+                ch_Teki1_1_55_V36_LW_Val0_0_1_drt(cnt) += 1
 
                 '戻り角度による場合
                 If m_Back_No = 1 Or m_Back_No = 2 Or m_Back_No = 3 Or m_Back_No = 7 Then
                     ' drt is raised before this test, so a slot placed with drt 0 starts turning
                     ' on its first move. Frames 1 to 10 add 9 degrees each, 90 in all. Frames 11
                     ' to 100 add 2 each, 180 more, for 270 degrees over 100 frames.
-                    If ch_Teki1_1_55_V36_LW_Val0_0_1_drt(LL1) >= 1 And ch_Teki1_1_55_V36_LW_Val0_0_1_drt(LL1) <= 10 Then
-                        ch_Teki1_1_55_V36_LW_Val0_0_1_dr(LL1) += 9 * PAI / 180
+                    If ch_Teki1_1_55_V36_LW_Val0_0_1_drt(cnt) >= 1 And ch_Teki1_1_55_V36_LW_Val0_0_1_drt(cnt) <= 10 Then
+                        ch_Teki1_1_55_V36_LW_Val0_0_1_dr(cnt) += 9 * PAI / 180
                     End If
-                    If ch_Teki1_1_55_V36_LW_Val0_0_1_drt(LL1) >= 11 And ch_Teki1_1_55_V36_LW_Val0_0_1_drt(LL1) <= 100 Then
-                        ch_Teki1_1_55_V36_LW_Val0_0_1_dr(LL1) += 2 * PAI / 180
+                    If ch_Teki1_1_55_V36_LW_Val0_0_1_drt(cnt) >= 11 And ch_Teki1_1_55_V36_LW_Val0_0_1_drt(cnt) <= 100 Then
+                        ch_Teki1_1_55_V36_LW_Val0_0_1_dr(cnt) += 2 * PAI / 180
                     End If
                     ' Holding drt at 102 ends the turn for good and stops the counter growing
                     ' while the slot keeps flying.
-                    If ch_Teki1_1_55_V36_LW_Val0_0_1_drt(LL1) >= 101 Then
-                        ch_Teki1_1_55_V36_LW_Val0_0_1_drt(LL1) = 102
+                    If ch_Teki1_1_55_V36_LW_Val0_0_1_drt(cnt) >= 101 Then
+                        ch_Teki1_1_55_V36_LW_Val0_0_1_drt(cnt) = 102
                     End If
                 End If
 
@@ -42,38 +42,38 @@ Partial Public Class Form1
                 ' degrees by frame 100. In any stage not listed here or above, dr never changes
                 ' and the slot flies straight.
                 If m_Back_No = 4 Or m_Back_No = 5 Then
-                    If ch_Teki1_1_55_V36_LW_Val0_0_1_drt(LL1) >= 1 And ch_Teki1_1_55_V36_LW_Val0_0_1_drt(LL1) <= 10 Then
-                        ch_Teki1_1_55_V36_LW_Val0_0_1_dr(LL1) += 9 * PAI / 180
+                    If ch_Teki1_1_55_V36_LW_Val0_0_1_drt(cnt) >= 1 And ch_Teki1_1_55_V36_LW_Val0_0_1_drt(cnt) <= 10 Then
+                        ch_Teki1_1_55_V36_LW_Val0_0_1_dr(cnt) += 9 * PAI / 180
                     End If
-                    If ch_Teki1_1_55_V36_LW_Val0_0_1_drt(LL1) >= 11 And ch_Teki1_1_55_V36_LW_Val0_0_1_drt(LL1) <= 100 Then
-                        ch_Teki1_1_55_V36_LW_Val0_0_1_dr(LL1) += 4 * PAI / 180
+                    If ch_Teki1_1_55_V36_LW_Val0_0_1_drt(cnt) >= 11 And ch_Teki1_1_55_V36_LW_Val0_0_1_drt(cnt) <= 100 Then
+                        ch_Teki1_1_55_V36_LW_Val0_0_1_dr(cnt) += 4 * PAI / 180
                     End If
-                    If ch_Teki1_1_55_V36_LW_Val0_0_1_drt(LL1) >= 101 Then
-                        ch_Teki1_1_55_V36_LW_Val0_0_1_drt(LL1) = 102
+                    If ch_Teki1_1_55_V36_LW_Val0_0_1_drt(cnt) >= 101 Then
+                        ch_Teki1_1_55_V36_LW_Val0_0_1_drt(cnt) = 102
                     End If
                 End If
 
                 '移動
-                ch_Teki1_1_55_V36_LW_Val0_0_1_x(LL1) += ch_Teki1_1_55_V36_LW_Val0_0_1_dx(LL1) * System.Math.Cos(180 * PAI / 180 + ch_Teki1_1_55_V36_LW_Val0_0_1_dr(LL1))
+                ch_Teki1_1_55_V36_LW_Val0_0_1_x(cnt) += ch_Teki1_1_55_V36_LW_Val0_0_1_dx(cnt) * System.Math.Cos(180 * PAI / 180 + ch_Teki1_1_55_V36_LW_Val0_0_1_dr(cnt))
                 ' Adding 180 degrees reverses the heading, since cos(180° + dr) = -cos(dr). With
                 ' dr = 0 a slot moves dx to the left each frame. dx and dy are separate speeds for
                 ' each axis.
-                ch_Teki1_1_55_V36_LW_Val0_0_1_y(LL1) += ch_Teki1_1_55_V36_LW_Val0_0_1_dy(LL1) * System.Math.Sin(180 * PAI / 180 + ch_Teki1_1_55_V36_LW_Val0_0_1_dr(LL1))
+                ch_Teki1_1_55_V36_LW_Val0_0_1_y(cnt) += ch_Teki1_1_55_V36_LW_Val0_0_1_dy(cnt) * System.Math.Sin(180 * PAI / 180 + ch_Teki1_1_55_V36_LW_Val0_0_1_dr(cnt))
 
                 '画面外に出た時の処理
-                If ch_Teki1_1_55_V36_LW_Val0_0_1_x(LL1) <= -1000 Or ch_Teki1_1_55_V36_LW_Val0_0_1_x(LL1) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_LW_Val0_0_1_y(LL1) <= -1000 Or ch_Teki1_1_55_V36_LW_Val0_0_1_y(LL1) >= Screen_Height + 1000 Then
+                If ch_Teki1_1_55_V36_LW_Val0_0_1_x(cnt) <= -1000 Or ch_Teki1_1_55_V36_LW_Val0_0_1_x(cnt) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_LW_Val0_0_1_y(cnt) <= -1000 Or ch_Teki1_1_55_V36_LW_Val0_0_1_y(cnt) >= Screen_Height + 1000 Then
                     ' Slots are parked only 1000 beyond an edge, so a bullet that curves back can
                     ' re-enter first. A parked slot sits at Screen_Width + 2550, past the right bound,
                     ' with no speed and inactive, the same state Init gives it.
-                    ch_Teki1_1_55_V36_LW_Val0_0_1_x(LL1) = Screen_Width + 2550
-                    ch_Teki1_1_55_V36_LW_Val0_0_1_y(LL1) = (Screen_Height - 10) / 2
-                    ch_Teki1_1_55_V36_LW_Val0_0_1_dx(LL1) = 0
-                    ch_Teki1_1_55_V36_LW_Val0_0_1_dy(LL1) = 0
-                    ch_Teki1_1_55_V36_LW_Val0_0_1_active(LL1) = 0
+                    ch_Teki1_1_55_V36_LW_Val0_0_1_x(cnt) = Screen_Width + 2550
+                    ch_Teki1_1_55_V36_LW_Val0_0_1_y(cnt) = (Screen_Height - 10) / 2
+                    ch_Teki1_1_55_V36_LW_Val0_0_1_dx(cnt) = 0
+                    ch_Teki1_1_55_V36_LW_Val0_0_1_dy(cnt) = 0
+                    ch_Teki1_1_55_V36_LW_Val0_0_1_active(cnt) = 0
                 End If
 
                 '自機との衝突
-                If ch_Teki1_1_55_V36_LW_Val0_0_1_x(LL1) > 0 Then
+                If ch_Teki1_1_55_V36_LW_Val0_0_1_x(cnt) > 0 Then
                     ' Only slots whose x is above 0 are tested, and the test runs when the ship is
                     ' active or not yet hit. A slot parked earlier in this pass is tested at its
                     ' parked point. The hit box runs from Px + 20 to Px + 30 and from Py + 30 to
@@ -81,9 +81,9 @@ Partial Public Class Form1
                     ' clears it.
                     If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
                         '幅
-                        If ch_Teki1_1_55_V36_LW_Val0_0_1_x(LL1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_55_V36_LW_Val0_0_1_x(LL1) <= ch_Jiki1_1_Px + 30 Then
+                        If ch_Teki1_1_55_V36_LW_Val0_0_1_x(cnt) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_55_V36_LW_Val0_0_1_x(cnt) <= ch_Jiki1_1_Px + 30 Then
                             '高さ
-                            If ch_Teki1_1_55_V36_LW_Val0_0_1_y(LL1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_55_V36_LW_Val0_0_1_y(LL1) <= ch_Jiki1_1_Py + 60 Then
+                            If ch_Teki1_1_55_V36_LW_Val0_0_1_y(cnt) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_55_V36_LW_Val0_0_1_y(cnt) <= ch_Jiki1_1_Py + 60 Then
                                 'やられた
                                 '自機の移動は貫通では自機には効かない、移動したら次の弾は移動しないことによる
                                 ch_Jiki1_1_BonBon = 1
@@ -93,7 +93,7 @@ Partial Public Class Form1
                 End If
 
             End If
-        Next LL1
+        Next cnt
     End Sub
 
     ''' <summary>
@@ -101,22 +101,22 @@ Partial Public Class Form1
     ''' wave count so the first wave fires at count 2.
     ''' </summary>
     Public Sub InitTeki1_1_55_V36_LW3_Val0_0_0()
-        Dim LL1 As Integer
+        Dim cnt As Integer
 
         ' The 108 slots form three lanes of 36: 0 to 35, 36 to 71 and 72 to 107.
-        For LL1 = 0 To 107
-            ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) = Screen_Width + 2550
-            ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) = (Screen_Height - 10) / 2
-            ch_Teki1_1_55_V36_LW3_Val0_0_0_dx(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_0_dy(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_0_acnt(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_0_stf(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_0_bonbon(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_0_bonbon_cnt(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_0_active(LL1) = 0
-        Next LL1
+        For cnt = 0 To 107
+            ch_Teki1_1_55_V36_LW3_Val0_0_0_x(cnt) = Screen_Width + 2550
+            ch_Teki1_1_55_V36_LW3_Val0_0_0_y(cnt) = (Screen_Height - 10) / 2
+            ch_Teki1_1_55_V36_LW3_Val0_0_0_dx(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_0_dy(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_0_acnt(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_0_stf(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_0_bonbon(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_0_bonbon_cnt(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_0_active(cnt) = 0
+        Next cnt
 
         ch_Teki1_1_55_V36_LW3_Val0_0_0_cnt = 0
     End Sub
@@ -400,63 +400,63 @@ Partial Public Class Form1
     ''' and turns the other way because dr decreases.
     ''' </summary>
     Public Sub MoveTeki1_1_55_V36_LW3_Val0_0_0()
-        Dim LL1 As Integer
+        Dim cnt As Integer
 
-        For LL1 = 0 To 107
+        For cnt = 0 To 107
             '出現している時のみ動く
-            If ch_Teki1_1_55_V36_LW3_Val0_0_0_active(LL1) = 1 Then
+            If ch_Teki1_1_55_V36_LW3_Val0_0_0_active(cnt) = 1 Then
                 '時間で変化する場合
-                ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) += 1
+                ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) += 1
 
                 '戻り角度による場合
                 If m_Back_No = 2 Then
                     ' In stage 2 the slot turns -90 degrees over frames 1 to 10, then -2 degrees
                     ' per frame up to frame 100, for -270 degrees in all.
-                    If ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) >= 1 And ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) <= 10 Then
-                        ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(LL1) -= 9 * PAI / 180
+                    If ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) >= 1 And ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) <= 10 Then
+                        ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(cnt) -= 9 * PAI / 180
                     End If
-                    If ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) >= 11 And ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) <= 100 Then
-                        ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(LL1) -= 2 * PAI / 180
+                    If ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) >= 11 And ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) <= 100 Then
+                        ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(cnt) -= 2 * PAI / 180
                     End If
-                    If ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) >= 101 Then
-                        ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) = 102
+                    If ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) >= 101 Then
+                        ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) = 102
                     End If
                 End If
 
                 If m_Back_No = 3 Then
-                    If ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) >= 1 And ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) <= 10 Then
-                        ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(LL1) -= 9 * PAI / 180
+                    If ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) >= 1 And ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) <= 10 Then
+                        ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(cnt) -= 9 * PAI / 180
                     End If
-                    If ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) >= 11 And ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) <= 100 Then
+                    If ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) >= 11 And ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) <= 100 Then
                         ' In stage 3 the slot turns 2.5 degrees per frame after frame 10, reaching
                         ' -90 - 225 = -315 degrees by frame 100.
-                        ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(LL1) -= 2.5 * PAI / 180
+                        ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(cnt) -= 2.5 * PAI / 180
                     End If
-                    If ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) >= 101 Then
-                        ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(LL1) = 102
+                    If ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) >= 101 Then
+                        ch_Teki1_1_55_V36_LW3_Val0_0_0_drt(cnt) = 102
                     End If
                 End If
 
                 '移動
-                ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) += ch_Teki1_1_55_V36_LW3_Val0_0_0_dx(LL1) * System.Math.Cos(180 * PAI / 180 + ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(LL1))
-                ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) += ch_Teki1_1_55_V36_LW3_Val0_0_0_dy(LL1) * System.Math.Sin(180 * PAI / 180 + ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(LL1))
+                ch_Teki1_1_55_V36_LW3_Val0_0_0_x(cnt) += ch_Teki1_1_55_V36_LW3_Val0_0_0_dx(cnt) * System.Math.Cos(180 * PAI / 180 + ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(cnt))
+                ch_Teki1_1_55_V36_LW3_Val0_0_0_y(cnt) += ch_Teki1_1_55_V36_LW3_Val0_0_0_dy(cnt) * System.Math.Sin(180 * PAI / 180 + ch_Teki1_1_55_V36_LW3_Val0_0_0_dr(cnt))
 
                 '画面外に出た時の処理
-                If ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) <= -1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) <= -1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) >= Screen_Height + 1000 Then
-                    ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) = Screen_Width + 2550
-                    ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) = (Screen_Height - 10) / 2
-                    ch_Teki1_1_55_V36_LW3_Val0_0_0_dx(LL1) = 0
-                    ch_Teki1_1_55_V36_LW3_Val0_0_0_dy(LL1) = 0
-                    ch_Teki1_1_55_V36_LW3_Val0_0_0_active(LL1) = 0
+                If ch_Teki1_1_55_V36_LW3_Val0_0_0_x(cnt) <= -1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_0_x(cnt) >= Screen_Width + 1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_0_y(cnt) <= -1000 Or ch_Teki1_1_55_V36_LW3_Val0_0_0_y(cnt) >= Screen_Height + 1000 Then
+                    ch_Teki1_1_55_V36_LW3_Val0_0_0_x(cnt) = Screen_Width + 2550
+                    ch_Teki1_1_55_V36_LW3_Val0_0_0_y(cnt) = (Screen_Height - 10) / 2
+                    ch_Teki1_1_55_V36_LW3_Val0_0_0_dx(cnt) = 0
+                    ch_Teki1_1_55_V36_LW3_Val0_0_0_dy(cnt) = 0
+                    ch_Teki1_1_55_V36_LW3_Val0_0_0_active(cnt) = 0
                 End If
 
                 '自機との衝突
-                If ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) > 0 Then
+                If ch_Teki1_1_55_V36_LW3_Val0_0_0_x(cnt) > 0 Then
                     If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
                         '幅
-                        If ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_55_V36_LW3_Val0_0_0_x(LL1) <= ch_Jiki1_1_Px + 30 Then
+                        If ch_Teki1_1_55_V36_LW3_Val0_0_0_x(cnt) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_55_V36_LW3_Val0_0_0_x(cnt) <= ch_Jiki1_1_Px + 30 Then
                             '高さ
-                            If ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_55_V36_LW3_Val0_0_0_y(LL1) <= ch_Jiki1_1_Py + 60 Then
+                            If ch_Teki1_1_55_V36_LW3_Val0_0_0_y(cnt) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_55_V36_LW3_Val0_0_0_y(cnt) <= ch_Jiki1_1_Py + 60 Then
                                 'やられた
                                 '自機の移動は貫通では自機には効かない、移動したら次の弾は移動しないことによる
                                 ch_Jiki1_1_BonBon = 1
@@ -466,28 +466,28 @@ Partial Public Class Form1
                 End If
 
             End If
-        Next LL1
+        Next cnt
     End Sub
 
     ''' <summary>
     ''' Gives the _1 volley the same reset as the _0 volley.
     ''' </summary>
     Public Sub InitTeki1_1_55_V36_LW3_Val0_0_1()
-        Dim LL1 As Integer
+        Dim cnt As Integer
 
-        For LL1 = 0 To 107
-            ch_Teki1_1_55_V36_LW3_Val0_0_1_x(LL1) = Screen_Width + 2550
-            ch_Teki1_1_55_V36_LW3_Val0_0_1_y(LL1) = (Screen_Height - 10) / 2
-            ch_Teki1_1_55_V36_LW3_Val0_0_1_dx(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_1_dy(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_1_dr(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_1_drt(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_1_acnt(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_1_stf(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_1_bonbon(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_1_bonbon_cnt(LL1) = 0
-            ch_Teki1_1_55_V36_LW3_Val0_0_1_active(LL1) = 0
-        Next LL1
+        For cnt = 0 To 107
+            ch_Teki1_1_55_V36_LW3_Val0_0_1_x(cnt) = Screen_Width + 2550
+            ch_Teki1_1_55_V36_LW3_Val0_0_1_y(cnt) = (Screen_Height - 10) / 2
+            ch_Teki1_1_55_V36_LW3_Val0_0_1_dx(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_1_dy(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_1_dr(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_1_drt(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_1_acnt(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_1_stf(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_1_bonbon(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_1_bonbon_cnt(cnt) = 0
+            ch_Teki1_1_55_V36_LW3_Val0_0_1_active(cnt) = 0
+        Next cnt
 
         ch_Teki1_1_55_V36_LW3_Val0_0_1_cnt = 0
     End Sub

@@ -143,109 +143,109 @@ Partial Public Class Form1
             ' that value. The literal counts 4, 14, 24 and so on up to 94 are 10 calls apart. Each
             ' wave fills one group below 200 and the matching group 200 higher.
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 4 Then
-                For Kenkyu As Integer = 0 To ch_Teki1_1_V1_2_Val0_0_0_MAX
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 0 To ch_Teki1_1_V1_2_Val0_0_0_MAX
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
-                For Kenkyu As Integer = 200 To 219
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 200 To 219
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
             End If
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 14 Then
-                For Kenkyu As Integer = 20 To 39
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 20 To 39
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
-                For Kenkyu As Integer = 220 To ch_Teki1_1_V1_12_Val0_0_0_MAX
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 220 To ch_Teki1_1_V1_12_Val0_0_0_MAX
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
             End If
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 24 Then
-                For Kenkyu As Integer = 40 To ch_Teki1_1_V1_6_cs_Val0_0_0_MAX
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 40 To ch_Teki1_1_V1_6_cs_Val0_0_0_MAX
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
-                For Kenkyu As Integer = 240 To 259
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 240 To 259
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
             End If
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 34 Then
-                For Kenkyu As Integer = 60 To 79
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 60 To 79
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
-                For Kenkyu As Integer = 260 To 279
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 260 To 279
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
             End If
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 44 Then
-                For Kenkyu As Integer = 80 To ch_Teki1_1_V1_10_cs_Val0_0_0_MAX
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 80 To ch_Teki1_1_V1_10_cs_Val0_0_0_MAX
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
-                For Kenkyu As Integer = 280 To 299
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 280 To 299
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
             End If
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 54 Then
-                For Kenkyu As Integer = 100 To ch_Teki1_1_V1_6_Val0_0_0_MAX
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 100 To ch_Teki1_1_V1_6_Val0_0_0_MAX
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
-                For Kenkyu As Integer = 300 To ch_Teki1_1_V1_16_Val0_0_0_MAX
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 300 To ch_Teki1_1_V1_16_Val0_0_0_MAX
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
 
             End If
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
-                For Kenkyu As Integer = 120 To 139
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 120 To 139
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
-                For Kenkyu As Integer = 320 To 339
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 320 To 339
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
             End If
 
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 74 Then
-                For Kenkyu As Integer = 140 To 159
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 140 To 159
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
-                For Kenkyu As Integer = 340 To ch_Item1_1_55_MAX
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 340 To ch_Item1_1_55_MAX
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
             End If
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 84 Then
-                For Kenkyu As Integer = ch_Jiki1_1_Bakuhatuen1_1_0_MAX To 179
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = ch_Jiki1_1_Bakuhatuen1_1_0_MAX To 179
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
-                For Kenkyu As Integer = 360 To 379
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 360 To 379
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
             End If
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 94 Then
-                For Kenkyu As Integer = 180 To ch_Teki1_1_V1_10_Val0_0_0_MAX
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 180 To ch_Teki1_1_V1_10_Val0_0_0_MAX
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
 
-                For Kenkyu As Integer = 380 To ch_Teki1_1_V1_20_Val0_0_0_MAX
-                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, Kenkyu)
-                Next Kenkyu
+                For i As Integer = 380 To ch_Teki1_1_V1_20_Val0_0_0_MAX
+                    PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
+                Next i
             End If
 
         End If

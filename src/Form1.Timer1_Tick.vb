@@ -151,11 +151,11 @@ Partial Public Class Form1
         PicOnScreen1.Image = BITMAP1
         ' RotateFlip turns the bitmap that was just assigned, in place. A 90 degree turn swaps its
         ' width and height, so the box shows a Screen_Height-wide, Screen_Width-high frame.
-        If igs1_1 = 2 Then
+        If Screen_Layout_No = 2 Then
             PicOnScreen1.Image.RotateFlip(System.Drawing.RotateFlipType.Rotate90FlipNone)
         End If
 
-        If igs1_1 = 5 Then
+        If Screen_Layout_No = 5 Then
             ' The same bitmap object is shown in both boxes. Mode 2 rotates that shared bitmap,
             ' but mode 5 is exclusive of mode 2, so the second box never receives a rotated frame.
             PicOnScreen2.Image = BITMAP1

@@ -29,7 +29,7 @@ Public Class InputTests
             g.Tick(3)
             Assert.Equal(x, g("ch_Jiki1_1_Px"))
             ' Sideways layout: Up moves the ship left.
-            g("igs1_1") = 2
+            g("Screen_Layout_No") = 2
             g.Key(Keys.Up)
             g.Tick(3)
             Assert.True(g("ch_Jiki1_1_Px") < x)

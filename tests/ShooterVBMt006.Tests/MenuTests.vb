@@ -70,7 +70,7 @@ Public Class MenuTests
             Dim s1 As PictureBox = g("PicOnScreen1")
             Dim s2 As PictureBox = g("PicOnScreen2")
             g.Pick("YokoToolStripMenuItem")
-            Assert.Equal(2, g("igs1_1"))
+            Assert.Equal(2, g("Screen_Layout_No"))
             Assert.Equal(New Rectangle(280, 85, 720, 550), s1.Bounds)
             g.Pick("NormalToolStripMenuItem")
             Assert.Equal(New Rectangle(365, 0, 550, 720), s1.Bounds)
@@ -84,7 +84,7 @@ Public Class MenuTests
             For i As Integer = 1 To 2
                 g.Call("PicOnScreen1_DoubleClick", s1, EventArgs.Empty)
             Next
-            Assert.Equal(0, g("igs1_1"))
+            Assert.Equal(0, g("Screen_Layout_No"))
             Assert.Equal(New Rectangle(0, 0, 550, 720), s1.Bounds)
             g.Call("Form1_Click", g.Form, EventArgs.Empty)
             Assert.Equal(FormBorderStyle.None, g.Form.FormBorderStyle)

@@ -433,7 +433,7 @@ Partial Public Class Form1
             Me.Size = New Size(566, 740)
             PicOnScreen1.Left = 0
             PicOnScreen1.Top = 0
-            PicOnScreen1.Size = New Size(550, 720)
+            PicOnScreen1.Size = New Size(Screen_Width, Screen_Height)
         End If
         If Screen_Layout_No = 1 Then
             Me.Left = 0
@@ -441,7 +441,7 @@ Partial Public Class Form1
             Me.Size = New Size(1290, 758)
             PicOnScreen1.Left = 365
             PicOnScreen1.Top = 0
-            PicOnScreen1.Size = New Size(550, 720)
+            PicOnScreen1.Size = New Size(Screen_Width, Screen_Height)
         End If
         If Screen_Layout_No = 2 Then
             Me.Left = 0
@@ -449,7 +449,7 @@ Partial Public Class Form1
             Me.Size = New Size(1290, 758)
             PicOnScreen1.Left = 280
             PicOnScreen1.Top = 85
-            PicOnScreen1.Size = New Size(720, 550)
+            PicOnScreen1.Size = New Size(Screen_Height, Screen_Width)
         End If
         If Screen_Layout_No = 3 Then
             Me.Left = 0
@@ -457,22 +457,22 @@ Partial Public Class Form1
             Me.Size = New Size(1290, 758)
             PicOnScreen1.Left = 365
             PicOnScreen1.Top = 0
-            PicOnScreen1.Size = New Size(550, 720)
+            PicOnScreen1.Size = New Size(Screen_Width, Screen_Height)
         End If
         If Screen_Layout_No = 4 Then
             Me.Size = New Size(566, 740)
             PicOnScreen1.Left = 0
             PicOnScreen1.Top = 0
-            PicOnScreen1.Size = New Size(550, 720)
+            PicOnScreen1.Size = New Size(Screen_Width, Screen_Height)
         End If
         If Screen_Layout_No = 5 Then
             Me.Size = New Size(1290, 758)
             PicOnScreen1.Left = 90
             PicOnScreen1.Top = 0
-            PicOnScreen1.Size = New Size(550, 720)
+            PicOnScreen1.Size = New Size(Screen_Width, Screen_Height)
             PicOnScreen2.Left = 640
             PicOnScreen2.Top = 0
-            PicOnScreen2.Size = New Size(550, 720)
+            PicOnScreen2.Size = New Size(Screen_Width, Screen_Height)
         End If
         ' The value 6 applies no layout and is set to -1, so the next double-click gives 0. One
         ' double-click in every seven changes nothing on screen.

@@ -279,7 +279,7 @@ Partial Public Class Form1
             Me.Size = New System.Drawing.Size(1290, 758)
             PicOnScreen1.Left = 365
             PicOnScreen1.Top = 0
-            PicOnScreen1.Size = New System.Drawing.Size(550, 720)
+            PicOnScreen1.Size = New System.Drawing.Size(Screen_Width, Screen_Height)
         End If
         YokoToolStripMenuItem.Checked = False
         DualScreenToolStripMenuItem.Checked = False
@@ -299,7 +299,7 @@ Partial Public Class Form1
             ' that the portrait picture fills.
             PicOnScreen1.Top = 85
             ' This is the portrait size 550 x 720 with width and height swapped.
-            PicOnScreen1.Size = New System.Drawing.Size(720, 550)
+            PicOnScreen1.Size = New System.Drawing.Size(Screen_Height, Screen_Width)
         End If
         NormalToolStripMenuItem.Checked = False
         DualScreenToolStripMenuItem.Checked = False
@@ -313,12 +313,12 @@ Partial Public Class Form1
             Me.Size = New System.Drawing.Size(1290, 758)
             PicOnScreen1.Left = 90
             PicOnScreen1.Top = 0
-            PicOnScreen1.Size = New System.Drawing.Size(550, 720)
+            PicOnScreen1.Size = New System.Drawing.Size(Screen_Width, Screen_Height)
             ' 90 + 550 = 640, so the second picture starts exactly where the first one ends, and
             ' the pair spans 90 to 1190 across the 1290-wide form.
             PicOnScreen2.Left = 640
             PicOnScreen2.Top = 0
-            PicOnScreen2.Size = New System.Drawing.Size(550, 720)
+            PicOnScreen2.Size = New System.Drawing.Size(Screen_Width, Screen_Height)
         End If
         NormalToolStripMenuItem.Checked = False
         YokoToolStripMenuItem.Checked = False

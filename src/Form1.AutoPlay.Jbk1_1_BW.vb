@@ -378,7 +378,7 @@ Partial Public Class Form1
                 Call PutJbk1_1_BW_Val0_0_0(18)
             End If
             If ch_Jbk1_1_BW_Val0_0_0_cnt = 20 * 2 Then
-                Call PutJbk1_1_BW_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                Call PutJbk1_1_BW_Val0_0_0(19)
             End If
 
             If ch_Jbk1_1_BW_Val0_0_0_cnt = 21 * 2 Then
@@ -416,7 +416,7 @@ Partial Public Class Form1
             If ch_Jbk1_1_BW_Val0_0_0_cnt = 31 * 2 Then
                 Call PutJbk1_1_BW_Val0_0_0(30)
             End If
-            If ch_Jbk1_1_BW_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            If ch_Jbk1_1_BW_Val0_0_0_cnt = 64 Then
                 Call PutJbk1_1_BW_Val0_0_0(31)
             End If
             If ch_Jbk1_1_BW_Val0_0_0_cnt = 33 * 2 Then

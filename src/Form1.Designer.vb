@@ -688,7 +688,7 @@ Partial Class Form1
         PicMyshot1y_R1_1.Name = "PicMyshot1y_R1_1"
         PicMyshot1y_R1_1.Size = New System.Drawing.Size(16, 16)
         PicMyshot1y_R1_1.SizeMode = PictureBoxSizeMode.StretchImage
-        PicMyshot1y_R1_1.TabIndex = ch_Teki1_1_V1_2_Val0_0_0_MAX
+        PicMyshot1y_R1_1.TabIndex = 19
         PicMyshot1y_R1_1.TabStop = False
         PicMyshot1y_R1_1.Visible = False
         ' 
@@ -1088,7 +1088,7 @@ Partial Class Form1
         PicS_V_h_0_0_4.Name = "PicS_V_h_0_0_4"
         PicS_V_h_0_0_4.Size = New System.Drawing.Size(16, 14)
         PicS_V_h_0_0_4.SizeMode = PictureBoxSizeMode.StretchImage
-        PicS_V_h_0_0_4.TabIndex = ch_Teki1_1_V1_6_cs_Val0_0_0_MAX
+        PicS_V_h_0_0_4.TabIndex = 59
         PicS_V_h_0_0_4.TabStop = False
         PicS_V_h_0_0_4.Visible = False
         ' 
@@ -1138,7 +1138,7 @@ Partial Class Form1
         PicTeki1_0_4.Name = "PicTeki1_0_4"
         PicTeki1_0_4.Size = New System.Drawing.Size(16, 14)
         PicTeki1_0_4.SizeMode = PictureBoxSizeMode.StretchImage
-        PicTeki1_0_4.TabIndex = ch_Teki1_1_Bakuhatuen1_1_0_MAX
+        PicTeki1_0_4.TabIndex = 64
         PicTeki1_0_4.TabStop = False
         PicTeki1_0_4.Visible = False
         ' 
@@ -1488,7 +1488,7 @@ Partial Class Form1
         PicClearAll1_1.Name = "PicClearAll1_1"
         PicClearAll1_1.Size = New System.Drawing.Size(14, 13)
         PicClearAll1_1.SizeMode = PictureBoxSizeMode.StretchImage
-        PicClearAll1_1.TabIndex = ch_Teki1_1_V1_10_cs_Val0_0_0_MAX
+        PicClearAll1_1.TabIndex = 99
         PicClearAll1_1.TabStop = False
         PicClearAll1_1.Visible = False
         ' 
@@ -1688,7 +1688,7 @@ Partial Class Form1
         PicBf6_0_1_Ptn0_0_1_Bkf0_0_1.Name = "PicBf6_0_1_Ptn0_0_1_Bkf0_0_1"
         PicBf6_0_1_Ptn0_0_1_Bkf0_0_1.Size = New System.Drawing.Size(16, 14)
         PicBf6_0_1_Ptn0_0_1_Bkf0_0_1.SizeMode = PictureBoxSizeMode.StretchImage
-        PicBf6_0_1_Ptn0_0_1_Bkf0_0_1.TabIndex = ch_Teki1_1_V1_6_Val0_0_0_MAX
+        PicBf6_0_1_Ptn0_0_1_Bkf0_0_1.TabIndex = 119
         PicBf6_0_1_Ptn0_0_1_Bkf0_0_1.TabStop = False
         PicBf6_0_1_Ptn0_0_1_Bkf0_0_1.Visible = False
         ' 
@@ -2098,7 +2098,7 @@ Partial Class Form1
         PicEndCg_03.Name = "PicEndCg_03"
         PicEndCg_03.Size = New System.Drawing.Size(17, 13)
         PicEndCg_03.SizeMode = PictureBoxSizeMode.StretchImage
-        PicEndCg_03.TabIndex = ch_Jiki1_1_Bakuhatuen1_1_0_MAX
+        PicEndCg_03.TabIndex = 160
         PicEndCg_03.TabStop = False
         PicEndCg_03.Visible = False
         ' 
@@ -3005,7 +3005,7 @@ Partial Class Form1
         PicGameOverCG_J01.Name = "PicGameOverCG_J01"
         PicGameOverCG_J01.Size = New System.Drawing.Size(14, 14)
         PicGameOverCG_J01.SizeMode = PictureBoxSizeMode.StretchImage
-        PicGameOverCG_J01.TabIndex = ch_Teki1_1_V1_10_Val0_0_0_MAX
+        PicGameOverCG_J01.TabIndex = 199
         PicGameOverCG_J01.TabStop = False
         PicGameOverCG_J01.Visible = False
         ' 

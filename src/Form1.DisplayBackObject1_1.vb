@@ -44,19 +44,12 @@ Partial Public Class Form1
                                         If (i >= 126) And (i <= 130) _
                                         Or (i >= 136) And (i <= 140) _
                                         Or (i >= 146) And (i <= 150) _
-                                        Or (i >= 156) And (i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) _
+                                        Or (i >= 156) And (i <= 160) _
                                         Then
                                             ' In VB And binds tighter than Or, so each pair in the
-                                            ' test above forms one range. The last bronze range
-                                            ' ends at ch_Jiki1_1_Bakuhatuen1_1_0_MAX instead of a
-                                            ' literal. Every slot from 156 to 165 falls in exactly
-                                            ' one group only when that value is 160. A larger
-                                            ' value also makes slots from 161 edge slots, so their
-                                            ' counter steps twice a frame and they are drawn
-                                            ' twice. A smaller value leaves the slots up to 160
-                                            ' with no plate cycle and nothing drawn on the rotated
-                                            ' path. Rt1_1 is the per-slot frame counter that
-                                            ' drives the plate cycle.
+                                            ' test above forms one range. Every slot from 156 to 165
+                                            ' falls in exactly one group. Rt1_1 is the per-slot frame
+                                            ' counter that drives the plate cycle.
                                             ch_Teki1_1_Rt1_1(i) = ch_Teki1_1_Rt1_1(i) + 1
                                             ' One cycle, by counter value after the increment.
                                             ' 11-20 moves the plates apart sideways by one unit a
@@ -214,7 +207,7 @@ Partial Public Class Form1
                                             If (i >= 126) And (i <= 130) _
                                             Or (i >= 136) And (i <= 140) _
                                             Or (i >= 146) And (i <= 150) _
-                                            Or (i >= 156) And (i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) _
+                                            Or (i >= 156) And (i <= 160) _
                                             Then
                                                 ' The base is drawn before the plates so the plates
                                                 ' cover it. At 60 by 120 from (Px - 15, Py - 45), it
@@ -296,7 +289,7 @@ Partial Public Class Form1
                                             If (i >= 126) And (i <= 130) _
                                             Or (i >= 136) And (i <= 140) _
                                             Or (i >= 146) And (i <= 150) _
-                                            Or (i >= 156) And (i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) _
+                                            Or (i >= 156) And (i <= 160) _
                                             Then
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_2_bs0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_2.Image, _
@@ -352,7 +345,7 @@ Partial Public Class Form1
                                             If (i >= 126) And (i <= 130) _
                                             Or (i >= 136) And (i <= 140) _
                                             Or (i >= 146) And (i <= 150) _
-                                            Or (i >= 156) And (i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) _
+                                            Or (i >= 156) And (i <= 160) _
                                             Then
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_3_bs0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_3.Image, _
@@ -408,7 +401,7 @@ Partial Public Class Form1
                                             If (i >= 126) And (i <= 130) _
                                             Or (i >= 136) And (i <= 140) _
                                             Or (i >= 146) And (i <= 150) _
-                                            Or (i >= 156) And (i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) _
+                                            Or (i >= 156) And (i <= 160) _
                                             Then
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_4_bs0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_4.Image, _
@@ -463,7 +456,7 @@ Partial Public Class Form1
                                             If (i >= 126) And (i <= 130) _
                                             Or (i >= 136) And (i <= 140) _
                                             Or (i >= 146) And (i <= 150) _
-                                            Or (i >= 156) And (i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) _
+                                            Or (i >= 156) And (i <= 160) _
                                             Then
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_5_bs0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_5.Image, _
@@ -518,7 +511,7 @@ Partial Public Class Form1
                                             If (i >= 126) And (i <= 130) _
                                             Or (i >= 136) And (i <= 140) _
                                             Or (i >= 146) And (i <= 150) _
-                                            Or (i >= 156) And (i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) _
+                                            Or (i >= 156) And (i <= 160) _
                                             Then
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_6_bs0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_6.Image, _
@@ -573,7 +566,7 @@ Partial Public Class Form1
                                             If (i >= 126) And (i <= 130) _
                                             Or (i >= 136) And (i <= 140) _
                                             Or (i >= 146) And (i <= 150) _
-                                            Or (i >= 156) And (i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) _
+                                            Or (i >= 156) And (i <= 160) _
                                             Then
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_7_bs0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
                                                 ' VB names are not case-sensitive, so
@@ -631,7 +624,7 @@ Partial Public Class Form1
                                             If (i >= 126) And (i <= 130) _
                                             Or (i >= 136) And (i <= 140) _
                                             Or (i >= 146) And (i <= 150) _
-                                            Or (i >= 156) And (i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) _
+                                            Or (i >= 156) And (i <= 160) _
                                             Then
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_8_bs0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_8.Image, _
@@ -686,7 +679,7 @@ Partial Public Class Form1
                                             If (i >= 126) And (i <= 130) _
                                             Or (i >= 136) And (i <= 140) _
                                             Or (i >= 146) And (i <= 150) _
-                                            Or (i >= 156) And (i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) _
+                                            Or (i >= 156) And (i <= 160) _
                                             Then
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_9_bs0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_9.Image, _
@@ -742,7 +735,7 @@ Partial Public Class Form1
                                             If (i >= 126) And (i <= 130) _
                                             Or (i >= 136) And (i <= 140) _
                                             Or (i >= 146) And (i <= 150) _
-                                            Or (i >= 156) And (i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) _
+                                            Or (i >= 156) And (i <= 160) _
                                             Then
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_10_bs0.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 45, 60, 120)
                                                 canvas1.DrawImage(PicBack_0_0_0_Obj0_0_10.Image, _

@@ -202,7 +202,7 @@ Partial Public Class Form1
                 Dim grPicCd_Im_0_3 As Graphics = Graphics.FromImage(CanvasWork)
                 grPicCd_Im_0_3.DrawImage(Me.PicCd_Im_0_3.Image, _
                              New Rectangle(125 - 0.5 * (13 * (m_GameTime - 4711)), 164 - 0.5 * (13 * (m_GameTime - 4711)), 13 * (m_GameTime - 4711), 13 * (m_GameTime - 4711)), _
-                        New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                        New Rectangle(New Point(60, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_3.Dispose()
             End If
@@ -210,8 +210,8 @@ Partial Public Class Form1
             If m_GameTime >= 4721 And m_GameTime <= 4790 Then
                 Dim grPicCd_Im_0_3 As Graphics = Graphics.FromImage(CanvasWork)
                 grPicCd_Im_0_3.DrawImage(Me.PicCd_Im_0_3.Image, _
-                             New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
-                             New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                             New Rectangle(New Point(60, 99), New Size(130, 130)), _
+                             New Rectangle(New Point(60, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_3.Dispose()
             End If
@@ -221,7 +221,7 @@ Partial Public Class Form1
                 Dim grPicCd_Im_0_3 As Graphics = Graphics.FromImage(CanvasWork)
                 grPicCd_Im_0_3.DrawImage(Me.PicCd_Im_0_3.Image, _
                              New Rectangle(60 + 0.5 * (13 * (m_GameTime - 4791)), 99 + 0.5 * (13 * (m_GameTime - 4791)), 130 - 13 * (m_GameTime - 4791), 130 - 13 * (m_GameTime - 4791)), _
-                         New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                         New Rectangle(New Point(60, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_3.Dispose()
             End If
@@ -230,7 +230,7 @@ Partial Public Class Form1
                 Dim grPicCd_Im_0_3 As Graphics = Graphics.FromImage(CanvasWork)
                 grPicCd_Im_0_3.DrawImage(Me.PicCd_Im_0_3.Image, _
                              New Rectangle(276 - 0.5 * (13 * (m_GameTime - 4721)), 164 - 0.5 * (13 * (m_GameTime - 4721)), 13 * (m_GameTime - 4721), 13 * (m_GameTime - 4721)), _
-                        New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                        New Rectangle(New Point(211, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_3.Dispose()
             End If
@@ -239,8 +239,8 @@ Partial Public Class Form1
             If m_GameTime >= 4731 And m_GameTime <= 4790 Then
                 Dim grPicCd_Im_0_3 As Graphics = Graphics.FromImage(CanvasWork)
                 grPicCd_Im_0_3.DrawImage(Me.PicCd_Im_0_3.Image, _
-                             New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
-                             New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                             New Rectangle(New Point(211, 99), New Size(130, 130)), _
+                             New Rectangle(New Point(211, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_3.Dispose()
             End If
@@ -249,7 +249,7 @@ Partial Public Class Form1
                 Dim grPicCd_Im_0_3 As Graphics = Graphics.FromImage(CanvasWork)
                 grPicCd_Im_0_3.DrawImage(Me.PicCd_Im_0_3.Image, _
                              New Rectangle(211 + 0.5 * (13 * (m_GameTime - 4791)), 99 + 0.5 * (13 * (m_GameTime - 4791)), 130 - 13 * (m_GameTime - 4791), 130 - 13 * (m_GameTime - 4791)), _
-                         New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                         New Rectangle(New Point(211, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_3.Dispose()
             End If
@@ -258,7 +258,7 @@ Partial Public Class Form1
                 Dim grPicCd_Im_0_3 As Graphics = Graphics.FromImage(CanvasWork)
                 grPicCd_Im_0_3.DrawImage(Me.PicCd_Im_0_3.Image, _
                              New Rectangle(425 - 0.5 * (13 * (m_GameTime - 4731)), 164 - 0.5 * (13 * (m_GameTime - 4731)), 13 * (m_GameTime - 4731), 13 * (m_GameTime - 4731)), _
-                        New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                        New Rectangle(New Point(360, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_3.Dispose()
             End If
@@ -266,8 +266,8 @@ Partial Public Class Form1
             If m_GameTime >= 4741 And m_GameTime <= 4790 Then
                 Dim grPicCd_Im_0_3 As Graphics = Graphics.FromImage(CanvasWork)
                 grPicCd_Im_0_3.DrawImage(Me.PicCd_Im_0_3.Image, _
-                             New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
-                             New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                             New Rectangle(New Point(360, 99), New Size(130, 130)), _
+                             New Rectangle(New Point(360, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_3.Dispose()
             End If
@@ -276,7 +276,7 @@ Partial Public Class Form1
                 Dim grPicCd_Im_0_3 As Graphics = Graphics.FromImage(CanvasWork)
                 grPicCd_Im_0_3.DrawImage(Me.PicCd_Im_0_3.Image, _
                              New Rectangle(360 + 0.5 * (13 * (m_GameTime - 4791)), 99 + 0.5 * (13 * (m_GameTime - 4791)), 130 - 13 * (m_GameTime - 4791), 130 - 13 * (m_GameTime - 4791)), _
-                         New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                         New Rectangle(New Point(360, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_3.Dispose()
             End If
@@ -366,7 +366,7 @@ Partial Public Class Form1
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                              New Rectangle(New Point(125 - 0.5 * (13 * (m_GameTime - 4811)), 164 - 0.5 * (13 * (m_GameTime - 4811))), _
                                            New Size(13 * (m_GameTime - 4811), 13 * (m_GameTime - 4811))), _
-                        New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                        New Rectangle(New Point(60, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
                 mtx.Dispose()
@@ -378,8 +378,8 @@ Partial Public Class Form1
 
                 Dim grPicCd_Im_0_4 As Graphics = Graphics.FromImage(CanvasWork)
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
-                        New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
-                            New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                        New Rectangle(New Point(60, 99), New Size(130, 130)), _
+                            New Rectangle(New Point(60, 99), New Size(130, 130)), _
                             GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
             End If
@@ -394,7 +394,7 @@ Partial Public Class Form1
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                              New Rectangle(New Point(60 + 0.5 * (13 * (m_GameTime - 4891)), 99 + 0.5 * (13 * (m_GameTime - 4891))), _
                                            New Size(130 - 13 * (m_GameTime - 4891), 130 - 13 * (m_GameTime - 4891))), _
-                        New Rectangle(New Point(60, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                        New Rectangle(New Point(60, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
                 mtx.Dispose()
@@ -409,7 +409,7 @@ Partial Public Class Form1
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                              New Rectangle(New Point(276 - 0.5 * (13 * (m_GameTime - 4821)), 164 - 0.5 * (13 * (m_GameTime - 4821))), _
                                            New Size(13 * (m_GameTime - 4821), 13 * (m_GameTime - 4821))), _
-                        New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                        New Rectangle(New Point(211, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
                 mtx.Dispose()
@@ -418,8 +418,8 @@ Partial Public Class Form1
             If m_GameTime >= 4831 And m_GameTime <= 4890 Then
                 Dim grPicCd_Im_0_4 As Graphics = Graphics.FromImage(CanvasWork)
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
-                             New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
-                             New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                             New Rectangle(New Point(211, 99), New Size(130, 130)), _
+                             New Rectangle(New Point(211, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
             End If
@@ -433,7 +433,7 @@ Partial Public Class Form1
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                              New Rectangle(New Point(211 + 0.5 * (13 * (m_GameTime - 4891)), 99 + 0.5 * (13 * (m_GameTime - 4891))), _
                                            New Size(130 - 13 * (m_GameTime - 4891), 130 - 13 * (m_GameTime - 4891))), _
-                        New Rectangle(New Point(211, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                        New Rectangle(New Point(211, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
                 mtx.Dispose()
@@ -448,7 +448,7 @@ Partial Public Class Form1
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                              New Rectangle(New Point(425 - 0.5 * (13 * (m_GameTime - 4831)), 164 - 0.5 * (13 * (m_GameTime - 4831))), _
                                            New Size(13 * (m_GameTime - 4831), 13 * (m_GameTime - 4831))), _
-                        New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                        New Rectangle(New Point(360, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
                 mtx.Dispose()
@@ -457,8 +457,8 @@ Partial Public Class Form1
             If m_GameTime >= 4841 And m_GameTime <= 4890 Then
                 Dim grPicCd_Im_0_4 As Graphics = Graphics.FromImage(CanvasWork)
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
-                             New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
-                             New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                             New Rectangle(New Point(360, 99), New Size(130, 130)), _
+                             New Rectangle(New Point(360, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
             End If
@@ -472,7 +472,7 @@ Partial Public Class Form1
                 grPicCd_Im_0_4.DrawImage(Me.PicCd_Im_0_4.Image, _
                              New Rectangle(New Point(360 + 0.5 * (13 * (m_GameTime - 4891)), 99 + 0.5 * (13 * (m_GameTime - 4891))), _
                                            New Size(130 - 13 * (m_GameTime - 4891), 130 - 13 * (m_GameTime - 4891))), _
-                        New Rectangle(New Point(360, ch_Teki1_1_V1_10_cs_Val0_0_0_MAX), New Size(130, 130)), _
+                        New Rectangle(New Point(360, 99), New Size(130, 130)), _
                              GraphicsUnit.Pixel)
                 grPicCd_Im_0_4.Dispose()
                 mtx.Dispose()

@@ -16,7 +16,7 @@ Partial Public Class Form1
                 ' The pointer turns 18 degrees per BonBon_Cnt, so 20 counts make a full turn. The
                 ' constant's value 64 is the pivot x here and the frame y below, so changing it
                 ' moves both.
-                m1_Matrix.RotateAt(18 * ch_Jiki1_1_BonBon_Cnt, New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 74 + offset_y))
+                m1_Matrix.RotateAt(18 * ch_Jiki1_1_BonBon_Cnt, New Point(64, 74 + offset_y))
                 m_Grp = Graphics.FromImage(CanvasWork)
                 m_Grp.Transform = m1_Matrix
                 ' The pointer is drawn before the dial, so the dial is painted over it.
@@ -46,7 +46,7 @@ Partial Public Class Form1
                     DrawGageImage(CanvasWork, Me.PicGage_En_0_0_05.Image, 124, 65 + offset_y, 96 - 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), 20)
                 End If
                 ' The frame is drawn after the bar, so it lies over it.
-                DrawGageImage(CanvasWork, Me.PicGage_En_0_0_02.Image, 123, ch_Teki1_1_Bakuhatuen1_1_0_MAX + offset_y, 98, 22)
+                DrawGageImage(CanvasWork, Me.PicGage_En_0_0_02.Image, 123, 64 + offset_y, 98, 22)
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 1 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 8 Then
                     ' This overlay grows wider and taller and moves up as the count rises: count 8
                     ' gives y 38, width 84, height 23.
@@ -63,7 +63,7 @@ Partial Public Class Form1
                 Dim m_Grp As Graphics
 
                 Dim m1_Matrix As New System.Drawing.Drawing2D.Matrix()
-                m1_Matrix.RotateAt(18 * ch_Jiki1_1_BonBon_Cnt, New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 74 + offset_y))
+                m1_Matrix.RotateAt(18 * ch_Jiki1_1_BonBon_Cnt, New Point(64, 74 + offset_y))
                 m_Grp = Graphics.FromImage(CanvasWork)
                 m_Grp.Transform = m1_Matrix
                 m_Grp.DrawImage(Me.PicGage_En_1_0_04.Image, 54, 42 + offset_y, 20, 42)
@@ -83,7 +83,7 @@ Partial Public Class Form1
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 17 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 31 Then
                     DrawGageImage(CanvasWork, Me.PicGage_En_1_0_05.Image, 124, 65 + offset_y, 96 - 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), 20)
                 End If
-                DrawGageImage(CanvasWork, Me.PicGage_En_1_0_02.Image, 123, ch_Teki1_1_Bakuhatuen1_1_0_MAX + offset_y, 98, 22)
+                DrawGageImage(CanvasWork, Me.PicGage_En_1_0_02.Image, 123, 64 + offset_y, 98, 22)
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 1 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 8 Then
                     DrawGageImage(CanvasWork, Me.PicGage_En_1_0_03.Image, 123, 45 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1) + offset_y, 12 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 16 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1))
                 End If
@@ -96,7 +96,7 @@ Partial Public Class Form1
                 Dim m_Grp As Graphics
 
                 Dim m1_Matrix As New System.Drawing.Drawing2D.Matrix()
-                m1_Matrix.RotateAt(18 * ch_Jiki1_1_BonBon_Cnt, New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 74 + offset_y))
+                m1_Matrix.RotateAt(18 * ch_Jiki1_1_BonBon_Cnt, New Point(64, 74 + offset_y))
                 m_Grp = Graphics.FromImage(CanvasWork)
                 m_Grp.Transform = m1_Matrix
                 m_Grp.DrawImage(Me.PicGage_En_2_0_04.Image, 54, 42 + offset_y, 20, 42)
@@ -116,7 +116,7 @@ Partial Public Class Form1
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 17 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 31 Then
                     DrawGageImage(CanvasWork, Me.PicGage_En_2_0_05.Image, 124, 65 + offset_y, 96 - 6 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 17), 20)
                 End If
-                DrawGageImage(CanvasWork, Me.PicGage_En_2_0_02.Image, 123, ch_Teki1_1_Bakuhatuen1_1_0_MAX + offset_y, 98, 22)
+                DrawGageImage(CanvasWork, Me.PicGage_En_2_0_02.Image, 123, 64 + offset_y, 98, 22)
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St >= 1 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St <= 8 Then
                     DrawGageImage(CanvasWork, Me.PicGage_En_2_0_03.Image, 123, 45 - (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1) + offset_y, 12 * (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1), 16 + (ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St - 1))
                 End If

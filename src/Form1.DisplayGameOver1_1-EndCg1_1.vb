@@ -67,10 +67,9 @@ Partial Public Class Form1
                     End If
 
 
-                    ' The fourth hint line starts at ch_Jiki1_1_Bakuhatuen1_1_0_MAX, which is 160.
-                    ' The start counts keep their 40-step spacing (40, 80, 120, 160, 200) only
-                    ' while that constant stays 160, so changing it also moves "Try Shooting".
-                    If ch_GameOver_cnt >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX And ch_GameOver_cnt <= 480 Then
+                    ' The fourth hint line starts at 160, so the start counts keep their 40-step spacing
+                    ' (40, 80, 120, 160, 200).
+                    If ch_GameOver_cnt >= 160 And ch_GameOver_cnt <= 480 Then
                         Dim r5 As New Random
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.Yellow)
@@ -152,7 +151,7 @@ Partial Public Class Form1
                         ContinueTextBrush.Dispose()
                     End If
 
-                    If ch_GameOver_cnt >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX And ch_GameOver_cnt <= 480 Then
+                    If ch_GameOver_cnt >= 160 And ch_GameOver_cnt <= 480 Then
                         Dim r5 As New Random
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.OrangeRed)
@@ -234,7 +233,7 @@ Partial Public Class Form1
                     End If
 
 
-                    If ch_GameOver_cnt >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX And ch_GameOver_cnt <= 480 Then
+                    If ch_GameOver_cnt >= 160 And ch_GameOver_cnt <= 480 Then
                         Dim r5 As New Random
                         Dim ContinueText As New Font("Geneva", 16, FontStyle.Bold)
                         Dim ContinueTextBrush As New SolidBrush(Color.Cyan)

@@ -241,9 +241,8 @@ Partial Public Class Form1
                         Dim mat1 As New System.Drawing.Drawing2D.Matrix()
                         ' Ship 3 turns 2.25 degrees per step with signs opposite to ship 2, and
                         ' since Rt1_4 goes negative each arm swings up to 45 degrees either way.
-                        ' The pivot height adds ch_Jiki1_1_Bakuhatuen1_1_0_MAX to the top of the
-                        ' 70-wide lower arm piece, so changing that field moves the pivot.
-                        mat1.RotateAt(CType(-2.25 * ch_Jbk1_1_Rt1_4, Int32), New System.Drawing.Point((((ch_Jbk1_1_Px - 20) - 55) - 65) - 4 * ch_Jbk1_1_Rt1_2 + 30, ((((ch_Jbk1_1_Py - 25) + 30) - 60) - 35) - 90 + ch_Jiki1_1_Bakuhatuen1_1_0_MAX))
+                        ' The pivot height adds 160 to the top of the 70-wide lower arm piece.
+                        mat1.RotateAt(CType(-2.25 * ch_Jbk1_1_Rt1_4, Int32), New System.Drawing.Point((((ch_Jbk1_1_Px - 20) - 55) - 65) - 4 * ch_Jbk1_1_Rt1_2 + 30, ((((ch_Jbk1_1_Py - 25) + 30) - 60) - 35) - 90 + 160))
                         '回転の中心点を設定する
                         With System.Drawing.Graphics.FromImage(CanvasWork)
                             .Transform = mat1
@@ -262,7 +261,7 @@ Partial Public Class Form1
                         rnd2 = New System.Random()
                         '回転
                         Dim mat2 As New System.Drawing.Drawing2D.Matrix()
-                        mat2.RotateAt(CType(2.25 * ch_Jbk1_1_Rt1_4, Int32), New System.Drawing.Point(((((ch_Jbk1_1_Px - 20) + 55) + 65) + 4 * ch_Jbk1_1_Rt1_2) + 30, ((((ch_Jbk1_1_Py - 25) + 30) - 60) - 35) - 90 + ch_Jiki1_1_Bakuhatuen1_1_0_MAX))
+                        mat2.RotateAt(CType(2.25 * ch_Jbk1_1_Rt1_4, Int32), New System.Drawing.Point(((((ch_Jbk1_1_Px - 20) + 55) + 65) + 4 * ch_Jbk1_1_Rt1_2) + 30, ((((ch_Jbk1_1_Py - 25) + 30) - 60) - 35) - 90 + 160))
                         '回転の中心点を設定する
                         With System.Drawing.Graphics.FromImage(CanvasWork)
                             .Transform = mat2

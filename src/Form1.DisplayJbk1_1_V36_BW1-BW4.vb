@@ -138,8 +138,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Second set of blast effects, with 72 slots in each group. They are drawn only when m_Back_No
-    ''' is 3. The frame's source x is read from ch_Jiki1_1_Bakuhatuen1_1_0_MAX, so changing that
-    ''' value changes which part of the sheet is shown.
+    ''' is 3. The frame's source x is 160.
     ''' </summary>
     Sub DisplayJbk1_1_V36_BW2_1_1(ByVal CanvasWork As Bitmap)
         Dim g As Graphics
@@ -162,7 +161,7 @@ Partial Public Class Form1
                         ' layout are the same.
                         g.DrawImage(PicS_V_h_0_0_6.Image, _
                                   New Rectangle(New Point(ch_Jbk1_1_BW2_Val0_0_0_x(i1) - 11, ch_Jbk1_1_BW2_Val0_0_0_y(i1) - 11), New Size(32, 32)), _
-                                  New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                                  New Rectangle(New Point(160, 0), New Size(32, 32)), GraphicsUnit.Pixel)
 
                         If ch_Jbk1_1_BW2_Val0_0_0_stf(i1) = 0 Then
                             '煙を追加。
@@ -209,7 +208,7 @@ Partial Public Class Form1
 
                         g2.DrawImage(PicS_V_h_0_0_6.Image, _
                                           New Rectangle(New Point(ch_Jbk1_1_BW2_Val0_0_1_x(i2) - 11, ch_Jbk1_1_BW2_Val0_0_1_y(i2) - 11), New Size(32, 32)), _
-                                          New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                                          New Rectangle(New Point(160, 0), New Size(32, 32)), GraphicsUnit.Pixel)
 
                         If ch_Jbk1_1_BW2_Val0_0_1_stf(i2) = 0 Then
                             '煙を追加。
@@ -345,8 +344,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Fourth set of blast effects, with 144 slots in each group. They are drawn only when
-    ''' m_Back_No is 7. The frame's source x is read from ch_Teki1_1_Bakuhatuen1_1_0_MAX, not from
-    ''' the ch_Jiki1_1 value the second set uses.
+    ''' m_Back_No is 7. The frame's source x is 64, not the 160 the second set uses.
     ''' </summary>
     Sub DisplayJbk1_1_V36_BW4_1_1(ByVal CanvasWork As Bitmap)
         Dim g As Graphics
@@ -367,7 +365,7 @@ Partial Public Class Form1
 
                         g.DrawImage(PicS_V_h_0_0_6.Image, _
                                   New Rectangle(New Point(ch_Jbk1_1_BW4_Val0_0_0_x(i1) - 11, ch_Jbk1_1_BW4_Val0_0_0_y(i1) - 11), New Size(32, 32)), _
-                                  New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                                  New Rectangle(New Point(64, 0), New Size(32, 32)), GraphicsUnit.Pixel)
 
                         If ch_Jbk1_1_BW4_Val0_0_0_stf(i1) = 0 Then
                             '煙を追加。
@@ -413,7 +411,7 @@ Partial Public Class Form1
 
                         g2.DrawImage(PicS_V_h_0_0_6.Image, _
                                           New Rectangle(New Point(ch_Jbk1_1_BW4_Val0_0_1_x(i2) - 11, ch_Jbk1_1_BW4_Val0_0_1_y(i2) - 11), New Size(32, 32)), _
-                                          New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                                          New Rectangle(New Point(64, 0), New Size(32, 32)), GraphicsUnit.Pixel)
 
                         If ch_Jbk1_1_BW4_Val0_0_1_stf(i2) = 0 Then
                             '煙を追加。

@@ -42,8 +42,7 @@ Partial Public Class Form1
                         G.Transform = matrix
                         ' The source rectangle takes the 32-pixel-wide cell that starts at x = 32
                         ' on the sheet. The other methods run the same code with x = 96, x = 128
-                        ' or ch_Jiki1_1_Bakuhatuen1_1_0_MAX, so this offset alone decides which
-                        ' cell a burst shows.
+                        ' or x = 160, so this offset alone decides which cell a burst shows.
                         G.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbk1_1_BW5_Val0_0_0_x(ctr) - 11, ch_Jbk1_1_BW5_Val0_0_0_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(32, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Jbk1_1_BW5_Val0_0_0_stf(ctr) = 0 Then
                             ' Each spark scales a 16x16 source cell up to 20x30. That stretches it
@@ -165,7 +164,7 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' The steps match the BW1 method, including its stage rule, but with 72-slot sets. The cell
-    ''' offset comes from ch_Jiki1_1_Bakuhatuen1_1_0_MAX.
+    ''' offset is 160.
     ''' </summary>
     Public Sub DisplayJbkf1_1_V36_BW2_1_1(ByVal CanvasWork As Bitmap)
 
@@ -184,9 +183,8 @@ Partial Public Class Form1
                         matrix.RotateAt(CInt((270 + ch_Jbkf1_1_BW2_Val0_0_0_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW2_Val0_0_0_x(ctr) - 11 + 16, ch_Jbkf1_1_BW2_Val0_0_0_y(ctr) - 11 + 16))
                         G = Graphics.FromImage(CanvasWork)
                         G.Transform = matrix
-                        ' The cell's left edge comes from ch_Jiki1_1_Bakuhatuen1_1_0_MAX. Changing
-                        ' that value also moves the cell this burst is read from.
-                        G.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_0_x(ctr) - 11, ch_Jbkf1_1_BW2_Val0_0_0_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                        ' The cell's left edge is x = 160.
+                        G.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_0_x(ctr) - 11, ch_Jbkf1_1_BW2_Val0_0_0_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(160, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Jbkf1_1_BW2_Val0_0_0_stf(ctr) = 0 Then
                             G.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_0_x(ctr) - 5 - 16, ch_Jbkf1_1_BW2_Val0_0_0_y(ctr) - 10 - 18), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             G.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_0_x(ctr) - 5 + 16, ch_Jbkf1_1_BW2_Val0_0_0_y(ctr) - 10 - 18), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -213,7 +211,7 @@ Partial Public Class Form1
                         matrix2.RotateAt(CInt((270 + ch_Jbkf1_1_BW2_Val0_0_1_dr(ctr) * 180 / PI)), New Point(ch_Jbkf1_1_BW2_Val0_0_1_x(ctr) - 11 + 16, ch_Jbkf1_1_BW2_Val0_0_1_y(ctr) - 11 + 16))
                         G1 = Graphics.FromImage(CanvasWork)
                         G1.Transform = matrix2
-                        G1.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_1_x(ctr) - 11, ch_Jbkf1_1_BW2_Val0_0_1_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                        G1.DrawImage(PicS_V_h_0_0_6.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_1_x(ctr) - 11, ch_Jbkf1_1_BW2_Val0_0_1_y(ctr) - 11), New Size(32, 32)), New Rectangle(New Point(160, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Jbkf1_1_BW2_Val0_0_1_stf(ctr) = 0 Then
                             G1.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_1_x(ctr) - 5 - 16, ch_Jbkf1_1_BW2_Val0_0_1_y(ctr) - 10 - 18), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             G1.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jbkf1_1_BW2_Val0_0_1_x(ctr) - 5 + 16, ch_Jbkf1_1_BW2_Val0_0_1_y(ctr) - 10 - 18), New Size(20, 20 + 10)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)

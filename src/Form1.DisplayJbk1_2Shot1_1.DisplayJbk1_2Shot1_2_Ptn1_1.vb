@@ -222,7 +222,7 @@ Partial Public Class Form1
                             ' This box is 40 wide and 64 tall from Px-5, Py-5, so its middle is at
                             ' Py+27 while the pivot stays at Py+15. The frame turns about a point
                             ' 12 pixels above its middle.
-                            gh.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Cnt) - 5, ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Cnt) - 5), New Size(40, Form1.ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New Rectangle(New Point(40 * ch_Jbk1_2_Shot1_1_3Wt1_1_No, 0 * 40), New Size(40, Form1.ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            gh.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Cnt) - 5, ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Cnt) - 5), New Size(40, 64)), New Rectangle(New Point(40 * ch_Jbk1_2_Shot1_1_3Wt1_1_No, 0 * 40), New Size(40, 64)), GraphicsUnit.Pixel)
 
 
                             If m_Shot_Stf_On = 1 Then
@@ -261,7 +261,7 @@ Partial Public Class Form1
 
                             ' Both sides shrink by Sz and the corner moves by Sz/2, so with Sz 10
                             ' the box is 30x54 from Px, Py. The source frame stays 40x64.
-                            gh.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(CInt(ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Cnt) - 5 + 0.5 * ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt)), CInt(ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Cnt) - 5 + 0.5 * ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt))), New Size(40 - ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt), Form1.ch_Teki1_1_Bakuhatuen1_1_0_MAX - ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt))), New Rectangle(New Point(40 * ch_Jbk1_2_Shot1_1_3Wt1_1_No, 0 * 40), New Size(40, Form1.ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            gh.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(CInt(ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Cnt) - 5 + 0.5 * ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt)), CInt(ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Cnt) - 5 + 0.5 * ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt))), New Size(40 - ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt), 64 - ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt))), New Rectangle(New Point(40 * ch_Jbk1_2_Shot1_1_3Wt1_1_No, 0 * 40), New Size(40, 64)), GraphicsUnit.Pixel)
 
                             If m_Shot_Stf_On = 1 Then
                                 If ch_Jbk1_2_Shot1_1_3Wt1_1_Stf(ch_Cnt) = 1 Then
@@ -299,7 +299,7 @@ Partial Public Class Form1
                             gh = Graphics.FromImage(CanvasWork)
                             gh.Transform = ch_Matrix
 
-                            gh.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(CInt(ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Cnt) - 5 + 0.5 * ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt)), CInt(ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Cnt) - 5 + 0.5 * ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt))), New Size(40 - ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt), Form1.ch_Teki1_1_Bakuhatuen1_1_0_MAX - ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt))), New Rectangle(New Point(40 * ch_Jbk1_2_Shot1_1_3Wt1_1_No, 0 * 40), New Size(40, Form1.ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            gh.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(CInt(ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Cnt) - 5 + 0.5 * ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt)), CInt(ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Cnt) - 5 + 0.5 * ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt))), New Size(40 - ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt), 64 - ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(ch_Cnt))), New Rectangle(New Point(40 * ch_Jbk1_2_Shot1_1_3Wt1_1_No, 0 * 40), New Size(40, 64)), GraphicsUnit.Pixel)
 
                             If m_Shot_Stf_On = 1 Then
                                 If ch_Jbk1_2_Shot1_1_3Wt1_1_Stf(ch_Cnt) = 1 Then

@@ -54,9 +54,9 @@ Partial Public Class Form1
                             gt.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, _
                             New Rectangle(New Point(ch_Jbk1_2_Shot1_1_3Wt1_2_Px(i) - 5, _
                             ch_Jbk1_2_Shot1_1_3Wt1_2_Py(i) - 5), _
-                            New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), _
+                            New Size(40, 64)), _
                             New Rectangle(New Point(40 * ch_Jbk1_2_Shot1_1_3Wt1_2_No, 0), _
-                            New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), _
+                            New Size(40, 64)), _
                             GraphicsUnit.Pixel)
                             ' The flash is drawn only once, because Stf goes from 1 to 2 right
                             ' after it. While m_Shot_Stf_On is not 1, Stf stays at 1, so the flash
@@ -102,9 +102,9 @@ Partial Public Class Form1
                             gt.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, _
                             New Rectangle(New Point(ch_Jbk1_2_Shot1_1_3Wt1_2_Px(i) - 5 + 0.5 * ch_Jbk1_2_Shot1_1_3Wt1_2_Sz(i), _
                             ch_Jbk1_2_Shot1_1_3Wt1_2_Py(i) - 5 + 0.5 * ch_Jbk1_2_Shot1_1_3Wt1_2_Sz(i)), _
-                            New Size(40 - ch_Jbk1_2_Shot1_1_3Wt1_2_Sz(i), ch_Teki1_1_Bakuhatuen1_1_0_MAX - ch_Jbk1_2_Shot1_1_3Wt1_2_Sz(i))), _
+                            New Size(40 - ch_Jbk1_2_Shot1_1_3Wt1_2_Sz(i), 64 - ch_Jbk1_2_Shot1_1_3Wt1_2_Sz(i))), _
                             New Rectangle(New Point(40 * ch_Jbk1_2_Shot1_1_3Wt1_2_No, 0), _
-                            New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), _
+                            New Size(40, 64)), _
                             GraphicsUnit.Pixel)
                             If m_Shot_Stf_On = 1 Then
                                 If ch_Jbk1_2_Shot1_1_3Wt1_2_Stf(i) = 1 Then
@@ -140,9 +140,9 @@ Partial Public Class Form1
                             gt.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, _
                             New Rectangle(New Point(ch_Jbk1_2_Shot1_1_3Wt1_2_Px(i) - 5 + 0.5 * ch_Jbk1_2_Shot1_1_3Wt1_2_Sz(i), _
                             ch_Jbk1_2_Shot1_1_3Wt1_2_Py(i) - 5 + 0.5 * ch_Jbk1_2_Shot1_1_3Wt1_2_Sz(i)), _
-                            New Size(40 - ch_Jbk1_2_Shot1_1_3Wt1_2_Sz(i), ch_Teki1_1_Bakuhatuen1_1_0_MAX - ch_Jbk1_2_Shot1_1_3Wt1_2_Sz(i))), _
+                            New Size(40 - ch_Jbk1_2_Shot1_1_3Wt1_2_Sz(i), 64 - ch_Jbk1_2_Shot1_1_3Wt1_2_Sz(i))), _
                             New Rectangle(New Point(40 * ch_Jbk1_2_Shot1_1_3Wt1_2_No, 0), _
-                            New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), _
+                            New Size(40, 64)), _
                             GraphicsUnit.Pixel)
                             If m_Shot_Stf_On = 1 Then
                                 If ch_Jbk1_2_Shot1_1_3Wt1_2_Stf(i) = 1 Then
@@ -355,9 +355,9 @@ Partial Public Class Form1
                             gt.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, _
                             New Rectangle(New Point(ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) - 5, _
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) - 5), _
-                            New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), _
+                            New Size(40, 64)), _
                             New Rectangle(New Point(40 * ch_Jbk1_3_Shot1_1_3Wt1_1_No, 0), _
-                            New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), _
+                            New Size(40, 64)), _
                             GraphicsUnit.Pixel)
                             If m_Shot_Stf_On = 1 Then
                                 If ch_Jbk1_3_Shot1_1_3Wt1_1_Stf(i) = 1 Then
@@ -392,9 +392,9 @@ Partial Public Class Form1
                             gt.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, _
                             New Rectangle(New Point(ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) - 5 + 0.5 * ch_Jbk1_3_Shot1_1_3Wt1_1_Sz(i), _
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) - 5 + 0.5 * ch_Jbk1_3_Shot1_1_3Wt1_1_Sz(i)), _
-                            New Size(40 - ch_Jbk1_3_Shot1_1_3Wt1_1_Sz(i), ch_Teki1_1_Bakuhatuen1_1_0_MAX - ch_Jbk1_3_Shot1_1_3Wt1_1_Sz(i))), _
+                            New Size(40 - ch_Jbk1_3_Shot1_1_3Wt1_1_Sz(i), 64 - ch_Jbk1_3_Shot1_1_3Wt1_1_Sz(i))), _
                             New Rectangle(New Point(40 * ch_Jbk1_3_Shot1_1_3Wt1_1_No, 0), _
-                            New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), _
+                            New Size(40, 64)), _
                             GraphicsUnit.Pixel)
                             If m_Shot_Stf_On = 1 Then
                                 If ch_Jbk1_3_Shot1_1_3Wt1_1_Stf(i) = 1 Then
@@ -429,9 +429,9 @@ Partial Public Class Form1
                             gt.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, _
                             New Rectangle(New Point(ch_Jbk1_3_Shot1_1_3Wt1_1_Px(i) - 5 + 0.5 * ch_Jbk1_3_Shot1_1_3Wt1_1_Sz(i), _
                             ch_Jbk1_3_Shot1_1_3Wt1_1_Py(i) - 5 + 0.5 * ch_Jbk1_3_Shot1_1_3Wt1_1_Sz(i)), _
-                            New Size(40 - ch_Jbk1_3_Shot1_1_3Wt1_1_Sz(i), ch_Teki1_1_Bakuhatuen1_1_0_MAX - ch_Jbk1_3_Shot1_1_3Wt1_1_Sz(i))), _
+                            New Size(40 - ch_Jbk1_3_Shot1_1_3Wt1_1_Sz(i), 64 - ch_Jbk1_3_Shot1_1_3Wt1_1_Sz(i))), _
                             New Rectangle(New Point(40 * ch_Jbk1_3_Shot1_1_3Wt1_1_No, 0), _
-                            New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), _
+                            New Size(40, 64)), _
                             GraphicsUnit.Pixel)
                             If m_Shot_Stf_On = 1 Then
                                 If ch_Jbk1_3_Shot1_1_3Wt1_1_Stf(i) = 1 Then

@@ -130,10 +130,8 @@ Partial Public Class Form1
                             my_Matrix.RotateAt((Math.PI / 2 + ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i)) * 180 / Math.PI, New Point(ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 15, ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 15))
                             gbuf = System.Drawing.Graphics.FromImage(CanvasWork)
                             gbuf.Transform = my_Matrix
-                            ' The tall sprite reuses ch_Teki1_1_Bakuhatuen1_1_0_MAX (64) as its
-                            ' height, so source and destination are 40x64. Changing that constant
-                            ' changes this sprite too.
-                            gbuf.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) - 5, ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) - 5), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New Rectangle(New Point(40 * ch_Jbk1_3_Shot1_1_3Wt1_2_No, 0), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            ' The tall sprite is 64 high, so source and destination are 40x64.
+                            gbuf.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) - 5, ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) - 5), New Size(40, 64)), New Rectangle(New Point(40 * ch_Jbk1_3_Shot1_1_3Wt1_2_No, 0), New Size(40, 64)), GraphicsUnit.Pixel)
                             If m_Shot_Stf_On = 1 Then
                                 If ch_Jbk1_3_Shot1_1_3Wt1_2_Stf(i) = 1 Then
                                     gbuf.DrawImage(Me.PicMyshot1yg.Image, ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 7 + 10, ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) - 10, 16, 50)
@@ -157,7 +155,7 @@ Partial Public Class Form1
                             ' Sz shrinks both axes, so for Sz = 10 the box is 30x54. Its top-left
                             ' shift is still Sz/2, so unlike the 40x40 case it is not centred
                             ' vertically on the pivot.
-                            gbuf.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) - 5 + 0.5 * ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i), ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) - 5 + 0.5 * ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i)), New Size(40 - ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i), ch_Teki1_1_Bakuhatuen1_1_0_MAX - ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i))), New Rectangle(New Point(40 * ch_Jbk1_3_Shot1_1_3Wt1_2_No, 0), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            gbuf.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) - 5 + 0.5 * ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i), ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) - 5 + 0.5 * ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i)), New Size(40 - ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i), 64 - ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i))), New Rectangle(New Point(40 * ch_Jbk1_3_Shot1_1_3Wt1_2_No, 0), New Size(40, 64)), GraphicsUnit.Pixel)
                             If m_Shot_Stf_On = 1 Then
                                 If ch_Jbk1_3_Shot1_1_3Wt1_2_Stf(i) = 1 Then
                                     gbuf.DrawImage(Me.PicMyshot1yg.Image, ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 7 + 10, ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) - 10, 16, 50)
@@ -178,7 +176,7 @@ Partial Public Class Form1
                             my_Matrix.RotateAt((Math.PI / 2 + ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i)) * 180 / Math.PI, New Point(ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 15, ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 15))
                             gbuf = System.Drawing.Graphics.FromImage(CanvasWork)
                             gbuf.Transform = my_Matrix
-                            gbuf.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) - 5 + 0.5 * ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i), ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) - 5 + 0.5 * ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i)), New Size(40 - ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i), ch_Teki1_1_Bakuhatuen1_1_0_MAX - ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i))), New Rectangle(New Point(40 * ch_Jbk1_3_Shot1_1_3Wt1_2_No, 0), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            gbuf.DrawImage(Me.PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) - 5 + 0.5 * ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i), ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) - 5 + 0.5 * ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i)), New Size(40 - ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i), 64 - ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(i))), New Rectangle(New Point(40 * ch_Jbk1_3_Shot1_1_3Wt1_2_No, 0), New Size(40, 64)), GraphicsUnit.Pixel)
                             If m_Shot_Stf_On = 1 Then
                                 If ch_Jbk1_3_Shot1_1_3Wt1_2_Stf(i) = 1 Then
                                     gbuf.DrawImage(Me.PicMyshot1yg.Image, ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 7 + 10, ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) - 10, 16, 50)

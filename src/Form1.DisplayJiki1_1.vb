@@ -282,7 +282,7 @@ Partial Public Class Form1
                                         If k >= 32 And k <= 47 Then
                                             Graphics.FromImage(CanvasWork).DrawImage(Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 30), New Size(60, 60)), New Rectangle(New Point(3 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                                         End If
-                                        If k >= 48 And k <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+                                        If k >= 48 And k <= 64 Then
                                             Graphics.FromImage(CanvasWork).DrawImage(Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 40), New Size(80, 80)), New Rectangle(New Point(5 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                                         End If
                                         If k >= 65 And k <= 79 Then
@@ -317,7 +317,7 @@ Partial Public Class Form1
                                         If k >= 32 And k <= 47 Then
                                             g.DrawImage(Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 30), New Size(60, 60)), New Rectangle(New Point(3 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                                         End If
-                                        If k >= 48 And k <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+                                        If k >= 48 And k <= 64 Then
                                             g.DrawImage(Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 40), New Size(80, 80)), New Rectangle(New Point(5 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                                         End If
                                         If k >= 65 And k <= 79 Then

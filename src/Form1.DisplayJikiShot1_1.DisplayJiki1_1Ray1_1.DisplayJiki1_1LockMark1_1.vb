@@ -42,8 +42,8 @@ Partial Public Class Form1
                             GrDest.Transform = matrix
                             ' The source strip is cut into 40 px wide frames. The single index
                             ' ch_Jiki1_1_Shot1_1_3Wt1_1_No picks the same frame for every shot,
-                            ' and the height comes from the 64 in ch_Teki1_1_Bakuhatuen1_1_0_MAX.
-                            GrDest.DrawImage(PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) - 5, ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) - 5), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New Rectangle(New Point(40 * ch_Jiki1_1_Shot1_1_3Wt1_1_No, 0), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            ' and the height is 64.
+                            GrDest.DrawImage(PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) - 5, ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) - 5), New Size(40, 64)), New Rectangle(New Point(40 * ch_Jiki1_1_Shot1_1_3Wt1_1_No, 0), New Size(40, 64)), GraphicsUnit.Pixel)
                             If m_Shot_Stf_On = 1 Then
                                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(i) = 1 Then
                                     ' The flash is drawn while the shot's rotation is still set on
@@ -73,7 +73,7 @@ Partial Public Class Form1
                             ' corner by Sz / 2, so the centre stays in place. Sz = 10 gives a 30 x
                             ' 54 rectangle at (Px, Py). CInt rounds an odd Sz's half step to the
                             ' even integer. An Sz of 40 or more leaves no positive width.
-                            GrDest.DrawImage(PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(CInt(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) - 5 + 0.5 * ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i)), CInt(ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) - 5 + 0.5 * ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i))), New Size(40 - ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i), ch_Teki1_1_Bakuhatuen1_1_0_MAX - ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i))), New Rectangle(New Point(40 * ch_Jiki1_1_Shot1_1_3Wt1_1_No, 0), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            GrDest.DrawImage(PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(CInt(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) - 5 + 0.5 * ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i)), CInt(ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) - 5 + 0.5 * ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i))), New Size(40 - ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i), 64 - ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i))), New Rectangle(New Point(40 * ch_Jiki1_1_Shot1_1_3Wt1_1_No, 0), New Size(40, 64)), GraphicsUnit.Pixel)
                             If m_Shot_Stf_On = 1 Then
                                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(i) = 1 Then
                                     GrDest.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 7 + 10, ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) - 10, 16, 50)
@@ -94,7 +94,7 @@ Partial Public Class Form1
                             matrix.RotateAt(CSng((1.5707963267948966 + ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i)) * 180 / PI), New Point(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 15, ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 15))
                             GrDest = Graphics.FromImage(CanvasWork)
                             GrDest.Transform = matrix
-                            GrDest.DrawImage(PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(CInt(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) - 5 + 0.5 * ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i)), CInt(ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) - 5 + 0.5 * ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i))), New Size(40 - ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i), ch_Teki1_1_Bakuhatuen1_1_0_MAX - ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i))), New Rectangle(New Point(40 * ch_Jiki1_1_Shot1_1_3Wt1_1_No, 0), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            GrDest.DrawImage(PicMyshot1y_R1_1_e1_1.Image, New Rectangle(New Point(CInt(ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) - 5 + 0.5 * ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i)), CInt(ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) - 5 + 0.5 * ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i))), New Size(40 - ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i), 64 - ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(i))), New Rectangle(New Point(40 * ch_Jiki1_1_Shot1_1_3Wt1_1_No, 0), New Size(40, 64)), GraphicsUnit.Pixel)
                             If m_Shot_Stf_On = 1 Then
                                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(i) = 1 Then
                                     GrDest.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 7 + 10, ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) - 10, 16, 50)

@@ -38,7 +38,7 @@ Partial Public Class Form1
 					End If
 					' This band ends at the constant and the next starts at 65, so they join
 					' without gap or overlap only while the constant is 64.
-					If (TT >= 48) And (TT <= ch_Teki1_1_Bakuhatuen1_1_0_MAX) Then
+					If (TT >= 48) And (TT <= 64) Then
 						Dim GB As Graphics = Graphics.FromImage(CanvasWork)
 						GB.DrawImage(Me.PicRaystar1_hn1.Image, New Rectangle(New Point(ch_Raystar1_1_Bakuhatuen1_1_0_x(SS, TT) - (40), ch_Raystar1_1_Bakuhatuen1_1_0_y(SS, TT) - (40)), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(32, 32)), GraphicsUnit.Pixel)
 						GB.Dispose()

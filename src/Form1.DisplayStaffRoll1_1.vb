@@ -12,10 +12,9 @@ Partial Public Class Form1
         If m_Back_No = 7 Then
 
             '---------------------Set Stage Pos-----------------------
-            If m_GameTime = ch_Teki1_1_V1_10_Val0_0_0_MAX Then
+            If m_GameTime = 199 Then
                 ' The start position is set only on the frame where m_GameTime exactly equals
-                ' ch_Teki1_1_V1_10_Val0_0_0_MAX. If m_GameTime never takes that value, the roll
-                ' keeps its old position.
+                ' 199. If m_GameTime never takes that value, the roll keeps its old position.
                 ch_StaffRoll1_1_Px = Screen_Width / 2 - 140
                 ' Every credit line's y is this value plus a multiple of 240, so changing the
                 ' start moves the whole roll.

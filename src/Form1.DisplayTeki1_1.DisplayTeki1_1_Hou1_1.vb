@@ -311,7 +311,7 @@ Partial Public Class Form1
                             ' The 64 constant is the arm's height for both destination and
                             ' source, so the top 40x64 of the image is copied 1:1. Drawn after
                             ' the head, the arm lies over it.
-                            grp2.DrawImage(Me.PicTeki1_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(x) - 5, ch_Teki1_1_Py(x) - 17 + 12), New System.Drawing.Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            grp2.DrawImage(Me.PicTeki1_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(x) - 5, ch_Teki1_1_Py(x) - 17 + 12), New System.Drawing.Size(40, 64)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 64)), GraphicsUnit.Pixel)
                             If m_Back_No = 7 Then
                                 ' These two sprites are drawn through grp2, so they turn with
                                 ' the arm. The left one's center is Px - 5 - 0.7 * Rt1_2 and
@@ -366,7 +366,7 @@ Partial Public Class Form1
                             Dim grp2 As Graphics
                             grp2 = Graphics.FromImage(CanvasWork)
                             grp2.Transform = mtx2
-                            grp2.DrawImage(Me.PicTeki1_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(x) - 5, ch_Teki1_1_Py(x) - 17 + 12), New System.Drawing.Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            grp2.DrawImage(Me.PicTeki1_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(x) - 5, ch_Teki1_1_Py(x) - 17 + 12), New System.Drawing.Size(40, 64)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 64)), GraphicsUnit.Pixel)
                             If m_Back_No = 7 Then
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)
@@ -414,7 +414,7 @@ Partial Public Class Form1
                             Dim grp2 As Graphics
                             grp2 = Graphics.FromImage(CanvasWork)
                             grp2.Transform = mtx2
-                            grp2.DrawImage(Me.PicTeki1_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(x) - 5, ch_Teki1_1_Py(x) - 17 + 12), New System.Drawing.Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            grp2.DrawImage(Me.PicTeki1_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(x) - 5, ch_Teki1_1_Py(x) - 17 + 12), New System.Drawing.Size(40, 64)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 64)), GraphicsUnit.Pixel)
                             If m_Back_No = 7 Then
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)
@@ -461,7 +461,7 @@ Partial Public Class Form1
                             Dim grp2 As Graphics
                             grp2 = Graphics.FromImage(CanvasWork)
                             grp2.Transform = mtx2
-                            grp2.DrawImage(Me.PicTeki1_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(x) - 5, ch_Teki1_1_Py(x) - 17 + 12), New System.Drawing.Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            grp2.DrawImage(Me.PicTeki1_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Teki1_1_Px(x) - 5, ch_Teki1_1_Py(x) - 17 + 12), New System.Drawing.Size(40, 64)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 64)), GraphicsUnit.Pixel)
                             If m_Back_No = 7 Then
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)
                                 grp2.DrawImage(Me.PicTeki1_0_1.Image, New System.Drawing.Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_Px(x) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(x)), ch_Teki1_1_Py(x) - 5 - 16), New System.Drawing.Size(40, 40)), New System.Drawing.Rectangle(New System.Drawing.Point(0, 0), New System.Drawing.Size(40, 40)), GraphicsUnit.Pixel)

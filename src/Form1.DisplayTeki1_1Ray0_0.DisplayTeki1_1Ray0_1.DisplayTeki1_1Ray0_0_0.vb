@@ -126,16 +126,14 @@ Partial Public Class Form1
 
                                     If m_Back_No = 9 Then
                                         If ww = 1 Then
-                                            ' The source column 160 comes from
-                                            ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX, so changing that
-                                            ' constant also moves the stage 9 sprite column.
-                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 670), New Size(40, 50)), GraphicsUnit.Pixel)
+                                            ' The stage 9 sprite column is 160.
+                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(160, 670), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                         If ww = 2 Then
-                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 610), New Size(40, 50)), GraphicsUnit.Pixel)
+                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(160, 610), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                         If ww >= 3 And ww <= 14 Then
-                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 560 - 50 * (ww - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                            GH2.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 20), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 25)), New Size(40, 50)), New Rectangle(New Point(160, 560 - 50 * (ww - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
                                         End If
                                     End If
 
@@ -170,11 +168,9 @@ Partial Public Class Form1
                                         GH0 = System.Drawing.Graphics.FromImage(CanvasWork0)
 
                                         GH0.Transform = Mtx0
-                                        ' The 64-pixel size comes from
-                                        ' ch_Teki1_1_Bakuhatuen1_1_0_MAX, and the -32 offsets are
-                                        ' half of it. The sparkle stays centred on the pivot (x, y
-                                        ' + 46) only while that constant is 64.
-                                        GH0.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                        ' The sparkle is 64 pixels and the -32 offsets are half of
+                                        ' it, so it stays centred on the pivot (x, y + 46).
+                                        GH0.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_x(xpL, ww) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_ww0_0_y(xpL, ww) - 32 - 40 + 86), 64, 64)
                                         GH0.Dispose()
                                         Mtx0.Dispose()
                                         ' Setting stf to 2 means each sparkle is drawn in one
@@ -268,7 +264,7 @@ Partial Public Class Form1
                                     GH0 = System.Drawing.Graphics.FromImage(CanvasWork0)
 
                                     GH0.Transform = Mtx0
-                                    GH0.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(xpL, ww) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(xpL, ww) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                    GH0.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(xpL, ww) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(xpL, ww) - 32 - 40 + 86), 64, 64)
                                     GH0.Dispose()
                                     Mtx0.Dispose()
                                     ' Set to 2 so the sparkle is drawn in one frame only, until
@@ -362,7 +358,7 @@ Partial Public Class Form1
                                             GH0 = System.Drawing.Graphics.FromImage(CanvasWork0)
 
                                             GH0.Transform = Mtx0
-                                            GH0.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(xpL, yj, ww) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(xpL, yj, ww) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                            GH0.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(xpL, yj, ww) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(xpL, yj, ww) - 32 - 40 + 86), 64, 64)
                                             GH0.Dispose()
                                             Mtx0.Dispose()
                                             ' Set to 2 so this sparkle is drawn in one frame only.
@@ -381,7 +377,7 @@ Partial Public Class Form1
                                             GH0 = System.Drawing.Graphics.FromImage(CanvasWork0)
 
                                             GH0.Transform = Mtx0
-                                            GH0.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(xpL, yj, ww) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(xpL, yj, ww) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                            GH0.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(xpL, yj, ww) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(xpL, yj, ww) - 32 - 40 + 86), 64, 64)
                                             GH0.Dispose()
                                             Mtx0.Dispose()
                                             ' Set to 2 so this sparkle is drawn in one frame only.

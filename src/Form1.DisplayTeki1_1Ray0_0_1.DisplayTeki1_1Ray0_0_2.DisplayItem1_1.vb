@@ -73,7 +73,7 @@ Partial Public Class Form1
                                             ' same point the matrix turns about, so it spins in
                                             ' place. Unlike the beam sprite, the flash does not
                                             ' depend on m_Jiki_No.
-                                            g2d.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(c, i, j) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(c, i, j) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                            g2d.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(c, i, j) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(c, i, j) - 32 - 40 + 86), 64, 64)
                                             g2d.Dispose()
                                             g2d_matrix.Dispose()
                                             bl_Teki1_1_Ray0_0_1_ww0_0_1_stf(c, i, j) = 2
@@ -86,7 +86,7 @@ Partial Public Class Form1
                                             g2d_matrix.RotateAt(36 * m_GameTime, New Point(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(c, i, j), sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(c, i, j) - 40 + 86))
                                             Dim g2d As Graphics = Graphics.FromImage(CanvasWork)
                                             g2d.Transform = g2d_matrix
-                                            g2d.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(c, i, j) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(c, i, j) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                            g2d.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(c, i, j) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(c, i, j) - 32 - 40 + 86), 64, 64)
                                             g2d.Dispose()
                                             g2d_matrix.Dispose()
                                             bl_Teki1_1_Ray0_0_1_ww0_0_1_stf(c, i, j) = 2
@@ -127,9 +127,9 @@ Partial Public Class Form1
                                         g2d.Transform = g2d_matrix
                                         ' This beam reads the column 160 pixels across the same
                                         ' sprite sheet, at the same rows as the first beam.
-                                        If j = 1 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 670), New Size(40, 50)), GraphicsUnit.Pixel)
-                                        If j = 2 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 610), New Size(40, 50)), GraphicsUnit.Pixel)
-                                        If j >= 3 And j <= 14 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 560 - 50 * (j - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
+                                        If j = 1 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(160, 670), New Size(40, 50)), GraphicsUnit.Pixel)
+                                        If j = 2 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(160, 610), New Size(40, 50)), GraphicsUnit.Pixel)
+                                        If j >= 3 And j <= 14 Then g2d.DrawImage(PicB_Laser0_0_1_Ptn0_0_1_D40_0_1.Image, New Rectangle(New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 20, sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 25), New Size(40, 50)), New Rectangle(New Point(160, 560 - 50 * (j - 3)), New Size(40, 50)), GraphicsUnit.Pixel)
                                         g2d.Dispose()
                                         g2d_matrix.Dispose()
                                     End If
@@ -142,7 +142,7 @@ Partial Public Class Form1
                                             g2d_matrix.RotateAt(-36 * m_GameTime, New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j), sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 40 + 86))
                                             Dim g2d As Graphics = Graphics.FromImage(CanvasWork)
                                             g2d.Transform = g2d_matrix
-                                            g2d.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                            g2d.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 32 - 40 + 86), 64, 64)
                                             g2d.Dispose()
                                             g2d_matrix.Dispose()
                                             bl_Teki1_1_Ray0_0_2_ww0_0_2_stf(c, i, j) = 2
@@ -155,7 +155,7 @@ Partial Public Class Form1
                                             g2d_matrix.RotateAt(36 * m_GameTime, New Point(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j), sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 40 + 86))
                                             Dim g2d As Graphics = Graphics.FromImage(CanvasWork)
                                             g2d.Transform = g2d_matrix
-                                            g2d.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 32 - 40 + 86), ch_Teki1_1_Bakuhatuen1_1_0_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                                            g2d.DrawImage(PicB_Laser0_0_1_Fs0_0_1.Image, CInt(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(c, i, j) - 32), CInt(sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(c, i, j) - 32 - 40 + 86), 64, 64)
                                             g2d.Dispose()
                                             g2d_matrix.Dispose()
                                             bl_Teki1_1_Ray0_0_2_ww0_0_2_stf(c, i, j) = 2

@@ -61,7 +61,7 @@ Partial Public Class Form1
                         g.Transform = rot
                         ' The source x comes from the constant 64 rather than 1 * 32, so stage 5
                         ' uses the cell to the right of stage 4's.
-                        Call g.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW3_Val0_0_0_x(i) - 11, ch_Teki1_1_55_V36_BW3_Val0_0_0_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0 * 32), New Size(32, 32)), GraphicsUnit.Pixel)
+                        Call g.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW3_Val0_0_0_x(i) - 11, ch_Teki1_1_55_V36_BW3_Val0_0_0_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(64, 0 * 32), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Teki1_1_55_V36_BW3_Val0_0_0_stf(i) = 0 Then
                             Call g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW3_Val0_0_0_x(i) - 5 - 16, ch_Teki1_1_55_V36_BW3_Val0_0_0_y(i) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0 * 16, 0 * 16), New Size(16, 16)), GraphicsUnit.Pixel)
                             Call g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW3_Val0_0_0_x(i) - 5 + 16, ch_Teki1_1_55_V36_BW3_Val0_0_0_y(i) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0 * 16, 0 * 16), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -108,7 +108,7 @@ Partial Public Class Form1
                         rot.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW3_Val0_0_1_dr(i) * 180 / PI), New Point(ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) - 11 + 16, ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) - 11 + 16))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = rot
-                        Call g.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) - 11, ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0 * 32), New Size(32, 32)), GraphicsUnit.Pixel)
+                        Call g.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) - 11, ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(64, 0 * 32), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Teki1_1_55_V36_BW3_Val0_0_1_stf(i) = 0 Then
                             Call g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) - 5 - 16, ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0 * 16, 0 * 16), New Size(16, 16)), GraphicsUnit.Pixel)
                             Call g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW3_Val0_0_1_x(i) - 5 + 16, ch_Teki1_1_55_V36_BW3_Val0_0_1_y(i) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0 * 16, 0 * 16), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -148,7 +148,7 @@ Partial Public Class Form1
                         rot.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW4_Val0_0_0_dr(i) * 180 / PI), New Point(ch_Teki1_1_55_V36_BW4_Val0_0_0_x(i) - 11 + 16, ch_Teki1_1_55_V36_BW4_Val0_0_0_y(i) - 11 + 16))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = rot
-                        Call g.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW4_Val0_0_0_x(i) - 11, ch_Teki1_1_55_V36_BW4_Val0_0_0_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0 * 32), New Size(32, 32)), GraphicsUnit.Pixel)
+                        Call g.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW4_Val0_0_0_x(i) - 11, ch_Teki1_1_55_V36_BW4_Val0_0_0_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(64, 0 * 32), New Size(32, 32)), GraphicsUnit.Pixel)
                         ' The stf flag is set only inside the stage 6 branch, so a slot drawn in
                         ' no stage keeps its flash pending.
                         If ch_Teki1_1_55_V36_BW4_Val0_0_0_stf(i) = 0 Then
@@ -176,7 +176,7 @@ Partial Public Class Form1
                         rot.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW4_Val0_0_1_dr(i) * 180 / PI), New Point(ch_Teki1_1_55_V36_BW4_Val0_0_1_x(i) - 11 + 16, ch_Teki1_1_55_V36_BW4_Val0_0_1_y(i) - 11 + 16))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = rot
-                        Call g.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW4_Val0_0_1_x(i) - 11, ch_Teki1_1_55_V36_BW4_Val0_0_1_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0 * 32), New Size(32, 32)), GraphicsUnit.Pixel)
+                        Call g.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW4_Val0_0_1_x(i) - 11, ch_Teki1_1_55_V36_BW4_Val0_0_1_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(64, 0 * 32), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Teki1_1_55_V36_BW4_Val0_0_1_stf(i) = 0 Then
                             Call g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW4_Val0_0_1_x(i) - 5 - 16, ch_Teki1_1_55_V36_BW4_Val0_0_1_y(i) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0 * 16, 0 * 16), New Size(16, 16)), GraphicsUnit.Pixel)
                             Call g.DrawImage(PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW4_Val0_0_1_x(i) - 5 + 16, ch_Teki1_1_55_V36_BW4_Val0_0_1_y(i) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0 * 16, 0 * 16), New Size(16, 16)), GraphicsUnit.Pixel)

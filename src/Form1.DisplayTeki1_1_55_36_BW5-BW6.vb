@@ -34,10 +34,8 @@ Partial Public Class Form1
                         ' carries over to the next.
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = m
-                        ' The source is the 32x32 cell starting at x = 64, the value of
-                        ' ch_Teki1_1_Bakuhatuen1_1_0_MAX. Changing that constant changes the stage
-                        ' 7 sprite.
-                        g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 11, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                        ' The source is the 32x32 cell starting at x = 64.
+                        g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 11, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(64, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         ' The burst is drawn only while stf is 0, and stf is then set to 1. Each
                         ' craft therefore shows it on a single frame, and this routine never sets
                         ' stf back to 0.
@@ -60,9 +58,8 @@ Partial Public Class Form1
                         m.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_0_dr(i) * 180 / Math.PI), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 11 + 16))
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = m
-                        ' Stage 8 takes its cell at x = 160 from ch_Jiki1_1_Bakuhatuen1_1_0_MAX,
-                        ' so that constant also selects a sprite here.
-                        g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 11, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                        ' Stage 8 takes its cell at x = 160.
+                        g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 11, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 11), New Size(32, 32)), New Rectangle(New Point(160, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Teki1_1_55_V36_BW5_Val0_0_0_stf(i) = 0 Then
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 5 - 16, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_0_x(i) - 5 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_0_y(i) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -108,7 +105,7 @@ Partial Public Class Form1
                         m.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(r) * 180 / Math.PI), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11 + 16))
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = m
-                        g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                        g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11), New Size(32, 32)), New Rectangle(New Point(64, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Teki1_1_55_V36_BW5_Val0_0_1_stf(r) = 0 Then
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 5 - 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 5 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
@@ -124,7 +121,7 @@ Partial Public Class Form1
                         m.RotateAt(CInt(270 + ch_Teki1_1_55_V36_BW5_Val0_0_1_dr(r) * 180 / Math.PI), New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11 + 16))
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = m
-                        g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                        g.DrawImage(Me.PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 11, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 11), New Size(32, 32)), New Rectangle(New Point(160, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         If ch_Teki1_1_55_V36_BW5_Val0_0_1_stf(r) = 0 Then
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 5 - 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
                             g.DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_BW5_Val0_0_1_x(r) - 5 + 16, ch_Teki1_1_55_V36_BW5_Val0_0_1_y(r) - 10 - 18), New Size(20, 30)), New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)

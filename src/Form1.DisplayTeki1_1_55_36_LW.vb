@@ -123,7 +123,7 @@ Partial Public Class Form1
                         ' This constant equals 64 and serves here as a pixel offset, the third
                         ' 32-pixel cell in the row. Changing the constant moves this source
                         ' rectangle too.
-                        objGr.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_LW3_Val0_0_0_x(loopA) - 11, ch_Teki1_1_55_V36_LW3_Val0_0_0_y(loopA) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                        objGr.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_LW3_Val0_0_0_x(loopA) - 11, ch_Teki1_1_55_V36_LW3_Val0_0_0_y(loopA) - 11), New Size(32, 32)), New Rectangle(New Point(64, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         '軌跡残し
                         '未処理
                         If ch_Teki1_1_55_V36_LW3_Val0_0_0_stf(loopA) = 0 Then
@@ -170,7 +170,7 @@ Partial Public Class Form1
                         objMtx.RotateAt(CInt(90.0R + ch_Teki1_1_55_V36_LW3_Val0_0_1_dr(loopA) * 180.0R / Math.PI), New Point(ch_Teki1_1_55_V36_LW3_Val0_0_1_x(loopA) - 11 + 16, ch_Teki1_1_55_V36_LW3_Val0_0_1_y(loopA) - 11 + 16))
                         objGr = Graphics.FromImage(CanvasWork)
                         objGr.Transform = objMtx
-                        objGr.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_LW3_Val0_0_1_x(loopA) - 11, ch_Teki1_1_55_V36_LW3_Val0_0_1_y(loopA) - 11), New Size(32, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                        objGr.DrawImage(PicS_V_h_0_0_4.Image, New Rectangle(New Point(ch_Teki1_1_55_V36_LW3_Val0_0_1_x(loopA) - 11, ch_Teki1_1_55_V36_LW3_Val0_0_1_y(loopA) - 11), New Size(32, 32)), New Rectangle(New Point(64, 0), New Size(32, 32)), GraphicsUnit.Pixel)
                         '軌跡残し
                         '未処理
                         If ch_Teki1_1_55_V36_LW3_Val0_0_1_stf(loopA) = 0 Then

@@ -151,7 +151,7 @@ Partial Public Class Form1
                     '敵表示０１：鳥よけ
                     '敵表示０２：鳥ウチ１
                     '敵表示０３：コウモリ３
-                    If T = 190 Or T = 193 Or T = 196 Or T = ch_Teki1_1_V1_10_Val0_0_0_MAX Or T = 202 Or T = 205 Then
+                    If T = 190 Or T = 193 Or T = 196 Or T = 199 Or T = 202 Or T = 205 Then
                         ' Same background list as the plane and missile blocks; other backgrounds
                         ' draw no bats.
                         If m_Back_No = 1 Or m_Back_No = 2 Or m_Back_No = 7 Or m_Back_No = 8 Or m_Back_No = 9 Or m_Back_No = 10 Then
@@ -255,7 +255,7 @@ Partial Public Class Form1
                             End If
                             ' The height 64 comes from the explosion count constant, so changing
                             ' that constant resizes this sprite too.
-                            g.DrawImage(PicTeki1_0_1_Hu1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 5, (ch_Teki1_1_Py(T) - 17 + 12)), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New Rectangle(New Point(0, 0), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicTeki1_0_1_Hu1_0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 5, (ch_Teki1_1_Py(T) - 17 + 12)), New Size(40, 64)), New Rectangle(New Point(0, 0), New Size(40, 64)), GraphicsUnit.Pixel)
 
                             '敵表示０１：飛行機１－アイテム（F）
                             If m_Back_No = 70 Then

@@ -245,7 +245,7 @@ Partial Public Class Form1
                             ' Bakuhatuen1_1_0_MAX, so the barrel is cropped rather than scaled.
                             ' Its 40 px width puts the pivot on its vertical centre line, 20 px
                             ' below the top.
-                            g2.DrawImage(PicTeki1_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_Px(Teki1_1_No) - 5, ch_Teki1_1_Py(Teki1_1_No) - 17 + 12), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New System.Drawing.Rectangle(New Point(0, 0), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            g2.DrawImage(PicTeki1_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_Px(Teki1_1_No) - 5, ch_Teki1_1_Py(Teki1_1_No) - 17 + 12), New Size(40, 64)), New System.Drawing.Rectangle(New Point(0, 0), New Size(40, 64)), GraphicsUnit.Pixel)
                             If (m_Back_No = 70) Then
                                 If (ch_Teki1_1_Rt1_7(Teki1_1_No) >= 1 And ch_Teki1_1_Rt1_7(Teki1_1_No) <= 65) Then
                                     Dim iX As Integer
@@ -471,7 +471,7 @@ Partial Public Class Form1
                                 Next
                             End If
 
-                            g2.DrawImage(PicTeki1_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_Px(Teki1_1_No) - 5, ch_Teki1_1_Py(Teki1_1_No) - 17 + 12), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New System.Drawing.Rectangle(New Point(0, 0), New Size(40, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            g2.DrawImage(PicTeki1_0_1_Hu1_0_1.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_Px(Teki1_1_No) - 5, ch_Teki1_1_Py(Teki1_1_No) - 17 + 12), New Size(40, 64)), New System.Drawing.Rectangle(New Point(0, 0), New Size(40, 64)), GraphicsUnit.Pixel)
                             If (m_Back_No = 70) Then
                                 If (ch_Teki1_1_Rt1_7(Teki1_1_No) >= 1 And ch_Teki1_1_Rt1_7(Teki1_1_No) <= 65) Then
                                     Dim iX As Integer

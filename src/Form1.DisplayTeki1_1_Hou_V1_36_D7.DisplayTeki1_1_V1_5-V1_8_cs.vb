@@ -246,9 +246,8 @@ Partial Public Class Form1
 	End Sub
 
 	''' <summary>
-	''' Draws on stages 2 and 4 only, and only for row 18 or the row equal to
-	''' ch_Teki1_1_V1_2_Val0_0_0_MAX. The two stages differ only in the source column of the 16 x 32
-	''' slice. The pivot is the slice centre, (x + 5, y + 5).
+	''' Draws on stages 2 and 4 only, and only for row 18 or 19. The two stages differ only in the
+	''' source column of the 16 x 32 slice. The pivot is the slice centre, (x + 5, y + 5).
 	''' </summary>
 	Sub DisplayTeki1_1_V1_2_Val0_0_0(ByVal CanvasWork As Bitmap)
 		Dim iCount As Integer
@@ -264,9 +263,7 @@ Partial Public Class Form1
 						If m_Back_No = 2 And (iCount = 18 Or iCount = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
 							'中心点設定
 							objMtx = New System.Drawing.Drawing2D.Matrix
-							' Stage 2 takes its source column from the current value of
-							' ch_Teki1_1_Bakuhatuen1_1_0_MAX, so changing that value moves the
-							' slice read from the sheet.
+							' Stage 2 takes its source column from x = 64.
 							objMtx.RotateAt(CInt(-90 + ch_Teki1_1_V1_2_Val0_0_0_dr(iCount, jCount) * 180 / Math.PI), New Point(ch_Teki1_1_V1_2_Val0_0_0_x(iCount, jCount) - 3 + 8, ch_Teki1_1_V1_2_Val0_0_0_y(iCount, jCount) - 11 + 16))
 
 							'書き込むビットマップファイルのグラフィックスオブジェクト生成
@@ -276,7 +273,7 @@ Partial Public Class Form1
 
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
-							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_2_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_2_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_2_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_2_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(64, 0), New Size(16, 32)), GraphicsUnit.Pixel)
 							objGrp.Dispose()
 							objMtx.Dispose()
 						End If
@@ -308,8 +305,7 @@ Partial Public Class Form1
 
 	''' <summary>
 	''' Draws on stages 6 and 8 with up to 40 shots per row. Stage 6 reads column 96 (slice 6) and
-	''' stage 8 column 128 (slice 8). The row filter uses ch_Teki1_1_V1_2_Val0_0_0_MAX, the same as
-	''' the V1_2 method.
+	''' stage 8 column 128 (slice 8). The row filter is the same as in the V1_2 method.
 	''' </summary>
 	Sub DisplayTeki1_1_V1_4_ek_Val0_0_0(ByVal CanvasWork As Bitmap)
 		Dim iCount As Integer
@@ -322,7 +318,7 @@ Partial Public Class Form1
 			For jCount = 0 To 39
 				If ch_Teki1_1_V1_4_ek_Val0_0_0_active(iCount, jCount) = 1 Then
 					If ch_Teki1_1_V1_4_ek_Val0_0_0_bonbon(iCount, jCount) = 0 Then
-						If m_Back_No = 6 And (iCount = 18 Or iCount = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+						If m_Back_No = 6 And (iCount = 18 Or iCount = 19) Then
 							'中心点設定
 							objMtx = New System.Drawing.Drawing2D.Matrix
 							objMtx.RotateAt(CInt(-90 + ch_Teki1_1_V1_4_ek_Val0_0_0_dr(iCount, jCount) * 180 / Math.PI), New Point(ch_Teki1_1_V1_4_ek_Val0_0_0_x(iCount, jCount) - 3 + 8, ch_Teki1_1_V1_4_ek_Val0_0_0_y(iCount, jCount) - 11 + 16))
@@ -340,7 +336,7 @@ Partial Public Class Form1
 						End If
 
 						'2008/06/10
-						If m_Back_No = 8 And (iCount = 18 Or iCount = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+						If m_Back_No = 8 And (iCount = 18 Or iCount = 19) Then
 							'中心点設定
 							objMtx = New System.Drawing.Drawing2D.Matrix
 							objMtx.RotateAt(CInt(-90 + ch_Teki1_1_V1_4_ek_Val0_0_0_dr(iCount, jCount) * 180 / Math.PI), New Point(ch_Teki1_1_V1_4_ek_Val0_0_0_x(iCount, jCount) - 3 + 8, ch_Teki1_1_V1_4_ek_Val0_0_0_y(iCount, jCount) - 11 + 16))
@@ -362,8 +358,8 @@ Partial Public Class Form1
 		Next iCount
 	End Sub
 	''' <summary>
-	''' Draws on stages 9 and 10 with up to 80 shots per row. Stage 9 takes its column from the
-	''' value of ch_Teki1_1_Bakuhatuen1_1_0_MAX, and stage 10 reads column 96.
+	''' Draws on stages 9 and 10 with up to 80 shots per row. Stage 9 reads column 64, and stage 10
+	''' reads column 96.
 	''' </summary>
 	Sub DisplayTeki1_1_V1_8_ek_Val0_0_0(ByVal CanvasWork As Bitmap)
 		Dim iCount As Integer
@@ -376,7 +372,7 @@ Partial Public Class Form1
 			For jCount = 0 To 79
 				If ch_Teki1_1_V1_8_ek_Val0_0_0_active(iCount, jCount) = 1 Then
 					If ch_Teki1_1_V1_8_ek_Val0_0_0_bonbon(iCount, jCount) = 0 Then
-						If m_Back_No = 9 And (iCount = 18 Or iCount = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+						If m_Back_No = 9 And (iCount = 18 Or iCount = 19) Then
 							'中心点設定
 							objMtx = New System.Drawing.Drawing2D.Matrix
 							objMtx.RotateAt(CInt(-90 + ch_Teki1_1_V1_8_ek_Val0_0_0_dr(iCount, jCount) * 180 / Math.PI), New Point(ch_Teki1_1_V1_8_ek_Val0_0_0_x(iCount, jCount) - 3 + 8, ch_Teki1_1_V1_8_ek_Val0_0_0_y(iCount, jCount) - 11 + 16))
@@ -388,13 +384,13 @@ Partial Public Class Form1
 
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
-							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_8_ek_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_8_ek_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_8_ek_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_8_ek_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(64, 0), New Size(16, 32)), GraphicsUnit.Pixel)
 							objGrp.Dispose()
 							objMtx.Dispose()
 						End If
 
 						'2008/06/10
-						If m_Back_No = 10 And (iCount = 18 Or iCount = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+						If m_Back_No = 10 And (iCount = 18 Or iCount = 19) Then
 							'中心点設定
 							objMtx = New System.Drawing.Drawing2D.Matrix
 							objMtx.RotateAt(CInt(-90 + ch_Teki1_1_V1_8_ek_Val0_0_0_dr(iCount, jCount) * 180 / Math.PI), New Point(ch_Teki1_1_V1_8_ek_Val0_0_0_x(iCount, jCount) - 3 + 8, ch_Teki1_1_V1_8_ek_Val0_0_0_y(iCount, jCount) - 11 + 16))
@@ -430,7 +426,7 @@ Partial Public Class Form1
 			For jCount = 0 To 39
 				If ch_Teki1_1_V1_4_cs_Val0_0_0_active(iCount, jCount) = 1 Then
 					If ch_Teki1_1_V1_4_cs_Val0_0_0_bonbon(iCount, jCount) = 0 Then
-						If m_Back_No = 1 And (iCount = 18 Or iCount = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+						If m_Back_No = 1 And (iCount = 18 Or iCount = 19) Then
 							'中心点設定
 							objMtx = New System.Drawing.Drawing2D.Matrix
 							objMtx.RotateAt(CInt(-90 + ch_Teki1_1_V1_4_cs_Val0_0_0_dr(iCount, jCount) * 180 / Math.PI), New Point(ch_Teki1_1_V1_4_cs_Val0_0_0_x(iCount, jCount) - 3 + 8, ch_Teki1_1_V1_4_cs_Val0_0_0_y(iCount, jCount) - 11 + 16))
@@ -452,9 +448,7 @@ Partial Public Class Form1
 		Next iCount
 	End Sub
 	''' <summary>
-	''' Draws on stage 3 only. The source column comes from the value of
-	''' ch_Teki1_1_Bakuhatuen1_1_0_MAX, and the shot count per row from
-	''' ch_Teki1_1_V1_6_cs_Val0_0_0_MAX.
+	''' Draws on stage 3 only. The source column is 64.
 	''' </summary>
 	Sub DisplayTeki1_1_V1_6_cs_Val0_0_0(ByVal CanvasWork As Bitmap)
 		Dim iCount As Integer
@@ -467,7 +461,7 @@ Partial Public Class Form1
 			For jCount = 0 To ch_Teki1_1_V1_6_cs_Val0_0_0_MAX
 				If ch_Teki1_1_V1_6_cs_Val0_0_0_active(iCount, jCount) = 1 Then
 					If ch_Teki1_1_V1_6_cs_Val0_0_0_bonbon(iCount, jCount) = 0 Then
-						If m_Back_No = 3 And (iCount = 18 Or iCount = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+						If m_Back_No = 3 And (iCount = 18 Or iCount = 19) Then
 							'中心点設定
 							objMtx = New System.Drawing.Drawing2D.Matrix
 							objMtx.RotateAt(CInt(-90 + ch_Teki1_1_V1_6_cs_Val0_0_0_dr(iCount, jCount) * 180 / Math.PI), New Point(ch_Teki1_1_V1_6_cs_Val0_0_0_x(iCount, jCount) - 3 + 8, ch_Teki1_1_V1_6_cs_Val0_0_0_y(iCount, jCount) - 11 + 16))
@@ -479,7 +473,7 @@ Partial Public Class Form1
 
 							'ビットマップファイル描画
 							'デバイスの論理座標を考慮する
-							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_6_cs_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_6_cs_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+							objGrp.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_6_cs_Val0_0_0_x(iCount, jCount) - 3, ch_Teki1_1_V1_6_cs_Val0_0_0_y(iCount, jCount) - 11), New Size(16, 32)), New Rectangle(New Point(64, 0), New Size(16, 32)), GraphicsUnit.Pixel)
 							objGrp.Dispose()
 							objMtx.Dispose()
 						End If
@@ -502,7 +496,7 @@ Partial Public Class Form1
 			For jCount = 0 To 79
 				If ch_Teki1_1_V1_8_cs_Val0_0_0_active(iCount, jCount) = 1 Then
 					If ch_Teki1_1_V1_8_cs_Val0_0_0_bonbon(iCount, jCount) = 0 Then
-						If m_Back_No = 5 And (iCount = 18 Or iCount = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+						If m_Back_No = 5 And (iCount = 18 Or iCount = 19) Then
 							'中心点設定
 							objMtx = New System.Drawing.Drawing2D.Matrix
 							objMtx.RotateAt(CInt(-90 + ch_Teki1_1_V1_8_cs_Val0_0_0_dr(iCount, jCount) * 180 / Math.PI), New Point(ch_Teki1_1_V1_8_cs_Val0_0_0_x(iCount, jCount) - 3 + 8, ch_Teki1_1_V1_8_cs_Val0_0_0_y(iCount, jCount) - 11 + 16))

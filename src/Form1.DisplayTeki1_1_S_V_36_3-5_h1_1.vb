@@ -174,12 +174,11 @@ Partial Public Class Form1
 									New System.Drawing.Point(ch_Teki1_1_V36_4_Val0_0_0_x(ch_Teki1_1_i, ch_Teki1_1_ii) - 3 + 8, ch_Teki1_1_V36_4_Val0_0_0_y(ch_Teki1_1_i, ch_Teki1_1_ii) - 11 + 16))
 									Dim g As Graphics = Graphics.FromImage(CanvasWork)
 									g.Transform = matObj
-									' The source x offset here is the value of
-									' ch_Teki1_1_Bakuhatuen1_1_0_MAX, not a fixed cell number. The
-									' row is 0 and the size is 16x32, as in the other branches.
+									' The source x offset here is 64. The row is 0 and the size is
+									' 16x32, as in the other branches.
 									g.DrawImage(PicS_V_h_0_0_2.Image, _
 												New Rectangle(New Point(ch_Teki1_1_V36_4_Val0_0_0_x(ch_Teki1_1_i, ch_Teki1_1_ii) - 3, ch_Teki1_1_V36_4_Val0_0_0_y(ch_Teki1_1_i, ch_Teki1_1_ii) - 11), New Size(16, 32)), _
-												New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
+												New Rectangle(New Point(64, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
 									
 									If ch_Teki1_1_V36_4_Val0_0_0_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 0 Then
 										g.DrawImage(PicMyshot1ygy.Image, _
@@ -200,7 +199,7 @@ Partial Public Class Form1
 									g.Transform = matObj
 									g.DrawImage(PicS_V_h_0_0_1.Image, _
 												New Rectangle(New Point(ch_Teki1_1_V36_4_Val0_0_0_x(ch_Teki1_1_i, ch_Teki1_1_ii) - 3, ch_Teki1_1_V36_4_Val0_0_0_y(ch_Teki1_1_i, ch_Teki1_1_ii) - 11), New Size(16, 32)), _
-												New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
+												New Rectangle(New Point(64, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
 									
 									If ch_Teki1_1_V36_4_Val0_0_0_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 0 Then
 										g.DrawImage(PicMyshot1ygy.Image, _
@@ -219,7 +218,7 @@ Partial Public Class Form1
 									g.Transform = matObj
 									g.DrawImage(PicS_V_h_0_0_3.Image, _
 												New Rectangle(New Point(ch_Teki1_1_V36_4_Val0_0_0_x(ch_Teki1_1_i, ch_Teki1_1_ii) - 3, ch_Teki1_1_V36_4_Val0_0_0_y(ch_Teki1_1_i, ch_Teki1_1_ii) - 11), New Size(16, 32)), _
-												New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
+												New Rectangle(New Point(64, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
 									
 									If ch_Teki1_1_V36_4_Val0_0_0_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 0 Then
 										g.DrawImage(PicMyshot1ygy.Image, _
@@ -238,7 +237,7 @@ Partial Public Class Form1
 									g.Transform = matObj
 									g.DrawImage(PicS_V_h_0_0_2.Image, _
 												New Rectangle(New Point(ch_Teki1_1_V36_4_Val0_0_0_x(ch_Teki1_1_i, ch_Teki1_1_ii) - 3, ch_Teki1_1_V36_4_Val0_0_0_y(ch_Teki1_1_i, ch_Teki1_1_ii) - 11), New Size(16, 32)), _
-												New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
+												New Rectangle(New Point(64, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
 									
 									If ch_Teki1_1_V36_4_Val0_0_0_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 0 Then
 										g.DrawImage(PicMyshot1ygy.Image, _
@@ -257,7 +256,7 @@ Partial Public Class Form1
 									g.Transform = matObj
 									g.DrawImage(PicS_V_h_0_0_1.Image, _
 												New Rectangle(New Point(ch_Teki1_1_V36_4_Val0_0_0_x(ch_Teki1_1_i, ch_Teki1_1_ii) - 3, ch_Teki1_1_V36_4_Val0_0_0_y(ch_Teki1_1_i, ch_Teki1_1_ii) - 11), New Size(16, 32)), _
-												New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
+												New Rectangle(New Point(64, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
 									
 									If ch_Teki1_1_V36_4_Val0_0_0_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 0 Then
 										g.DrawImage(PicMyshot1ygy.Image, _
@@ -284,11 +283,10 @@ Partial Public Class Form1
 				For ch_Teki1_1_ii As Integer = 0 To 143
 					
 					' This set draws row ch_Teki1_1_num, rows num + 91 to num + 95, and rows from
-					' num + 101 up to ch_Jiki1_1_Bakuhatuen1_1_0_MAX. Rows above ch_Teki1_1_MAX
-					' are still cut off by the loop bound.
+					' num + 101 up to 160. Rows above ch_Teki1_1_MAX are still cut off by the loop bound.
 					If ch_Teki1_1_i = ch_Teki1_1_num - 0 Or _
 					  (ch_Teki1_1_i >= ch_Teki1_1_num + 91 And ch_Teki1_1_i <= ch_Teki1_1_num + 95) Or _
-					  (ch_Teki1_1_i >= ch_Teki1_1_num + 101 And ch_Teki1_1_i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Then
+					  (ch_Teki1_1_i >= ch_Teki1_1_num + 101 And ch_Teki1_1_i <= 160) Then
 						
 						'”ð‘Ö^ŽÀ’e
 						If ch_Teki1_1_V36_4_Val0_0_1_active(ch_Teki1_1_i, ch_Teki1_1_ii) = 1 Then
@@ -304,7 +302,7 @@ Partial Public Class Form1
 									g.Transform = matObj
 									g.DrawImage(PicS_V_h_0_0_2.Image, _
 												New Rectangle(New Point(ch_Teki1_1_V36_4_Val0_0_1_x(ch_Teki1_1_i, ch_Teki1_1_ii) - 3, ch_Teki1_1_V36_4_Val0_0_1_y(ch_Teki1_1_i, ch_Teki1_1_ii) - 11), New Size(16, 32)), _
-												New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
+												New Rectangle(New Point(64, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
 									
 									If ch_Teki1_1_V36_4_Val0_0_1_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 0 Then
 										g.DrawImage(PicMyshot1ygy.Image, _
@@ -325,7 +323,7 @@ Partial Public Class Form1
 									g.Transform = matObj
 									g.DrawImage(PicS_V_h_0_0_1.Image, _
 												New Rectangle(New Point(ch_Teki1_1_V36_4_Val0_0_1_x(ch_Teki1_1_i, ch_Teki1_1_ii) - 3, ch_Teki1_1_V36_4_Val0_0_1_y(ch_Teki1_1_i, ch_Teki1_1_ii) - 11), New Size(16, 32)), _
-												New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
+												New Rectangle(New Point(64, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
 									
 									If ch_Teki1_1_V36_4_Val0_0_1_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 0 Then
 										g.DrawImage(PicMyshot1ygy.Image, _
@@ -344,7 +342,7 @@ Partial Public Class Form1
 									g.Transform = matObj
 									g.DrawImage(PicS_V_h_0_0_3.Image, _
 												New Rectangle(New Point(ch_Teki1_1_V36_4_Val0_0_1_x(ch_Teki1_1_i, ch_Teki1_1_ii) - 3, ch_Teki1_1_V36_4_Val0_0_1_y(ch_Teki1_1_i, ch_Teki1_1_ii) - 11), New Size(16, 32)), _
-												New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
+												New Rectangle(New Point(64, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
 									
 									If ch_Teki1_1_V36_4_Val0_0_1_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 0 Then
 										g.DrawImage(PicMyshot1ygy.Image, _
@@ -363,7 +361,7 @@ Partial Public Class Form1
 									g.Transform = matObj
 									g.DrawImage(PicS_V_h_0_0_2.Image, _
 												New Rectangle(New Point(ch_Teki1_1_V36_4_Val0_0_1_x(ch_Teki1_1_i, ch_Teki1_1_ii) - 3, ch_Teki1_1_V36_4_Val0_0_1_y(ch_Teki1_1_i, ch_Teki1_1_ii) - 11), New Size(16, 32)), _
-												New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
+												New Rectangle(New Point(64, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
 									
 									If ch_Teki1_1_V36_4_Val0_0_1_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 0 Then
 										g.DrawImage(PicMyshot1ygy.Image, _
@@ -382,7 +380,7 @@ Partial Public Class Form1
 									g.Transform = matObj
 									g.DrawImage(PicS_V_h_0_0_1.Image, _
 												New Rectangle(New Point(ch_Teki1_1_V36_4_Val0_0_1_x(ch_Teki1_1_i, ch_Teki1_1_ii) - 3, ch_Teki1_1_V36_4_Val0_0_1_y(ch_Teki1_1_i, ch_Teki1_1_ii) - 11), New Size(16, 32)), _
-												New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
+												New Rectangle(New Point(64, (1 - 1) * 32), New Size(16, 32)), GraphicsUnit.Pixel)
 									
 									If ch_Teki1_1_V36_4_Val0_0_1_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 0 Then
 										g.DrawImage(PicMyshot1ygy.Image, _

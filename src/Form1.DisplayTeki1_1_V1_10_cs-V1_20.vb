@@ -55,9 +55,8 @@ Partial Public Class Form1
                 ' skips it.
                 If ch_Teki1_1_V1_10_cs_Val0_0_0_active(cTeki1_1_V1_10_Val0_0_0_No, a) = 1 Then
                     If ch_Teki1_1_V1_10_cs_Val0_0_0_bonbon(cTeki1_1_V1_10_Val0_0_0_No, a) = 0 Then
-                        ' Only stage 7 draws these, for enemy 18 or the enemy whose number equals
-                        ' ch_Teki1_1_V1_2_Val0_0_0_MAX, which is 19.
-                        If m_Back_No = 7 And (cTeki1_1_V1_10_Val0_0_0_No = 18 Or cTeki1_1_V1_10_Val0_0_0_No = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+                        ' Only stage 7 draws these, for enemy 18 or 19.
+                        If m_Back_No = 7 And (cTeki1_1_V1_10_Val0_0_0_No = 18 Or cTeki1_1_V1_10_Val0_0_0_No = 19) Then
                             Dim m As New System.Drawing.Drawing2D.Matrix()
                             ' The pivot is the centre of the 16x32 destination cell, at (x - 3) +
                             ' 8 and (y - 11) + 16. A bullet at (100, 200) therefore turns about
@@ -131,8 +130,7 @@ Partial Public Class Form1
         Next
     End Sub
     ''' <summary>
-    ''' Stage 6 uses the cell at x = 32, and stage 8 uses x = 64 from
-    ''' ch_Teki1_1_Bakuhatuen1_1_0_MAX.
+    ''' Stage 6 uses the cell at x = 32, and stage 8 uses x = 64.
     ''' </summary>
     Public Sub DisplayTeki1_1_V1_10_Val0_0_0(ByVal CanvasWork As Bitmap)
 
@@ -154,7 +152,7 @@ Partial Public Class Form1
                             m.RotateAt(CType(-90 + ch_Teki1_1_V1_10_Val0_0_0_dr(cTeki1_1_V1_10_Val0_0_0_No, a) * 180 / PI, Integer), New Point(ch_Teki1_1_V1_10_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3 + 8, ch_Teki1_1_V1_10_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11 + 16))
                             Dim G As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             G.Transform = m
-                            G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_10_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_10_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
+                            G.DrawImage(PicS_V_h_0_0_2.Image, New Rectangle(New Point(ch_Teki1_1_V1_10_Val0_0_0_x(cTeki1_1_V1_10_Val0_0_0_No, a) - 3, ch_Teki1_1_V1_10_Val0_0_0_y(cTeki1_1_V1_10_Val0_0_0_No, a) - 11), New Size(16, 16 + 16)), New Rectangle(New Point(64, 0), New Size(16, 16 + 16)), Drawing.GraphicsUnit.Pixel)
                             G.Dispose()
                             m.Dispose()
                         End If

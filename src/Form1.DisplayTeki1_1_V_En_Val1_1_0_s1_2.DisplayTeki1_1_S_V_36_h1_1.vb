@@ -54,7 +54,7 @@ For i = 0 To ch_Teki1_1_MAX
         ' The transform must be assigned before DrawImage, otherwise the sprite is drawn
         ' unrotated.
         grx.Transform = Mx
-        grx.DrawImage(Me.PicS_V_h_0_0_3.Image, New Rectangle(New Point(ch_Teki1_1_V_En_Val1_1_0_x(i, j) - 3, ch_Teki1_1_V_En_Val1_1_0_y(i, j) - 11), New Size(16, 32)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+        grx.DrawImage(Me.PicS_V_h_0_0_3.Image, New Rectangle(New Point(ch_Teki1_1_V_En_Val1_1_0_x(i, j) - 3, ch_Teki1_1_V_En_Val1_1_0_y(i, j) - 11), New Size(16, 32)), New Rectangle(New Point(160, 0), New Size(16, 32)), GraphicsUnit.Pixel)
         grx.Dispose()
         Mx.Dispose()
                 End If
@@ -86,7 +86,7 @@ For i = 0 To ch_Teki1_1_MAX
         Mx.RotateAt(CInt(-90 + ch_Teki1_1_V_En_Val1_1_1_dr(i, j) * 180 / Math.PI), New Point(ch_Teki1_1_V_En_Val1_1_1_x(i, j) - 3 + 8, ch_Teki1_1_V_En_Val1_1_1_y(i, j) - 11 + 16))
         grx = Graphics.FromImage(CanvasWork)
         grx.Transform = Mx
-        grx.DrawImage(Me.PicS_V_h_0_0_3.Image, New Rectangle(New Point(ch_Teki1_1_V_En_Val1_1_1_x(i, j) - 3, ch_Teki1_1_V_En_Val1_1_1_y(i, j) - 11), New Size(16, 32)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+        grx.DrawImage(Me.PicS_V_h_0_0_3.Image, New Rectangle(New Point(ch_Teki1_1_V_En_Val1_1_1_x(i, j) - 3, ch_Teki1_1_V_En_Val1_1_1_y(i, j) - 11), New Size(16, 32)), New Rectangle(New Point(160, 0), New Size(16, 32)), GraphicsUnit.Pixel)
         grx.Dispose()
         Mx.Dispose()
         End If
@@ -111,7 +111,7 @@ Public Sub DisplayTeki1_1_S_V_36_h1_1(ByVal CanvasWork As Bitmap)
         For j = 0 To 35
             ' And binds tighter than Or, so this selects i in 15..19, i = 55, 126..130 and
             ' 136..140. Every other index is skipped even if its entry is active.
-            If (i >= 15) And (i <= ch_Teki1_1_V1_2_Val0_0_0_MAX) Or i = 55 Or (i >= 126) And (i <= 130) Or (i >= 136) And (i <= 140) Then
+            If (i >= 15) And (i <= 19) Or i = 55 Or (i >= 126) And (i <= 130) Or (i >= 136) And (i <= 140) Then
             If ch_Teki1_1_V36_Val0_0_0_active(i, j) = 1 Then
                 If ch_Teki1_1_V36_Val0_0_0_bonbon(i, j) = 0 Then
                     If m_Back_No = 1 Then
@@ -222,7 +222,7 @@ Public Sub DisplayTeki1_1_S_V_36_h1_1(ByVal CanvasWork As Bitmap)
             ' The second set uses its own index ranges: 15..19, 55, 146..150 and 156..160. Its
             ' upper bound is the same constant used as a sprite offset in
             ' DisplayTeki1_1_V_En_Val1_1_0_s1_2.
-            If (i >= 15) And (i <= ch_Teki1_1_V1_2_Val0_0_0_MAX) Or i = 55 Or (i >= 146) And (i <= 150) Or (i >= 156) And (i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Then
+            If (i >= 15) And (i <= 19) Or i = 55 Or (i >= 146) And (i <= 150) Or (i >= 156) And (i <= 160) Then
             If ch_Teki1_1_V36_Val0_0_1_active(i, j) = 1 Then
                 If ch_Teki1_1_V36_Val0_0_1_bonbon(i, j) = 0 Then
                     If m_Back_No = 1 Then

@@ -416,7 +416,7 @@ Partial Public Class Form1
                         PutItem1_1_55(i, -160, (-300))
                     End If
                     If i >= 0 + 36 * 3 And i <= 35 + 36 * 3 Then
-                        PutItem1_1_55(i, ch_Jiki1_1_Bakuhatuen1_1_0_MAX, (-300))
+                        PutItem1_1_55(i, 160, (-300))
                     End If
                     If i >= 0 + 36 * 4 And i <= 35 + 36 * 4 Then
                         PutItem1_1_55(i, (-110), (-60))
@@ -767,7 +767,7 @@ Partial Public Class Form1
                     ' Random.Next(n) returns 0..n-1 and throws if n is negative, so the difference
                     ' of two draws minus 8 averages -8. dy = Next(96) - Next(32) - 8 lies in
                     ' -39..87, mostly downward; e.g. 50 - 10 - 8 = 32.
-                    ch_Raystar1_1_Bakuhatuen1_1_0_dx(i, j) = (r.Next(ch_Teki1_1_Bakuhatuen1_1_0_MAX) - r.Next(ch_Teki1_1_Bakuhatuen1_1_0_MAX)) - 8
+                    ch_Raystar1_1_Bakuhatuen1_1_0_dx(i, j) = (r.Next(64) - r.Next(64)) - 8
                     ch_Raystar1_1_Bakuhatuen1_1_0_dy(i, j) = (r.Next(56 + 40) - r.Next(16 + 16)) - 8
 
 

@@ -74,7 +74,7 @@ Partial Public Class Form1
         End If
         If ch_Jbk1_1_BW_Val0_0_1_cnt = 40 Then
             ' The constant equals 19, which keeps the one-slot-per-two-ticks pattern.
-            PutJbk1_1_BW_Val0_0_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+            PutJbk1_1_BW_Val0_0_1(19)
         End If
         If ch_Jbk1_1_BW_Val0_0_1_cnt = 42 Then
             PutJbk1_1_BW_Val0_0_1(20)
@@ -110,7 +110,7 @@ Partial Public Class Form1
             PutJbk1_1_BW_Val0_0_1(30)
         End If
         ' The constant equals 64, so slot 31 fires on tick 64 like its neighbours.
-        If ch_Jbk1_1_BW_Val0_0_1_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+        If ch_Jbk1_1_BW_Val0_0_1_cnt = 64 Then
             PutJbk1_1_BW_Val0_0_1(31)
         End If
         If ch_Jbk1_1_BW_Val0_0_1_cnt = 66 Then
@@ -359,7 +359,7 @@ Partial Public Class Form1
         End If
         If ch_Jbk1_1_BW2_Val0_0_0_cnt = 40 Then
             ' The constant's value is 19, which matches the partner 19 + 36.
-            PutJbk1_1_BW2_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+            PutJbk1_1_BW2_Val0_0_0(19)
             PutJbk1_1_BW2_Val0_0_0(19 + 36)
         End If
         If ch_Jbk1_1_BW2_Val0_0_0_cnt = 42 Then
@@ -377,7 +377,7 @@ Partial Public Class Form1
         If ch_Jbk1_1_BW2_Val0_0_0_cnt = 48 Then
             PutJbk1_1_BW2_Val0_0_0(23)
             ' The constant's value is 59, which is 23 + 36.
-            PutJbk1_1_BW2_Val0_0_0(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+            PutJbk1_1_BW2_Val0_0_0(59)
         End If
         If ch_Jbk1_1_BW2_Val0_0_0_cnt = 50 Then
             PutJbk1_1_BW2_Val0_0_0(24)
@@ -399,7 +399,7 @@ Partial Public Class Form1
             PutJbk1_1_BW2_Val0_0_0(28)
             ' The constant's value is 64, which is 28 + 36. The same constant also serves as tick
             ' 64 below.
-            PutJbk1_1_BW2_Val0_0_0(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+            PutJbk1_1_BW2_Val0_0_0(64)
         End If
         If ch_Jbk1_1_BW2_Val0_0_0_cnt = 60 Then
             PutJbk1_1_BW2_Val0_0_0(29)
@@ -410,7 +410,7 @@ Partial Public Class Form1
             PutJbk1_1_BW2_Val0_0_0(30 + 36)
         End If
 
-        If ch_Jbk1_1_BW2_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+        If ch_Jbk1_1_BW2_Val0_0_0_cnt = 64 Then
             PutJbk1_1_BW2_Val0_0_0(31)
             PutJbk1_1_BW2_Val0_0_0(31 + 36)
         End If

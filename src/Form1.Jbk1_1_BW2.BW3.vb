@@ -86,7 +86,7 @@ Partial Public Class Form1
                 PutJbk1_1_BW2_Val0_0_1(54)
             End If
             If ch_Jbk1_1_BW2_Val0_0_1_cnt = 40 Then
-                PutJbk1_1_BW2_Val0_0_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutJbk1_1_BW2_Val0_0_1(19)
                 PutJbk1_1_BW2_Val0_0_1(55)
             End If
             If ch_Jbk1_1_BW2_Val0_0_1_cnt = 42 Then
@@ -103,7 +103,7 @@ Partial Public Class Form1
             End If
             If ch_Jbk1_1_BW2_Val0_0_1_cnt = 48 Then
                 PutJbk1_1_BW2_Val0_0_1(23)
-                PutJbk1_1_BW2_Val0_0_1(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                PutJbk1_1_BW2_Val0_0_1(59)
             End If
             If ch_Jbk1_1_BW2_Val0_0_1_cnt = 50 Then
                 PutJbk1_1_BW2_Val0_0_1(24)
@@ -123,7 +123,7 @@ Partial Public Class Form1
             End If
             If ch_Jbk1_1_BW2_Val0_0_1_cnt = 58 Then
                 PutJbk1_1_BW2_Val0_0_1(28)
-                PutJbk1_1_BW2_Val0_0_1(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                PutJbk1_1_BW2_Val0_0_1(64)
             End If
             If ch_Jbk1_1_BW2_Val0_0_1_cnt = 60 Then
                 PutJbk1_1_BW2_Val0_0_1(29)
@@ -133,7 +133,7 @@ Partial Public Class Form1
                 PutJbk1_1_BW2_Val0_0_1(30)
                 PutJbk1_1_BW2_Val0_0_1(66)
             End If
-            If ch_Jbk1_1_BW2_Val0_0_1_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            If ch_Jbk1_1_BW2_Val0_0_1_cnt = 64 Then
                 PutJbk1_1_BW2_Val0_0_1(31)
                 PutJbk1_1_BW2_Val0_0_1(67)
             End If
@@ -392,7 +392,7 @@ Partial Public Class Form1
                 PutJbk1_1_BW3_Val0_0_0(90)
             End If
             If ch_Jbk1_1_BW3_Val0_0_0_cnt = 40 Then
-                PutJbk1_1_BW3_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutJbk1_1_BW3_Val0_0_0(19)
                 PutJbk1_1_BW3_Val0_0_0(55)
                 PutJbk1_1_BW3_Val0_0_0(91)
             End If
@@ -413,7 +413,7 @@ Partial Public Class Form1
             End If
             If ch_Jbk1_1_BW3_Val0_0_0_cnt = 48 Then
                 PutJbk1_1_BW3_Val0_0_0(23)
-                PutJbk1_1_BW3_Val0_0_0(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                PutJbk1_1_BW3_Val0_0_0(59)
                 PutJbk1_1_BW3_Val0_0_0(95)
             End If
             If ch_Jbk1_1_BW3_Val0_0_0_cnt = 50 Then
@@ -434,11 +434,11 @@ Partial Public Class Form1
             If ch_Jbk1_1_BW3_Val0_0_0_cnt = 56 Then
                 PutJbk1_1_BW3_Val0_0_0(27)
                 PutJbk1_1_BW3_Val0_0_0(63)
-                PutJbk1_1_BW3_Val0_0_0(ch_Teki1_1_V1_10_cs_Val0_0_0_MAX)
+                PutJbk1_1_BW3_Val0_0_0(99)
             End If
             If ch_Jbk1_1_BW3_Val0_0_0_cnt = 58 Then
                 PutJbk1_1_BW3_Val0_0_0(28)
-                PutJbk1_1_BW3_Val0_0_0(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                PutJbk1_1_BW3_Val0_0_0(64)
                 PutJbk1_1_BW3_Val0_0_0(100)
             End If
             If ch_Jbk1_1_BW3_Val0_0_0_cnt = 60 Then
@@ -451,7 +451,7 @@ Partial Public Class Form1
                 PutJbk1_1_BW3_Val0_0_0(66)
                 PutJbk1_1_BW3_Val0_0_0(102)
             End If
-            If ch_Jbk1_1_BW3_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            If ch_Jbk1_1_BW3_Val0_0_0_cnt = 64 Then
                 PutJbk1_1_BW3_Val0_0_0(31)
                 PutJbk1_1_BW3_Val0_0_0(67)
                 PutJbk1_1_BW3_Val0_0_0(103)

@@ -105,9 +105,8 @@ Partial Public Class Form1
             Call PutJbk1_1_BW5_Val0_0_0(11)
             Call PutJbk1_1_BW5_Val0_0_0(47)
             Call PutJbk1_1_BW5_Val0_0_0(83)
-            ' 119 fills slot 11+108 of this burst. The constant supplies only the value, so
-            ' changing ch_Teki1_1_V1_6_Val0_0_0_MAX moves this bullet to another slot.
-            Call PutJbk1_1_BW5_Val0_0_0(ch_Teki1_1_V1_6_Val0_0_0_MAX)
+            ' 119 fills slot 11+108 of this burst.
+            Call PutJbk1_1_BW5_Val0_0_0(119)
             Call PutJbk1_1_BW5_Val0_0_0(155)
         End If
         If ch_Jbk1_1_BW5_Val0_0_0_cnt = 26 Then
@@ -143,8 +142,8 @@ Partial Public Class Form1
             Call PutJbk1_1_BW5_Val0_0_0(52)
             Call PutJbk1_1_BW5_Val0_0_0(88)
             Call PutJbk1_1_BW5_Val0_0_0(124)
-            ' 160 is slot 16+144 of this burst, taken from ch_Jiki1_1_Bakuhatuen1_1_0_MAX.
-            Call PutJbk1_1_BW5_Val0_0_0(ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+            ' 160 is slot 16+144 of this burst.
+            Call PutJbk1_1_BW5_Val0_0_0(160)
         End If
         If ch_Jbk1_1_BW5_Val0_0_0_cnt = 36 Then
             Call PutJbk1_1_BW5_Val0_0_0(17)
@@ -161,8 +160,8 @@ Partial Public Class Form1
             Call PutJbk1_1_BW5_Val0_0_0(162)
         End If
         If ch_Jbk1_1_BW5_Val0_0_0_cnt = 40 Then
-            ' 19 is slot 19+0 of this burst, taken from ch_Teki1_1_V1_2_Val0_0_0_MAX.
-            Call PutJbk1_1_BW5_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+            ' 19 is slot 19+0 of this burst.
+            Call PutJbk1_1_BW5_Val0_0_0(19)
             Call PutJbk1_1_BW5_Val0_0_0(55)
             Call PutJbk1_1_BW5_Val0_0_0(91)
             Call PutJbk1_1_BW5_Val0_0_0(127)
@@ -191,8 +190,8 @@ Partial Public Class Form1
         End If
         If ch_Jbk1_1_BW5_Val0_0_0_cnt = 48 Then
             Call PutJbk1_1_BW5_Val0_0_0(23)
-            ' 59 is slot 23+36 of this burst, taken from ch_Teki1_1_V1_6_cs_Val0_0_0_MAX.
-            Call PutJbk1_1_BW5_Val0_0_0(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+            ' 59 is slot 23+36 of this burst.
+            Call PutJbk1_1_BW5_Val0_0_0(59)
             Call PutJbk1_1_BW5_Val0_0_0(95)
             Call PutJbk1_1_BW5_Val0_0_0(131)
             Call PutJbk1_1_BW5_Val0_0_0(167)
@@ -221,15 +220,15 @@ Partial Public Class Form1
         If ch_Jbk1_1_BW5_Val0_0_0_cnt = 56 Then
             Call PutJbk1_1_BW5_Val0_0_0(27)
             Call PutJbk1_1_BW5_Val0_0_0(63)
-            ' 99 is slot 27+72 of this burst, taken from ch_Teki1_1_V1_10_cs_Val0_0_0_MAX.
-            Call PutJbk1_1_BW5_Val0_0_0(ch_Teki1_1_V1_10_cs_Val0_0_0_MAX)
+            ' 99 is slot 27+72 of this burst.
+            Call PutJbk1_1_BW5_Val0_0_0(99)
             Call PutJbk1_1_BW5_Val0_0_0(135)
             Call PutJbk1_1_BW5_Val0_0_0(171)
         End If
         If ch_Jbk1_1_BW5_Val0_0_0_cnt = 58 Then
             Call PutJbk1_1_BW5_Val0_0_0(28)
-            ' 64 is slot 28+36 of this burst, taken from ch_Teki1_1_Bakuhatuen1_1_0_MAX.
-            Call PutJbk1_1_BW5_Val0_0_0(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+            ' 64 is slot 28+36 of this burst.
+            Call PutJbk1_1_BW5_Val0_0_0(64)
             Call PutJbk1_1_BW5_Val0_0_0(100)
             Call PutJbk1_1_BW5_Val0_0_0(136)
             Call PutJbk1_1_BW5_Val0_0_0(172)
@@ -248,9 +247,8 @@ Partial Public Class Form1
             Call PutJbk1_1_BW5_Val0_0_0(138)
             Call PutJbk1_1_BW5_Val0_0_0(174)
         End If
-        ' This burst fires at count 64, the value of ch_Teki1_1_Bakuhatuen1_1_0_MAX. Changing that
-        ' constant moves this burst or drops it.
-        If ch_Jbk1_1_BW5_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+        ' This burst fires at count 64.
+        If ch_Jbk1_1_BW5_Val0_0_0_cnt = 64 Then
             Call PutJbk1_1_BW5_Val0_0_0(31)
             Call PutJbk1_1_BW5_Val0_0_0(67)
             Call PutJbk1_1_BW5_Val0_0_0(103)

@@ -440,7 +440,7 @@ Partial Public Class Form1
 
             If (ch_Jbkf1_1_BW_Val0_0_0_cnt = 40) Then
 
-                PutJbkf1_1_BW_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutJbkf1_1_BW_Val0_0_0(19)
 
             End If
 
@@ -510,7 +510,7 @@ Partial Public Class Form1
 
             End If
 
-            If (ch_Jbkf1_1_BW_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX) Then
+            If (ch_Jbkf1_1_BW_Val0_0_0_cnt = 64) Then
 
                 PutJbkf1_1_BW_Val0_0_0(31)
 
@@ -823,7 +823,7 @@ Partial Public Class Form1
 
             If (ch_Jbkf1_1_BW_Val0_0_1_cnt = 40) Then
 
-                PutJbkf1_1_BW_Val0_0_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutJbkf1_1_BW_Val0_0_1(19)
 
             End If
 
@@ -893,7 +893,7 @@ Partial Public Class Form1
 
             End If
 
-            If (ch_Jbkf1_1_BW_Val0_0_1_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX) Then
+            If (ch_Jbkf1_1_BW_Val0_0_1_cnt = 64) Then
 
                 PutJbkf1_1_BW_Val0_0_1(31)
 

@@ -190,7 +190,7 @@ Partial Public Class Form1
             End If
 
             If ch_Jbkf1_1_BW2_Val0_0_0_cnt = 40 Then
-                PutJbkf1_1_BW2_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutJbkf1_1_BW2_Val0_0_0(19)
                 PutJbkf1_1_BW2_Val0_0_0(55)
             End If
 
@@ -211,7 +211,7 @@ Partial Public Class Form1
 
             If ch_Jbkf1_1_BW2_Val0_0_0_cnt = 48 Then
                 PutJbkf1_1_BW2_Val0_0_0(23)
-                PutJbkf1_1_BW2_Val0_0_0(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                PutJbkf1_1_BW2_Val0_0_0(59)
             End If
 
             If ch_Jbkf1_1_BW2_Val0_0_0_cnt = 50 Then
@@ -236,7 +236,7 @@ Partial Public Class Form1
 
             If ch_Jbkf1_1_BW2_Val0_0_0_cnt = 58 Then
                 PutJbkf1_1_BW2_Val0_0_0(28)
-                PutJbkf1_1_BW2_Val0_0_0(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                PutJbkf1_1_BW2_Val0_0_0(64)
             End If
 
             If ch_Jbkf1_1_BW2_Val0_0_0_cnt = 60 Then
@@ -249,7 +249,7 @@ Partial Public Class Form1
                 PutJbkf1_1_BW2_Val0_0_0(66)
             End If
 
-            If ch_Jbkf1_1_BW2_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            If ch_Jbkf1_1_BW2_Val0_0_0_cnt = 64 Then
                 PutJbkf1_1_BW2_Val0_0_0(31)
                 PutJbkf1_1_BW2_Val0_0_0(67)
             End If
@@ -515,7 +515,7 @@ Partial Public Class Form1
             End If
 
             If ch_Jbkf1_1_BW2_Val0_0_1_cnt = 40 Then
-                PutJbkf1_1_BW2_Val0_0_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutJbkf1_1_BW2_Val0_0_1(19)
                 PutJbkf1_1_BW2_Val0_0_1(55)
             End If
 
@@ -536,7 +536,7 @@ Partial Public Class Form1
 
             If ch_Jbkf1_1_BW2_Val0_0_1_cnt = 48 Then
                 PutJbkf1_1_BW2_Val0_0_1(23)
-                PutJbkf1_1_BW2_Val0_0_1(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                PutJbkf1_1_BW2_Val0_0_1(59)
             End If
 
             If ch_Jbkf1_1_BW2_Val0_0_1_cnt = 50 Then
@@ -561,7 +561,7 @@ Partial Public Class Form1
 
             If ch_Jbkf1_1_BW2_Val0_0_1_cnt = 58 Then
                 PutJbkf1_1_BW2_Val0_0_1(28)
-                PutJbkf1_1_BW2_Val0_0_1(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                PutJbkf1_1_BW2_Val0_0_1(64)
             End If
 
             If ch_Jbkf1_1_BW2_Val0_0_1_cnt = 60 Then
@@ -574,7 +574,7 @@ Partial Public Class Form1
                 PutJbkf1_1_BW2_Val0_0_1(66)
             End If
 
-            If ch_Jbkf1_1_BW2_Val0_0_1_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            If ch_Jbkf1_1_BW2_Val0_0_1_cnt = 64 Then
                 PutJbkf1_1_BW2_Val0_0_1(31)
                 PutJbkf1_1_BW2_Val0_0_1(67)
             End If

@@ -188,7 +188,7 @@ Partial Public Class Form1
             If ch_Jbkf1_1_BW3_Val0_0_0_cnt = 40 Then
                 ' The constant is 19, which is the slot this step needs. Changing the constant
                 ' moves this spawn.
-                PutJbkf1_1_BW3_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutJbkf1_1_BW3_Val0_0_0(19)
                 PutJbkf1_1_BW3_Val0_0_0(55)
                 PutJbkf1_1_BW3_Val0_0_0(91)
             End If
@@ -211,7 +211,7 @@ Partial Public Class Form1
             If ch_Jbkf1_1_BW3_Val0_0_0_cnt = 48 Then
                 PutJbkf1_1_BW3_Val0_0_0(23)
                 ' The constant is 59, the slot this step needs.
-                PutJbkf1_1_BW3_Val0_0_0(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                PutJbkf1_1_BW3_Val0_0_0(59)
                 PutJbkf1_1_BW3_Val0_0_0(95)
             End If
             If ch_Jbkf1_1_BW3_Val0_0_0_cnt = 50 Then
@@ -233,12 +233,12 @@ Partial Public Class Form1
                 PutJbkf1_1_BW3_Val0_0_0(27)
                 PutJbkf1_1_BW3_Val0_0_0(63)
                 ' The constant is 99, the slot this step needs.
-                PutJbkf1_1_BW3_Val0_0_0(ch_Teki1_1_V1_10_cs_Val0_0_0_MAX)
+                PutJbkf1_1_BW3_Val0_0_0(99)
             End If
             If ch_Jbkf1_1_BW3_Val0_0_0_cnt = 58 Then
                 PutJbkf1_1_BW3_Val0_0_0(28)
                 ' The constant is 64, the slot this step needs.
-                PutJbkf1_1_BW3_Val0_0_0(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                PutJbkf1_1_BW3_Val0_0_0(64)
                 PutJbkf1_1_BW3_Val0_0_0(100)
             End If
             If ch_Jbkf1_1_BW3_Val0_0_0_cnt = 60 Then
@@ -252,7 +252,7 @@ Partial Public Class Form1
                 PutJbkf1_1_BW3_Val0_0_0(102)
             End If
             ' The constant is 64, so this step fires at count 64.
-            If ch_Jbkf1_1_BW3_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            If ch_Jbkf1_1_BW3_Val0_0_0_cnt = 64 Then
                 PutJbkf1_1_BW3_Val0_0_0(31)
                 PutJbkf1_1_BW3_Val0_0_0(67)
                 PutJbkf1_1_BW3_Val0_0_0(103)

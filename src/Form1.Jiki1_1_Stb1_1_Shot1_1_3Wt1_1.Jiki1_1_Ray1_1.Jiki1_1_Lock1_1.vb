@@ -110,7 +110,7 @@ Partial Public Class Form1
 						ch_jiki1_Ray2_ww1_x(ti1_1) = ch_Jiki1_1_Px + 10
 						ch_jiki1_Ray2_ww1_y(ti1_1) = ch_Jiki1_1_Py + 50
 					End If
-					If ti1_1 = 1 Or ti1_1 = 3 Or ti1_1 = 5 Or ti1_1 = 7 Or ti1_1 = 9 Or ti1_1 = 11 Or ti1_1 = 13 Or ti1_1 = 15 Or ti1_1 = 17 Or ti1_1 = ch_Teki1_1_V1_2_Val0_0_0_MAX Or ti1_1 = 21 Or ti1_1 = 23 Or ti1_1 = 25 Or ti1_1 = 27 Or ti1_1 = 29 Or ti1_1 = 31 Or ti1_1 = 33 Or ti1_1 = 35 Or ti1_1 = 37 Or ti1_1 = 39 Or ti1_1 = 41 Or ti1_1 = 43 Or ti1_1 = 45 Or ti1_1 = 47 Or ti1_1 = 49 Or ti1_1 = 51 Or ti1_1 = 53 Or ti1_1 = 55 Then
+					If ti1_1 = 1 Or ti1_1 = 3 Or ti1_1 = 5 Or ti1_1 = 7 Or ti1_1 = 9 Or ti1_1 = 11 Or ti1_1 = 13 Or ti1_1 = 15 Or ti1_1 = 17 Or ti1_1 = 19 Or ti1_1 = 21 Or ti1_1 = 23 Or ti1_1 = 25 Or ti1_1 = 27 Or ti1_1 = 29 Or ti1_1 = 31 Or ti1_1 = 33 Or ti1_1 = 35 Or ti1_1 = 37 Or ti1_1 = 39 Or ti1_1 = 41 Or ti1_1 = 43 Or ti1_1 = 45 Or ti1_1 = 47 Or ti1_1 = 49 Or ti1_1 = 51 Or ti1_1 = 53 Or ti1_1 = 55 Then
 						ch_jiki1_Ray2_ww1_x(ti1_1) = ch_Jiki1_1_Px + 40
 						ch_jiki1_Ray2_ww1_y(ti1_1) = ch_Jiki1_1_Py + 50
 					End If
@@ -149,11 +149,11 @@ Partial Public Class Form1
 						ch_jiki1_Ray2_ww1_x(ti1_1) = ch_Jiki1_1_Px + 10
 						ch_jiki1_Ray2_ww1_y(ti1_1) = ch_Jiki1_1_Py + 50
 					End If
-					If ti1_1 = 1 Or ti1_1 = 3 Or ti1_1 = 5 Or ti1_1 = 7 Or ti1_1 = 9 Or ti1_1 = 11 Or ti1_1 = 13 Or ti1_1 = 15 Or ti1_1 = 17 Or ti1_1 = ch_Teki1_1_V1_2_Val0_0_0_MAX Or ti1_1 = 21 Or ti1_1 = 23 Or ti1_1 = 25 Or ti1_1 = 27 Or ti1_1 = 29 Or ti1_1 = 31 Or ti1_1 = 33 Or ti1_1 = 35 Or ti1_1 = 37 Or ti1_1 = 39 Or ti1_1 = 41 Or ti1_1 = 43 Or ti1_1 = 45 Or ti1_1 = 47 Or ti1_1 = 49 Or ti1_1 = 51 Or ti1_1 = 53 Or ti1_1 = 55 Then
+					If ti1_1 = 1 Or ti1_1 = 3 Or ti1_1 = 5 Or ti1_1 = 7 Or ti1_1 = 9 Or ti1_1 = 11 Or ti1_1 = 13 Or ti1_1 = 15 Or ti1_1 = 17 Or ti1_1 = 19 Or ti1_1 = 21 Or ti1_1 = 23 Or ti1_1 = 25 Or ti1_1 = 27 Or ti1_1 = 29 Or ti1_1 = 31 Or ti1_1 = 33 Or ti1_1 = 35 Or ti1_1 = 37 Or ti1_1 = 39 Or ti1_1 = 41 Or ti1_1 = 43 Or ti1_1 = 45 Or ti1_1 = 47 Or ti1_1 = 49 Or ti1_1 = 51 Or ti1_1 = 53 Or ti1_1 = 55 Then
 						ch_jiki1_Ray2_ww1_x(ti1_1) = ch_Jiki1_1_Px + 40
 						ch_jiki1_Ray2_ww1_y(ti1_1) = ch_Jiki1_1_Py + 50
 					End If
-					For ti1_2 = 0 To ch_Teki1_1_V1_2_Val0_0_0_MAX
+					For ti1_2 = 0 To 19
 						sp_bl_1y_Ray2_ww1_x(ti1_1, ti1_2) = ch_jiki1_Ray2_ww1_x(ti1_1) + 1
 						sp_bl_1y_Ray2_ww1_y(ti1_1, ti1_2) = ch_jiki1_Ray2_ww1_y(ti1_1) + 1
 					Next
@@ -179,12 +179,12 @@ Partial Public Class Form1
 			End If
 		Next
 		For ti1_1 = 0 To 55
-			For ti1_2 = 0 To ch_Teki1_1_V1_2_Val0_0_0_MAX
+			For ti1_2 = 0 To 19
                 If sp_bl_1y_Ray2_ww1_active(ti1_1, ti1_2) = 1 Then
                     ' The window is relative to ti1_2 because segment ti1_2 is launched when St
                     ' equals ti1_2.
                     If bl_Ray2_ww1_St(ti1_1) >= 0 + ti1_2 And bl_Ray2_ww1_St(ti1_1) <= 20 + ti1_2 Then
-                        If ti1_1 = 1 Or ti1_1 = 3 Or ti1_1 = 5 Or ti1_1 = 7 Or ti1_1 = 9 Or ti1_1 = 11 Or ti1_1 = 13 Or ti1_1 = 15 Or ti1_1 = 17 Or ti1_1 = ch_Teki1_1_V1_2_Val0_0_0_MAX Or ti1_1 = 21 Or ti1_1 = 23 Or ti1_1 = 25 Or ti1_1 = 27 Or ti1_1 = 29 Or ti1_1 = 31 Or ti1_1 = 33 Or ti1_1 = 35 Or ti1_1 = 37 Or ti1_1 = 39 Or ti1_1 = 41 Or ti1_1 = 43 Or ti1_1 = 45 Or ti1_1 = 47 Or ti1_1 = 49 Or ti1_1 = 51 Or ti1_1 = 53 Or ti1_1 = 55 Then
+                        If ti1_1 = 1 Or ti1_1 = 3 Or ti1_1 = 5 Or ti1_1 = 7 Or ti1_1 = 9 Or ti1_1 = 11 Or ti1_1 = 13 Or ti1_1 = 15 Or ti1_1 = 17 Or ti1_1 = 19 Or ti1_1 = 21 Or ti1_1 = 23 Or ti1_1 = 25 Or ti1_1 = 27 Or ti1_1 = 29 Or ti1_1 = 31 Or ti1_1 = 33 Or ti1_1 = 35 Or ti1_1 = 37 Or ti1_1 = 39 Or ti1_1 = 41 Or ti1_1 = 43 Or ti1_1 = 45 Or ti1_1 = 47 Or ti1_1 = 49 Or ti1_1 = 51 Or ti1_1 = 53 Or ti1_1 = 55 Then
                             ' 0.1208304866765305 × 26 = π. A segment turns for 21 frames, from St
                             ' = ti1_2 to 20 + ti1_2. Its offset therefore goes from π to π −
                             ' 21π/26 = 5π/26 here, and to the mirror value −5π/26 for even beams,
@@ -256,10 +256,10 @@ Partial Public Class Form1
                         If sp_bl_1y_Ray2_ww1_x(ti1_1, ti1_2) > Screen_Width + 800 Or sp_bl_1y_Ray2_ww1_x(ti1_1, ti1_2) < -800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, ti1_2) > Screen_Height + 800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, ti1_2) < -800 Then
                             sp_bl_1y_Ray2_ww1_active(ti1_1, ti1_2) = 2
                             sp_bl_1y_Ray2_ww1_rot(ti1_1, ti1_2) = 0
-                            ' The whole beam ends only once the segment at index
-                            ' ch_Teki1_1_V1_2_Val0_0_0_MAX is out of bounds as well.
-                            If sp_bl_1y_Ray2_ww1_x(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Width + 800 Or sp_bl_1y_Ray2_ww1_x(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Height + 800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -800 Then
-                                sp_bl_1y_Ray2_ww1_active(ti1_1, ch_Teki1_1_V1_2_Val0_0_0_MAX) = 2
+                            ' The whole beam ends only once the segment at index 19 is out of
+                            ' bounds as well.
+                            If sp_bl_1y_Ray2_ww1_x(ti1_1, 19) > Screen_Width + 800 Or sp_bl_1y_Ray2_ww1_x(ti1_1, 19) < -800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, 19) > Screen_Height + 800 Or sp_bl_1y_Ray2_ww1_y(ti1_1, 19) < -800 Then
+                                sp_bl_1y_Ray2_ww1_active(ti1_1, 19) = 2
                                 bl_Ray2_ww1_Set_Active(ti1_1) = 2
                                 bl_Ray2_ww1_St(ti1_1) = -1000
                                 sp_bl_1y_Ray2_ww1_rot(ti1_1, 20) = 0

@@ -150,7 +150,7 @@ Partial Public Class Form1
 				
 				' A bullet may stray up to 160 past any edge, using the explosion size constant as
 				' the margin, before it is retired.
-				If ch_Lock_Layer_Ob_V6_Val0_0_0_x(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_0_x(i) >= (Screen_Width + ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Or ch_Lock_Layer_Ob_V6_Val0_0_0_y(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_0_y(i) >= (Screen_Height + ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Then
+				If ch_Lock_Layer_Ob_V6_Val0_0_0_x(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_0_x(i) >= (Screen_Width + 160) Or ch_Lock_Layer_Ob_V6_Val0_0_0_y(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_0_y(i) >= (Screen_Height + 160) Then
 					' This is the same far-right parking spot Init uses. Inactive slots are never
 					' moved, so they stay there.
 					ch_Lock_Layer_Ob_V6_Val0_0_0_x(i) = Screen_Width + 2550
@@ -299,7 +299,7 @@ Partial Public Class Form1
 				ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) = ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) + CInt(ch_Lock_Layer_Ob_V6_Val0_0_1_dx(i) * Math.Cos(ch_Lock_Layer_Ob_V6_Val0_0_1_dr(i)))
 				ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) = ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) + CInt(ch_Lock_Layer_Ob_V6_Val0_0_1_dy(i) * Math.Sin(ch_Lock_Layer_Ob_V6_Val0_0_1_dr(i)))
 				
-				If ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) >= (Screen_Width + ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Or ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) >= (Screen_Height + ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Then
+				If ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) >= (Screen_Width + 160) Or ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) <= -160 Or ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) >= (Screen_Height + 160) Then
 					ch_Lock_Layer_Ob_V6_Val0_0_1_x(i) = Screen_Width + 2550
 					ch_Lock_Layer_Ob_V6_Val0_0_1_y(i) = CInt((Screen_Height - 10) / 2)
 					ch_Lock_Layer_Ob_V6_Val0_0_1_active(i) = 0

@@ -54,7 +54,7 @@ Partial Public Class Form1
                 End If
                 If ch_Jbk1_2_Shot1_1_3Wt1_1_Py_St = 13 Then
                     PutJbk1_2Shot1_1_3Wt1_1(18)
-                    PutJbk1_2Shot1_1_3Wt1_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                    PutJbk1_2Shot1_1_3Wt1_1(19)
                     PutJbk1_2Shot1_1_3Wt1_1(20)
                 End If
                 If ch_Jbk1_2_Shot1_1_3Wt1_1_Py_St = 15 Then
@@ -67,7 +67,7 @@ Partial Public Class Form1
                     PutJbk1_2Shot1_1_3Wt1_1(25)
                     PutJbk1_2Shot1_1_3Wt1_1(26)
                 End If
-                If ch_Jbk1_2_Shot1_1_3Wt1_1_Py_St = ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If ch_Jbk1_2_Shot1_1_3Wt1_1_Py_St = 19 Then
                     PutJbk1_2Shot1_1_3Wt1_1(27)
                     PutJbk1_2Shot1_1_3Wt1_1(28)
                     PutJbk1_2Shot1_1_3Wt1_1(29)
@@ -141,7 +141,7 @@ Partial Public Class Form1
                     PutJbk1_2Shot1_1_3Wt1_1(16)
                     PutJbk1_2Shot1_1_3Wt1_1(17)
                     PutJbk1_2Shot1_1_3Wt1_1(18)
-                    PutJbk1_2Shot1_1_3Wt1_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                    PutJbk1_2Shot1_1_3Wt1_1(19)
                 End If
                 If ch_Jbk1_2_Shot1_1_3Wt1_1_Py_St = 9 Then
                     PutJbk1_2Shot1_1_3Wt1_1(20)
@@ -178,7 +178,7 @@ Partial Public Class Form1
                     PutJbk1_2Shot1_1_3Wt1_1(43)
                     PutJbk1_2Shot1_1_3Wt1_1(44)
                 End If
-                If ch_Jbk1_2_Shot1_1_3Wt1_1_Py_St = ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If ch_Jbk1_2_Shot1_1_3Wt1_1_Py_St = 19 Then
                     PutJbk1_2Shot1_1_3Wt1_1(45)
                     PutJbk1_2Shot1_1_3Wt1_1(46)
                     PutJbk1_2Shot1_1_3Wt1_1(47)
@@ -197,14 +197,14 @@ Partial Public Class Form1
                     PutJbk1_2Shot1_1_3Wt1_1(56)
                     PutJbk1_2Shot1_1_3Wt1_1(57)
                     PutJbk1_2Shot1_1_3Wt1_1(58)
-                    PutJbk1_2Shot1_1_3Wt1_1(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                    PutJbk1_2Shot1_1_3Wt1_1(59)
                 End If
                 If ch_Jbk1_2_Shot1_1_3Wt1_1_Py_St = 25 Then
                     PutJbk1_2Shot1_1_3Wt1_1(60)
                     PutJbk1_2Shot1_1_3Wt1_1(61)
                     PutJbk1_2Shot1_1_3Wt1_1(62)
                     PutJbk1_2Shot1_1_3Wt1_1(63)
-                    PutJbk1_2Shot1_1_3Wt1_1(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                    PutJbk1_2Shot1_1_3Wt1_1(64)
                 End If
                 If ch_Jbk1_2_Shot1_1_3Wt1_1_Py_St = 27 Then
                     PutJbk1_2Shot1_1_3Wt1_1(65)
@@ -262,7 +262,7 @@ Partial Public Class Form1
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 9 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 11 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 60 * (10 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 12 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 14 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 60 * (13 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 15 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 17 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 60 * (16 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
-                        If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 18 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 20 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 60 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
+                        If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 18 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 20 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 60 * (19 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 21 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 23 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 60 * (22 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 24 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 26 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 60 * (25 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 27 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 29 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 60 * (28 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
@@ -284,7 +284,7 @@ Partial Public Class Form1
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 9 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 11 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (10 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 12 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 14 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (13 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 15 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 17 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (16 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
-                        If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 18 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 20 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
+                        If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 18 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 20 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (19 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 21 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 23 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (22 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 24 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 26 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (25 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                         If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 27 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 29 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (28 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
@@ -326,7 +326,7 @@ Partial Public Class Form1
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 9 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 11 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (10 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 12 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 14 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (13 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 15 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 17 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (16 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
-                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 18 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 20 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
+                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 18 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 20 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (19 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 21 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 23 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (22 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 24 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 26 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (25 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 27 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 29 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (28 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
@@ -362,7 +362,7 @@ Partial Public Class Form1
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 9 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 11 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (10 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 12 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 14 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (13 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 15 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 17 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (16 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
-                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 18 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 20 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
+                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 18 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 20 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (19 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 21 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 23 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (22 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 24 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 26 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (25 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 27 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 29 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (28 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
@@ -399,7 +399,7 @@ Partial Public Class Form1
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 0 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 4 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (2 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 5 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 9 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (7 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 10 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 14 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (12 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
-                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 15 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (17 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
+                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 15 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 19 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (17 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 20 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 24 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (22 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 25 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 29 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (27 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 30 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 34 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (32 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
@@ -407,8 +407,8 @@ Partial Public Class Form1
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 40 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 44 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (42 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 45 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 49 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (47 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 50 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 54 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (52 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
-                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 55 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (57 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
-                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 60 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (62 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
+                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 55 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 59 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (57 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
+                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 60 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 64 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (62 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 65 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 69 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (67 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 70 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 74 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (72 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 75 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 79 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 40 * (77 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
@@ -426,7 +426,7 @@ Partial Public Class Form1
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 0 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 4 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (2 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 5 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 9 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (7 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 10 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 14 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (12 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
-                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 15 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (17 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
+                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 15 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 19 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (17 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 20 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 24 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (22 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 25 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 29 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (27 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 30 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 34 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (32 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
@@ -434,8 +434,8 @@ Partial Public Class Form1
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 40 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 44 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (42 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 45 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 49 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (47 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 50 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 54 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (52 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
-                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 55 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (57 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
-                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 60 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (62 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
+                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 55 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 59 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (57 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
+                            If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 60 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 64 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (62 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 65 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 69 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (67 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 70 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 74 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (72 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
                             If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct >= 75 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct <= 79 Then ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) = Pi3_2 - 100 * (77 - ch_Jbk1_2_Shot1_1_3Wt1_1_Ct)
@@ -475,15 +475,14 @@ Partial Public Class Form1
                 For ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2 = 0 To ch_Teki1_1_MAX
 
                     ' Enemies 0 to 54 are only hit while their y is between 190 and Screen_Height -
-                    ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX. A hit here does not clear Active, so the
-                    ' shot flies on. It can mark several enemies, and the same enemy again on each
-                    ' call while they overlap.
+                    ' 160. A hit here does not clear Active, so the shot flies on. It can mark several
+                    ' enemies, and the same enemy again on each call while they overlap.
                     If ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2 >= 0 And ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2 <= 54 Then
                         ' A hit needs the shot's 30 by 30 box from (Px, Py) to meet the enemy's
                         ' box, 30 wide by 60 tall, from its own (Px, Py). For example, an enemy at
                         ' x = 100 is reached by shots with Px from 70 to 130.
                         If ch_Teki1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2) >= 190 And
-                        ch_Teki1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2) <= Screen_Height - ch_Jiki1_1_Bakuhatuen1_1_0_MAX And
+                        ch_Teki1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2) <= Screen_Height - 160 And
                         (ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 30 >= ch_Teki1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2) And
                         ch_Jbk1_2_Shot1_1_3Wt1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) <= ch_Teki1_1_Px(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2) + 30 And
                         ch_Jbk1_2_Shot1_1_3Wt1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct) + 30 >= ch_Teki1_1_Py(ch_Jbk1_2_Shot1_1_3Wt1_1_Ct2) And

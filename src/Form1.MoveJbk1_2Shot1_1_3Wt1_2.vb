@@ -50,9 +50,7 @@ Partial Public Class Form1
                 End If
                 If ch_Jbk1_2_Shot1_1_3Wt1_2_Py_St = 13 Then
                     PutJbk1_2Shot1_1_3Wt1_2(18)
-                    ' This slot index comes from ch_Teki1_1_V1_2_Val0_0_0_MAX rather than a
-                    ' literal. Changing that constant changes which bullet slot this volley fills.
-                    PutJbk1_2Shot1_1_3Wt1_2(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                    PutJbk1_2Shot1_1_3Wt1_2(19)
                     PutJbk1_2Shot1_1_3Wt1_2(20)
                 End If
                 If ch_Jbk1_2_Shot1_1_3Wt1_2_Py_St = 15 Then
@@ -65,10 +63,7 @@ Partial Public Class Form1
                     PutJbk1_2Shot1_1_3Wt1_2(25)
                     PutJbk1_2Shot1_1_3Wt1_2(26)
                 End If
-                ' ch_Teki1_1_V1_2_Val0_0_0_MAX is compared here, inside the run of odd counter
-                ' values. Its value decides whether this volley fires at all, so it must not
-                ' change without checking this schedule.
-                If ch_Jbk1_2_Shot1_1_3Wt1_2_Py_St = ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If ch_Jbk1_2_Shot1_1_3Wt1_2_Py_St = 19 Then
                     PutJbk1_2Shot1_1_3Wt1_2(27)
                     PutJbk1_2Shot1_1_3Wt1_2(28)
                     PutJbk1_2Shot1_1_3Wt1_2(29)
@@ -139,7 +134,7 @@ Partial Public Class Form1
                     PutJbk1_2Shot1_1_3Wt1_2(16)
                     PutJbk1_2Shot1_1_3Wt1_2(17)
                     PutJbk1_2Shot1_1_3Wt1_2(18)
-                    PutJbk1_2Shot1_1_3Wt1_2(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                    PutJbk1_2Shot1_1_3Wt1_2(19)
                 End If
                 If ch_Jbk1_2_Shot1_1_3Wt1_2_Py_St = 9 Then
                     PutJbk1_2Shot1_1_3Wt1_2(20)
@@ -176,7 +171,7 @@ Partial Public Class Form1
                     PutJbk1_2Shot1_1_3Wt1_2(43)
                     PutJbk1_2Shot1_1_3Wt1_2(44)
                 End If
-                If ch_Jbk1_2_Shot1_1_3Wt1_2_Py_St = ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If ch_Jbk1_2_Shot1_1_3Wt1_2_Py_St = 19 Then
                     PutJbk1_2Shot1_1_3Wt1_2(45)
                     PutJbk1_2Shot1_1_3Wt1_2(46)
                     PutJbk1_2Shot1_1_3Wt1_2(47)
@@ -195,14 +190,14 @@ Partial Public Class Form1
                     PutJbk1_2Shot1_1_3Wt1_2(56)
                     PutJbk1_2Shot1_1_3Wt1_2(57)
                     PutJbk1_2Shot1_1_3Wt1_2(58)
-                    PutJbk1_2Shot1_1_3Wt1_2(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                    PutJbk1_2Shot1_1_3Wt1_2(59)
                 End If
                 If ch_Jbk1_2_Shot1_1_3Wt1_2_Py_St = 25 Then
                     PutJbk1_2Shot1_1_3Wt1_2(60)
                     PutJbk1_2Shot1_1_3Wt1_2(61)
                     PutJbk1_2Shot1_1_3Wt1_2(62)
                     PutJbk1_2Shot1_1_3Wt1_2(63)
-                    PutJbk1_2Shot1_1_3Wt1_2(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                    PutJbk1_2Shot1_1_3Wt1_2(64)
                 End If
                 If ch_Jbk1_2_Shot1_1_3Wt1_2_Py_St = 27 Then
                     PutJbk1_2Shot1_1_3Wt1_2(65)
@@ -269,7 +264,7 @@ Partial Public Class Form1
                             ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (60 * (16 - k))
                         End If
                         If k >= 18 And k <= 20 Then
-                            ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (60 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - k))
+                            ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (60 * (19 - k))
                         End If
                         If k >= 21 And k <= 23 Then
                             ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (60 * (22 - k))
@@ -322,7 +317,7 @@ Partial Public Class Form1
                             ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (100 * (16 - k))
                         End If
                         If k >= 18 And k <= 20 Then
-                            ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (100 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - k))
+                            ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (100 * (19 - k))
                         End If
                         If k >= 21 And k <= 23 Then
                             ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (100 * (22 - k))
@@ -391,7 +386,7 @@ Partial Public Class Form1
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (40 * (16 - k))
                             End If
                             If k >= 18 And k <= 20 Then
-                                ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (40 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - k))
+                                ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (40 * (19 - k))
                             End If
                             If k >= 21 And k <= 23 Then
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (40 * (22 - k))
@@ -463,7 +458,7 @@ Partial Public Class Form1
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (100 * (16 - k))
                             End If
                             If k >= 18 And k <= 20 Then
-                                ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (100 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - k))
+                                ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (100 * (19 - k))
                             End If
                             If k >= 21 And k <= 23 Then
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (100 * (22 - k))
@@ -529,10 +524,7 @@ Partial Public Class Form1
                             If k >= 10 And k <= 14 Then
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (40 * (12 - k))
                             End If
-                            ' The group end here is ch_Teki1_1_V1_2_Val0_0_0_MAX, and the ends for
-                            ' the groups starting at 55 and 60 are also constants. Changing any of
-                            ' them shifts which slots get an angle.
-                            If k >= 15 And k <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                            If k >= 15 And k <= 19 Then
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (40 * (17 - k))
                             End If
                             If k >= 20 And k <= 24 Then
@@ -556,10 +548,10 @@ Partial Public Class Form1
                             If k >= 50 And k <= 54 Then
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (40 * (52 - k))
                             End If
-                            If k >= 55 And k <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then
+                            If k >= 55 And k <= 59 Then
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (40 * (57 - k))
                             End If
-                            If k >= 60 And k <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+                            If k >= 60 And k <= 64 Then
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (40 * (62 - k))
                             End If
                             If k >= 65 And k <= 69 Then
@@ -594,7 +586,7 @@ Partial Public Class Form1
                             If k >= 10 And k <= 14 Then
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (100 * (12 - k))
                             End If
-                            If k >= 15 And k <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                            If k >= 15 And k <= 19 Then
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (100 * (17 - k))
                             End If
                             If k >= 20 And k <= 24 Then
@@ -618,10 +610,10 @@ Partial Public Class Form1
                             If k >= 50 And k <= 54 Then
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (100 * (52 - k))
                             End If
-                            If k >= 55 And k <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then
+                            If k >= 55 And k <= 59 Then
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (100 * (57 - k))
                             End If
-                            If k >= 60 And k <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+                            If k >= 60 And k <= 64 Then
                                 ch_Jbk1_2_Shot1_1_3Wt1_2_Dr(k) = (270 * Math.PI / 180) - (100 * (62 - k))
                             End If
                             If k >= 65 And k <= 69 Then
@@ -661,13 +653,12 @@ Partial Public Class Form1
                 'enemy1_1
                 For i = 0 To (ch_Teki1_1_MAX)
                     ' Enemies 0 to 54 do not consume the bullet, so it passes through and can hit
-                    ' more. They are only checked between y = 190 and Screen_Height minus
-                    ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX.
+                    ' more. They are only checked between y = 190 and Screen_Height minus 160.
                     If i >= 0 And i <= 54 Then
                         ' Hit box: the bullet is 30 by 30 at (Px, Py) and the enemy is 30 wide by
                         ' 60 tall. The edge tests use >= and <=, so boxes that only touch count as
                         ' a hit.
-                        If ch_Teki1_1_Py(i) >= 190 And ch_Teki1_1_Py(i) <= (Screen_Height - ch_Jiki1_1_Bakuhatuen1_1_0_MAX) And (ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 30 >= ch_Teki1_1_Px(i) And ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) <= ch_Teki1_1_Px(i) + 30 And ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + 30 >= ch_Teki1_1_Py(i) And ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) <= ch_Teki1_1_Py(i) + 60) Then
+                        If ch_Teki1_1_Py(i) >= 190 And ch_Teki1_1_Py(i) <= (Screen_Height - 160) And (ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) + 30 >= ch_Teki1_1_Px(i) And ch_Jbk1_2_Shot1_1_3Wt1_2_Px(k) <= ch_Teki1_1_Px(i) + 30 And ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) + 30 >= ch_Teki1_1_Py(i) And ch_Jbk1_2_Shot1_1_3Wt1_2_Py(k) <= ch_Teki1_1_Py(i) + 60) Then
                             ' With m_Laser_On = 1, enemies 0 to 54 are destroyed only in the range
                             ' 31 to 36. The others are hit but not destroyed.
                             If m_Laser_On = 0 Then

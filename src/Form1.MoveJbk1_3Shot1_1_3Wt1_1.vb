@@ -79,7 +79,7 @@ Partial Public Class Form1
                 If ch_Jbk1_3_Shot1_1_3Wt1_1_Py_St = 13 Then
 
                     PutJbk1_3Shot1_1_3Wt1_1(18)
-                    PutJbk1_3Shot1_1_3Wt1_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                    PutJbk1_3Shot1_1_3Wt1_1(19)
                     PutJbk1_3Shot1_1_3Wt1_1(20)
 
                 End If
@@ -102,7 +102,7 @@ Partial Public Class Form1
 
                 ' This wave is keyed on a named value instead of a literal. It fires only if that
                 ' value equals a tick the timer reaches, meaning 1 to 32.
-                If ch_Jbk1_3_Shot1_1_3Wt1_1_Py_St = ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If ch_Jbk1_3_Shot1_1_3Wt1_1_Py_St = 19 Then
 
                     PutJbk1_3Shot1_1_3Wt1_1(27)
                     PutJbk1_3Shot1_1_3Wt1_1(28)
@@ -204,7 +204,7 @@ Partial Public Class Form1
                     PutJbk1_3Shot1_1_3Wt1_1(16)
                     PutJbk1_3Shot1_1_3Wt1_1(17)
                     PutJbk1_3Shot1_1_3Wt1_1(18)
-                    PutJbk1_3Shot1_1_3Wt1_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                    PutJbk1_3Shot1_1_3Wt1_1(19)
 
                 End If
 
@@ -258,7 +258,7 @@ Partial Public Class Form1
 
                 End If
 
-                If ch_Jbk1_3_Shot1_1_3Wt1_1_Py_St = ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If ch_Jbk1_3_Shot1_1_3Wt1_1_Py_St = 19 Then
 
                     PutJbk1_3Shot1_1_3Wt1_1(45)
                     PutJbk1_3Shot1_1_3Wt1_1(46)
@@ -284,7 +284,7 @@ Partial Public Class Form1
                     PutJbk1_3Shot1_1_3Wt1_1(56)
                     PutJbk1_3Shot1_1_3Wt1_1(57)
                     PutJbk1_3Shot1_1_3Wt1_1(58)
-                    PutJbk1_3Shot1_1_3Wt1_1(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                    PutJbk1_3Shot1_1_3Wt1_1(59)
                 End If
 
                 If ch_Jbk1_3_Shot1_1_3Wt1_1_Py_St = 25 Then
@@ -293,7 +293,7 @@ Partial Public Class Form1
                     PutJbk1_3Shot1_1_3Wt1_1(61)
                     PutJbk1_3Shot1_1_3Wt1_1(62)
                     PutJbk1_3Shot1_1_3Wt1_1(63)
-                    PutJbk1_3Shot1_1_3Wt1_1(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                    PutJbk1_3Shot1_1_3Wt1_1(64)
                 End If
 
                 If ch_Jbk1_3_Shot1_1_3Wt1_1_Py_St = 27 Then
@@ -372,7 +372,7 @@ Partial Public Class Form1
                             Pi3_2 - 60 * (16 - i)
 
                         If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            Pi3_2 - 60 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i)
+                            Pi3_2 - 60 * (19 - i)
 
                         If i >= 21 And i <= 23 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
                             Pi3_2 - 60 * (22 - i)
@@ -430,7 +430,7 @@ Partial Public Class Form1
                             Pi3_2 - 100 * (16 - i)
 
                         If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                            Pi3_2 - 100 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i)
+                            Pi3_2 - 100 * (19 - i)
 
                         If i >= 21 And i <= 23 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
                             Pi3_2 - 100 * (22 - i)
@@ -511,7 +511,7 @@ Partial Public Class Form1
                                 Pi3_2 - 40 * (16 - i)
 
                             If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                Pi3_2 - 40 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i)
+                                Pi3_2 - 40 * (19 - i)
 
                             If i >= 21 And i <= 23 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
                                 Pi3_2 - 40 * (22 - i)
@@ -590,7 +590,7 @@ Partial Public Class Form1
                                 Pi3_2 - 100 * (16 - i)
 
                             If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
-                                Pi3_2 - 100 * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i)
+                                Pi3_2 - 100 * (19 - i)
 
                             If i >= 21 And i <= 23 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
                                 Pi3_2 - 100 * (22 - i)
@@ -673,7 +673,7 @@ Partial Public Class Form1
 
                             ' Some group bounds are named values instead of literals. Each group
                             ' must still match the five slots its wave fires.
-                            If i >= 15 And i <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
+                            If i >= 15 And i <= 19 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
                                 Pi3_2 - 40 * (17 - i)
 
                             If i >= 20 And i <= 24 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
@@ -697,10 +697,10 @@ Partial Public Class Form1
                             If i >= 50 And i <= 54 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
                                 Pi3_2 - 40 * (52 - i)
 
-                            If i >= 55 And i <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
+                            If i >= 55 And i <= 59 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
                                 Pi3_2 - 40 * (57 - i)
 
-                            If i >= 60 And i <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
+                            If i >= 60 And i <= 64 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
                                 Pi3_2 - 40 * (62 - i)
 
                             If i >= 65 And i <= 69 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
@@ -742,7 +742,7 @@ Partial Public Class Form1
                             If i >= 10 And i <= 14 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
                                 Pi3_2 - 100 * (12 - i)
 
-                            If i >= 15 And i <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
+                            If i >= 15 And i <= 19 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
                                 Pi3_2 - 100 * (17 - i)
 
                             If i >= 20 And i <= 24 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
@@ -766,10 +766,10 @@ Partial Public Class Form1
                             If i >= 50 And i <= 54 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
                                 Pi3_2 - 100 * (52 - i)
 
-                            If i >= 55 And i <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
+                            If i >= 55 And i <= 59 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
                                 Pi3_2 - 100 * (57 - i)
 
-                            If i >= 60 And i <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
+                            If i >= 60 And i <= 64 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
                                 Pi3_2 - 100 * (62 - i)
 
                             If i >= 65 And i <= 69 Then ch_Jbk1_3_Shot1_1_3Wt1_1_Dr(i) = _
@@ -829,8 +829,8 @@ Partial Public Class Form1
                     If ii >= 0 And ii <= 54 Then
 
                         ' Enemies count only inside a vertical band that starts at y = 190 and
-                        ' ends ch_Jiki1_1_Bakuhatuen1_1_0_MAX above Screen_Height.
-                        If ch_Teki1_1_Py(ii) >= 190 And ch_Teki1_1_Py(ii) <= Screen_Height - ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
+                        ' ends 160 above Screen_Height.
+                        If ch_Teki1_1_Py(ii) >= 190 And ch_Teki1_1_Py(ii) <= Screen_Height - 160 Then
 
                             ' Overlap test between the bullet's 30 × 30 box at (Px, Py) and the
                             ' enemy's 30-wide, 60-tall box. The bullet stays active here, so it

@@ -146,7 +146,7 @@ Partial Public Class Form1
                         If i >= 9 And i <= 11 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (60 * ((10) - i))
                         If i >= 12 And i <= 14 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (60 * ((13) - i))
                         If i >= 15 And i <= 17 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (60 * ((16) - i))
-                        If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (60 * ((ch_Teki1_1_V1_2_Val0_0_0_MAX) - i))
+                        If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (60 * ((19) - i))
                         If i >= 21 And i <= 23 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (60 * ((22) - i))
                         If i >= 24 And i <= 26 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (60 * ((25) - i))
                         If i >= 27 And i <= 29 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (60 * ((28) - i))
@@ -169,7 +169,7 @@ Partial Public Class Form1
                         If i >= 9 And i <= 11 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((10) - i))
                         If i >= 12 And i <= 14 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((13) - i))
                         If i >= 15 And i <= 17 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((16) - i))
-                        If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((ch_Teki1_1_V1_2_Val0_0_0_MAX) - i))
+                        If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((19) - i))
                         If i >= 21 And i <= 23 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((22) - i))
                         If i >= 24 And i <= 26 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((25) - i))
                         If i >= 27 And i <= 29 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((28) - i))
@@ -206,7 +206,7 @@ Partial Public Class Form1
                             If i >= 9 And i <= 11 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (40 * ((10) - i))
                             If i >= 12 And i <= 14 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (40 * ((13) - i))
                             If i >= 15 And i <= 17 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (40 * ((16) - i))
-                            If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (40 * ((ch_Teki1_1_V1_2_Val0_0_0_MAX) - i))
+                            If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (40 * ((19) - i))
                             If i >= 21 And i <= 23 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (40 * ((22) - i))
                             If i >= 24 And i <= 26 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (40 * ((25) - i))
                             If i >= 27 And i <= 29 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (40 * ((28) - i))
@@ -242,7 +242,7 @@ Partial Public Class Form1
                             If i >= 9 And i <= 11 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((10) - i))
                             If i >= 12 And i <= 14 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((13) - i))
                             If i >= 15 And i <= 17 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((16) - i))
-                            If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((ch_Teki1_1_V1_2_Val0_0_0_MAX) - i))
+                            If i >= 18 And i <= 20 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((19) - i))
                             If i >= 21 And i <= 23 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((22) - i))
                             If i >= 24 And i <= 26 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((25) - i))
                             If i >= 27 And i <= 29 Then ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(i) = Pi3_2 - (100 * ((28) - i))
@@ -348,10 +348,10 @@ Partial Public Class Form1
                 ' Every enemy from 0 to ch_Teki1_1_MAX inclusive is tested. The shot box is 30 by
                 ' 30 from its corner, and the enemy box is 30 wide and 60 tall.
                 While ti <= ch_Teki1_1_MAX
-                    ' Enemies 0 to 54 can only be hit while their y lies between 190 and Screen_Height -
-                    ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX.
+                    ' Enemies 0 to 54 can only be hit while their y lies between 190 and
+                    ' Screen_Height - 160.
                     If ti >= 0 And ti <= 54 Then
-                        If ch_Teki1_1_Py(ti) >= 190 And ch_Teki1_1_Py(ti) <= Screen_Height - ch_Jiki1_1_Bakuhatuen1_1_0_MAX And ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 30 >= ch_Teki1_1_Px(ti) And ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) <= ch_Teki1_1_Px(ti) + 30 And ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 30 >= ch_Teki1_1_Py(ti) And ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) <= ch_Teki1_1_Py(ti) + 60 Then
+                        If ch_Teki1_1_Py(ti) >= 190 And ch_Teki1_1_Py(ti) <= Screen_Height - 160 And ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) + 30 >= ch_Teki1_1_Px(ti) And ch_Jbk1_3_Shot1_1_3Wt1_2_Px(i) <= ch_Teki1_1_Px(ti) + 30 And ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) + 30 >= ch_Teki1_1_Py(ti) And ch_Jbk1_3_Shot1_1_3Wt1_2_Py(i) <= ch_Teki1_1_Py(ti) + 60 Then
                             ' The shot is not used up by these enemies and keeps flying through,
                             ' so it can mark several of them in one pass.
                             If m_Laser_On = 0 Then ch_Teki1_1_BonBon(ti) = 1

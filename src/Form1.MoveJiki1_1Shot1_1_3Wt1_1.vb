@@ -46,7 +46,7 @@ Partial Public Class Form1
                 End If
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St = 13 Then
                     PutJiki1_1Shot1_1_3Wt1_1(18)
-                    PutJiki1_1Shot1_1_3Wt1_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                    PutJiki1_1Shot1_1_3Wt1_1(19)
                     PutJiki1_1Shot1_1_3Wt1_1(20)
                 End If
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St = 15 Then
@@ -59,7 +59,7 @@ Partial Public Class Form1
                     PutJiki1_1Shot1_1_3Wt1_1(25)
                     PutJiki1_1Shot1_1_3Wt1_1(26)
                 End If
-                If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St = ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St = 19 Then
                     PutJiki1_1Shot1_1_3Wt1_1(27)
                     PutJiki1_1Shot1_1_3Wt1_1(28)
                     PutJiki1_1Shot1_1_3Wt1_1(29)
@@ -127,7 +127,7 @@ Partial Public Class Form1
                     PutJiki1_1Shot1_1_3Wt1_1(16)
                     PutJiki1_1Shot1_1_3Wt1_1(17)
                     PutJiki1_1Shot1_1_3Wt1_1(18)
-                    PutJiki1_1Shot1_1_3Wt1_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                    PutJiki1_1Shot1_1_3Wt1_1(19)
                 End If
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St = 9 Then
                     PutJiki1_1Shot1_1_3Wt1_1(20)
@@ -164,7 +164,7 @@ Partial Public Class Form1
                     PutJiki1_1Shot1_1_3Wt1_1(43)
                     PutJiki1_1Shot1_1_3Wt1_1(44)
                 End If
-                If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St = ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St = 19 Then
                     PutJiki1_1Shot1_1_3Wt1_1(45)
                     PutJiki1_1Shot1_1_3Wt1_1(46)
                     PutJiki1_1Shot1_1_3Wt1_1(47)
@@ -183,14 +183,14 @@ Partial Public Class Form1
                     PutJiki1_1Shot1_1_3Wt1_1(56)
                     PutJiki1_1Shot1_1_3Wt1_1(57)
                     PutJiki1_1Shot1_1_3Wt1_1(58)
-                    PutJiki1_1Shot1_1_3Wt1_1(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                    PutJiki1_1Shot1_1_3Wt1_1(59)
                 End If
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St = 25 Then
                     PutJiki1_1Shot1_1_3Wt1_1(60)
                     PutJiki1_1Shot1_1_3Wt1_1(61)
                     PutJiki1_1Shot1_1_3Wt1_1(62)
                     PutJiki1_1Shot1_1_3Wt1_1(63)
-                    PutJiki1_1Shot1_1_3Wt1_1(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                    PutJiki1_1Shot1_1_3Wt1_1(64)
                 End If
                 If ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St = 27 Then
                     PutJiki1_1Shot1_1_3Wt1_1(65)
@@ -241,7 +241,7 @@ Partial Public Class Form1
                         If i >= 9 And i <= 11 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((60) * (10 - i))
                         If i >= 12 And i <= 14 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((60) * (13 - i))
                         If i >= 15 And i <= 17 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((60) * (16 - i))
-                        If i >= 18 And i <= 20 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((60) * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i))
+                        If i >= 18 And i <= 20 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((60) * (19 - i))
                         If i >= 21 And i <= 23 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((60) * (22 - i))
                         If i >= 24 And i <= 26 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((60) * (25 - i))
                         If i >= 27 And i <= 29 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((60) * (28 - i))
@@ -262,7 +262,7 @@ Partial Public Class Form1
                         If i >= 9 And i <= 11 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (10 - i))
                         If i >= 12 And i <= 14 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (13 - i))
                         If i >= 15 And i <= 17 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (16 - i))
-                        If i >= 18 And i <= 20 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i))
+                        If i >= 18 And i <= 20 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (19 - i))
                         If i >= 21 And i <= 23 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (22 - i))
                         If i >= 24 And i <= 26 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (25 - i))
                         If i >= 27 And i <= 29 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (28 - i))
@@ -297,7 +297,7 @@ Partial Public Class Form1
                             If i >= 9 And i <= 11 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (10 - i))
                             If i >= 12 And i <= 14 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (13 - i))
                             If i >= 15 And i <= 17 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (16 - i))
-                            If i >= 18 And i <= 20 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i))
+                            If i >= 18 And i <= 20 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (19 - i))
                             If i >= 21 And i <= 23 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (22 - i))
                             If i >= 24 And i <= 26 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (25 - i))
                             If i >= 27 And i <= 29 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (28 - i))
@@ -329,7 +329,7 @@ Partial Public Class Form1
                             If i >= 9 And i <= 11 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (10 - i))
                             If i >= 12 And i <= 14 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (13 - i))
                             If i >= 15 And i <= 17 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (16 - i))
-                            If i >= 18 And i <= 20 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (ch_Teki1_1_V1_2_Val0_0_0_MAX - i))
+                            If i >= 18 And i <= 20 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (19 - i))
                             If i >= 21 And i <= 23 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (22 - i))
                             If i >= 24 And i <= 26 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (25 - i))
                             If i >= 27 And i <= 29 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (28 - i))
@@ -362,7 +362,7 @@ Partial Public Class Form1
                             If i >= 0 And i <= 4 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (2 - i))
                             If i >= 5 And i <= 9 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (7 - i))
                             If i >= 10 And i <= 14 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (12 - i))
-                            If i >= 15 And i <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (17 - i))
+                            If i >= 15 And i <= 19 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (17 - i))
                             If i >= 20 And i <= 24 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (22 - i))
                             If i >= 25 And i <= 29 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (27 - i))
                             If i >= 30 And i <= 34 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (32 - i))
@@ -370,8 +370,8 @@ Partial Public Class Form1
                             If i >= 40 And i <= 44 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (42 - i))
                             If i >= 45 And i <= 49 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (47 - i))
                             If i >= 50 And i <= 54 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (52 - i))
-                            If i >= 55 And i <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (57 - i))
-                            If i >= 60 And i <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (62 - i))
+                            If i >= 55 And i <= 59 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (57 - i))
+                            If i >= 60 And i <= 64 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (62 - i))
                             If i >= 65 And i <= 69 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (67 - i))
                             If i >= 70 And i <= 74 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (72 - i))
                             If i >= 75 And i <= 79 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((40) * (77 - i))
@@ -387,7 +387,7 @@ Partial Public Class Form1
                             If i >= 0 And i <= 4 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (2 - i))
                             If i >= 5 And i <= 9 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (7 - i))
                             If i >= 10 And i <= 14 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (12 - i))
-                            If i >= 15 And i <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (17 - i))
+                            If i >= 15 And i <= 19 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (17 - i))
                             If i >= 20 And i <= 24 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (22 - i))
                             If i >= 25 And i <= 29 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (27 - i))
                             If i >= 30 And i <= 34 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (32 - i))
@@ -395,8 +395,8 @@ Partial Public Class Form1
                             If i >= 40 And i <= 44 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (42 - i))
                             If i >= 45 And i <= 49 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (47 - i))
                             If i >= 50 And i <= 54 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (52 - i))
-                            If i >= 55 And i <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (57 - i))
-                            If i >= 60 And i <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (62 - i))
+                            If i >= 55 And i <= 59 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (57 - i))
+                            If i >= 60 And i <= 64 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (62 - i))
                             If i >= 65 And i <= 69 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (67 - i))
                             If i >= 70 And i <= 74 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (72 - i))
                             If i >= 75 And i <= 79 Then ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(i) = Pi3_2 - ((100) * (77 - i))
@@ -432,10 +432,9 @@ Partial Public Class Form1
                 For i1 As Integer = 0 To ch_Teki1_1_MAX
                     If i1 >= 0 And i1 <= 54 Then
                         ' Enemies 0 to 54 are hit only while their y lies between 190 and Screen_Height
-                        ' minus ch_Jiki1_1_Bakuhatuen1_1_0_MAX. The shot's 30 × 30 box is tested
-                        ' against a 30-wide, 60-tall enemy box. The shot stays active, so it
-                        ' passes through and can hit more enemies.
-                        If ch_Teki1_1_Py(i1) >= 190 And ch_Teki1_1_Py(i1) <= Screen_Height - ch_Jiki1_1_Bakuhatuen1_1_0_MAX And (ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 30 >= ch_Teki1_1_Px(i1) And ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) <= ch_Teki1_1_Px(i1) + 30 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 30 >= ch_Teki1_1_Py(i1) And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) <= ch_Teki1_1_Py(i1) + 60) Then
+                        ' minus 160. The shot's 30 × 30 box is tested against a 30-wide, 60-tall enemy
+                        ' box. The shot stays active, so it passes through and can hit more enemies.
+                        If ch_Teki1_1_Py(i1) >= 190 And ch_Teki1_1_Py(i1) <= Screen_Height - 160 And (ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) + 30 >= ch_Teki1_1_Px(i1) And ch_Jiki1_1_Shot1_1_3Wt1_1_Px(i) <= ch_Teki1_1_Px(i1) + 30 And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) + 30 >= ch_Teki1_1_Py(i1) And ch_Jiki1_1_Shot1_1_3Wt1_1_Py(i) <= ch_Teki1_1_Py(i1) + 60) Then
                             ' With m_Laser_On = 1 only enemies 31 to 36 are marked. Stb is set for
                             ' every overlap either way.
                             If m_Laser_On = 0 Then ch_Teki1_1_BonBon(i1) = 1

@@ -109,9 +109,8 @@ Partial Public Class Form1
                     ch_Teki1_1_Px(ti1_1) += ch_Teki1_1_Dy(ti1_1) / 2 * Math.Cos((Math.PI / 2) + ch_Teki1_1_Mr1_1(ti1_1) * Math.PI / 180)
                     ch_Teki1_1_Py(ti1_1) += ch_Teki1_1_Dy(ti1_1) * 1.54 * Math.Sin((Math.PI / 2) + ch_Teki1_1_Mr1_1(ti1_1) * Math.PI / 180)
                 End If
-                ' This is the same weave with the turn reversed. The upper slot bound is
-                ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX.
-                If ti1_1 >= 156 And ti1_1 <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
+                ' This is the same weave with the turn reversed. The upper slot bound is 160.
+                If ti1_1 >= 156 And ti1_1 <= 160 Then
                     If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 120 Then ch_Teki1_1_Mrt1_1(ti1_1) += 1
                     If ch_Teki1_1_Mrt1_1(ti1_1) >= 1 And ch_Teki1_1_Mrt1_1(ti1_1) <= 30 Then ch_Teki1_1_Mr1_1(ti1_1) -= 3
                     If ch_Teki1_1_Mrt1_1(ti1_1) >= 31 And ch_Teki1_1_Mrt1_1(ti1_1) <= 60 Then ch_Teki1_1_Mr1_1(ti1_1) += 3
@@ -283,10 +282,8 @@ Partial Public Class Form1
         ' This block covers slots 0-125 on any stage above 0.
         If ti1_1 >= 0 And ti1_1 <= 125 Then
             If m_Back_No > 0 Then
-                ' And binds tighter than Or, so this condition is four ranges joined by Or. If
-                ' ch_Teki1_1_V1_2_Val0_0_0_MAX reaches into slots handled by a later block in this
-                ' range, such a slot is moved twice in one frame.
-                If ti1_1 >= 0 And ti1_1 <= 6 Or ti1_1 >= 15 And ti1_1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Or ti1_1 >= 43 And ti1_1 <= 45 Or ti1_1 >= 52 And ti1_1 <= 55 Then
+                ' And binds tighter than Or, so this condition is four ranges joined by Or.
+                If ti1_1 >= 0 And ti1_1 <= 6 Or ti1_1 >= 15 And ti1_1 <= 19 Or ti1_1 >= 43 And ti1_1 <= 45 Or ti1_1 >= 52 And ti1_1 <= 55 Then
 
 
                     ' Slot 55 follows a timed script: it moves straight at 16 per frame during

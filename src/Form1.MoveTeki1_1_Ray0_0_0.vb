@@ -29,7 +29,7 @@ Partial Public Class Form1
                                 End If
                             End If
 
-                            If w0 = 1 Or w0 = 3 Or w0 = 5 Or w0 = 7 Or w0 = 9 Or w0 = 11 Or w0 = 13 Or w0 = 15 Or w0 = 17 Or w0 = ch_Teki1_1_V1_2_Val0_0_0_MAX Or w0 = 21 Or w0 = 23 Or w0 = 25 Or w0 = 27 Or w0 = 29 Or w0 = 31 Or w0 = 33 Or w0 = 35 Or w0 = 37 Or w0 = 39 Or w0 = 41 Or w0 = 43 Or w0 = 45 Or w0 = 47 Or w0 = 49 Or w0 = 51 Or w0 = 53 Or w0 = 55 Then
+                            If w0 = 1 Or w0 = 3 Or w0 = 5 Or w0 = 7 Or w0 = 9 Or w0 = 11 Or w0 = 13 Or w0 = 15 Or w0 = 17 Or w0 = 19 Or w0 = 21 Or w0 = 23 Or w0 = 25 Or w0 = 27 Or w0 = 29 Or w0 = 31 Or w0 = 33 Or w0 = 35 Or w0 = 37 Or w0 = 39 Or w0 = 41 Or w0 = 43 Or w0 = 45 Or w0 = 47 Or w0 = 49 Or w0 = 51 Or w0 = 53 Or w0 = 55 Then
                                 If (vv >= 0 And vv <= 2) Then
                                     ch_Teki1_1_Ray0_0_0_ww0_0_0_x(w0, vv) = ch_Teki1_1_Px(w0) - 5
                                     ch_Teki1_1_Ray0_0_0_ww0_0_0_y(w0, vv) = ch_Teki1_1_Py(w0) - 5
@@ -80,7 +80,7 @@ Partial Public Class Form1
                                     End If
                                 End If
 
-                                If i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = ch_Teki1_1_V1_2_Val0_0_0_MAX Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55 Then
+                                If i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = 19 Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55 Then
                                     If (vv >= 0 And vv <= 2) Then
                                         ch_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv) = ch_Teki1_1_Px(i) - 5
                                         ch_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv) = ch_Teki1_1_Py(i) - 5
@@ -90,7 +90,7 @@ Partial Public Class Form1
                                         ch_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv) = ch_Teki1_1_Py(i) - 5
                                     End If
                                 End If
-                                For mu = 0 To ch_Teki1_1_V1_2_Val0_0_0_MAX
+                                For mu = 0 To 19
                                     sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, mu) = ch_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv) + 1
                                     sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, mu) = ch_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv) + 1
                                 Next mu
@@ -127,7 +127,7 @@ Partial Public Class Form1
             End If
             For i = 0 To 55
                 For vv = 0 To ch_Teki1_1_Ray0_0_0_ww0_0_0_MAX
-                    For px = 0 To ch_Teki1_1_V1_2_Val0_0_0_MAX
+                    For px = 0 To 19
                         If sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active(i, vv, px) = 1 Then
 
                             ' A segment curves only during the 21 ticks after its launch. Segment
@@ -135,7 +135,7 @@ Partial Public Class Form1
                             ' px. St only advances inside the stage 6 block, so on other stages
                             ' these windows stay where they are.
                             If bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv) >= (0 + px) And bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv) <= (20 + px) Then
-                                If i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = ch_Teki1_1_V1_2_Val0_0_0_MAX Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55 Then
+                                If i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = 19 Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55 Then
                                     If (vv >= 0 And vv <= 2) Then
                                         ' Left strands (vv 0 to 2) take pi/21 off Dr each tick and
                                         ' right strands add it. After 21 ticks Dr has gone from pi
@@ -196,7 +196,7 @@ Partial Public Class Form1
                             ' heading only as Dr2 follows the target.
                             If bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv) >= (21 + px) Then
 
-                                If i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = ch_Teki1_1_V1_2_Val0_0_0_MAX Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55 Then
+                                If i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = 19 Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55 Then
                                     If (vv >= 0 And vv <= 2) Then
                                         bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) = bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + (4 + vv) * Math.PI / 180
                                     End If
@@ -226,8 +226,7 @@ Partial Public Class Form1
                                 sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px) = sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(i, vv, px)
                             End If
                             ' Only segments 1 to 16 are tested here. Of the others, only the last
-                            ' one (index ch_Teki1_1_V1_2_Val0_0_0_MAX) is ever switched off, and
-                            ' only through the check below.
+                            ' one (index 19) is ever switched off, and only through the check below.
                             If px >= 1 And px <= 16 Then
                                 ' The margin is 1800 beyond each edge, so a segment can travel far
                                 ' off screen before it is switched off.
@@ -236,8 +235,8 @@ Partial Public Class Form1
                                     sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_rot(i, vv, px) = 0
                                     ' The strand is retired only once its last segment is out of
                                     ' bounds too. Segments still inside keep it running.
-                                    If sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) > (Screen_Width + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -1800 Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) > (Screen_Height + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -1800 Then
-                                        sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active(i, vv, ch_Teki1_1_V1_2_Val0_0_0_MAX) = 2
+                                    If sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, 19) > (Screen_Width + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, 19) < -1800 Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, 19) > (Screen_Height + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, 19) < -1800 Then
+                                        sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active(i, vv, 19) = 2
                                         ' Set_Active 2 keeps the arming loop, which needs 0, from
                                         ' reusing this strand. St = -1000 puts it far outside
                                         ' every launch and curve window.

@@ -44,7 +44,7 @@ Partial Public Class Form1
 								
 							End If
 							
-							If (i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = ch_Teki1_1_V1_2_Val0_0_0_MAX Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55) Then
+							If (i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = 19 Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55) Then
 								If (j >= 0 And j <= 3) Then
 									ch_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j) = ch_Teki1_1_Px(i) - 5
 									ch_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j) = ch_Teki1_1_Py(i) - 5
@@ -104,7 +104,7 @@ Partial Public Class Form1
 									
 								End If
 								
-								If (i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = ch_Teki1_1_V1_2_Val0_0_0_MAX Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55) Then
+								If (i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = 19 Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55) Then
 									If (j >= 0 And j <= 3) Then
 										ch_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j) = ch_Teki1_1_Px(i) - 5
 										ch_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j) = ch_Teki1_1_Py(i) - 5
@@ -115,7 +115,7 @@ Partial Public Class Form1
 									End If
 								End If
 								
-								For wj = 0 To ch_Teki1_1_V1_2_Val0_0_0_MAX
+								For wj = 0 To 19
 									sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, wj) = ch_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j) + 1
 									sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, wj) = ch_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j) + 1
 								Next 
@@ -154,7 +154,7 @@ Partial Public Class Form1
 			For i = 0 To 55
 				
 				For j = 0 To ch_Teki1_1_Ray0_0_1_ww0_0_1_MAX
-					For wj = 0 To ch_Teki1_1_V1_2_Val0_0_0_MAX
+					For wj = 0 To 19
 						If (sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_active(i, j, wj) = 1) Then
 							
 							' Curve phase: each segment's first 21 frames, counted from its own
@@ -162,7 +162,7 @@ Partial Public Class Form1
 							' frame, so the first step happens on the launch frame.
 							If (((bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j) >= 0 + wj) And (bl_Teki1_1_Ray0_0_1_ww0_0_1_St(i, j) <= 20 + wj))) Then
 								
-								If (i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = ch_Teki1_1_V1_2_Val0_0_0_MAX Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55) Then
+								If (i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = 19 Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55) Then
 									If (j >= 0 And j <= 3) Then
 										' Over 21 steps of pi/21, Dr moves from pi to 0 (or to 2
 										' pi on the other side). The heading then matches Dr2 and
@@ -266,8 +266,8 @@ Partial Public Class Form1
 									
 									' The last trail segment is switched off only here, after an
 									' earlier segment has left the area.
-									If (sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Width + 800 Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -800 Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Height + 200) Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -200 Then
-										sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_active(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) = 2
+									If (sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, 19) > Screen_Width + 800 Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_x(i, j, 19) < -800 Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, 19) > Screen_Height + 200) Or sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_y(i, j, 19) < -200 Then
+										sp_bl_1y_Teki1_1_Ray0_0_1_ww0_0_1_active(i, j, 19) = 2
 										
 										
 										bl_Teki1_1_Ray0_0_1_ww0_0_1_Set_Active(i, j) = 2

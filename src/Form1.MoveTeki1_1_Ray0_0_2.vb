@@ -33,7 +33,7 @@ Partial Public Class Form1
                                 End If
                             End If
 
-                            If k = 1 Or k = 3 Or k = 5 Or k = 7 Or k = 9 Or k = 11 Or k = 13 Or k = 15 Or k = 17 Or k = ch_Teki1_1_V1_2_Val0_0_0_MAX Or k = 21 Or k = 23 Or k = 25 Or k = 27 Or k = 29 Or k = 31 Or k = 33 Or k = 35 Or k = 37 Or k = 39 Or k = 41 Or k = 43 Or k = 45 Or k = 47 Or k = 49 Or k = 51 Or k = 53 Or k = 55 Then
+                            If k = 1 Or k = 3 Or k = 5 Or k = 7 Or k = 9 Or k = 11 Or k = 13 Or k = 15 Or k = 17 Or k = 19 Or k = 21 Or k = 23 Or k = 25 Or k = 27 Or k = 29 Or k = 31 Or k = 33 Or k = 35 Or k = 37 Or k = 39 Or k = 41 Or k = 43 Or k = 45 Or k = 47 Or k = 49 Or k = 51 Or k = 53 Or k = 55 Then
                                 If j >= 0 And j <= 4 Then
                                     ch_Teki1_1_Ray0_0_2_ww0_0_2_x(k, j) = ch_Teki1_1_Px(k) - 5
                                     ch_Teki1_1_Ray0_0_2_ww0_0_2_y(k, j) = ch_Teki1_1_Py(k) - 5
@@ -88,7 +88,7 @@ Partial Public Class Form1
                                     End If
                                 End If
 
-                                If i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = ch_Teki1_1_V1_2_Val0_0_0_MAX Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55 Then
+                                If i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = 19 Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55 Then
                                     If j >= 0 And j <= 4 Then
                                         ch_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j) = ch_Teki1_1_Px(i) - 5
                                         ch_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j) = ch_Teki1_1_Py(i) - 5
@@ -100,7 +100,7 @@ Partial Public Class Form1
                                 End If
 
                                 ' k is reused here as the segment index, not the enemy index.
-                                For k = 0 To ch_Teki1_1_V1_2_Val0_0_0_MAX
+                                For k = 0 To 19
                                     sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, k) = ch_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j) + 1.0
                                     sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, k) = ch_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j) + 1.0
                                 Next
@@ -136,14 +136,14 @@ Partial Public Class Form1
 
             For i = 0 To 55
                 For j = 0 To ch_Teki1_1_Ray0_0_2_ww0_0_2_MAX
-                    For k = 0 To ch_Teki1_1_V1_2_Val0_0_0_MAX
+                    For k = 0 To 19
                         If sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_active(i, j, k) = 1 Then
                             ' This is the first 21 frames of a segment's life (St from k to k +
                             ' 20). Dr turns by π/21 per frame, so after 21 frames it has moved
                             ' through π and the heading points at the aim point. Lanes 0 to 4 turn
                             ' one way and lanes 5 to 9 the other.
                             If bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j) >= 0 + k And bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j) <= 20 + k Then
-                                If i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = ch_Teki1_1_V1_2_Val0_0_0_MAX Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55 Then
+                                If i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = 19 Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55 Then
                                     If j >= 0 And j <= 4 Then bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr(i, j, k) += -Math.PI / 21
                                     If j >= 5 And j <= 9 Then bl_Teki1_1_Ray0_0_2_ww0_0_2_Dr(i, j, k) += Math.PI / 21
                                 End If
@@ -207,8 +207,8 @@ Partial Public Class Form1
                                     bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j) = 1000
                                     ' The last segment is tested only when one of segments 1 to 16
                                     ' leaves in the same pass.
-                                    If sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Width + 800 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -800 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Height + 200 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -200 Then
-                                        sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_active(i, j, ch_Teki1_1_V1_2_Val0_0_0_MAX) = 2
+                                    If sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, 19) > Screen_Width + 800 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_x(i, j, 19) < -800 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, 19) > Screen_Height + 200 Or sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_y(i, j, 19) < -200 Then
+                                        sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_active(i, j, 19) = 2
                                         bl_Teki1_1_Ray0_0_2_ww0_0_2_Set_Active(i, j) = 2
                                         bl_Teki1_1_Ray0_0_2_ww0_0_2_St(i, j) = 1000
                                         sp_bl_1y_Teki1_1_Ray0_0_2_ww0_0_2_rot(i, j, 20) = 0

@@ -198,11 +198,11 @@ Partial Public Class Form1
                                 ' blocks relaunch, because launching needs 0. St = -1000 fails
                                 ' both phase tests, so the remaining segments of this enemy stop
                                 ' moving, including later ones in this same pass.
-                                If (sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Width + 1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) > Screen_Height + 1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) < -1800) Then
-                                    sp_bl_1y_Teki1_1_Ray0_1_ww0_0_active(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX) = 2
+                                If (sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, 19) > Screen_Width + 1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_x(ch2, 19) < -1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, 19) > Screen_Height + 1800 Or sp_bl_1y_Teki1_1_Ray0_1_ww0_0_y(ch2, 19) < -1800) Then
+                                    sp_bl_1y_Teki1_1_Ray0_1_ww0_0_active(ch2, 19) = 2
                                     bl_Teki1_1_Ray0_1_ww0_0_Set_Active(ch2) = 2
                                     bl_Teki1_1_Ray0_1_ww0_0_St(ch2) = -1000
-                                    sp_bl_1y_Teki1_1_Ray0_1_ww0_0_rot(ch2, ch_Teki1_1_V1_2_Val0_0_0_MAX + 1) = 0
+                                    sp_bl_1y_Teki1_1_Ray0_1_ww0_0_rot(ch2, 19 + 1) = 0
                                 End If
                             End If
                         End If

@@ -16,7 +16,7 @@ Partial Public Class Form1
                 ' (background 1 and Kazu0 = 55), since And binds tighter than Or. Only this branch
                 ' sets x, y, dx and dy; for other backgrounds the aim below reads whatever x and y
                 ' already hold.
-                If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then
+                If Kazu1 >= 0 And Kazu1 <= 59 Then
                     ' Left emitter: with the enemy at (200, 100) the shot starts at (150, 170).
                     ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10 - 60
                     ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10 + 60
@@ -66,8 +66,8 @@ Partial Public Class Form1
                 End If
                 ' The fan end is taken from the constant (59), so it must stay equal to this
                 ' group's last index.
-                If Kazu1 >= 54 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * PI / 180 + 15 * PI / 180 + PI + Math.Atan2(ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
+                If Kazu1 >= 54 And Kazu1 <= 59 Then
+                    ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 59) * PI / 180 + 15 * PI / 180 + PI + Math.Atan2(ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
                 ' Right-hand emitter starts its fans again at -15 degrees.
                 If Kazu1 >= 60 And Kazu1 <= 65 Then
@@ -144,8 +144,8 @@ Partial Public Class Form1
                 End If
                 ' The fan end uses the constant 19, so it must stay equal to this group's last
                 ' index.
-                If Kazu1 >= 16 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1) = 10 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX) * PI / 180 + 15 * PI / 180 + PI + Math.Atan2(ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
+                If Kazu1 >= 16 And Kazu1 <= 19 Then
+                    ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1) = 10 * (Kazu1 - 19) * PI / 180 + 15 * PI / 180 + PI + Math.Atan2(ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
                 If Kazu1 >= 20 And Kazu1 <= 23 Then
                     ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1) = 10 * (Kazu1 - 23) * PI / 180 + 15 * PI / 180 + PI + Math.Atan2(ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
@@ -181,8 +181,8 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1) = 10 * (Kazu1 - 9) * PI / 180 + 45 * PI / 180 + PI + Math.Atan2(ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
                 ' The fan end uses the constant 19, which matches this group's last index.
-                If Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1) = 10 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX) * PI / 180 + 45 * PI / 180 + PI + Math.Atan2(ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
+                If Kazu1 >= 10 And Kazu1 <= 19 Then
+                    ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1) = 10 * (Kazu1 - 19) * PI / 180 + 45 * PI / 180 + PI + Math.Atan2(ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
                 If Kazu1 >= 20 And Kazu1 <= 29 Then
                     ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1) = 10 * (Kazu1 - 29) * PI / 180 + 45 * PI / 180 + PI + Math.Atan2(ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
@@ -194,8 +194,8 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1) = 10 * (Kazu1 - 49) * PI / 180 + 45 * PI / 180 + PI + Math.Atan2(ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
                 ' The fan end uses the constant 59, which matches this group's last index.
-                If Kazu1 >= 50 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1) = 10 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * PI / 180 + 45 * PI / 180 + PI + Math.Atan2(ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
+                If Kazu1 >= 50 And Kazu1 <= 59 Then
+                    ch_Teki1_1_V1_6_Val0_0_0_dr(Kazu0, Kazu1) = 10 * (Kazu1 - 59) * PI / 180 + 45 * PI / 180 + PI + Math.Atan2(ch_Teki1_1_V1_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
             End If
             ' Clears what the slot kept from its previous use, so a reused shot starts with fresh

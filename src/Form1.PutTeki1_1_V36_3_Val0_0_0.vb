@@ -15,7 +15,7 @@ Partial Public Class Form1
             ' it. For example, Px = 100 and Py = 40 give x = 80 and y = 50. The Double result goes
             ' back into an Integer under Option Strict Off, and it is always whole because Px and
             ' Py are integers.
-            If (Kazu0 >= 1 And Kazu0 <= 6) Or (Kazu0 >= 15 And Kazu0 <= ch_Teki1_1_V1_2_Val0_0_0_MAX) Or (Kazu0 >= 28 And Kazu0 <= 30) Then
+            If (Kazu0 >= 1 And Kazu0 <= 6) Or (Kazu0 >= 15 And Kazu0 <= 19) Or (Kazu0 >= 28 And Kazu0 <= 30) Then
                 ch_Teki1_1_V36_3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10.0# - 30.0#
                 ch_Teki1_1_V36_3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10.0#
             End If
@@ -100,8 +100,8 @@ Partial Public Class Form1
             End If
             ' The constant 59 ends this group as well as forming the offset, so the group covers
             ' slots 57 to 59. Changing the constant moves both the range and the offset.
-            If Kazu1 >= 57 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then 'sh_Teki1_1_V36_3_Val0
-                ch_Teki1_1_V36_3_Val0_0_0_dr(Kazu0, Kazu1) = -120 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * PI / 180.0# - 190 * PI / 180# + PI / 4.0# + System.Math.Atan2(ch_Teki1_1_V36_3_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30 - 0), ch_Teki1_1_V36_3_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25 - 0))
+            If Kazu1 >= 57 And Kazu1 <= 59 Then 'sh_Teki1_1_V36_3_Val0
+                ch_Teki1_1_V36_3_Val0_0_0_dr(Kazu0, Kazu1) = -120 * (Kazu1 - 59) * PI / 180.0# - 190 * PI / 180# + PI / 4.0# + System.Math.Atan2(ch_Teki1_1_V36_3_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30 - 0), ch_Teki1_1_V36_3_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25 - 0))
             End If
             If Kazu1 >= 60 And Kazu1 <= 62 Then 'sh_Teki1_1_V36_3_Val0
                 ch_Teki1_1_V36_3_Val0_0_0_dr(Kazu0, Kazu1) = -120 * (Kazu1 - 62) * PI / 180.0# - 200 * PI / 180# + PI / 4.0# + System.Math.Atan2(ch_Teki1_1_V36_3_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30 - 0), ch_Teki1_1_V36_3_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25 - 0))
@@ -144,7 +144,7 @@ Partial Public Class Form1
             End If
             ' The constant 99 starts this group, so the group covers slots 99 to 101. Changing the
             ' constant changes which slots get this angle.
-            If Kazu1 >= ch_Teki1_1_V1_10_cs_Val0_0_0_MAX And Kazu1 <= 101 Then 'sh_Teki1_1_V36_3_Val0
+            If Kazu1 >= 99 And Kazu1 <= 101 Then 'sh_Teki1_1_V36_3_Val0
                 ch_Teki1_1_V36_3_Val0_0_0_dr(Kazu0, Kazu1) = -120 * (Kazu1 - 101) * PI / 180.0# - 330 * PI / 180# + PI / 4.0# + System.Math.Atan2(ch_Teki1_1_V36_3_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30 - 0), ch_Teki1_1_V36_3_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25 - 0))
             End If
             If Kazu1 >= 102 And Kazu1 <= 104 Then 'sh_Teki1_1_V36_3_Val0

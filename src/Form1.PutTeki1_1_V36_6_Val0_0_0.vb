@@ -12,7 +12,7 @@ Partial Public Class Form1
         If (ch_Teki1_1_V36_6_Val0_0_0_active(Kazu0, Kazu1) = 0) Then
             ' Only these enemy indexes get a start point here. For any other Kazu0 except 55, x
             ' and y keep their previous contents, and the angle below is taken from those.
-            If ((Kazu0 >= 1 And Kazu0 <= 6) Or (Kazu0 >= 15 And Kazu0 <= ch_Teki1_1_V1_2_Val0_0_0_MAX) Or (Kazu0 >= 28 And Kazu0 <= 30)) Then
+            If ((Kazu0 >= 1 And Kazu0 <= 6) Or (Kazu0 >= 15 And Kazu0 <= 19) Or (Kazu0 >= 28 And Kazu0 <= 30)) Then
                 ' Net offset is Px - 20, with y at Py + 10.
                 ch_Teki1_1_V36_6_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10 - 30
                 ch_Teki1_1_V36_6_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10
@@ -65,11 +65,10 @@ Partial Public Class Form1
             If (Kazu1 >= 48 And Kazu1 <= 53) Then
                 ch_Teki1_1_V36_6_Val0_0_0_dr(Kazu0, Kazu1) = -60 * (Kazu1 - 53) * Math.PI / 180 - 80 * Math.PI / 180 + Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V36_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
             End If
-            ' The upper bound and the block end here both come from
-            ' ch_Teki1_1_V1_6_cs_Val0_0_0_MAX (59). Changing that constant shifts which bullets
-            ' fall in this block and their 60-degree steps, and it breaks the 6-per-block layout.
-            If (Kazu1 >= 54 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) Then
-                ch_Teki1_1_V36_6_Val0_0_0_dr(Kazu0, Kazu1) = -60 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * Math.PI / 180 - 90 * Math.PI / 180 + Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V36_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+            ' The upper bound and the block end here are both 59, which gives this block
+            ' its 60-degree steps and the 6-per-block layout.
+            If (Kazu1 >= 54 And Kazu1 <= 59) Then
+                ch_Teki1_1_V36_6_Val0_0_0_dr(Kazu0, Kazu1) = -60 * (Kazu1 - 59) * Math.PI / 180 - 90 * Math.PI / 180 + Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V36_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
             End If
             If (Kazu1 >= 60 And Kazu1 <= 65) Then
                 ch_Teki1_1_V36_6_Val0_0_0_dr(Kazu0, Kazu1) = -60 * (Kazu1 - 65) * Math.PI / 180 - 100 * Math.PI / 180 + Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V36_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
@@ -98,10 +97,10 @@ Partial Public Class Form1
             If (Kazu1 >= 108 And Kazu1 <= 113) Then
                 ch_Teki1_1_V36_6_Val0_0_0_dr(Kazu0, Kazu1) = -60 * (Kazu1 - 113) * Math.PI / 180 - 180 * Math.PI / 180 + Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V36_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
             End If
-            ' The bounds here come from ch_Teki1_1_V1_6_Val0_0_0_MAX (119), the same way as in the
-            ' block ending at 59. It must stay at 119 for the block to line up with 114 to 119.
-            If (Kazu1 >= 114 And Kazu1 <= ch_Teki1_1_V1_6_Val0_0_0_MAX) Then
-                ch_Teki1_1_V36_6_Val0_0_0_dr(Kazu0, Kazu1) = -60 * (Kazu1 - ch_Teki1_1_V1_6_Val0_0_0_MAX) * Math.PI / 180 - 190 * Math.PI / 180 + Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V36_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+            ' The bounds here are 119, the same way as in the block ending at 59, so the
+            ' block lines up with 114 to 119.
+            If (Kazu1 >= 114 And Kazu1 <= 119) Then
+                ch_Teki1_1_V36_6_Val0_0_0_dr(Kazu0, Kazu1) = -60 * (Kazu1 - 119) * Math.PI / 180 - 190 * Math.PI / 180 + Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V36_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
             End If
             If (Kazu1 >= 120 And Kazu1 <= 125) Then
                 ch_Teki1_1_V36_6_Val0_0_0_dr(Kazu0, Kazu1) = -60 * (Kazu1 - 125) * Math.PI / 180 - 200 * Math.PI / 180 + Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_6_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V36_6_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))

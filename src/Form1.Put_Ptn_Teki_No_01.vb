@@ -217,9 +217,7 @@ Partial Public Class Form1
             End If
             If m_GameTime = 2200 Then
                 PutTeki1_1p(140, ((Screen_Width - 30) / 2 - 68), -330, 0, 3)
-                ' The first argument comes from this constant, so changing
-                ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX (160) also changes which enemy is placed here.
-                PutTeki1_1p(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ((Screen_Width - 30) / 2 + 68), -330, 0, 3)
+                PutTeki1_1p(160, ((Screen_Width - 30) / 2 + 68), -330, 0, 3)
             End If
 
             If m_GameTime = 2390 Then
@@ -237,9 +235,7 @@ Partial Public Class Form1
                 PutTeki1_1p(123, (Screen_Width + 60 + 101), 40, 0, 0)
             End If
             If m_GameTime = 2510 Then
-                ' The first argument comes from ch_Teki1_1_V1_6_Val0_0_0_MAX (119), so changing
-                ' that constant changes this spawn.
-                PutTeki1_1p(ch_Teki1_1_V1_6_Val0_0_0_MAX, (-191), 40, 0, 0)
+                PutTeki1_1p(119, (-191), 40, 0, 0)
                 PutTeki1_1p(124, (Screen_Width + 60 + 101), 40, 0, 0)
             End If
             If m_GameTime = 2550 Then

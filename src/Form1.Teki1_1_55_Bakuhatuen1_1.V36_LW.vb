@@ -33,7 +33,7 @@ Partial Public Class Form1
                     ch_Teki1_1_55_Bakuhatuen1_1_0_y(i) = ch_Teki1_1_Py(55) + 15
                     ' Random.Next(n) returns 0 to n - 1, so dx spans -(MAX - 1) - 8 to (MAX - 1) -
                     ' 8, biased 8 to the left; a MAX of 0 gives -8 and a negative MAX throws.
-                    ch_Teki1_1_55_Bakuhatuen1_1_0_dx(i) = cRandom1.Next(ch_Teki1_1_Bakuhatuen1_1_0_MAX) - cRandom1.Next(ch_Teki1_1_Bakuhatuen1_1_0_MAX) - 8      ''－８→１　加算値がすくない時
+                    ch_Teki1_1_55_Bakuhatuen1_1_0_dx(i) = cRandom1.Next(64) - cRandom1.Next(64) - 8      ''－８→１　加算値がすくない時
                     ' dy runs from 0 - 31 - 8 = -39 to 95 - 0 - 8 = 87, so most particles drift
                     ' downward.
                     ch_Teki1_1_55_Bakuhatuen1_1_0_dy(i) = cRandom1.Next(96) - cRandom1.Next(32) - 8        '-8
@@ -81,7 +81,7 @@ Partial Public Class Form1
                 If ch_Teki1_1_55_Bakuhatuen1_1_1_active(i) = 0 And ch_Teki1_1_Active(55) = 1 Then
                     ch_Teki1_1_55_Bakuhatuen1_1_1_x(i) = ch_Teki1_1_Px(55) + 15             '１－１ＢＯＮＢＯＮ多段爆発エフェクトデータセット
                     ch_Teki1_1_55_Bakuhatuen1_1_1_y(i) = ch_Teki1_1_Py(55) + 15
-                    ch_Teki1_1_55_Bakuhatuen1_1_1_dx(i) = cRandom1.Next(ch_Teki1_1_Bakuhatuen1_1_0_MAX) - cRandom1.Next(ch_Teki1_1_Bakuhatuen1_1_0_MAX) - 8      ''－８→１　加算値がすくない時
+                    ch_Teki1_1_55_Bakuhatuen1_1_1_dx(i) = cRandom1.Next(64) - cRandom1.Next(64) - 8      ''－８→１　加算値がすくない時
                     ch_Teki1_1_55_Bakuhatuen1_1_1_dy(i) = cRandom1.Next(96) - cRandom1.Next(32) - 8        '-8
                     ch_Teki1_1_55_Bakuhatuen1_1_1_active(i) = 1
                 End If
@@ -176,7 +176,7 @@ Partial Public Class Form1
             If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 17 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(16)
             If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 18 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(17)
             If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 19 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(18)
-            If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 20 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+            If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 20 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(19)
             If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 21 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(20)
             If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 22 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(21)
             If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 23 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(22)
@@ -188,7 +188,7 @@ Partial Public Class Form1
             If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 29 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(28)
             If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 30 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(29)
             If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 31 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(30)
-            If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then PutTeki1_1_55_V36_LW_Val0_0_0(31)
+            If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 64 Then PutTeki1_1_55_V36_LW_Val0_0_0(31)
             If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 33 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(32)
             If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 34 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(33)
             If ch_Teki1_1_55_V36_LW_Val0_0_0_cnt = 35 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_0(34)
@@ -335,7 +335,7 @@ Partial Public Class Form1
             If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 17 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(16)
             If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 18 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(17)
             If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 19 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(18)
-            If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 20 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+            If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 20 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(19)
             If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 21 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(20)
             If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 22 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(21)
             If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 23 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(22)
@@ -347,7 +347,7 @@ Partial Public Class Form1
             If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 29 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(28)
             If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 30 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(29)
             If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 31 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(30)
-            If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then PutTeki1_1_55_V36_LW_Val0_0_1(31)
+            If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 64 Then PutTeki1_1_55_V36_LW_Val0_0_1(31)
             If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 33 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(32)
             If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 34 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(33)
             If ch_Teki1_1_55_V36_LW_Val0_0_1_cnt = 35 * 2 Then PutTeki1_1_55_V36_LW_Val0_0_1(34)

@@ -83,7 +83,7 @@ Partial Public Class Form1
             If ch_Teki1_1_55_V36_BW_Val0_0_1_cnt = 38 Then PutTeki1_1_55_V36_BW_Val0_0_1(18)
             ' This constant equals 19, the slot this step of the sequence needs. Changing its
             ' value moves the launch onto another slot.
-            If ch_Teki1_1_55_V36_BW_Val0_0_1_cnt = 40 Then PutTeki1_1_55_V36_BW_Val0_0_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+            If ch_Teki1_1_55_V36_BW_Val0_0_1_cnt = 40 Then PutTeki1_1_55_V36_BW_Val0_0_1(19)
             If ch_Teki1_1_55_V36_BW_Val0_0_1_cnt = 42 Then PutTeki1_1_55_V36_BW_Val0_0_1(20)
             If ch_Teki1_1_55_V36_BW_Val0_0_1_cnt = 44 Then PutTeki1_1_55_V36_BW_Val0_0_1(21)
             If ch_Teki1_1_55_V36_BW_Val0_0_1_cnt = 46 Then PutTeki1_1_55_V36_BW_Val0_0_1(22)
@@ -97,7 +97,7 @@ Partial Public Class Form1
             If ch_Teki1_1_55_V36_BW_Val0_0_1_cnt = 62 Then PutTeki1_1_55_V36_BW_Val0_0_1(30)
             ' This constant equals 64, and count 64 is the step that launches slot 31. Changing it
             ' moves or drops that launch.
-            If ch_Teki1_1_55_V36_BW_Val0_0_1_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then PutTeki1_1_55_V36_BW_Val0_0_1(31)
+            If ch_Teki1_1_55_V36_BW_Val0_0_1_cnt = 64 Then PutTeki1_1_55_V36_BW_Val0_0_1(31)
             If ch_Teki1_1_55_V36_BW_Val0_0_1_cnt = 66 Then PutTeki1_1_55_V36_BW_Val0_0_1(32)
             If ch_Teki1_1_55_V36_BW_Val0_0_1_cnt = 68 Then PutTeki1_1_55_V36_BW_Val0_0_1(33)
             If ch_Teki1_1_55_V36_BW_Val0_0_1_cnt = 70 Then PutTeki1_1_55_V36_BW_Val0_0_1(34)
@@ -233,19 +233,19 @@ Partial Public Class Form1
             ' The constants in this schedule hold 19, 59 and 64, which fill slots 19, 59 and 64
             ' and a launch count of 64. Editing any of them breaks the one-launch-per-slot
             ' pattern.
-            If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 40 Then PutTeki1_1_55_V36_BW2_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX) : PutTeki1_1_55_V36_BW2_Val0_0_0(55)
+            If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 40 Then PutTeki1_1_55_V36_BW2_Val0_0_0(19) : PutTeki1_1_55_V36_BW2_Val0_0_0(55)
             If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 42 Then PutTeki1_1_55_V36_BW2_Val0_0_0(20) : PutTeki1_1_55_V36_BW2_Val0_0_0(56)
             If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 44 Then PutTeki1_1_55_V36_BW2_Val0_0_0(21) : PutTeki1_1_55_V36_BW2_Val0_0_0(57)
             If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 46 Then PutTeki1_1_55_V36_BW2_Val0_0_0(22) : PutTeki1_1_55_V36_BW2_Val0_0_0(58)
-            If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 48 Then PutTeki1_1_55_V36_BW2_Val0_0_0(23) : PutTeki1_1_55_V36_BW2_Val0_0_0(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+            If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 48 Then PutTeki1_1_55_V36_BW2_Val0_0_0(23) : PutTeki1_1_55_V36_BW2_Val0_0_0(59)
             If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 50 Then PutTeki1_1_55_V36_BW2_Val0_0_0(24) : PutTeki1_1_55_V36_BW2_Val0_0_0(60)
             If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 52 Then PutTeki1_1_55_V36_BW2_Val0_0_0(25) : PutTeki1_1_55_V36_BW2_Val0_0_0(61)
             If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 54 Then PutTeki1_1_55_V36_BW2_Val0_0_0(26) : PutTeki1_1_55_V36_BW2_Val0_0_0(62)
             If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 56 Then PutTeki1_1_55_V36_BW2_Val0_0_0(27) : PutTeki1_1_55_V36_BW2_Val0_0_0(63)
-            If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 58 Then PutTeki1_1_55_V36_BW2_Val0_0_0(28) : PutTeki1_1_55_V36_BW2_Val0_0_0(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+            If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 58 Then PutTeki1_1_55_V36_BW2_Val0_0_0(28) : PutTeki1_1_55_V36_BW2_Val0_0_0(64)
             If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 60 Then PutTeki1_1_55_V36_BW2_Val0_0_0(29) : PutTeki1_1_55_V36_BW2_Val0_0_0(65)
             If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 62 Then PutTeki1_1_55_V36_BW2_Val0_0_0(30) : PutTeki1_1_55_V36_BW2_Val0_0_0(66)
-            If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then PutTeki1_1_55_V36_BW2_Val0_0_0(31) : PutTeki1_1_55_V36_BW2_Val0_0_0(67)
+            If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 64 Then PutTeki1_1_55_V36_BW2_Val0_0_0(31) : PutTeki1_1_55_V36_BW2_Val0_0_0(67)
             If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 66 Then PutTeki1_1_55_V36_BW2_Val0_0_0(32) : PutTeki1_1_55_V36_BW2_Val0_0_0(68)
             If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 68 Then PutTeki1_1_55_V36_BW2_Val0_0_0(33) : PutTeki1_1_55_V36_BW2_Val0_0_0(69)
             If ch_Teki1_1_55_V36_BW2_Val0_0_0_cnt = 70 Then PutTeki1_1_55_V36_BW2_Val0_0_0(34) : PutTeki1_1_55_V36_BW2_Val0_0_0(70)

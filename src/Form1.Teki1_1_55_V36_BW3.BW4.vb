@@ -149,7 +149,7 @@ Partial Public Class Form1
 		End If
 		' 39 ～ 40
 		If ch_Teki1_1_55_V36_BW3_Val0_0_1_cnt = 40 Then
-			PutTeki1_1_55_V36_BW3_Val0_0_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+			PutTeki1_1_55_V36_BW3_Val0_0_1(19)
 			PutTeki1_1_55_V36_BW3_Val0_0_1(55)
 			PutTeki1_1_55_V36_BW3_Val0_0_1(91)
 		End If
@@ -174,7 +174,7 @@ Partial Public Class Form1
 		' 47 ～ 48
 		If ch_Teki1_1_55_V36_BW3_Val0_0_1_cnt = 48 Then
 			PutTeki1_1_55_V36_BW3_Val0_0_1(23)
-			PutTeki1_1_55_V36_BW3_Val0_0_1(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+			PutTeki1_1_55_V36_BW3_Val0_0_1(59)
 			PutTeki1_1_55_V36_BW3_Val0_0_1(95)
 		End If
 		' 49 ～ 50
@@ -199,12 +199,12 @@ Partial Public Class Form1
 		If ch_Teki1_1_55_V36_BW3_Val0_0_1_cnt = 56 Then
 			PutTeki1_1_55_V36_BW3_Val0_0_1(27)
 			PutTeki1_1_55_V36_BW3_Val0_0_1(63)
-			PutTeki1_1_55_V36_BW3_Val0_0_1(ch_Teki1_1_V1_10_cs_Val0_0_0_MAX)
+			PutTeki1_1_55_V36_BW3_Val0_0_1(99)
 		End If
 		' 57 ～ 58
 		If ch_Teki1_1_55_V36_BW3_Val0_0_1_cnt = 58 Then
 			PutTeki1_1_55_V36_BW3_Val0_0_1(28)
-			PutTeki1_1_55_V36_BW3_Val0_0_1(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+			PutTeki1_1_55_V36_BW3_Val0_0_1(64)
 			PutTeki1_1_55_V36_BW3_Val0_0_1(100)
 		End If
 		' 59 ～ 60
@@ -220,7 +220,7 @@ Partial Public Class Form1
 			PutTeki1_1_55_V36_BW3_Val0_0_1(102)
 		End If
 		' 63 ～ 64
-		If ch_Teki1_1_55_V36_BW3_Val0_0_1_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+		If ch_Teki1_1_55_V36_BW3_Val0_0_1_cnt = 64 Then
 			PutTeki1_1_55_V36_BW3_Val0_0_1(31)
 			PutTeki1_1_55_V36_BW3_Val0_0_1(67)
 			PutTeki1_1_55_V36_BW3_Val0_0_1(103)

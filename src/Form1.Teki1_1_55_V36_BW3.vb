@@ -113,7 +113,7 @@ Partial Public Class Form1
         ' values (19, 59, 99, 64) to keep the slot pattern k, k+36, k+72; changing any of those
         ' constants shifts the slot fired here.
         If ch_Teki1_1_55_V36_BW3_Val0_0_0_cnt = 40 Then
-            PutTeki1_1_55_V36_BW3_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW3_Val0_0_0(19)
             PutTeki1_1_55_V36_BW3_Val0_0_0(55)
             PutTeki1_1_55_V36_BW3_Val0_0_0(91)
         End If
@@ -134,7 +134,7 @@ Partial Public Class Form1
         End If
         If ch_Teki1_1_55_V36_BW3_Val0_0_0_cnt = 48 Then
             PutTeki1_1_55_V36_BW3_Val0_0_0(23)
-            PutTeki1_1_55_V36_BW3_Val0_0_0(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW3_Val0_0_0(59)
             PutTeki1_1_55_V36_BW3_Val0_0_0(95)
         End If
         If ch_Teki1_1_55_V36_BW3_Val0_0_0_cnt = 50 Then
@@ -155,11 +155,11 @@ Partial Public Class Form1
         If ch_Teki1_1_55_V36_BW3_Val0_0_0_cnt = 56 Then
             PutTeki1_1_55_V36_BW3_Val0_0_0(27)
             PutTeki1_1_55_V36_BW3_Val0_0_0(63)
-            PutTeki1_1_55_V36_BW3_Val0_0_0(ch_Teki1_1_V1_10_cs_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW3_Val0_0_0(99)
         End If
         If ch_Teki1_1_55_V36_BW3_Val0_0_0_cnt = 58 Then
             PutTeki1_1_55_V36_BW3_Val0_0_0(28)
-            PutTeki1_1_55_V36_BW3_Val0_0_0(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+            PutTeki1_1_55_V36_BW3_Val0_0_0(64)
             PutTeki1_1_55_V36_BW3_Val0_0_0(100)
         End If
         If ch_Teki1_1_55_V36_BW3_Val0_0_0_cnt = 60 Then
@@ -172,7 +172,7 @@ Partial Public Class Form1
             PutTeki1_1_55_V36_BW3_Val0_0_0(66)
             PutTeki1_1_55_V36_BW3_Val0_0_0(102)
         End If
-        If ch_Teki1_1_55_V36_BW3_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+        If ch_Teki1_1_55_V36_BW3_Val0_0_0_cnt = 64 Then
             PutTeki1_1_55_V36_BW3_Val0_0_0(31)
             PutTeki1_1_55_V36_BW3_Val0_0_0(67)
             PutTeki1_1_55_V36_BW3_Val0_0_0(103)

@@ -81,7 +81,7 @@ Partial Public Class Form1
             PutTeki1_1_55_V36_BW4_Val0_0_1(11)
             PutTeki1_1_55_V36_BW4_Val0_0_1(47)
             PutTeki1_1_55_V36_BW4_Val0_0_1(83)
-            PutTeki1_1_55_V36_BW4_Val0_0_1(ch_Teki1_1_V1_6_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW4_Val0_0_1(119)
         End If
         If ch_Teki1_1_55_V36_BW4_Val0_0_1_cnt = 26 Then
             PutTeki1_1_55_V36_BW4_Val0_0_1(12)
@@ -126,7 +126,7 @@ Partial Public Class Form1
             PutTeki1_1_55_V36_BW4_Val0_0_1(126)
         End If
         If ch_Teki1_1_55_V36_BW4_Val0_0_1_cnt = 40 Then
-            PutTeki1_1_55_V36_BW4_Val0_0_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW4_Val0_0_1(19)
             PutTeki1_1_55_V36_BW4_Val0_0_1(55)
             PutTeki1_1_55_V36_BW4_Val0_0_1(91)
             PutTeki1_1_55_V36_BW4_Val0_0_1(127)
@@ -151,7 +151,7 @@ Partial Public Class Form1
         End If
         If ch_Teki1_1_55_V36_BW4_Val0_0_1_cnt = 48 Then
             PutTeki1_1_55_V36_BW4_Val0_0_1(23)
-            PutTeki1_1_55_V36_BW4_Val0_0_1(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW4_Val0_0_1(59)
             PutTeki1_1_55_V36_BW4_Val0_0_1(95)
             PutTeki1_1_55_V36_BW4_Val0_0_1(131)
         End If
@@ -176,12 +176,12 @@ Partial Public Class Form1
         If ch_Teki1_1_55_V36_BW4_Val0_0_1_cnt = 56 Then
             PutTeki1_1_55_V36_BW4_Val0_0_1(27)
             PutTeki1_1_55_V36_BW4_Val0_0_1(63)
-            PutTeki1_1_55_V36_BW4_Val0_0_1(ch_Teki1_1_V1_10_cs_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW4_Val0_0_1(99)
             PutTeki1_1_55_V36_BW4_Val0_0_1(135)
         End If
         If ch_Teki1_1_55_V36_BW4_Val0_0_1_cnt = 58 Then
             PutTeki1_1_55_V36_BW4_Val0_0_1(28)
-            PutTeki1_1_55_V36_BW4_Val0_0_1(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+            PutTeki1_1_55_V36_BW4_Val0_0_1(64)
             PutTeki1_1_55_V36_BW4_Val0_0_1(100)
             PutTeki1_1_55_V36_BW4_Val0_0_1(136)
         End If
@@ -197,7 +197,7 @@ Partial Public Class Form1
             PutTeki1_1_55_V36_BW4_Val0_0_1(102)
             PutTeki1_1_55_V36_BW4_Val0_0_1(138)
         End If
-        If ch_Teki1_1_55_V36_BW4_Val0_0_1_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+        If ch_Teki1_1_55_V36_BW4_Val0_0_1_cnt = 64 Then
             PutTeki1_1_55_V36_BW4_Val0_0_1(31)
             PutTeki1_1_55_V36_BW4_Val0_0_1(67)
             PutTeki1_1_55_V36_BW4_Val0_0_1(103)

@@ -102,7 +102,7 @@ Partial Public Class Form1
             PutTeki1_1_55_V36_BW4_Val0_0_0(47)
             PutTeki1_1_55_V36_BW4_Val0_0_0(83)
             ' The constant is 119 (11 + 108).
-            PutTeki1_1_55_V36_BW4_Val0_0_0(ch_Teki1_1_V1_6_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW4_Val0_0_0(119)
         End If
 
         If ch_Teki1_1_55_V36_BW4_Val0_0_0_cnt = 26 Then '25
@@ -154,7 +154,7 @@ Partial Public Class Form1
 
         If ch_Teki1_1_55_V36_BW4_Val0_0_0_cnt = 40 Then '39
             ' The constant is 19 (count 40 gives k = 19).
-            PutTeki1_1_55_V36_BW4_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW4_Val0_0_0(19)
             PutTeki1_1_55_V36_BW4_Val0_0_0(55)
             PutTeki1_1_55_V36_BW4_Val0_0_0(91)
             PutTeki1_1_55_V36_BW4_Val0_0_0(127)
@@ -182,7 +182,7 @@ Partial Public Class Form1
         If ch_Teki1_1_55_V36_BW4_Val0_0_0_cnt = 48 Then '47
             PutTeki1_1_55_V36_BW4_Val0_0_0(23)
             ' The constant is 59 (23 + 36).
-            PutTeki1_1_55_V36_BW4_Val0_0_0(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW4_Val0_0_0(59)
             PutTeki1_1_55_V36_BW4_Val0_0_0(95)
             PutTeki1_1_55_V36_BW4_Val0_0_0(131)
         End If
@@ -211,14 +211,14 @@ Partial Public Class Form1
             PutTeki1_1_55_V36_BW4_Val0_0_0(27)
             PutTeki1_1_55_V36_BW4_Val0_0_0(63)
             ' The constant is 99 (27 + 72).
-            PutTeki1_1_55_V36_BW4_Val0_0_0(ch_Teki1_1_V1_10_cs_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW4_Val0_0_0(99)
             PutTeki1_1_55_V36_BW4_Val0_0_0(135)
         End If
 
         If ch_Teki1_1_55_V36_BW4_Val0_0_0_cnt = 58 Then '57
             PutTeki1_1_55_V36_BW4_Val0_0_0(28)
             ' The constant is 64 (28 + 36).
-            PutTeki1_1_55_V36_BW4_Val0_0_0(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+            PutTeki1_1_55_V36_BW4_Val0_0_0(64)
             PutTeki1_1_55_V36_BW4_Val0_0_0(100)
             PutTeki1_1_55_V36_BW4_Val0_0_0(136)
         End If
@@ -237,7 +237,7 @@ Partial Public Class Form1
             PutTeki1_1_55_V36_BW4_Val0_0_0(138)
         End If
         ' The constant is 64 here, so this block fires at count 64 with k = 31.
-        If ch_Teki1_1_55_V36_BW4_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then '63
+        If ch_Teki1_1_55_V36_BW4_Val0_0_0_cnt = 64 Then '63
             PutTeki1_1_55_V36_BW4_Val0_0_0(31)
             PutTeki1_1_55_V36_BW4_Val0_0_0(67)
             PutTeki1_1_55_V36_BW4_Val0_0_0(103)

@@ -148,7 +148,7 @@ Partial Public Class Form1
             PutTeki1_1_55_V36_BW5_Val0_0_0(83)
             ' This constant is 119, which keeps the pattern (11 + 108). Changing the constant
             ' shifts this call.
-            PutTeki1_1_55_V36_BW5_Val0_0_0(ch_Teki1_1_V1_6_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW5_Val0_0_0(119)
             PutTeki1_1_55_V36_BW5_Val0_0_0(155)
 
         End If
@@ -204,7 +204,7 @@ Partial Public Class Form1
             PutTeki1_1_55_V36_BW5_Val0_0_0(88)
             PutTeki1_1_55_V36_BW5_Val0_0_0(124)
             ' This constant is 160 (16 + 144), so this call depends on its value.
-            PutTeki1_1_55_V36_BW5_Val0_0_0(ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+            PutTeki1_1_55_V36_BW5_Val0_0_0(160)
 
         End If
 
@@ -234,7 +234,7 @@ Partial Public Class Form1
 
 
             ' This constant is 19 (volley 20, first arm), so this call depends on its value.
-            PutTeki1_1_55_V36_BW5_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW5_Val0_0_0(19)
             PutTeki1_1_55_V36_BW5_Val0_0_0(55)
             PutTeki1_1_55_V36_BW5_Val0_0_0(91)
             PutTeki1_1_55_V36_BW5_Val0_0_0(127)
@@ -278,7 +278,7 @@ Partial Public Class Form1
 
             PutTeki1_1_55_V36_BW5_Val0_0_0(23)
             ' This constant is 59 (23 + 36), so this call depends on its value.
-            PutTeki1_1_55_V36_BW5_Val0_0_0(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW5_Val0_0_0(59)
             PutTeki1_1_55_V36_BW5_Val0_0_0(95)
             PutTeki1_1_55_V36_BW5_Val0_0_0(131)
             PutTeki1_1_55_V36_BW5_Val0_0_0(167)
@@ -321,7 +321,7 @@ Partial Public Class Form1
             PutTeki1_1_55_V36_BW5_Val0_0_0(27)
             PutTeki1_1_55_V36_BW5_Val0_0_0(63)
             ' This constant is 99 (27 + 72), so this call depends on its value.
-            PutTeki1_1_55_V36_BW5_Val0_0_0(ch_Teki1_1_V1_10_cs_Val0_0_0_MAX)
+            PutTeki1_1_55_V36_BW5_Val0_0_0(99)
             PutTeki1_1_55_V36_BW5_Val0_0_0(135)
             PutTeki1_1_55_V36_BW5_Val0_0_0(171)
 
@@ -331,7 +331,7 @@ Partial Public Class Form1
 
             PutTeki1_1_55_V36_BW5_Val0_0_0(28)
             ' This constant is 64 (28 + 36), so this call depends on its value.
-            PutTeki1_1_55_V36_BW5_Val0_0_0(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+            PutTeki1_1_55_V36_BW5_Val0_0_0(64)
             PutTeki1_1_55_V36_BW5_Val0_0_0(100)
             PutTeki1_1_55_V36_BW5_Val0_0_0(136)
             PutTeki1_1_55_V36_BW5_Val0_0_0(172)
@@ -365,7 +365,7 @@ Partial Public Class Form1
         End If
 
         ' This constant is 64, the count for volley 32. Changing it moves or drops this volley.
-        If ch_Teki1_1_55_V36_BW5_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+        If ch_Teki1_1_55_V36_BW5_Val0_0_0_cnt = 64 Then
 
 
             PutTeki1_1_55_V36_BW5_Val0_0_0(31)

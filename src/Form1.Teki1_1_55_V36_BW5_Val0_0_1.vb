@@ -269,7 +269,7 @@ Partial Public Class Form1
 				PutTeki1_1_55_V36_BW5_Val0_0_1(11 + 72)
 				' This constant is 119, which is 11 + 108. Changing the constant moves the shot
 				' out of the fourth fan.
-				PutTeki1_1_55_V36_BW5_Val0_0_1(ch_Teki1_1_V1_6_Val0_0_0_MAX)
+				PutTeki1_1_55_V36_BW5_Val0_0_1(119)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(11 + 144)
 			End If
 			If ch_Teki1_1_55_V36_BW5_Val0_0_1_cnt = 26 Then
@@ -311,7 +311,7 @@ Partial Public Class Form1
 				PutTeki1_1_55_V36_BW5_Val0_0_1(16 + 72)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(16 + 108)
 				' This constant is 160, which is 16 + 144. Changing it moves this fifth-fan shot.
-				PutTeki1_1_55_V36_BW5_Val0_0_1(ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+				PutTeki1_1_55_V36_BW5_Val0_0_1(160)
 			End If
 			If ch_Teki1_1_55_V36_BW5_Val0_0_1_cnt = 36 Then
 
@@ -332,7 +332,7 @@ Partial Public Class Form1
 			If ch_Teki1_1_55_V36_BW5_Val0_0_1_cnt = 40 Then
 
 				' This constant is 19. It is slot 19 of the first fan.
-				PutTeki1_1_55_V36_BW5_Val0_0_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+				PutTeki1_1_55_V36_BW5_Val0_0_1(19)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(19 + 36)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(19 + 72)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(19 + 108)
@@ -366,7 +366,7 @@ Partial Public Class Form1
 
 				PutTeki1_1_55_V36_BW5_Val0_0_1(23)
 				' This constant is 59, which is 23 + 36.
-				PutTeki1_1_55_V36_BW5_Val0_0_1(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+				PutTeki1_1_55_V36_BW5_Val0_0_1(59)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(23 + 72)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(23 + 108)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(23 + 144)
@@ -401,7 +401,7 @@ Partial Public Class Form1
 				PutTeki1_1_55_V36_BW5_Val0_0_1(27)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(27 + 36)
 				' This constant is 99, which is 27 + 72.
-				PutTeki1_1_55_V36_BW5_Val0_0_1(ch_Teki1_1_V1_10_cs_Val0_0_0_MAX)
+				PutTeki1_1_55_V36_BW5_Val0_0_1(99)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(27 + 108)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(27 + 144)
 			End If
@@ -409,7 +409,7 @@ Partial Public Class Form1
 
 				PutTeki1_1_55_V36_BW5_Val0_0_1(28)
 				' This constant is 64, which is 28 + 36.
-				PutTeki1_1_55_V36_BW5_Val0_0_1(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+				PutTeki1_1_55_V36_BW5_Val0_0_1(64)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(28 + 72)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(28 + 108)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(28 + 144)
@@ -433,7 +433,7 @@ Partial Public Class Form1
 			End If
 
 			' This constant is 64, which keeps the even-count step between 62 and 66.
-			If ch_Teki1_1_55_V36_BW5_Val0_0_1_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+			If ch_Teki1_1_55_V36_BW5_Val0_0_1_cnt = 64 Then
 
 				PutTeki1_1_55_V36_BW5_Val0_0_1(31)
 				PutTeki1_1_55_V36_BW5_Val0_0_1(31 + 36)

@@ -223,9 +223,8 @@ Partial Public Class Form1
                 PutTeki1_1_55_V36_BW6_Val0_0_0(11)
                 PutTeki1_1_55_V36_BW6_Val0_0_0(36 + 11)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 2) + 11)
-                ' ch_Teki1_1_V1_6_Val0_0_0_MAX is 119, which equals (36 * 3) + 11, so this keeps
-                ' the pattern. Changing that constant changes which slot fires here.
-                PutTeki1_1_55_V36_BW6_Val0_0_0(ch_Teki1_1_V1_6_Val0_0_0_MAX)
+                ' 119 equals (36 * 3) + 11, so this keeps the pattern.
+                PutTeki1_1_55_V36_BW6_Val0_0_0(119)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 4) + 11)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 5) + 11)
             End If
@@ -266,8 +265,8 @@ Partial Public Class Form1
                 PutTeki1_1_55_V36_BW6_Val0_0_0(36 + 16)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 2) + 16)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 3) + 16)
-                ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX is 160, which equals (36 * 4) + 16.
-                PutTeki1_1_55_V36_BW6_Val0_0_0(ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+                ' 160 equals (36 * 4) + 16.
+                PutTeki1_1_55_V36_BW6_Val0_0_0(160)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 5) + 16)
             End If
             If ch_Teki1_1_55_V36_BW6_Val0_0_0_cnt = 36 Then
@@ -287,14 +286,14 @@ Partial Public Class Form1
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 5) + 18)
             End If
             If ch_Teki1_1_55_V36_BW6_Val0_0_0_cnt = 40 Then
-                ' ch_Teki1_1_V1_2_Val0_0_0_MAX is 19, which is slot 19 of stream 0.
-                PutTeki1_1_55_V36_BW6_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                ' 19 is slot 19 of stream 0.
+                PutTeki1_1_55_V36_BW6_Val0_0_0(19)
                 PutTeki1_1_55_V36_BW6_Val0_0_0(36 + 19)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 2) + 19)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 3) + 19)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 4) + 19)
-                ' ch_Teki1_1_V1_10_Val0_0_0_MAX is 199, which equals (36 * 5) + 19.
-                PutTeki1_1_55_V36_BW6_Val0_0_0(ch_Teki1_1_V1_10_Val0_0_0_MAX)
+                ' 199 equals (36 * 5) + 19.
+                PutTeki1_1_55_V36_BW6_Val0_0_0(199)
             End If
             If ch_Teki1_1_55_V36_BW6_Val0_0_0_cnt = 42 Then
                 PutTeki1_1_55_V36_BW6_Val0_0_0(20)
@@ -322,8 +321,8 @@ Partial Public Class Form1
             End If
             If ch_Teki1_1_55_V36_BW6_Val0_0_0_cnt = 48 Then
                 PutTeki1_1_55_V36_BW6_Val0_0_0(23)
-                ' ch_Teki1_1_V1_6_cs_Val0_0_0_MAX is 59, which equals 36 + 23.
-                PutTeki1_1_55_V36_BW6_Val0_0_0(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                ' 59 equals 36 + 23.
+                PutTeki1_1_55_V36_BW6_Val0_0_0(59)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 2) + 23)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 3) + 23)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 4) + 23)
@@ -356,16 +355,16 @@ Partial Public Class Form1
             If ch_Teki1_1_55_V36_BW6_Val0_0_0_cnt = 56 Then
                 PutTeki1_1_55_V36_BW6_Val0_0_0(27)
                 PutTeki1_1_55_V36_BW6_Val0_0_0(36 + 27)
-                ' ch_Teki1_1_V1_10_cs_Val0_0_0_MAX is 99, which equals (36 * 2) + 27.
-                PutTeki1_1_55_V36_BW6_Val0_0_0(ch_Teki1_1_V1_10_cs_Val0_0_0_MAX)
+                ' 99 equals (36 * 2) + 27.
+                PutTeki1_1_55_V36_BW6_Val0_0_0(99)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 3) + 27)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 4) + 27)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 5) + 27)
             End If
             If ch_Teki1_1_55_V36_BW6_Val0_0_0_cnt = 58 Then
                 PutTeki1_1_55_V36_BW6_Val0_0_0(28)
-                ' ch_Teki1_1_Bakuhatuen1_1_0_MAX is 64, which equals 36 + 28.
-                PutTeki1_1_55_V36_BW6_Val0_0_0(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                ' 64 equals 36 + 28.
+                PutTeki1_1_55_V36_BW6_Val0_0_0(64)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 2) + 28)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 3) + 28)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 4) + 28)
@@ -387,9 +386,8 @@ Partial Public Class Form1
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 4) + 30)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 5) + 30)
             End If
-            ' ch_Teki1_1_Bakuhatuen1_1_0_MAX is 64, the step between cnt = 62 and cnt = 66. Its
-            ' value sets both when this volley fires and, above, which slot fires at cnt = 58.
-            If ch_Teki1_1_55_V36_BW6_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            ' 64 is the step between cnt = 62 and cnt = 66.
+            If ch_Teki1_1_55_V36_BW6_Val0_0_0_cnt = 64 Then
                 PutTeki1_1_55_V36_BW6_Val0_0_0(31)
                 PutTeki1_1_55_V36_BW6_Val0_0_0(36 + 31)
                 PutTeki1_1_55_V36_BW6_Val0_0_0((36 * 2) + 31)

@@ -303,7 +303,7 @@ Partial Public Class Form1
                 PutTeki1_1_55_V36_LW3_Val0_0_0(90)
             End If
             If ch_Teki1_1_55_V36_LW3_Val0_0_0_cnt = 40 Then
-                PutTeki1_1_55_V36_LW3_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutTeki1_1_55_V36_LW3_Val0_0_0(19)
                 PutTeki1_1_55_V36_LW3_Val0_0_0(55)
                 PutTeki1_1_55_V36_LW3_Val0_0_0(91)
             End If
@@ -324,7 +324,7 @@ Partial Public Class Form1
             End If
             If ch_Teki1_1_55_V36_LW3_Val0_0_0_cnt = 48 Then
                 PutTeki1_1_55_V36_LW3_Val0_0_0(23)
-                PutTeki1_1_55_V36_LW3_Val0_0_0(ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                PutTeki1_1_55_V36_LW3_Val0_0_0(59)
                 PutTeki1_1_55_V36_LW3_Val0_0_0(95)
             End If
             If ch_Teki1_1_55_V36_LW3_Val0_0_0_cnt = 50 Then
@@ -345,11 +345,11 @@ Partial Public Class Form1
             If ch_Teki1_1_55_V36_LW3_Val0_0_0_cnt = 56 Then
                 PutTeki1_1_55_V36_LW3_Val0_0_0(27)
                 PutTeki1_1_55_V36_LW3_Val0_0_0(63)
-                PutTeki1_1_55_V36_LW3_Val0_0_0(ch_Teki1_1_V1_10_cs_Val0_0_0_MAX)
+                PutTeki1_1_55_V36_LW3_Val0_0_0(99)
             End If
             If ch_Teki1_1_55_V36_LW3_Val0_0_0_cnt = 58 Then
                 PutTeki1_1_55_V36_LW3_Val0_0_0(28)
-                PutTeki1_1_55_V36_LW3_Val0_0_0(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                PutTeki1_1_55_V36_LW3_Val0_0_0(64)
                 PutTeki1_1_55_V36_LW3_Val0_0_0(100)
             End If
             If ch_Teki1_1_55_V36_LW3_Val0_0_0_cnt = 60 Then
@@ -362,7 +362,7 @@ Partial Public Class Form1
                 PutTeki1_1_55_V36_LW3_Val0_0_0(66)
                 PutTeki1_1_55_V36_LW3_Val0_0_0(102)
             End If
-            If ch_Teki1_1_55_V36_LW3_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            If ch_Teki1_1_55_V36_LW3_Val0_0_0_cnt = 64 Then
                 PutTeki1_1_55_V36_LW3_Val0_0_0(31)
                 PutTeki1_1_55_V36_LW3_Val0_0_0(67)
                 PutTeki1_1_55_V36_LW3_Val0_0_0(103)
@@ -500,7 +500,7 @@ Partial Public Class Form1
             If m_Back_No = 2 Then
                 '開始座標設定
                 '混在用に他の座標の設定も必要な場合がある
-                ch_Teki1_1_55_V36_LW3_Val0_0_1_x(Kazu1) = ch_Teki1_1_Px(55) - 65 + 40 + 70 + 3 * ch_Teki1_1_Rt1_2(55) + ch_Jiki1_1_Bakuhatuen1_1_0_MAX - 10
+                ch_Teki1_1_55_V36_LW3_Val0_0_1_x(Kazu1) = ch_Teki1_1_Px(55) - 65 + 40 + 70 + 3 * ch_Teki1_1_Rt1_2(55) + 160 - 10
                 ch_Teki1_1_55_V36_LW3_Val0_0_1_y(Kazu1) = ch_Teki1_1_Py(55) - 15 - 35 - 100 + 25
             End If
 
@@ -508,7 +508,7 @@ Partial Public Class Form1
             If m_Back_No = 3 Then
                 '開始座標設定
                 '混在用に他の座標の設定も必要な場合がある
-                ch_Teki1_1_55_V36_LW3_Val0_0_1_x(Kazu1) = ch_Teki1_1_Px(55) - 65 + 30 + 25 + 30 + 20 + 6 * ch_Teki1_1_Rt1_2(55) + ch_Jiki1_1_Bakuhatuen1_1_0_MAX - 10
+                ch_Teki1_1_55_V36_LW3_Val0_0_1_x(Kazu1) = ch_Teki1_1_Px(55) - 65 + 30 + 25 + 30 + 20 + 6 * ch_Teki1_1_Rt1_2(55) + 160 - 10
                 ch_Teki1_1_55_V36_LW3_Val0_0_1_y(Kazu1) = ch_Teki1_1_Py(55) - 25 - 35 + 50 + 25
             End If
 

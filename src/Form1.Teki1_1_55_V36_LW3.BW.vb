@@ -111,11 +111,10 @@ Partial Public Class Form1
                 PutTeki1_1_55_V36_LW3_Val0_0_1(0 + 18 + 72)
             End If
             If ch_Teki1_1_55_V36_LW3_Val0_0_1_cnt = 40 Then
-                ' ch_Teki1_1_V1_2_Val0_0_0_MAX is 19, so this tick places slots 19, 55 and 91 in
-                ' line with its neighbours. Changing that constant changes this schedule too.
-                PutTeki1_1_55_V36_LW3_Val0_0_1(0 + ch_Teki1_1_V1_2_Val0_0_0_MAX)
-                PutTeki1_1_55_V36_LW3_Val0_0_1(0 + ch_Teki1_1_V1_2_Val0_0_0_MAX + 36)
-                PutTeki1_1_55_V36_LW3_Val0_0_1(0 + ch_Teki1_1_V1_2_Val0_0_0_MAX + 72)
+                ' This tick places slots 19, 55 and 91 in line with its neighbours.
+                PutTeki1_1_55_V36_LW3_Val0_0_1(0 + 19)
+                PutTeki1_1_55_V36_LW3_Val0_0_1(0 + 19 + 36)
+                PutTeki1_1_55_V36_LW3_Val0_0_1(0 + 19 + 72)
             End If
             If ch_Teki1_1_55_V36_LW3_Val0_0_1_cnt = 42 Then
                 PutTeki1_1_55_V36_LW3_Val0_0_1(0 + 20)
@@ -172,9 +171,8 @@ Partial Public Class Form1
                 PutTeki1_1_55_V36_LW3_Val0_0_1(0 + 30 + 36)
                 PutTeki1_1_55_V36_LW3_Val0_0_1(0 + 30 + 72)
             End If
-            ' ch_Teki1_1_Bakuhatuen1_1_0_MAX is 64, so this is the tick-64 step for slots 31, 67
-            ' and 103. Changing that constant moves or drops this placement.
-            If ch_Teki1_1_55_V36_LW3_Val0_0_1_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            ' This is the tick-64 step for slots 31, 67 and 103.
+            If ch_Teki1_1_55_V36_LW3_Val0_0_1_cnt = 64 Then
                 PutTeki1_1_55_V36_LW3_Val0_0_1(0 + 31)
                 PutTeki1_1_55_V36_LW3_Val0_0_1(0 + 31 + 36)
                 PutTeki1_1_55_V36_LW3_Val0_0_1(0 + 31 + 72)
@@ -353,9 +351,8 @@ Partial Public Class Form1
             If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 34 Then PutTeki1_1_55_V36_BW_Val0_0_0(16)
             If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 36 Then PutTeki1_1_55_V36_BW_Val0_0_0(17)
             If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 38 Then PutTeki1_1_55_V36_BW_Val0_0_0(18)
-            ' ch_Teki1_1_V1_2_Val0_0_0_MAX is 19, so this keeps slot 19 on tick 40, in sequence
-            ' with the rest.
-            If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 40 Then PutTeki1_1_55_V36_BW_Val0_0_0(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+            ' This keeps slot 19 on tick 40, in sequence with the rest.
+            If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 40 Then PutTeki1_1_55_V36_BW_Val0_0_0(19)
             If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 42 Then PutTeki1_1_55_V36_BW_Val0_0_0(20)
             If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 44 Then PutTeki1_1_55_V36_BW_Val0_0_0(21)
             If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 46 Then PutTeki1_1_55_V36_BW_Val0_0_0(22)
@@ -367,8 +364,8 @@ Partial Public Class Form1
             If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 58 Then PutTeki1_1_55_V36_BW_Val0_0_0(28)
             If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 60 Then PutTeki1_1_55_V36_BW_Val0_0_0(29)
             If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 62 Then PutTeki1_1_55_V36_BW_Val0_0_0(30)
-            ' ch_Teki1_1_Bakuhatuen1_1_0_MAX is 64, so slot 31 is placed on tick 64.
-            If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then PutTeki1_1_55_V36_BW_Val0_0_0(31)
+            ' Slot 31 is placed on tick 64.
+            If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 64 Then PutTeki1_1_55_V36_BW_Val0_0_0(31)
             If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 66 Then PutTeki1_1_55_V36_BW_Val0_0_0(32)
             If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 68 Then PutTeki1_1_55_V36_BW_Val0_0_0(33)
             If ch_Teki1_1_55_V36_BW_Val0_0_0_cnt = 70 Then PutTeki1_1_55_V36_BW_Val0_0_0(34)

@@ -124,8 +124,8 @@ Partial Public Class Form1
         ' rather than queued.
         If (ch_Teki1_1_Hou_V1_5_Val0_0_0_active(Kazu0, Kazu1) = 0) Then
             If (0 = 0) Then
-                If (Kazu0 = 190) Or (Kazu0 = 193) Or (Kazu0 = 196) Or (Kazu0 = ch_Teki1_1_V1_10_Val0_0_0_MAX) Or (Kazu0 = 202) Or (Kazu0 = 205) Or (Kazu0 = 208) Or (Kazu0 = 211) Then
-                    If (Kazu0 = 190) Or (Kazu0 = 193) Or (Kazu0 = 196) Or (Kazu0 = ch_Teki1_1_V1_10_Val0_0_0_MAX) Or (Kazu0 = 202) Or (Kazu0 = 205) Or (Kazu0 = 208) Or (Kazu0 = 211) Then
+                If (Kazu0 = 190) Or (Kazu0 = 193) Or (Kazu0 = 196) Or (Kazu0 = 199) Or (Kazu0 = 202) Or (Kazu0 = 205) Or (Kazu0 = 208) Or (Kazu0 = 211) Then
+                    If (Kazu0 = 190) Or (Kazu0 = 193) Or (Kazu0 = 196) Or (Kazu0 = 199) Or (Kazu0 = 202) Or (Kazu0 = 205) Or (Kazu0 = 208) Or (Kazu0 = 211) Then
                         ' The shot spawns 10 px right of and 30 px below the enemy origin.
                         ch_Teki1_1_Hou_V1_5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10 ''\/10.0zz\/
                         ch_Teki1_1_Hou_V1_5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10 + 20
@@ -138,7 +138,7 @@ Partial Public Class Form1
                             ch_Teki1_1_Hou_V1_5_Val0_0_0_dx(Kazu0, Kazu1) = 14
                             ch_Teki1_1_Hou_V1_5_Val0_0_0_dy(Kazu0, Kazu1) = 14
                         End If
-                        If (Kazu0 = 190) Or (Kazu0 = 193) Or (Kazu0 = 196) Or (Kazu0 = ch_Teki1_1_V1_10_Val0_0_0_MAX) Or (Kazu0 = 202) Or (Kazu0 = 205) Or (Kazu0 = 208) Or (Kazu0 = 211) Then
+                        If (Kazu0 = 190) Or (Kazu0 = 193) Or (Kazu0 = 196) Or (Kazu0 = 199) Or (Kazu0 = 202) Or (Kazu0 = 205) Or (Kazu0 = 208) Or (Kazu0 = 211) Then
                             ' Atan2 of bullet centre minus player centre points from the player to
                             ' the bullet, and adding PI turns it toward the player. The bullet is
                             ' 10 px wide and the player 50, hence the halves. Example: bullet
@@ -359,7 +359,7 @@ Partial Public Class Form1
                 If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 34) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 16)
                 If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 36) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 17)
                 If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 38) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 18)
-                If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 40) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 40) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 19)
                 If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 42) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 20)
                 If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 44) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 21)
                 If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 46) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 22)
@@ -371,7 +371,7 @@ Partial Public Class Form1
                 If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 58) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 28)
                 If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 60) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 29)
                 If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 62) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 30)
-                If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_Bakuhatuen1_1_0_MAX) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 31)
+                If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 64) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 31)
                 If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 66) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 32)
                 If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 68) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 33)
                 If (ch_Teki1_1_Hou_V1_36_Val0_0_0_cnt(Kazu0) = 70) Then PutTeki1_1_Hou_V1_36_Val0_0_0(Kazu0, 34)

@@ -110,11 +110,9 @@ Partial Public Class Form1
                         If ch_Teki1_1_Hou_V1_36_Val0_0_1_cnt(Kazu0) = 38 Then
                             PutTeki1_1_Hou_V1_36_Val0_0_1(Kazu0, 18)
                         End If
-                        ' This fires slot 19 only because ch_Teki1_1_V1_2_Val0_0_0_MAX is 19,
-                        ' which is exactly 40 / 2 - 1. Any other value skips slot 19 or refires
-                        ' another slot.
+                        ' This fires slot 19, which is exactly 40 / 2 - 1.
                         If ch_Teki1_1_Hou_V1_36_Val0_0_1_cnt(Kazu0) = 40 Then
-                            PutTeki1_1_Hou_V1_36_Val0_0_1(Kazu0, ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                            PutTeki1_1_Hou_V1_36_Val0_0_1(Kazu0, 19)
                         End If
                         If ch_Teki1_1_Hou_V1_36_Val0_0_1_cnt(Kazu0) = 42 Then
                             PutTeki1_1_Hou_V1_36_Val0_0_1(Kazu0, 20)
@@ -149,10 +147,8 @@ Partial Public Class Form1
                         If ch_Teki1_1_Hou_V1_36_Val0_0_1_cnt(Kazu0) = 62 Then
                             PutTeki1_1_Hou_V1_36_Val0_0_1(Kazu0, 30)
                         End If
-                        ' This fires slot 31 only because ch_Teki1_1_Bakuhatuen1_1_0_MAX is 64,
-                        ' the next even count after 62. Changing that constant moves or drops this
-                        ' shot.
-                        If ch_Teki1_1_Hou_V1_36_Val0_0_1_cnt(Kazu0) = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+                        ' This fires slot 31 at count 64, the next even count after 62.
+                        If ch_Teki1_1_Hou_V1_36_Val0_0_1_cnt(Kazu0) = 64 Then
                             PutTeki1_1_Hou_V1_36_Val0_0_1(Kazu0, 31)
                         End If
                         If ch_Teki1_1_Hou_V1_36_Val0_0_1_cnt(Kazu0) = 66 Then

@@ -27,7 +27,7 @@ Partial Public Class Form1
             If (m_Back_No = 6 Or m_Back_No = 8) And ((Kazu0 >= 15 And Kazu0 <= 17) Or (Kazu0 >= 28 And Kazu0 <= 30) Or Kazu0 = 52) Then
                 ' Slots 0..99 start at the left muzzle (Px − 50, Py + 70) and slots 100..199 at
                 ' the right one (Px + 70, Py + 70). Both move 14 px per frame.
-                If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_V1_10_cs_Val0_0_0_MAX Then
+                If Kazu1 >= 0 And Kazu1 <= 99 Then
                     ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) + 10 - 60)
                     ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) + 10 + 60)
                     ch_Teki1_1_V1_10_Val0_0_0_dx(Kazu0, Kazu1) = 14
@@ -47,10 +47,10 @@ Partial Public Class Form1
                     ' aimed line.
                     ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 9) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
-                If Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If Kazu1 >= 10 And Kazu1 <= 19 Then
                     ' The constant is 19 here, the last slot of this group. Each group must
                     ' subtract its own last slot or its fan is rotated.
-                    ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
+                    ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 19) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
                 If Kazu1 >= 20 And Kazu1 <= 29 Then
                     ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 29) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
@@ -61,9 +61,9 @@ Partial Public Class Form1
                 If Kazu1 >= 40 And Kazu1 <= 49 Then
                     ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 49) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
-                If Kazu1 >= 50 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then
+                If Kazu1 >= 50 And Kazu1 <= 59 Then
                     ' The constant is 59, the last slot of group 50..59.
-                    ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
+                    ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 59) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
                 If Kazu1 >= 60 And Kazu1 <= 69 Then
                     ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 69) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
@@ -74,16 +74,16 @@ Partial Public Class Form1
                 If Kazu1 >= 80 And Kazu1 <= 89 Then
                     ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 89) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
-                If Kazu1 >= 90 And Kazu1 <= ch_Teki1_1_V1_10_cs_Val0_0_0_MAX Then
+                If Kazu1 >= 90 And Kazu1 <= 99 Then
                     ' The constant is 99, the last slot of group 90..99.
-                    ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_10_cs_Val0_0_0_MAX) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
+                    ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 99) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
                 If Kazu1 >= 100 And Kazu1 <= 109 Then
                     ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 109) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
-                If Kazu1 >= 110 And Kazu1 <= ch_Teki1_1_V1_6_Val0_0_0_MAX Then
+                If Kazu1 >= 110 And Kazu1 <= 119 Then
                     ' The constant is 119, the last slot of group 110..119.
-                    ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_6_Val0_0_0_MAX) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
+                    ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 119) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
                 If Kazu1 >= 120 And Kazu1 <= 129 Then
                     ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 129) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
@@ -97,10 +97,8 @@ Partial Public Class Form1
                 If Kazu1 >= 150 And Kazu1 <= 159 Then
                     ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 159) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
-                ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX is 160 and here only marks the first slot of this
-                ' group. Changing it moves the group bounds, both here and in the wave for tick
-                ' 64.
-                If Kazu1 >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX And Kazu1 <= 169 Then
+                ' 160 here only marks the first slot of this group.
+                If Kazu1 >= 160 And Kazu1 <= 169 Then
                     ch_Teki1_1_V1_10_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 169) * Math.PI / 180 + 36 / 480 * 2 * Math.PI + Math.PI + Math.Atan2(ch_Teki1_1_V1_10_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_10_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 End If
                 If Kazu1 >= 170 And Kazu1 <= 179 Then
@@ -149,10 +147,10 @@ Partial Public Class Form1
             End If
             If ch_Teki1_1_V1_10_Val0_0_0_cnt(Kazu0) = 14 Then
                 Dim cnt1 As Integer
-                For cnt1 = 10 To ch_Teki1_1_V1_2_Val0_0_0_MAX
+                For cnt1 = 10 To 19
                     PutTeki1_1_V1_10_Val0_0_0(Kazu0, cnt1)
                 Next cnt1
-                For cnt1 = 110 To ch_Teki1_1_V1_6_Val0_0_0_MAX
+                For cnt1 = 110 To 119
                     PutTeki1_1_V1_10_Val0_0_0(Kazu0, cnt1)
                 Next cnt1
             End If
@@ -185,7 +183,7 @@ Partial Public Class Form1
             End If
             If ch_Teki1_1_V1_10_Val0_0_0_cnt(Kazu0) = 54 Then
                 Dim cnt1 As Integer
-                For cnt1 = 50 To ch_Teki1_1_V1_6_cs_Val0_0_0_MAX
+                For cnt1 = 50 To 59
                     PutTeki1_1_V1_10_Val0_0_0(Kazu0, cnt1)
                 Next cnt1
                 For cnt1 = 150 To 159
@@ -197,7 +195,7 @@ Partial Public Class Form1
                 For cnt1 = 60 To 69
                     PutTeki1_1_V1_10_Val0_0_0(Kazu0, cnt1)
                 Next cnt1
-                For cnt1 = ch_Jiki1_1_Bakuhatuen1_1_0_MAX To 169
+                For cnt1 = 160 To 169
                     PutTeki1_1_V1_10_Val0_0_0(Kazu0, cnt1)
                 Next cnt1
             End If
@@ -221,7 +219,7 @@ Partial Public Class Form1
             End If
             If ch_Teki1_1_V1_10_Val0_0_0_cnt(Kazu0) = 94 Then
                 Dim cnt1 As Integer
-                For cnt1 = 90 To ch_Teki1_1_V1_10_cs_Val0_0_0_MAX
+                For cnt1 = 90 To 99
                     PutTeki1_1_V1_10_Val0_0_0(Kazu0, cnt1)
                 Next cnt1
                 For cnt1 = 190 To ch_Teki1_1_V1_10_Val0_0_0_MAX
@@ -233,7 +231,7 @@ Partial Public Class Form1
         ' Enemies 54 and 55 loop their counter back to 0 at 160. Every other enemy is held at 2090
         ' once it reaches 2080, so its waves fire only once.
         If Kazu0 = 54 Or Kazu0 = 55 Then
-            If Not ch_Teki1_1_V1_10_Val0_0_0_cnt(Kazu0) < ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
+            If Not ch_Teki1_1_V1_10_Val0_0_0_cnt(Kazu0) < 160 Then
                 ch_Teki1_1_V1_10_Val0_0_0_cnt(Kazu0) = 0
             End If
         Else

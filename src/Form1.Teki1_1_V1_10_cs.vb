@@ -32,8 +32,7 @@ Partial Public Class Form1
         End If
 
         ' Only enemies 18 and 19 fire this pattern, and only when background 7 is showing.
-        ' ch_Teki1_1_V1_2_Val0_0_0_MAX is 19 here.
-        If (m_Back_No = 7) And ((Kazu0 = 18) Or (Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX)) Then
+        If (m_Back_No = 7) And ((Kazu0 = 18) Or (Kazu0 = 19)) Then
             ' At tick 3n the volley uses slots n-1, n+9, ... n+89. For example, tick 3 uses 0, 10,
             ' ... 90. Each volley takes one slot from every group of ten, so volleys never share a
             ' slot.
@@ -93,7 +92,7 @@ Partial Public Class Form1
                 PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 44)
                 PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 54)
                 ' This constant is 64, which keeps the n+60 slot in this volley's pattern.
-                PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 64)
                 PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 74)
                 PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 84)
                 PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 94)
@@ -150,11 +149,11 @@ Partial Public Class Form1
                 PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 9)
                 ' These constants are 19, 59 and 99, which keep this volley at slots 9, 19, ...
                 ' 99.
-                PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 19)
                 PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 29)
                 PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 39)
                 PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 49)
-                PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 59)
                 PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 69)
                 PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 79)
                 PutTeki1_1_V1_10_cs_Val0_0_0(Kazu0, 89)
@@ -163,7 +162,7 @@ Partial Public Class Form1
         End If
         ' Enemies 54 and 55 restart their timer at 160, so their schedule repeats.
         If (Kazu0 = 54) Or (Kazu0 = 55) Then
-            If ch_Teki1_1_V1_10_cs_Val0_0_0_cnt(Kazu0) >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
+            If ch_Teki1_1_V1_10_cs_Val0_0_0_cnt(Kazu0) >= 160 Then
                 ch_Teki1_1_V1_10_cs_Val0_0_0_cnt(Kazu0) = 0
             End If
         Else
@@ -191,7 +190,7 @@ Partial Public Class Form1
                 If (ch_Teki1_1_V1_10_cs_Val0_0_0_active(i, k) = 1) Then
                     ' Shots from stage 7 enemies 18 and 19 curve. All other shots keep their
                     ' starting angle.
-                    If (m_Back_No = 7) And ((i = 18) Or (i = ch_Teki1_1_V1_2_Val0_0_0_MAX)) Then
+                    If (m_Back_No = 7) And ((i = 18) Or (i = 19)) Then
                         'サークル移動用drtカウントアップ
                         ch_Teki1_1_V1_10_cs_Val0_0_0_drt(i, k) += 1
                         '角度変更（右上）
@@ -208,7 +207,7 @@ Partial Public Class Form1
                             End If
                         End If
                         '角度変更（左上）
-                        If (((k >= 10) And (k <= ch_Teki1_1_V1_2_Val0_0_0_MAX)) Or ((k >= 30) And (k <= 39)) Or ((k >= 50) And (k <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)) Or ((k >= 70) And (k <= 79)) Or ((k >= 90) And (k <= ch_Teki1_1_V1_10_cs_Val0_0_0_MAX))) Then
+                        If (((k >= 10) And (k <= 19)) Or ((k >= 30) And (k <= 39)) Or ((k >= 50) And (k <= 59)) Or ((k >= 70) And (k <= 79)) Or ((k >= 90) And (k <= ch_Teki1_1_V1_10_cs_Val0_0_0_MAX))) Then
                             If ((ch_Teki1_1_V1_10_cs_Val0_0_0_drt(i, k) >= 14) And (ch_Teki1_1_V1_10_cs_Val0_0_0_drt(i, k) <= 50)) Then
                                 ch_Teki1_1_V1_10_cs_Val0_0_0_dr(i, k) = ch_Teki1_1_V1_10_cs_Val0_0_0_dr(i, k) + (System.Math.PI / 180) * 4
                             End If

@@ -27,7 +27,7 @@ Partial Public Class Form1
         If ch_Teki1_1_V1_12_Val0_0_0_active(Kazu0, Kazu1) = 0 Then
             ' This stage and enemy filter must stay identical to the ones in Set and Move.
             If (m_Back_No = 1 Or m_Back_No = 3) And ((Kazu0 >= 15 And Kazu0 <= 17) Or (Kazu0 >= 28 And Kazu0 <= 30) Or Kazu0 = 52) Then
-                If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_V1_6_Val0_0_0_MAX Then
+                If Kazu1 >= 0 And Kazu1 <= 119 Then
                     ' Left muzzle: 60 left of and 60 below the enemy's offset point, speed 14 on
                     ' both axes.
                     ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10 - 60 : ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10 + 60 : ch_Teki1_1_V1_12_Val0_0_0_dx(Kazu0, Kazu1) = 14 : ch_Teki1_1_V1_12_Val0_0_0_dy(Kazu0, Kazu1) = 14
@@ -43,12 +43,12 @@ Partial Public Class Form1
                 If Kazu1 >= 12 And Kazu1 <= 23 Then ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 23) * Math.PI / 180 + 33 * Math.PI / 180 + Math.PI + Math.Atan2(ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 If Kazu1 >= 24 And Kazu1 <= 35 Then ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 35) * Math.PI / 180 + 33 * Math.PI / 180 + Math.PI + Math.Atan2(ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 If Kazu1 >= 36 And Kazu1 <= 47 Then ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 47) * Math.PI / 180 + 33 * Math.PI / 180 + Math.PI + Math.Atan2(ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
-                If Kazu1 >= 48 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * Math.PI / 180 + 33 * Math.PI / 180 + Math.PI + Math.Atan2(ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
+                If Kazu1 >= 48 And Kazu1 <= 59 Then ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 59) * Math.PI / 180 + 33 * Math.PI / 180 + Math.PI + Math.Atan2(ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 If Kazu1 >= 60 And Kazu1 <= 71 Then ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 71) * Math.PI / 180 + 33 * Math.PI / 180 + Math.PI + Math.Atan2(ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 If Kazu1 >= 72 And Kazu1 <= 83 Then ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 83) * Math.PI / 180 + 33 * Math.PI / 180 + Math.PI + Math.Atan2(ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 If Kazu1 >= 84 And Kazu1 <= 95 Then ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 95) * Math.PI / 180 + 33 * Math.PI / 180 + Math.PI + Math.Atan2(ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 If Kazu1 >= 96 And Kazu1 <= 107 Then ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 107) * Math.PI / 180 + 33 * Math.PI / 180 + Math.PI + Math.Atan2(ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
-                If Kazu1 >= 108 And Kazu1 <= ch_Teki1_1_V1_6_Val0_0_0_MAX Then ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_6_Val0_0_0_MAX) * Math.PI / 180 + 33 * Math.PI / 180 + Math.PI + Math.Atan2(ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
+                If Kazu1 >= 108 And Kazu1 <= 119 Then ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 119) * Math.PI / 180 + 33 * Math.PI / 180 + Math.PI + Math.Atan2(ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 ' The right-side groups repeat the same 12-step spread from slot 120 upward.
                 If Kazu1 >= 120 And Kazu1 <= 131 Then ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 131) * Math.PI / 180 + 33 * Math.PI / 180 + Math.PI + Math.Atan2(ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
                 If Kazu1 >= 132 And Kazu1 <= 143 Then ch_Teki1_1_V1_12_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 143) * Math.PI / 180 + 33 * Math.PI / 180 + Math.PI + Math.Atan2(ch_Teki1_1_V1_12_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V1_12_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
@@ -111,7 +111,7 @@ Partial Public Class Form1
                 Next
             End If
             If ch_Teki1_1_V1_12_Val0_0_0_cnt(Kazu0) = 44 Then
-                For jj As Integer = 48 To ch_Teki1_1_V1_6_cs_Val0_0_0_MAX
+                For jj As Integer = 48 To 59
                     PutTeki1_1_V1_12_Val0_0_0(Kazu0, jj)
                 Next
                 For jj As Integer = 168 To 179
@@ -127,7 +127,7 @@ Partial Public Class Form1
                 Next
             End If
             ' This is tick 64, taken from the explosion constant.
-            If ch_Teki1_1_V1_12_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            If ch_Teki1_1_V1_12_Val0_0_0_cnt(Kazu0) = 64 Then
                 For jj As Integer = 72 To 83
                     PutTeki1_1_V1_12_Val0_0_0(Kazu0, jj)
                 Next
@@ -152,7 +152,7 @@ Partial Public Class Form1
                 Next
             End If
             If ch_Teki1_1_V1_12_Val0_0_0_cnt(Kazu0) = 94 Then
-                For jj As Integer = 108 To ch_Teki1_1_V1_6_Val0_0_0_MAX
+                For jj As Integer = 108 To 119
                     PutTeki1_1_V1_12_Val0_0_0(Kazu0, jj)
                 Next
                 For jj As Integer = 228 To ch_Teki1_1_V1_12_Val0_0_0_MAX
@@ -163,7 +163,7 @@ Partial Public Class Form1
 
         ' Enemies 54 and 55 cycle their counter every 160 ticks.
         If Kazu0 = 54 Or Kazu0 = 55 Then
-            If ch_Teki1_1_V1_12_Val0_0_0_cnt(Kazu0) >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
+            If ch_Teki1_1_V1_12_Val0_0_0_cnt(Kazu0) >= 160 Then
                 ch_Teki1_1_V1_12_Val0_0_0_cnt(Kazu0) = 0
             End If
         Else

@@ -46,9 +46,8 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_16_Val0_0_0_dx(Kazu0, Kazu1) = (14)
                     ch_Teki1_1_V1_16_Val0_0_0_dy(Kazu0, Kazu1) = (14)
                 End If
-                ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX is 160 and ch_Teki1_1_V1_16_Val0_0_0_MAX is 319,
-                ' so this is the right-muzzle half.
-                If (Kazu1 >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) And (Kazu1 <= ch_Teki1_1_V1_16_Val0_0_0_MAX) Then
+                ' 160 to ch_Teki1_1_V1_16_Val0_0_0_MAX (319) is the right-muzzle half.
+                If (Kazu1 >= 160) And (Kazu1 <= ch_Teki1_1_V1_16_Val0_0_0_MAX) Then
                     ch_Teki1_1_V1_16_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + (10) + (60)
                     ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + (10) + (60)
                     ch_Teki1_1_V1_16_Val0_0_0_dx(Kazu0, Kazu1) = (14)
@@ -80,8 +79,8 @@ Partial Public Class Form1
                 ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) + (5) - (ch_Jiki1_1_Py + 30), _
                 ch_Teki1_1_V1_16_Val0_0_0_x(Kazu0, Kazu1) + (5) - (ch_Jiki1_1_Px + 25) _
                 )
-                ' ch_Teki1_1_Bakuhatuen1_1_0_MAX is 64, so this is the 64 to 79 fan.
-                If (Kazu1 >= ch_Teki1_1_Bakuhatuen1_1_0_MAX) And (Kazu1 <= 79) Then ch_Teki1_1_V1_16_Val0_0_0_dr(Kazu0, Kazu1) = _
+                ' This is the 64 to 79 fan.
+                If (Kazu1 >= 64) And (Kazu1 <= 79) Then ch_Teki1_1_V1_16_Val0_0_0_dr(Kazu0, Kazu1) = _
                 6 * (Kazu1 - 79) * Math.PI / 180 + Math.PI / 180 * 45 + Math.PI + _
                 Math.Atan2( _
                 ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) + (5) - (ch_Jiki1_1_Py + 30), _
@@ -117,8 +116,8 @@ Partial Public Class Form1
                 ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) + (5) - (ch_Jiki1_1_Py + 30), _
                 ch_Teki1_1_V1_16_Val0_0_0_x(Kazu0, Kazu1) + (5) - (ch_Jiki1_1_Px + 25) _
                 )
-                ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX is 160, so this is the 160 to 175 fan.
-                If (Kazu1 >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) And (Kazu1 <= 175) Then ch_Teki1_1_V1_16_Val0_0_0_dr(Kazu0, Kazu1) = _
+                ' This is the 160 to 175 fan.
+                If (Kazu1 >= 160) And (Kazu1 <= 175) Then ch_Teki1_1_V1_16_Val0_0_0_dr(Kazu0, Kazu1) = _
                 6 * (Kazu1 - 175) * Math.PI / 180 + Math.PI / 180 * 45 + Math.PI + _
                 Math.Atan2( _
                 ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) + (5) - (ch_Jiki1_1_Py + 30), _
@@ -142,9 +141,9 @@ Partial Public Class Form1
                 ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) + (5) - (ch_Jiki1_1_Py + 30), _
                 ch_Teki1_1_V1_16_Val0_0_0_x(Kazu0, Kazu1) + (5) - (ch_Jiki1_1_Px + 25) _
                 )
-                ' ch_Teki1_1_V1_12_Val0_0_0_MAX is 239, so this is the 224 to 239 fan.
-                If (Kazu1 >= 224) And (Kazu1 <= ch_Teki1_1_V1_12_Val0_0_0_MAX) Then ch_Teki1_1_V1_16_Val0_0_0_dr(Kazu0, Kazu1) = _
-                6 * (Kazu1 - ch_Teki1_1_V1_12_Val0_0_0_MAX) * Math.PI / 180 + Math.PI / 180 * 45 + Math.PI + _
+                ' This is the 224 to 239 fan.
+                If (Kazu1 >= 224) And (Kazu1 <= 239) Then ch_Teki1_1_V1_16_Val0_0_0_dr(Kazu0, Kazu1) = _
+                6 * (Kazu1 - 239) * Math.PI / 180 + Math.PI / 180 * 45 + Math.PI + _
                 Math.Atan2( _
                 ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) + (5) - (ch_Jiki1_1_Py + 30), _
                 ch_Teki1_1_V1_16_Val0_0_0_x(Kazu0, Kazu1) + (5) - (ch_Jiki1_1_Px + 25) _
@@ -155,8 +154,8 @@ Partial Public Class Form1
                 ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) + (5) - (ch_Jiki1_1_Py + 30), _
                 ch_Teki1_1_V1_16_Val0_0_0_x(Kazu0, Kazu1) + (5) - (ch_Jiki1_1_Px + 25) _
                 )
-                ' ch_Teki1_1_55_Bakuhatuen1_1_1_MAX is 256, so this is the 256 to 271 fan.
-                If (Kazu1 >= ch_Teki1_1_55_Bakuhatuen1_1_1_MAX) And (Kazu1 <= 271) Then ch_Teki1_1_V1_16_Val0_0_0_dr(Kazu0, Kazu1) = _
+                ' This is the 256 to 271 fan.
+                If (Kazu1 >= 256) And (Kazu1 <= 271) Then ch_Teki1_1_V1_16_Val0_0_0_dr(Kazu0, Kazu1) = _
                 6 * (Kazu1 - 271) * Math.PI / 180 + Math.PI / 180 * 45 + Math.PI + _
                 Math.Atan2( _
                 ch_Teki1_1_V1_16_Val0_0_0_y(Kazu0, Kazu1) + (5) - (ch_Jiki1_1_Py + 30), _
@@ -224,7 +223,7 @@ Partial Public Class Form1
                 For Kazu1 = 0 To 15
                     PutTeki1_1_V1_16_Val0_0_0(Kazu0, Kazu1)
                 Next
-                For Kazu1 = ch_Jiki1_1_Bakuhatuen1_1_0_MAX To 175
+                For Kazu1 = 160 To 175
                     PutTeki1_1_V1_16_Val0_0_0(Kazu0, Kazu1)
                 Next
             End If
@@ -266,10 +265,10 @@ Partial Public Class Form1
             ' Kazu1 = 64 to 79, 224 to 239
             If (ch_Teki1_1_V1_16_Val0_0_0_cnt(Kazu0) = 44) Then
                 Dim Kazu1 As Integer
-                For Kazu1 = ch_Teki1_1_Bakuhatuen1_1_0_MAX To 79
+                For Kazu1 = 64 To 79
                     PutTeki1_1_V1_16_Val0_0_0(Kazu0, Kazu1)
                 Next
-                For Kazu1 = 224 To ch_Teki1_1_V1_12_Val0_0_0_MAX
+                For Kazu1 = 224 To 239
                     PutTeki1_1_V1_16_Val0_0_0(Kazu0, Kazu1)
                 Next
 
@@ -288,14 +287,13 @@ Partial Public Class Form1
             End If
             ' Kazu0 =  15,16,17,28,29,30,52
             ' Kazu1 = 96 to 111, 256 to 271
-            If (ch_Teki1_1_V1_16_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_Bakuhatuen1_1_0_MAX) Then
-                ' ch_Teki1_1_Bakuhatuen1_1_0_MAX is 64, which keeps this wave in the 10-frame
-                ' step.
+            If (ch_Teki1_1_V1_16_Val0_0_0_cnt(Kazu0) = 64) Then
+                ' Count 64 keeps this wave in the 10-frame step.
                 Dim Kazu1 As Integer
                 For Kazu1 = 96 To 111
                     PutTeki1_1_V1_16_Val0_0_0(Kazu0, Kazu1)
                 Next
-                For Kazu1 = ch_Teki1_1_55_Bakuhatuen1_1_1_MAX To 271
+                For Kazu1 = 256 To 271
                     PutTeki1_1_V1_16_Val0_0_0(Kazu0, Kazu1)
                 Next
 
@@ -339,9 +337,8 @@ Partial Public Class Form1
         End If
         '----
         If Kazu0 = 54 Or Kazu0 = 55 Then
-            ' Enemies 54 and 55 wrap their counter at 160 (ch_Jiki1_1_Bakuhatuen1_1_0_MAX), so
-            ' their counter repeats.
-            If ch_Teki1_1_V1_16_Val0_0_0_cnt(Kazu0) >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
+            ' Enemies 54 and 55 wrap their counter at 160, so their counter repeats.
+            If ch_Teki1_1_V1_16_Val0_0_0_cnt(Kazu0) >= 160 Then
                 ch_Teki1_1_V1_16_Val0_0_0_cnt(Kazu0) = 0
             End If
         Else

@@ -205,10 +205,9 @@ Partial Public Class Form1
         End If
 
         If Kazu0 = 54 Or Kazu0 = 55 Then
-            ' Enemies 54 and 55 wrap instead. The counter returns to 0 on reaching
-            ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX (160), so it runs 0 to 159 and repeats every 160
-            ' counted ticks.
-            If ch_Teki1_1_V1_2_Val0_0_0_cnt(Kazu0) >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
+            ' Enemies 54 and 55 wrap instead. The counter returns to 0 on reaching 160, so
+            ' it runs 0 to 159 and repeats every 160 counted ticks.
+            If ch_Teki1_1_V1_2_Val0_0_0_cnt(Kazu0) >= 160 Then
                 ch_Teki1_1_V1_2_Val0_0_0_cnt(Kazu0) = 0
             End If
         Else

@@ -10,7 +10,7 @@ Partial Public Class Form1
         If ch_Teki1_1_V1_20_Val0_0_0_active(Kazu0, Kazu1) = 0 Then
             If ((m_Back_No = 9) Or (m_Back_No = 10)) And ((Kazu0 >= 15) And (Kazu0 <= 17) Or (Kazu0 >= 28) And (Kazu0 <= 30) Or (Kazu0 = 52)) Then
                 'ëÊNåÇÊ⁄
-                If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_V1_10_Val0_0_0_MAX Then
+                If Kazu1 >= 0 And Kazu1 <= 199 Then
                     ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10 - 60
                     ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10 + 60
                     ch_Teki1_1_V1_20_Val0_0_0_dx(Kazu0, Kazu1) = 14
@@ -29,34 +29,34 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_20_Val0_0_0_dy(Kazu0, Kazu1) = 3.5 * 4
                 End If
 
-                If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If Kazu1 >= 0 And Kazu1 <= 19 Then
                     ' Atan2 of the shot-minus-player vector plus π aims from the shot centre (+5)
                     ' at the player point (Px+25, Py+30). It reads the position set above, so
                     ' these angle blocks must stay after it. The 6° step counts back from the
                     ' group's last index, so that slot gets +57°. In the 20-slot group 20 to 39,
                     ' slot 20 gets 57 − 6×19 = −57°, giving a fan from −57° to +57° around the aim
                     ' line, 6° apart.
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 19) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 20 And Kazu1 <= 39 Then
                     ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 39) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
-                If Kazu1 >= 40 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                If Kazu1 >= 40 And Kazu1 <= 59 Then
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 59) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 60 And Kazu1 <= 79 Then
                     ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 79) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
-                If Kazu1 >= 80 And Kazu1 <= ch_Teki1_1_V1_10_cs_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_10_cs_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                If Kazu1 >= 80 And Kazu1 <= 99 Then
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 99) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
-                If Kazu1 >= 100 And Kazu1 <= ch_Teki1_1_V1_6_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_6_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                If Kazu1 >= 100 And Kazu1 <= 119 Then
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 119) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 120 And Kazu1 <= 139 Then
@@ -67,21 +67,21 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 159) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
-                If Kazu1 >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX And Kazu1 <= 179 Then
+                If Kazu1 >= 160 And Kazu1 <= 179 Then
                     ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 179) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
 
-                If Kazu1 >= 180 And Kazu1 <= ch_Teki1_1_V1_10_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_10_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                If Kazu1 >= 180 And Kazu1 <= 199 Then
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 199) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 200 And Kazu1 <= 219 Then
                     ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 219) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
-                If Kazu1 >= 220 And Kazu1 <= ch_Teki1_1_V1_12_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_12_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                If Kazu1 >= 220 And Kazu1 <= 239 Then
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 239) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 240 And Kazu1 <= 259 Then
@@ -96,16 +96,16 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 299) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
-                If Kazu1 >= 300 And Kazu1 <= ch_Teki1_1_V1_16_Val0_0_0_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Teki1_1_V1_16_Val0_0_0_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                If Kazu1 >= 300 And Kazu1 <= 319 Then
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 319) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 320 And Kazu1 <= 339 Then
                     ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 339) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
-                If Kazu1 >= 340 And Kazu1 <= ch_Item1_1_55_MAX Then
-                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - ch_Item1_1_55_MAX) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
+                If Kazu1 >= 340 And Kazu1 <= 359 Then
+                    ch_Teki1_1_V1_20_Val0_0_0_dr(Kazu0, Kazu1) = 6 * (Kazu1 - 359) * Math.PI / 180 + 57 * Math.PI / 180 + PI + Math.Atan2((ch_Teki1_1_V1_20_Val0_0_0_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30)), (ch_Teki1_1_V1_20_Val0_0_0_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25)))
                 End If
 
                 If Kazu1 >= 360 And Kazu1 <= 379 Then
@@ -143,7 +143,7 @@ Partial Public Class Form1
             ' that value. The literal counts 4, 14, 24 and so on up to 94 are 10 calls apart. Each
             ' wave fills one group below 200 and the matching group 200 higher.
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 4 Then
-                For i As Integer = 0 To ch_Teki1_1_V1_2_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
                 Next i
 
@@ -157,13 +157,13 @@ Partial Public Class Form1
                     PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
                 Next i
 
-                For i As Integer = 220 To ch_Teki1_1_V1_12_Val0_0_0_MAX
+                For i As Integer = 220 To 239
                     PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
                 Next i
             End If
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 24 Then
-                For i As Integer = 40 To ch_Teki1_1_V1_6_cs_Val0_0_0_MAX
+                For i As Integer = 40 To 59
                     PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
                 Next i
 
@@ -183,7 +183,7 @@ Partial Public Class Form1
             End If
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 44 Then
-                For i As Integer = 80 To ch_Teki1_1_V1_10_cs_Val0_0_0_MAX
+                For i As Integer = 80 To 99
                     PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
                 Next i
 
@@ -193,18 +193,18 @@ Partial Public Class Form1
             End If
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 54 Then
-                For i As Integer = 100 To ch_Teki1_1_V1_6_Val0_0_0_MAX
+                For i As Integer = 100 To 119
                     PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
                 Next i
 
-                For i As Integer = 300 To ch_Teki1_1_V1_16_Val0_0_0_MAX
+                For i As Integer = 300 To 319
                     PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
                 Next i
 
 
             End If
 
-            If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 64 Then
                 For i As Integer = 120 To 139
                     PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
                 Next i
@@ -221,14 +221,14 @@ Partial Public Class Form1
                     PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
                 Next i
 
-                For i As Integer = 340 To ch_Item1_1_55_MAX
+                For i As Integer = 340 To 359
                     PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
                 Next i
 
             End If
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 84 Then
-                For i As Integer = ch_Jiki1_1_Bakuhatuen1_1_0_MAX To 179
+                For i As Integer = 160 To 179
                     PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
                 Next i
 
@@ -239,7 +239,7 @@ Partial Public Class Form1
             End If
 
             If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 94 Then
-                For i As Integer = 180 To ch_Teki1_1_V1_10_Val0_0_0_MAX
+                For i As Integer = 180 To 199
                     PutTeki1_1_V1_20_Val0_0_0(Kazu0, i)
                 Next i
 
@@ -251,9 +251,9 @@ Partial Public Class Form1
         End If
         '¸Qó≤ÿ¿
         If Kazu0 = 54 Or Kazu0 = 55 Then
-            ' Enemies 54 and 55 instead wrap to 0 once they reach ch_Jiki1_1_Bakuhatuen1_1_0_MAX,
-            ' so their counter keeps cycling.
-            If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 0
+            ' Enemies 54 and 55 instead wrap to 0 once they reach 160, so their counter
+            ' keeps cycling.
+            If ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) >= 160 Then ch_Teki1_1_V1_20_Val0_0_0_cnt(Kazu0) = 0
         Else
             ' Past 2080 the counter is pinned: the next call adds 1, giving 2091, and this puts it
             ' back to 2090. It never overflows, and the waves at lower counts never fire again.
@@ -347,7 +347,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub PutTeki1_1_V36_Val0_0_0(ByVal Kazu0 As Integer, ByVal Kazu1 As Integer)
         If ch_Teki1_1_V36_Val0_0_0_active(Kazu0, Kazu1) = 0 Then
-            If (Kazu0 >= 1 And Kazu0 <= 6) Or (Kazu0 >= 15 And Kazu0 <= ch_Teki1_1_V1_2_Val0_0_0_MAX) Or (Kazu0 >= 28 And Kazu0 <= 30) Then
+            If (Kazu0 >= 1 And Kazu0 <= 6) Or (Kazu0 >= 15 And Kazu0 <= 19) Or (Kazu0 >= 28 And Kazu0 <= 30) Then
                 'ëÊNåÇÊ⁄
                 ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10 - 40
                 ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10

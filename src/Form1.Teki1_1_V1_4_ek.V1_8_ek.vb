@@ -10,7 +10,7 @@ Partial Public Class Form1
         If ch_Teki1_1_V1_4_ek_Val0_0_0_active(Kazu0, Kazu1) = 0 Then
             ' Position, speed and direction are set only for enemies 18 and 19 on stages 6 and 8.
             ' For any other index, only the counters and the active flag below are reset.
-            If (m_Back_No = 6 Or m_Back_No = 8) And (Kazu0 = 18 Or Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+            If (m_Back_No = 6 Or m_Back_No = 8) And (Kazu0 = 18 Or Kazu0 = 19) Then
                 If (Kazu1 >= 0 And Kazu1 <= 9) Or (Kazu1 >= 20 And Kazu1 <= 29) Then
                     ' Slots 0..9 and 20..29 start 30 left of Px+10. Slots 10..19 and 30..39 start
                     ' 30 right of it. Both start 70 below Py.
@@ -19,7 +19,7 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_4_ek_Val0_0_0_dx(Kazu0, Kazu1) = 16
                     ch_Teki1_1_V1_4_ek_Val0_0_0_dy(Kazu0, Kazu1) = 16
                 End If
-                If (Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX) Or (Kazu1 >= 30 And Kazu1 <= 39) Then
+                If (Kazu1 >= 10 And Kazu1 <= 19) Or (Kazu1 >= 30 And Kazu1 <= 39) Then
                     ch_Teki1_1_V1_4_ek_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10 + 30
                     ch_Teki1_1_V1_4_ek_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10 + 60
                     ch_Teki1_1_V1_4_ek_Val0_0_0_dx(Kazu0, Kazu1) = 16
@@ -32,8 +32,8 @@ Partial Public Class Form1
                         ' Forms.
                         ch_Teki1_1_V1_4_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(2 * (Kazu1 - 9)) * Math.PI / 180 + (180 * Math.PI / 180) / 2
                     End If
-                    If Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then
-                        ch_Teki1_1_V1_4_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(2 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX)) * Math.PI / 180 + (180 * Math.PI / 180) / 2
+                    If Kazu1 >= 10 And Kazu1 <= 19 Then
+                        ch_Teki1_1_V1_4_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(2 * (Kazu1 - 19)) * Math.PI / 180 + (180 * Math.PI / 180) / 2
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 29 Then
                         ' This fan is shifted 20 degrees, giving 92..110 for boss 18. Slots 30..39
@@ -44,14 +44,14 @@ Partial Public Class Form1
                         ch_Teki1_1_V1_4_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(2 * (Kazu1 - 39)) * Math.PI / 180 + (180 * Math.PI / 180) / 2 - (20 * Math.PI / 180)
                     End If
                 End If
-                If Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If Kazu0 = 19 Then
                     If Kazu1 >= 0 And Kazu1 <= 9 Then
                         ' The sign is negated, so boss 19 mirrors boss 18: slot 0 gives 108
                         ' degrees and slot 9 gives 90.
                         ch_Teki1_1_V1_4_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(-2 * (Kazu1 - 9)) * Math.PI / 180 + (180 * Math.PI / 180) / 2
                     End If
-                    If Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then
-                        ch_Teki1_1_V1_4_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(-2 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX)) * Math.PI / 180 + (180 * Math.PI / 180) / 2
+                    If Kazu1 >= 10 And Kazu1 <= 19 Then
+                        ch_Teki1_1_V1_4_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(-2 * (Kazu1 - 19)) * Math.PI / 180 + (180 * Math.PI / 180) / 2
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 29 Then
                         ch_Teki1_1_V1_4_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(-2 * (Kazu1 - 29)) * Math.PI / 180 + (180 * Math.PI / 180) / 2 + (20 * Math.PI / 180)
@@ -79,7 +79,7 @@ Partial Public Class Form1
             ch_Teki1_1_V1_4_ek_Val0_0_0_cnt(Kazu0) += 1
         End If
 
-        If (m_Back_No = 6 Or m_Back_No = 8) And (Kazu0 = 18 Or Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+        If (m_Back_No = 6 Or m_Back_No = 8) And (Kazu0 = 18 Or Kazu0 = 19) Then
             ' Every 3 counts from 3 to 30, the next slot of each of the four fans fires, for 4
             ' bullets a step and 40 in all. Later slots have larger angles, so boss 18's fan
             ' sweeps from 72 toward 90 degrees and boss 19's from 108 toward 90.
@@ -139,16 +139,15 @@ Partial Public Class Form1
             End If
             If ch_Teki1_1_V1_4_ek_Val0_0_0_cnt(Kazu0) = 30 Then
                 Call PutTeki1_1_V1_4_ek_Val0_0_0(Kazu0, 9)
-                Call PutTeki1_1_V1_4_ek_Val0_0_0(Kazu0, ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                Call PutTeki1_1_V1_4_ek_Val0_0_0(Kazu0, 19)
                 Call PutTeki1_1_V1_4_ek_Val0_0_0(Kazu0, 29)
                 Call PutTeki1_1_V1_4_ek_Val0_0_0(Kazu0, 39)
             End If
         End If
 
         If Kazu0 = 54 Or Kazu0 = 55 Then
-            ' Enemies 54 and 55 restart their count at 0 each time it reaches 160, the value of
-            ' ch_Jiki1_1_Bakuhatuen1_1_0_MAX.
-            If Not (ch_Teki1_1_V1_4_ek_Val0_0_0_cnt(Kazu0) < ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Then
+            ' Enemies 54 and 55 restart their count at 0 each time it reaches 160.
+            If Not (ch_Teki1_1_V1_4_ek_Val0_0_0_cnt(Kazu0) < 160) Then
                 ch_Teki1_1_V1_4_ek_Val0_0_0_cnt(Kazu0) = 0
             End If
         Else
@@ -168,8 +167,8 @@ Partial Public Class Form1
         For Kazu0 = 0 To ch_Teki1_1_MAX
             For Kazu1 = 0 To 39
                 If ch_Teki1_1_V1_4_ek_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
-                    If (m_Back_No = 6 Or m_Back_No = 8) And (Kazu0 = 18 Or Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
-                        If m_Back_No = 8 And (Kazu0 = 18 Or Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+                    If (m_Back_No = 6 Or m_Back_No = 8) And (Kazu0 = 18 Or Kazu0 = 19) Then
+                        If m_Back_No = 8 And (Kazu0 = 18 Or Kazu0 = 19) Then
                             ch_Teki1_1_V1_4_ek_Val0_0_0_drt(Kazu0, Kazu1) += 1
                             ' drt is counted only on stage 8, so stage 6 bullets keep their fan
                             ' angle. The equality test makes the re-aim happen exactly once,
@@ -253,7 +252,7 @@ Partial Public Class Form1
         ' only for enemies 18 and 19.
         If ch_Teki1_1_V1_8_ek_Val0_0_0_active(Kazu0, Kazu1) = 0 Then
             '敵１弾テストパタ－ン作成 Teki1_1_ek_1
-            If (m_Back_No = 9 Or m_Back_No = 10) And (Kazu0 = 18 Or Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+            If (m_Back_No = 9 Or m_Back_No = 10) And (Kazu0 = 18 Or Kazu0 = 19) Then
                 ' Left-muzzle fans are 0..9, 20..29, 40..49 and 60..69. The muzzle sits 60 from
                 ' Px+10 on stage 9 and 30 on stage 10.
                 If (Kazu1 >= 0 And Kazu1 <= 9) Or (Kazu1 >= 20 And Kazu1 <= 29) Or (Kazu1 >= 40 And Kazu1 <= 49) Or (Kazu1 >= 60 And Kazu1 <= 69) Then
@@ -268,7 +267,7 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_8_ek_Val0_0_0_dx(Kazu0, Kazu1) = 16
                     ch_Teki1_1_V1_8_ek_Val0_0_0_dy(Kazu0, Kazu1) = 16
                 End If
-                If (Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX) Or (Kazu1 >= 30 And Kazu1 <= 39) Or (Kazu1 >= 50 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) Or (Kazu1 >= 70 And Kazu1 <= 79) Then
+                If (Kazu1 >= 10 And Kazu1 <= 19) Or (Kazu1 >= 30 And Kazu1 <= 39) Or (Kazu1 >= 50 And Kazu1 <= 59) Or (Kazu1 >= 70 And Kazu1 <= 79) Then
                     If m_Back_No = 9 Then
                         ch_Teki1_1_V1_8_ek_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10 + 60
                         ch_Teki1_1_V1_8_ek_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10 + 60
@@ -284,8 +283,8 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= 9 Then
                         ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(2 * (Kazu1 - 9)) * Math.PI / 180 + (180 * Math.PI / 180) / 2
                     End If
-                    If Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then
-                        ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(2 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX)) * Math.PI / 180 + (180 * Math.PI / 180) / 2
+                    If Kazu1 >= 10 And Kazu1 <= 19 Then
+                        ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(2 * (Kazu1 - 19)) * Math.PI / 180 + (180 * Math.PI / 180) / 2
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 29 Then
                         ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(2 * (Kazu1 - 29)) * Math.PI / 180 + (180 * Math.PI / 180) / 2 + (20 * Math.PI / 180)
@@ -299,10 +298,9 @@ Partial Public Class Form1
                         ' 132..150, and 70..79 give 12..30.
                         ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(2 * (Kazu1 - 49)) * Math.PI / 180 + (180 * Math.PI / 180) / 2 + (40 * Math.PI / 180)
                     End If
-                    ' ch_Teki1_1_V1_6_cs_Val0_0_0_MAX (59) is the last slot of this fan, so
-                    ' changing it moves the fan's range and angles.
-                    If Kazu1 >= 50 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then
-                        ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(2 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)) * Math.PI / 180 + (180 * Math.PI / 180) / 2 - (40 * Math.PI / 180)
+                    ' 59 is the last slot of this fan.
+                    If Kazu1 >= 50 And Kazu1 <= 59 Then
+                        ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(2 * (Kazu1 - 59)) * Math.PI / 180 + (180 * Math.PI / 180) / 2 - (40 * Math.PI / 180)
                     End If
                     If Kazu1 >= 60 And Kazu1 <= 69 Then
                         ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(2 * (Kazu1 - 69)) * Math.PI / 180 + (180 * Math.PI / 180) / 2 + (60 * Math.PI / 180)
@@ -312,14 +310,14 @@ Partial Public Class Form1
                     End If
                 End If
 
-                If Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If Kazu0 = 19 Then
                     If Kazu1 >= 0 And Kazu1 <= 9 Then
                         ' Boss 19 uses negated slot offsets, mirroring boss 18 about the 90-degree
                         ' line.
                         ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(-2 * (Kazu1 - 9)) * Math.PI / 180 + (180 * Math.PI / 180) / 2
                     End If
-                    If Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then
-                        ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(-2 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX)) * Math.PI / 180 + (180 * Math.PI / 180) / 2
+                    If Kazu1 >= 10 And Kazu1 <= 19 Then
+                        ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(-2 * (Kazu1 - 19)) * Math.PI / 180 + (180 * Math.PI / 180) / 2
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 29 Then
                         ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(-2 * (Kazu1 - 29)) * Math.PI / 180 + (180 * Math.PI / 180) / 2 + (20 * Math.PI / 180)
@@ -330,8 +328,8 @@ Partial Public Class Form1
                     If Kazu1 >= 40 And Kazu1 <= 49 Then
                         ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(-2 * (Kazu1 - 49)) * Math.PI / 180 + (180 * Math.PI / 180) / 2 + (40 * Math.PI / 180)
                     End If
-                    If Kazu1 >= 50 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then
-                        ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(-2 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)) * Math.PI / 180 + (180 * Math.PI / 180) / 2 - (40 * Math.PI / 180)
+                    If Kazu1 >= 50 And Kazu1 <= 59 Then
+                        ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(-2 * (Kazu1 - 59)) * Math.PI / 180 + (180 * Math.PI / 180) / 2 - (40 * Math.PI / 180)
                     End If
                     If Kazu1 >= 60 And Kazu1 <= 69 Then
                         ch_Teki1_1_V1_8_ek_Val0_0_0_dr(Kazu0, Kazu1) = CDbl(-2 * (Kazu1 - 69)) * Math.PI / 180 + (180 * Math.PI / 180) / 2 + (60 * Math.PI / 180)

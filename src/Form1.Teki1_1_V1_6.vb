@@ -73,7 +73,7 @@ Partial Public Class Form1
 				Next 
 			End If
 			' This constant is 64, which keeps the 10-tick cadence; changing it moves this volley.
-			If ch_Teki1_1_V1_6_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+			If ch_Teki1_1_V1_6_Val0_0_0_cnt(Kazu0) = 64 Then
 				For Kazu1 = 36 To 41
 					PutTeki1_1_V1_6_Val0_0_0((Kazu0), (Kazu1))
 				Next 
@@ -99,7 +99,7 @@ Partial Public Class Form1
 			End If
 			If ch_Teki1_1_V1_6_Val0_0_0_cnt(Kazu0) = 94 Then
 				' Ends at 59 and 119, the last slot of each half.
-				For Kazu1 = 54 To ch_Teki1_1_V1_6_cs_Val0_0_0_MAX
+				For Kazu1 = 54 To 59
 					PutTeki1_1_V1_6_Val0_0_0((Kazu0), (Kazu1))
 				Next 
 				For Kazu1 = 114 To ch_Teki1_1_V1_6_Val0_0_0_MAX
@@ -168,7 +168,7 @@ Partial Public Class Form1
 				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 18)
 				' This constant stands in for slot 19. If its value changes, slot 19 is skipped
 				' and another slot fires twice.
-				PutTeki1_1_V1_6_Val0_0_0((Kazu0), ch_Teki1_1_V1_2_Val0_0_0_MAX) '19
+				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 19) '19
 			End If
 			If ch_Teki1_1_V1_6_Val0_0_0_cnt(Kazu0) = 54 Then
 				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 20)
@@ -206,7 +206,7 @@ Partial Public Class Form1
 			End If
 			If ch_Teki1_1_V1_6_Val0_0_0_cnt(Kazu0) = 34 Then
 				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 18)
-				PutTeki1_1_V1_6_Val0_0_0((Kazu0), ch_Teki1_1_V1_2_Val0_0_0_MAX) '19
+				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 19) '19
 				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 20)
 				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 21)
 				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 22)
@@ -254,7 +254,7 @@ Partial Public Class Form1
 				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 16)
 				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 17)
 				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 18)
-				PutTeki1_1_V1_6_Val0_0_0((Kazu0), ch_Teki1_1_V1_2_Val0_0_0_MAX) '19
+				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 19) '19
 			End If
 			If ch_Teki1_1_V1_6_Val0_0_0_cnt(Kazu0) = 24 Then
 				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 20)
@@ -302,15 +302,15 @@ Partial Public Class Form1
 				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 56)
 				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 57)
 				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 58)
-				PutTeki1_1_V1_6_Val0_0_0((Kazu0), ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) '59
+				PutTeki1_1_V1_6_Val0_0_0((Kazu0), 59) '59
 			End If
 		End If
 		
-		' Enemies 54 and 55 wrap at 160, the value of ch_Jiki1_1_Bakuhatuen1_1_0_MAX, so their
-		' pattern repeats. Others are pinned at 2090 once they reach 2080. That keeps the counter
-		' past every trigger tick, and it cannot overflow.
+		' Enemies 54 and 55 wrap at 160, so their pattern repeats. Others are pinned at
+		' 2090 once they reach 2080. That keeps the counter past every trigger tick, and
+		' it cannot overflow.
 		If Kazu0 = 54 Or Kazu0 = 55 Then
-			If ch_Teki1_1_V1_6_Val0_0_0_cnt(Kazu0) >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
+			If ch_Teki1_1_V1_6_Val0_0_0_cnt(Kazu0) >= 160 Then
 				ch_Teki1_1_V1_6_Val0_0_0_cnt(Kazu0) = 0
 			End If
 		Else

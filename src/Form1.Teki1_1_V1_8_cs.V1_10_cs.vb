@@ -26,11 +26,11 @@ Partial Public Class Form1
             ' pause otherwise.
             ch_Teki1_1_V1_8_cs_Val0_0_0_cnt(Kazu0) += 1
         End If
-        ' Volleys come only from enemies 18 and 19 on stage 5 (ch_Teki1_1_V1_2_Val0_0_0_MAX is
-        ' 19). Every third count from 3 to 30 fires one column of each group of ten, eight bullets
-        ' at once. Count 3 fills slots 0, 10, ..., 70 and count 30 fills 9, 19, ..., 79, so all 80
-        ' slots go out in ten volleys.
-        If m_Back_No = 5 And (Kazu0 = 18 Or Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+        ' Volleys come only from enemies 18 and 19 on stage 5. Every third count from 3
+        ' to 30 fires one column of each group of ten, eight bullets at once. Count 3
+        ' fills slots 0, 10, ..., 70 and count 30 fills 9, 19, ..., 79, so all 80 slots
+        ' go out in ten volleys.
+        If m_Back_No = 5 And (Kazu0 = 18 Or Kazu0 = 19) Then
             '≪Val0_0_0≫の生成
             If ch_Teki1_1_V1_8_cs_Val0_0_0_cnt(Kazu0) = 3 Then
                 Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 0)
@@ -79,9 +79,8 @@ Partial Public Class Form1
                 Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 34)
                 Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 44)
                 Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 54)
-                ' ch_Teki1_1_Bakuhatuen1_1_0_MAX is 64, so this fills slot 64. Changing that
-                ' constant moves this bullet to another slot.
-                Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                ' This fills slot 64.
+                Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 64)
                 Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 74)
             End If
             If ch_Teki1_1_V1_8_cs_Val0_0_0_cnt(Kazu0) = 18 Then
@@ -128,20 +127,20 @@ Partial Public Class Form1
                 Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 9)
                 ' These two constants are 19 and 59, so they fill slots 19 and 59. Changing either
                 ' constant moves these bullets.
-                Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 19)
                 Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 29)
                 Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 39)
                 Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 49)
-                Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 59)
                 Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 69)
                 Call PutTeki1_1_V1_8_cs_Val0_0_0(Kazu0, 79)
             End If
         End If
         'カウントアップ(リニアリティー)
         If Kazu0 = 54 Or Kazu0 = 55 Then
-            ' Enemies 54 and 55 wrap their count to 0 at ch_Jiki1_1_Bakuhatuen1_1_0_MAX (160), so
-            ' their timing repeats. They return before the clamp below.
-            If ch_Teki1_1_V1_8_cs_Val0_0_0_cnt(Kazu0) >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
+            ' Enemies 54 and 55 wrap their count to 0 at 160, so their timing repeats. They
+            ' return before the clamp below.
+            If ch_Teki1_1_V1_8_cs_Val0_0_0_cnt(Kazu0) >= 160 Then
                 ch_Teki1_1_V1_8_cs_Val0_0_0_cnt(Kazu0) = 0
             End If
             Exit Sub
@@ -170,7 +169,7 @@ Partial Public Class Form1
         For Kazu0 = 0 To ch_Teki1_1_MAX
             For Kazu1 = 0 To 79
                 If ch_Teki1_1_V1_8_cs_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
-                    If m_Back_No = 5 And (Kazu0 = 18 Or Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+                    If m_Back_No = 5 And (Kazu0 = 18 Or Kazu0 = 19) Then
                         ' drt counts frames since the bullet was put. The turn starts at 14, so
                         ' each bullet first flies straight.
                         ch_Teki1_1_V1_8_cs_Val0_0_0_drt(Kazu0, Kazu1) += 1
@@ -189,7 +188,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_V1_8_cs_Val0_0_0_drt(Kazu0, Kazu1) = 52
                             End If
                         End If
-                        If (Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX) Or (Kazu1 >= 30 And Kazu1 <= 39) Or (Kazu1 >= 50 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) Or (Kazu1 >= 70 And Kazu1 <= 79) Then
+                        If (Kazu1 >= 10 And Kazu1 <= 19) Or (Kazu1 >= 30 And Kazu1 <= 39) Or (Kazu1 >= 50 And Kazu1 <= 59) Or (Kazu1 >= 70 And Kazu1 <= 79) Then
                             If ch_Teki1_1_V1_8_cs_Val0_0_0_drt(Kazu0, Kazu1) >= 14 And ch_Teki1_1_V1_8_cs_Val0_0_0_drt(Kazu0, Kazu1) <= 50 Then
                                 ch_Teki1_1_V1_8_cs_Val0_0_0_dr(Kazu0, Kazu1) += 0.06981317007977318
                             End If
@@ -274,7 +273,7 @@ Partial Public Class Form1
         If ch_Teki1_1_V1_10_cs_Val0_0_0_active(Kazu0, Kazu1) = 0 Then
             ' Position, speed and direction are set only on stage 7 for enemies 18 and 19. In any
             ' other case the slot is activated with the values it already holds.
-            If m_Back_No = 7 And (Kazu0 = 18 Or Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+            If m_Back_No = 7 And (Kazu0 = 18 Or Kazu0 = 19) Then
                 If (Kazu1 >= 0 And Kazu1 <= 9) Or (Kazu1 >= 20 And Kazu1 <= 29) Or (Kazu1 >= 40 And Kazu1 <= 49) Or (Kazu1 >= 60 And Kazu1 <= 69) Or (Kazu1 >= 80 And Kazu1 <= 89) Then
                     ' Even decades start 20 px left of the enemy's x and odd decades 40 px right.
                     ' Both start 40 px below its y, and the Double sum is rounded into the
@@ -286,7 +285,7 @@ Partial Public Class Form1
                 End If
                 ' The upper bounds here are 19, 59 and 99, so odd decades cover slots 10-19,
                 ' 30-39, 50-59, 70-79 and 90-99.
-                If (Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX) Or (Kazu1 >= 30 And Kazu1 <= 39) Or (Kazu1 >= 50 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) Or (Kazu1 >= 70 And Kazu1 <= 79) Or (Kazu1 >= 90 And Kazu1 <= ch_Teki1_1_V1_10_cs_Val0_0_0_MAX) Then
+                If (Kazu1 >= 10 And Kazu1 <= 19) Or (Kazu1 >= 30 And Kazu1 <= 39) Or (Kazu1 >= 50 And Kazu1 <= 59) Or (Kazu1 >= 70 And Kazu1 <= 79) Or (Kazu1 >= 90 And Kazu1 <= ch_Teki1_1_V1_10_cs_Val0_0_0_MAX) Then
                     ch_Teki1_1_V1_10_cs_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10.0 + 30
                     ch_Teki1_1_V1_10_cs_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10.0 + 30
                     ch_Teki1_1_V1_10_cs_Val0_0_0_dx(Kazu0, Kazu1) = 16 '足の速さ
@@ -298,25 +297,25 @@ Partial Public Class Form1
                     ' first slot to 0 at its last. The decade pairs add +-15, +-30, +-45 and +-60
                     ' degrees. Example: slot 25 gives 2 x (25 - 29) + 90 + 15 = 97 degrees.
                     If Kazu1 >= 0 And Kazu1 <= 9 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - 9) * Math.PI / 180 + Math.PI / 2 '移動方向（※調整）
-                    If Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX) * Math.PI / 180 + Math.PI / 2 '移動方向（※調整）
+                    If Kazu1 >= 10 And Kazu1 <= 19 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - 19) * Math.PI / 180 + Math.PI / 2 '移動方向（※調整）
                     If Kazu1 >= 20 And Kazu1 <= 29 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - 29) * Math.PI / 180 + Math.PI / 2 + 0.2617993877991494 '移動方向（※調整）
                     If Kazu1 >= 30 And Kazu1 <= 39 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - 39) * Math.PI / 180 + Math.PI / 2 - 0.2617993877991494 '移動方向（※調整）
                     If Kazu1 >= 40 And Kazu1 <= 49 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - 49) * Math.PI / 180 + Math.PI / 2 + 0.5235987755982988 '移動方向（※調整）
-                    If Kazu1 >= 50 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * Math.PI / 180 + Math.PI / 2 - 0.5235987755982988 '移動方向（※調整）
+                    If Kazu1 >= 50 And Kazu1 <= 59 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - 59) * Math.PI / 180 + Math.PI / 2 - 0.5235987755982988 '移動方向（※調整）
                     If Kazu1 >= 60 And Kazu1 <= 69 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - 69) * Math.PI / 180 + Math.PI / 2 + 0.7853981633974483 '移動方向（※調整）
                     If Kazu1 >= 70 And Kazu1 <= 79 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - 79) * Math.PI / 180 + Math.PI / 2 - 0.7853981633974483 '移動方向（※調整）
                     If Kazu1 >= 80 And Kazu1 <= 89 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - 89) * Math.PI / 180 + Math.PI / 2 + 1.0471975511965976 '移動方向（※調整）
                     If Kazu1 >= 90 And Kazu1 <= ch_Teki1_1_V1_10_cs_Val0_0_0_MAX Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - ch_Teki1_1_V1_10_cs_Val0_0_0_MAX) * Math.PI / 180 + Math.PI / 2 - 1.0471975511965976 '移動方向（※調整）
                 End If
-                If Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If Kazu0 = 19 Then
                     ' Enemy 19 negates the step, mirroring the fan of enemy 18. Slot 25 gives -2 x
                     ' (25 - 29) + 90 + 15 = 113 degrees.
                     If Kazu1 >= 0 And Kazu1 <= 9 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - 9) * Math.PI / 180 + Math.PI / 2 '移動方向（※調整）
-                    If Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX) * Math.PI / 180 + Math.PI / 2 '移動方向（※調整）
+                    If Kazu1 >= 10 And Kazu1 <= 19 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - 19) * Math.PI / 180 + Math.PI / 2 '移動方向（※調整）
                     If Kazu1 >= 20 And Kazu1 <= 29 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - 29) * Math.PI / 180 + Math.PI / 2 + 0.2617993877991494 '移動方向（※調整）
                     If Kazu1 >= 30 And Kazu1 <= 39 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - 39) * Math.PI / 180 + Math.PI / 2 - 0.2617993877991494 '移動方向（※調整）
                     If Kazu1 >= 40 And Kazu1 <= 49 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - 49) * Math.PI / 180 + Math.PI / 2 + 0.5235987755982988 '移動方向（※調整）
-                    If Kazu1 >= 50 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * Math.PI / 180 + Math.PI / 2 - 0.5235987755982988 '移動方向（※調整）
+                    If Kazu1 >= 50 And Kazu1 <= 59 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - 59) * Math.PI / 180 + Math.PI / 2 - 0.5235987755982988 '移動方向（※調整）
                     If Kazu1 >= 60 And Kazu1 <= 69 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - 69) * Math.PI / 180 + Math.PI / 2 + 0.7853981633974483 '移動方向（※調整）
                     If Kazu1 >= 70 And Kazu1 <= 79 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - 79) * Math.PI / 180 + Math.PI / 2 - 0.7853981633974483 '移動方向（※調整）
                     If Kazu1 >= 80 And Kazu1 <= 89 Then ch_Teki1_1_V1_10_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - 89) * Math.PI / 180 + Math.PI / 2 + 1.0471975511965976 '移動方向（※調整）

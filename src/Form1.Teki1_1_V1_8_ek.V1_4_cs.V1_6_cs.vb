@@ -8,7 +8,7 @@ Partial Public Class Form1
         ' The counter only advances while the enemy is active and not exploding, so a paused enemy
         ' also pauses its volley schedule.
         If ch_Teki1_1_Active(Kazu0) = 1 And ch_Teki1_1_BonBon(Kazu0) = 0 Then ch_Teki1_1_V1_8_ek_Val0_0_0_cnt(Kazu0) += 1
-        If (m_Back_No = 9 Or m_Back_No = 10) And (Kazu0 = 18 Or Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+        If (m_Back_No = 9 Or m_Back_No = 10) And (Kazu0 = 18 Or Kazu0 = 19) Then
             ' Every 3 counts, from 3 to 30, one volley fills one column of slots. The first volley
             ' uses slots 0, 10, 20 through 70 and the tenth uses slots 9, 19 through 79, so all 80
             ' slots are used exactly once.
@@ -59,7 +59,7 @@ Partial Public Class Form1
                 PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, 34)
                 PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, 44)
                 PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, 54)
-                PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, 64)
                 PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, 74)
             End If
             If ch_Teki1_1_V1_8_ek_Val0_0_0_cnt(Kazu0) = 18 Then
@@ -104,11 +104,11 @@ Partial Public Class Form1
             End If
             If ch_Teki1_1_V1_8_ek_Val0_0_0_cnt(Kazu0) = 30 Then
                 PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, 9)
-                PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, 19)
                 PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, 29)
                 PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, 39)
                 PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, 49)
-                PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, 59)
                 PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, 69)
                 PutTeki1_1_V1_8_ek_Val0_0_0(Kazu0, 79)
             End If
@@ -117,7 +117,7 @@ Partial Public Class Form1
         ' enemy the counter is held near 2090, far above the last volley value of 30, so the
         ' volleys run only once until the counter is reset.
         If Kazu0 = 54 Or Kazu0 = 55 Then
-            If ch_Teki1_1_V1_8_ek_Val0_0_0_cnt(Kazu0) >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then ch_Teki1_1_V1_8_ek_Val0_0_0_cnt(Kazu0) = 0
+            If ch_Teki1_1_V1_8_ek_Val0_0_0_cnt(Kazu0) >= 160 Then ch_Teki1_1_V1_8_ek_Val0_0_0_cnt(Kazu0) = 0
         Else
             ' After the jump to 2090, each later call adds 1 and lands back on 2090. The counter
             ' therefore never overflows and never returns to a volley value.
@@ -129,10 +129,10 @@ Partial Public Class Form1
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To 79
                 If ch_Teki1_1_V1_8_ek_Val0_0_0_active(i, j) = 1 Then
-                    If (m_Back_No = 9 Or m_Back_No = 10) And (i = 18 Or i = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+                    If (m_Back_No = 9 Or m_Back_No = 10) And (i = 18 Or i = 19) Then
                         ' Only stage 10 re-aims. On stage 9 these shots keep the angle they were
                         ' given when fired.
-                        If m_Back_No = 10 And (i = 18 Or i = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+                        If m_Back_No = 10 And (i = 18 Or i = 19) Then
                             ch_Teki1_1_V1_8_ek_Val0_0_0_drt(i, j) += 1
                             ' The test is for equality, and drt keeps rising after 16, so each
                             ' shot re-aims exactly once, on its 16th moving frame.
@@ -212,7 +212,7 @@ Partial Public Class Form1
             ' Position, speed and angle are set only on stage 1 for enemy 18 and the second enemy
             ' index. In every other case only the timers reset and the slot activates with its
             ' stored position, speeds and angle.
-            If m_Back_No = 1 And (Kazu0 = 18 Or Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+            If m_Back_No = 1 And (Kazu0 = 18 Or Kazu0 = 19) Then
                 If (Kazu1 >= 0 And Kazu1 <= 9) Or (Kazu1 >= 20 And Kazu1 <= 29) Then
                     ' Slots 0–9 and 20–29 start 30 left of the enemy's reference point, and the
                     ' rest start 30 right. All of them start 30 below it, at speed 16 on each
@@ -222,7 +222,7 @@ Partial Public Class Form1
                     ch_Teki1_1_V1_4_cs_Val0_0_0_dx(Kazu0, Kazu1) = 16
                     ch_Teki1_1_V1_4_cs_Val0_0_0_dy(Kazu0, Kazu1) = 16
                 End If
-                If (Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX) Or (Kazu1 >= 30 And Kazu1 <= 39) Then
+                If (Kazu1 >= 10 And Kazu1 <= 19) Or (Kazu1 >= 30 And Kazu1 <= 39) Then
                     ch_Teki1_1_V1_4_cs_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10 + 30
                     ch_Teki1_1_V1_4_cs_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10 + 30
                     ch_Teki1_1_V1_4_cs_Val0_0_0_dx(Kazu0, Kazu1) = 16
@@ -233,15 +233,15 @@ Partial Public Class Form1
                     ' Slot 0 is at 72° and slot 9 at 90°. The 20s are offset by +20° (92° to 110°)
                     ' and the 30s by -20° (52° to 70°).
                     If Kazu1 >= 0 And Kazu1 <= 9 Then ch_Teki1_1_V1_4_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - 9) * Math.PI / 180 + Math.PI / 2
-                    If Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then ch_Teki1_1_V1_4_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX) * Math.PI / 180 + Math.PI / 2
+                    If Kazu1 >= 10 And Kazu1 <= 19 Then ch_Teki1_1_V1_4_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - 19) * Math.PI / 180 + Math.PI / 2
                     If Kazu1 >= 20 And Kazu1 <= 29 Then ch_Teki1_1_V1_4_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - 29) * Math.PI / 180 + Math.PI / 2 + 20 / 180 * Math.PI
                     If Kazu1 >= 30 And Kazu1 <= 39 Then ch_Teki1_1_V1_4_cs_Val0_0_0_dr(Kazu0, Kazu1) = 2 * (Kazu1 - 39) * Math.PI / 180 + Math.PI / 2 - 20 / 180 * Math.PI
                 End If
-                If Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX Then
+                If Kazu0 = 19 Then
                     ' The other enemy uses the negated step, mirroring the fan: slot 0 is at 108°
                     ' and slot 9 at 90°.
                     If Kazu1 >= 0 And Kazu1 <= 9 Then ch_Teki1_1_V1_4_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - 9) * Math.PI / 180 + Math.PI / 2
-                    If Kazu1 >= 10 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Then ch_Teki1_1_V1_4_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX) * Math.PI / 180 + Math.PI / 2
+                    If Kazu1 >= 10 And Kazu1 <= 19 Then ch_Teki1_1_V1_4_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - 19) * Math.PI / 180 + Math.PI / 2
                     If Kazu1 >= 20 And Kazu1 <= 29 Then ch_Teki1_1_V1_4_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - 29) * Math.PI / 180 + Math.PI / 2 + 20 / 180 * Math.PI
                     If Kazu1 >= 30 And Kazu1 <= 39 Then ch_Teki1_1_V1_4_cs_Val0_0_0_dr(Kazu0, Kazu1) = -2 * (Kazu1 - 39) * Math.PI / 180 + Math.PI / 2 - 20 / 180 * Math.PI
                 End If
@@ -257,7 +257,7 @@ Partial Public Class Form1
     End Sub
     Sub SetTeki1_1_V1_4_cs_Val0_0_0(ByVal Kazu0 As Integer)
         If ch_Teki1_1_Active(Kazu0) = 1 And ch_Teki1_1_BonBon(Kazu0) = 0 Then ch_Teki1_1_V1_4_cs_Val0_0_0_cnt(Kazu0) += 1
-        If m_Back_No = 1 And (Kazu0 = 18 Or Kazu0 = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+        If m_Back_No = 1 And (Kazu0 = 18 Or Kazu0 = 19) Then
             If ch_Teki1_1_V1_4_cs_Val0_0_0_cnt(Kazu0) = 3 Then
                 PutTeki1_1_V1_4_cs_Val0_0_0(Kazu0, 0)
                 PutTeki1_1_V1_4_cs_Val0_0_0(Kazu0, 10)
@@ -314,13 +314,13 @@ Partial Public Class Form1
             End If
             If ch_Teki1_1_V1_4_cs_Val0_0_0_cnt(Kazu0) = 30 Then
                 PutTeki1_1_V1_4_cs_Val0_0_0(Kazu0, 9)
-                PutTeki1_1_V1_4_cs_Val0_0_0(Kazu0, ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutTeki1_1_V1_4_cs_Val0_0_0(Kazu0, 19)
                 PutTeki1_1_V1_4_cs_Val0_0_0(Kazu0, 29)
                 PutTeki1_1_V1_4_cs_Val0_0_0(Kazu0, 39)
             End If
         End If
         If Kazu0 = 54 Or Kazu0 = 55 Then
-            If ch_Teki1_1_V1_4_cs_Val0_0_0_cnt(Kazu0) >= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then ch_Teki1_1_V1_4_cs_Val0_0_0_cnt(Kazu0) = 0
+            If ch_Teki1_1_V1_4_cs_Val0_0_0_cnt(Kazu0) >= 160 Then ch_Teki1_1_V1_4_cs_Val0_0_0_cnt(Kazu0) = 0
         Else
             If ch_Teki1_1_V1_4_cs_Val0_0_0_cnt(Kazu0) >= 2080 Then ch_Teki1_1_V1_4_cs_Val0_0_0_cnt(Kazu0) = 2090
         End If
@@ -330,7 +330,7 @@ Partial Public Class Form1
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To 39
                 If ch_Teki1_1_V1_4_cs_Val0_0_0_active(i, j) = 1 Then
-                    If m_Back_No = 1 And (i = 18 Or i = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+                    If m_Back_No = 1 And (i = 18 Or i = 19) Then
                         ch_Teki1_1_V1_4_cs_Val0_0_0_drt(i, j) += 1
                         If (j >= 0 And j <= 9) Or (j >= 20 And j <= 29) Then
                             ' Between moving frames 14 and 50 the left-side groups turn 4° per
@@ -341,7 +341,7 @@ Partial Public Class Form1
                             ' and the timer cannot grow.
                             If ch_Teki1_1_V1_4_cs_Val0_0_0_drt(i, j) >= 51 Then ch_Teki1_1_V1_4_cs_Val0_0_0_drt(i, j) = 52
                         End If
-                        If (j >= 10 And j <= ch_Teki1_1_V1_2_Val0_0_0_MAX) Or (j >= 30 And j <= 39) Then
+                        If (j >= 10 And j <= 19) Or (j >= 30 And j <= 39) Then
                             If ch_Teki1_1_V1_4_cs_Val0_0_0_drt(i, j) >= 14 And ch_Teki1_1_V1_4_cs_Val0_0_0_drt(i, j) <= 50 Then ch_Teki1_1_V1_4_cs_Val0_0_0_dr(i, j) += 4 / 180 * Math.PI
                             If ch_Teki1_1_V1_4_cs_Val0_0_0_drt(i, j) >= 51 Then ch_Teki1_1_V1_4_cs_Val0_0_0_drt(i, j) = 52
                         End If

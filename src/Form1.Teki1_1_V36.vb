@@ -19,7 +19,7 @@ Partial Public Class Form1
         ' VB's And binds tighter than Or, so this reads as (odd background 1 to 9 And enemy 55) Or
         ' (background 1 And enemy 15 to 19).
         If ((m_Back_No = 1) Or (m_Back_No = 3) Or (m_Back_No = 5) Or (m_Back_No = 7) Or (m_Back_No = 9)) And (Kazu0 = 55) Or _
-            m_Back_No = 1 And ((Kazu0 >= 15) And (Kazu0 <= ch_Teki1_1_V1_2_Val0_0_0_MAX)) Then
+            m_Back_No = 1 And ((Kazu0 >= 15) And (Kazu0 <= 19)) Then
             ' The counter only advances while the enemy is active and not exploding, so a dying or
             ' inactive enemy freezes its firing schedule where it stopped.
             If ch_Teki1_1_Active(Kazu0) = 1 And ch_Teki1_1_BonBon(Kazu0) = 0 Then
@@ -105,9 +105,9 @@ Partial Public Class Form1
                 PutTeki1_1_V36_Val0_0_1(Kazu0, 18)
             End If
             If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = 40 Then
-                ' ch_Teki1_1_V1_2_Val0_0_0_MAX is 19, which is exactly cnt / 2 - 1 for count 40.
-                PutTeki1_1_V36_Val0_0_0(Kazu0, ch_Teki1_1_V1_2_Val0_0_0_MAX)
-                PutTeki1_1_V36_Val0_0_1(Kazu0, ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                ' 19 is exactly cnt / 2 - 1 for count 40.
+                PutTeki1_1_V36_Val0_0_0(Kazu0, 19)
+                PutTeki1_1_V36_Val0_0_1(Kazu0, 19)
             End If
             If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = 42 Then
                 PutTeki1_1_V36_Val0_0_0(Kazu0, 20)
@@ -153,9 +153,8 @@ Partial Public Class Form1
                 PutTeki1_1_V36_Val0_0_0(Kazu0, 30)
                 PutTeki1_1_V36_Val0_0_1(Kazu0, 30)
             End If
-            ' ch_Teki1_1_Bakuhatuen1_1_0_MAX is 64 here, so this fires slot 31; changing that
-            ' constant shifts this shot.
-            If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            ' Count 64 fires slot 31.
+            If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = 64 Then
                 PutTeki1_1_V36_Val0_0_0(Kazu0, 31)
                 PutTeki1_1_V36_Val0_0_1(Kazu0, 31)
             End If
@@ -177,7 +176,7 @@ Partial Public Class Form1
             End If
             ' The reset runs after count 72 has fired slot 35, so the next counted step is count 1
             ' and the 36-shot cycle repeats every 72 counted steps.
-            If ((Kazu0 >= 15) And (Kazu0 <= ch_Teki1_1_V1_2_Val0_0_0_MAX)) Or (Kazu0 = 54) Or (Kazu0 = 55) Then
+            If ((Kazu0 >= 15) And (Kazu0 <= 19)) Or (Kazu0 = 54) Or (Kazu0 = 55) Then
                 If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) >= 72 Then
                     ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = 0
                 End If
@@ -191,7 +190,7 @@ Partial Public Class Form1
         ' backgrounds 1 to 9; they do not overlap the first block, so at most one block advances
         ' the counter per call.
         If ((m_Back_No = 1) Or (m_Back_No = 3) Or (m_Back_No = 5) Or (m_Back_No = 7) Or (m_Back_No = 9)) And _
-            (((Kazu0 >= 126) And (Kazu0 <= 130)) Or ((Kazu0 >= 146) And (Kazu0 <= 150)) Or ((Kazu0 >= 136) And (Kazu0 <= 140)) Or ((Kazu0 >= 156) And (Kazu0 <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX))) Then
+            (((Kazu0 >= 126) And (Kazu0 <= 130)) Or ((Kazu0 >= 146) And (Kazu0 <= 150)) Or ((Kazu0 >= 136) And (Kazu0 <= 140)) Or ((Kazu0 >= 156) And (Kazu0 <= 160))) Then
             If ch_Teki1_1_Active(Kazu0) = 1 And ch_Teki1_1_BonBon(Kazu0) = 0 Then
                 ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) += 1
             End If
@@ -269,7 +268,7 @@ Partial Public Class Form1
                 PutTeki1_1_V36_Val0_0_0(Kazu0, 34)
                 PutTeki1_1_V36_Val0_0_1(Kazu0, 34)
             End If
-            If ((Kazu0 >= 126) And (Kazu0 <= 130)) Or ((Kazu0 >= 146) And (Kazu0 <= 150)) Or ((Kazu0 >= 136) And (Kazu0 <= 140)) Or ((Kazu0 >= 156) And (Kazu0 <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX)) Then
+            If ((Kazu0 >= 126) And (Kazu0 <= 130)) Or ((Kazu0 >= 146) And (Kazu0 <= 150)) Or ((Kazu0 >= 136) And (Kazu0 <= 140)) Or ((Kazu0 >= 156) And (Kazu0 <= 160)) Then
                 If ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) >= 72 Then
                     ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) = 0
                 End If
@@ -375,7 +374,7 @@ Partial Public Class Form1
             ' Spawn point depends on the enemy number: 1 to 6, 15 to 19 and 28 to 30 fire from (Px
             ' + 50, Py + 10), enemy 55 from (Px + 80, Py + 10), 146 to 150 and 156 to 160 from (Px
             ' + 10, Py + 10). Other enemy numbers keep the slot's current x and y.
-            If ((Kazu0 >= 1) And (Kazu0 <= 6)) Or ((Kazu0 >= 15) And (Kazu0 <= ch_Teki1_1_V1_2_Val0_0_0_MAX)) Or ((Kazu0 >= 28) And (Kazu0 <= 30)) Then
+            If ((Kazu0 >= 1) And (Kazu0 <= 6)) Or ((Kazu0 >= 15) And (Kazu0 <= 19)) Or ((Kazu0 >= 28) And (Kazu0 <= 30)) Then
                 ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10.0 + 40.0
                 ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10.0
             End If
@@ -383,7 +382,7 @@ Partial Public Class Form1
                 ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10.0 + 70.0
                 ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10.0
             End If
-            If ((Kazu0 >= 146) And (Kazu0 <= 150)) Or ((Kazu0 >= 156) And (Kazu0 <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX)) Then
+            If ((Kazu0 >= 146) And (Kazu0 <= 150)) Or ((Kazu0 >= 156) And (Kazu0 <= 160)) Then
                 ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10.0
                 ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10.0
             End If

@@ -136,9 +136,8 @@ Partial Public Class Form1
                 Next i
             End If
             If ch_Teki1_1_V36_3_Val0_0_0_cnt(Kazu0) = 40 Then
-                ' ch_Teki1_1_V1_6_cs_Val0_0_0_MAX is 59, so this group is 57..59 like the others.
-                ' Changing that constant changes this group.
-                For i As Integer = 57 To ch_Teki1_1_V1_6_cs_Val0_0_0_MAX
+                ' This group is 57..59 like the others.
+                For i As Integer = 57 To 59
                     PutTeki1_1_V36_3_Val0_0_0(Kazu0, i)
                     PutTeki1_1_V36_3_Val0_0_1(Kazu0, i)
                 Next i
@@ -209,9 +208,8 @@ Partial Public Class Form1
                     PutTeki1_1_V36_3_Val0_0_1(Kazu0, i)
                 Next i
             End If
-            ' ch_Teki1_1_Bakuhatuen1_1_0_MAX is 64, so this is the count-64 group. Changing that
-            ' constant moves or drops this group.
-            If ch_Teki1_1_V36_3_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            ' This is the count-64 group.
+            If ch_Teki1_1_V36_3_Val0_0_0_cnt(Kazu0) = 64 Then
                 For i As Integer = 93 To 95
                     PutTeki1_1_V36_3_Val0_0_0(Kazu0, i)
                     PutTeki1_1_V36_3_Val0_0_1(Kazu0, i)
@@ -224,9 +222,8 @@ Partial Public Class Form1
                 Next i
             End If
             If ch_Teki1_1_V36_3_Val0_0_0_cnt(Kazu0) = 68 Then
-                ' ch_Teki1_1_V1_10_cs_Val0_0_0_MAX is 99, so this group is 99..101. Changing that
-                ' constant changes this group.
-                For i As Integer = ch_Teki1_1_V1_10_cs_Val0_0_0_MAX To 101
+                ' This group is 99..101.
+                For i As Integer = 99 To 101
                     PutTeki1_1_V36_3_Val0_0_0(Kazu0, i)
                     PutTeki1_1_V36_3_Val0_0_1(Kazu0, i)
                 Next i

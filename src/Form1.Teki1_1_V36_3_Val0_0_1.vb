@@ -19,7 +19,7 @@ Partial Public Class Form1
         If ch_Teki1_1_V36_3_Val0_0_1_active(Kazu0, Kazu1) = 0 Then
             ' Only these enemy indices, plus 55, get a start position. Any other Kazu0 keeps
             ' whatever x and y the slot last held, and the aim angle is taken from there.
-            If Kazu0 >= 1 And Kazu0 <= 6 Or Kazu0 >= 15 And Kazu0 <= ch_Teki1_1_V1_2_Val0_0_0_MAX _
+            If Kazu0 >= 1 And Kazu0 <= 6 Or Kazu0 >= 15 And Kazu0 <= 19 _
                      Or Kazu0 >= 28 And Kazu0 <= 30 Then
                 ' The spawn point is 40 px right of and 10 px below the enemy's Px, Py.
                 ch_Teki1_1_V36_3_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10 + 30
@@ -121,8 +121,8 @@ Partial Public Class Form1
                         ch_Teki1_1_V36_3_Val0_0_1_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
             ' This constant is also the fan's range bound here, 59. Changing it moves which Kazu1
             ' values this block covers.
-            If Kazu1 >= 57 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX Then ch_Teki1_1_V36_3_Val0_0_1_dr(Kazu0, Kazu1) = _
-                    120 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * Math.PI / 180 + 190 * Math.PI / 180 + (Math.PI * 2) * 7 / 8 + Math.Atan2( _
+            If Kazu1 >= 57 And Kazu1 <= 59 Then ch_Teki1_1_V36_3_Val0_0_1_dr(Kazu0, Kazu1) = _
+                    120 * (Kazu1 - 59) * Math.PI / 180 + 190 * Math.PI / 180 + (Math.PI * 2) * 7 / 8 + Math.Atan2( _
                     ch_Teki1_1_V36_3_Val0_0_1_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), _
                         ch_Teki1_1_V36_3_Val0_0_1_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
             If Kazu1 >= 60 And Kazu1 <= 62 Then ch_Teki1_1_V36_3_Val0_0_1_dr(Kazu0, Kazu1) = _
@@ -179,7 +179,7 @@ Partial Public Class Form1
                         ch_Teki1_1_V36_3_Val0_0_1_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))
             ' This constant is the lower range bound here, 99. Changing it opens a gap or an
             ' overlap with the block for 96 to 98.
-            If Kazu1 >= ch_Teki1_1_V1_10_cs_Val0_0_0_MAX And Kazu1 <= 101 Then ch_Teki1_1_V36_3_Val0_0_1_dr(Kazu0, Kazu1) = _
+            If Kazu1 >= 99 And Kazu1 <= 101 Then ch_Teki1_1_V36_3_Val0_0_1_dr(Kazu0, Kazu1) = _
                     120 * (Kazu1 - 101) * Math.PI / 180 + 330 * Math.PI / 180 + (Math.PI * 2) * 7 / 8 + Math.Atan2( _
                     ch_Teki1_1_V36_3_Val0_0_1_y(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Py + 30), _
                         ch_Teki1_1_V36_3_Val0_0_1_x(Kazu0, Kazu1) + 5 - (ch_Jiki1_1_Px + 25))

@@ -17,7 +17,7 @@ Partial Public Class Form1
         If ch_Teki1_1_V36_4_Val0_0_1_active(Kazu0, Kazu1) = 0 Then
             '位置
 
-            If (Kazu0 >= 1 And Kazu0 <= 6 Or Kazu0 >= 15 And Kazu0 <= ch_Teki1_1_V1_2_Val0_0_0_MAX Or Kazu0 >= 28 And Kazu0 <= 30) Then
+            If (Kazu0 >= 1 And Kazu0 <= 6 Or Kazu0 >= 15 And Kazu0 <= 19 Or Kazu0 >= 28 And Kazu0 <= 30) Then
                 ' VB / yields Double, which is rounded on the Integer store, so this is Px - 20
                 ' and Py + 10. Only enemies 1..6, 15..19 and 28..30 use this offset.
                 ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 20 / 2 - 60 / 2
@@ -30,7 +30,7 @@ Partial Public Class Form1
             End If
             ' For any Kazu0 outside the three blocks above, x and y keep whatever the slot last
             ' held, such as the -3550, -5550 parking spot.
-            If (Kazu0 >= 146 And Kazu0 <= 150 Or Kazu0 >= 156 And Kazu0 <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX) Then
+            If (Kazu0 >= 146 And Kazu0 <= 150 Or Kazu0 >= 156 And Kazu0 <= 160) Then
                 ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 20 / 2
                 ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 20 / 2
             End If
@@ -62,8 +62,8 @@ Partial Public Class Form1
             ' This bound and offset come from the constant 19, and the blocks at 56..59, 96..99,
             ' 116..119 and 64..67 likewise use constants. Each must stay equal to the block's 4g+3
             ' (or 4g) value, or the blocks leave gaps or overlap.
-            If (Kazu1 >= 16 And Kazu1 <= ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
-                ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - ch_Teki1_1_V1_2_Val0_0_0_MAX) * Math.PI / 180 + 4 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
+            If (Kazu1 >= 16 And Kazu1 <= 19) Then
+                ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - 19) * Math.PI / 180 + 4 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
             End If
             If (Kazu1 >= 20 And Kazu1 <= 23) Then
                 ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - 23) * Math.PI / 180 + 5 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
@@ -92,13 +92,13 @@ Partial Public Class Form1
             If (Kazu1 >= 52 And Kazu1 <= 55) Then
                 ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - 55) * Math.PI / 180 + 13 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
             End If
-            If (Kazu1 >= 56 And Kazu1 <= ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) Then
-                ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - ch_Teki1_1_V1_6_cs_Val0_0_0_MAX) * Math.PI / 180 + 14 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
+            If (Kazu1 >= 56 And Kazu1 <= 59) Then
+                ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - 59) * Math.PI / 180 + 14 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
             End If
             If (Kazu1 >= 60 And Kazu1 <= 63) Then
                 ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - 63) * Math.PI / 180 + 15 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
             End If
-            If (Kazu1 >= ch_Teki1_1_Bakuhatuen1_1_0_MAX And Kazu1 <= 67) Then
+            If (Kazu1 >= 64 And Kazu1 <= 67) Then
                 ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - 67) * Math.PI / 180 + 16 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
             End If
             If (Kazu1 >= 68 And Kazu1 <= 71) Then
@@ -122,8 +122,8 @@ Partial Public Class Form1
             If (Kazu1 >= 92 And Kazu1 <= 95) Then
                 ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - 95) * Math.PI / 180 + 23 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
             End If
-            If (Kazu1 >= 96 And Kazu1 <= ch_Teki1_1_V1_10_cs_Val0_0_0_MAX) Then
-                ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - ch_Teki1_1_V1_10_cs_Val0_0_0_MAX) * Math.PI / 180 + 24 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
+            If (Kazu1 >= 96 And Kazu1 <= 99) Then
+                ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - 99) * Math.PI / 180 + 24 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
             End If
             If (Kazu1 >= 100 And Kazu1 <= 103) Then
                 ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - 103) * Math.PI / 180 + 25 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
@@ -137,8 +137,8 @@ Partial Public Class Form1
             If (Kazu1 >= 112 And Kazu1 <= 115) Then
                 ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - 115) * Math.PI / 180 + 28 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
             End If
-            If (Kazu1 >= 116 And Kazu1 <= ch_Teki1_1_V1_6_Val0_0_0_MAX) Then
-                ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - ch_Teki1_1_V1_6_Val0_0_0_MAX) * Math.PI / 180 + 29 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
+            If (Kazu1 >= 116 And Kazu1 <= 119) Then
+                ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - 119) * Math.PI / 180 + 29 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))
             End If
             If (Kazu1 >= 120 And Kazu1 <= 123) Then
                 ch_Teki1_1_V36_4_Val0_0_1_dr(Kazu0, Kazu1) = 90 * (Kazu1 - 123) * Math.PI / 180 + 30 * Math.PI / 18 + 7 * Math.PI / 4 + Math.Atan2((ch_Teki1_1_V36_4_Val0_0_1_y(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Py + 60 \ 2), (ch_Teki1_1_V36_4_Val0_0_1_x(Kazu0, Kazu1) + 10 \ 2) - (ch_Jiki1_1_Px + 50 \ 2))

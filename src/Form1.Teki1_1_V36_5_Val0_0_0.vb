@@ -40,7 +40,7 @@ Partial Public Class Form1
                 ' Some loop bounds reuse constants whose values (19, 59, 64, 99, 119, 160) happen
                 ' to match the slot group. Changing any of those constants also shifts this
                 ' schedule.
-                For i = 15 To ch_Teki1_1_V1_2_Val0_0_0_MAX
+                For i = 15 To 19
                     PutTeki1_1_V36_5_Val0_0_0(Kazu0, i)
                     PutTeki1_1_V36_5_Val0_0_1(Kazu0, i)
                 Next
@@ -88,13 +88,13 @@ Partial Public Class Form1
                 Next
             End If
             If ch_Teki1_1_V36_5_Val0_0_0_cnt(Kazu0) = 24 Then
-                For i = 55 To ch_Teki1_1_V1_6_cs_Val0_0_0_MAX
+                For i = 55 To 59
                     PutTeki1_1_V36_5_Val0_0_0(Kazu0, i)
                     PutTeki1_1_V36_5_Val0_0_1(Kazu0, i)
                 Next
             End If
             If ch_Teki1_1_V36_5_Val0_0_0_cnt(Kazu0) = 26 Then
-                For i = 60 To ch_Teki1_1_Bakuhatuen1_1_0_MAX
+                For i = 60 To 64
                     PutTeki1_1_V36_5_Val0_0_0(Kazu0, i)
                     PutTeki1_1_V36_5_Val0_0_1(Kazu0, i)
                 Next
@@ -136,7 +136,7 @@ Partial Public Class Form1
                 Next
             End If
             If ch_Teki1_1_V36_5_Val0_0_0_cnt(Kazu0) = 40 Then
-                For i = 95 To ch_Teki1_1_V1_10_cs_Val0_0_0_MAX
+                For i = 95 To 99
                     PutTeki1_1_V36_5_Val0_0_0(Kazu0, i)
                     PutTeki1_1_V36_5_Val0_0_1(Kazu0, i)
                 Next
@@ -160,7 +160,7 @@ Partial Public Class Form1
                 Next
             End If
             If ch_Teki1_1_V36_5_Val0_0_0_cnt(Kazu0) = 48 Then
-                For i = 115 To ch_Teki1_1_V1_6_Val0_0_0_MAX
+                For i = 115 To 119
                     PutTeki1_1_V36_5_Val0_0_0(Kazu0, i)
                     PutTeki1_1_V36_5_Val0_0_1(Kazu0, i)
                 Next
@@ -209,15 +209,15 @@ Partial Public Class Form1
                     PutTeki1_1_V36_5_Val0_0_1(Kazu0, i)
                 Next
             End If
-            ' ch_Teki1_1_Bakuhatuen1_1_0_MAX is 64, so this is the count-64 wave.
-            If ch_Teki1_1_V36_5_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+            ' This is the count-64 wave.
+            If ch_Teki1_1_V36_5_Val0_0_0_cnt(Kazu0) = 64 Then
                 For i = 155 To 159
                     PutTeki1_1_V36_5_Val0_0_0(Kazu0, i)
                     PutTeki1_1_V36_5_Val0_0_1(Kazu0, i)
                 Next
             End If
             If ch_Teki1_1_V36_5_Val0_0_0_cnt(Kazu0) = 66 Then
-                For i = ch_Jiki1_1_Bakuhatuen1_1_0_MAX To 164
+                For i = 160 To 164
                     PutTeki1_1_V36_5_Val0_0_0(Kazu0, i)
                     PutTeki1_1_V36_5_Val0_0_1(Kazu0, i)
                 Next

@@ -73,7 +73,7 @@ Partial Public Class Form1
 			If ch_Teki1_1_V36_6_Val0_0_0_cnt(Kazu0) = 20 Then 
 				' The constant 59 is the end of the burst for count 20, so changing it changes how
 				' many slots this burst fills.
-				For i = 54 To ch_Teki1_1_V1_6_cs_Val0_0_0_MAX
+				For i = 54 To 59
 					PutTeki1_1_V36_6_Val0_0_0(Kazu0, i)
 					PutTeki1_1_V36_6_Val0_0_1(Kazu0, i)
 				Next 
@@ -135,7 +135,7 @@ Partial Public Class Form1
 			If ch_Teki1_1_V36_6_Val0_0_0_cnt(Kazu0) = 40 Then 
 				' The constant 119 is the end of the burst for count 40, so changing it changes
 				' how many slots this burst fills.
-				For i = 114 To ch_Teki1_1_V1_6_Val0_0_0_MAX
+				For i = 114 To 119
 					PutTeki1_1_V36_6_Val0_0_0(Kazu0, i)
 					PutTeki1_1_V36_6_Val0_0_1(Kazu0, i)
 				Next 
@@ -208,7 +208,7 @@ Partial Public Class Form1
 			End If 
 			' The constant 64 selects which count fires slots 186 to 191, so changing it moves
 			' this burst in the schedule.
-			If ch_Teki1_1_V36_6_Val0_0_0_cnt(Kazu0) = ch_Teki1_1_Bakuhatuen1_1_0_MAX Then 
+			If ch_Teki1_1_V36_6_Val0_0_0_cnt(Kazu0) = 64 Then 
 				For i = 186 To 191
 					PutTeki1_1_V36_6_Val0_0_0(Kazu0, i)
 					PutTeki1_1_V36_6_Val0_0_1(Kazu0, i)

@@ -50,7 +50,7 @@ Partial Public Class Form1
             If ch_Teki1_1_V_En_Val1_1_0_cnt(Kazu0) = 12 Then
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 18)
-                PutTeki1_1_V_En_Val1_1_0(Kazu0, ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutTeki1_1_V_En_Val1_1_0(Kazu0, 19)
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 20)
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 21)
@@ -129,7 +129,7 @@ Partial Public Class Form1
             If ch_Teki1_1_V_En_Val1_1_0_cnt(Kazu0) = 15 Then
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 18)
-                PutTeki1_1_V_En_Val1_1_0(Kazu0, ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutTeki1_1_V_En_Val1_1_0(Kazu0, 19)
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 20)
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 21)
@@ -222,7 +222,7 @@ Partial Public Class Form1
             If ch_Teki1_1_V_En_Val1_1_0_cnt(Kazu0) = 12 Then
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 18)
-                PutTeki1_1_V_En_Val1_1_0(Kazu0, ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutTeki1_1_V_En_Val1_1_0(Kazu0, 19)
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 20)
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 21)
@@ -282,14 +282,14 @@ Partial Public Class Form1
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 57)
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 58)
-                PutTeki1_1_V_En_Val1_1_0(Kazu0, ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                PutTeki1_1_V_En_Val1_1_0(Kazu0, 59)
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 60)
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 61)
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 62)
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 63)
-                PutTeki1_1_V_En_Val1_1_0(Kazu0, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                PutTeki1_1_V_En_Val1_1_0(Kazu0, 64)
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 65)
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 66)
@@ -347,7 +347,7 @@ Partial Public Class Form1
             If ch_Teki1_1_V_En_Val1_1_0_cnt(Kazu0) = 12 Then
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 18)
-                PutTeki1_1_V_En_Val1_1_0(Kazu0, ch_Teki1_1_V1_2_Val0_0_0_MAX)
+                PutTeki1_1_V_En_Val1_1_0(Kazu0, 19)
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 20)
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 21)
@@ -407,14 +407,14 @@ Partial Public Class Form1
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 57)
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 58)
-                PutTeki1_1_V_En_Val1_1_0(Kazu0, ch_Teki1_1_V1_6_cs_Val0_0_0_MAX)
+                PutTeki1_1_V_En_Val1_1_0(Kazu0, 59)
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 60)
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 61)
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 62)
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 63)
-                PutTeki1_1_V_En_Val1_1_0(Kazu0, ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                PutTeki1_1_V_En_Val1_1_0(Kazu0, 64)
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 65)
 
                 PutTeki1_1_V_En_Val1_1_0(Kazu0, 66)

@@ -21,9 +21,9 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(Me.PicLayerImage1_1.Image, _
                             CType((174 - 1.8 * (m_GameTime - 4051)), Integer), _
-                            CType((360 - 4 * (m_GameTime - 4051) + 80), Integer), _
+                            360 - 4 * (m_GameTime - 4051) + 80, _
                             CType((3.6 * (m_GameTime - 4051)), Integer), _
-                            CType((8 * (m_GameTime - 4051)), Integer))
+                            8 * (m_GameTime - 4051))
                 g.Dispose()
             End If
 
@@ -32,8 +32,8 @@ Partial Public Class Form1
             If m_GameTime >= 4151 And m_GameTime <= 4350 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(Me.PicLayerImage1_1.Image, _
-                                            CType((0 - 6), Integer), CType((0 + 40), Integer), _
-                                            CType((360), Integer), CType((0 + 800), Integer))
+                                            0 - 6, 0 + 40, _
+                                            360, 0 + 800)
                 g.Dispose()
             End If
 
@@ -43,17 +43,17 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(Me.PicLayerImage1_1.Image, _
                             (0 - 6) + CType((1.8 * (m_GameTime - 4351)), Integer), _
-                            (0 + 40) + CType((4 * (m_GameTime - 4351)), Integer), _
+                            (0 + 40) + (4 * (m_GameTime - 4351)), _
                             360 - CType((3.6 * (m_GameTime - 4351)), Integer), _
-                            800 - CType((8 * (m_GameTime - 4351)), Integer))
+                            800 - (8 * (m_GameTime - 4351)))
                 g.Dispose()
             End If
 
             If m_GameTime >= 4451 And m_GameTime <= 4500 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(Me.PicLayerImage1_1.Image, _
-                            CType((174), Integer), CType((440), Integer), _
-                            CType((0), Integer), CType((0), Integer))
+                            174, 440, _
+                            0, 0)
                 g.Dispose()
             End If
         End If
@@ -79,7 +79,7 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(Me.PicBack0_0_0_Txt0_0_0.Image, _
                             0, 0, _
-                            CType((Screen_Width), Integer), CType((Screen_Height), Integer))
+                            Screen_Width, Screen_Height)
                 g.Dispose()
             End If
 

@@ -336,7 +336,7 @@ Partial Public Class Form1
                         ' only inside the With block and later draws stay unrotated.
                         With System.Drawing.Graphics.FromImage(CanvasWork)
                             .Transform = Mtx
-                            .DrawImage(PicTitle00.Image, CInt(275 - 7.65 * (m_GameTime + 0400)), CInt(360 - 10 * (m_GameTime + 0400)), CInt(15.3 * (m_GameTime + 0400)), 20 * (m_GameTime + 0400))
+                            .DrawImage(PicTitle00.Image, CInt(275 - 7.65 * (m_GameTime + 0400)), 360 - 10 * (m_GameTime + 0400), CInt(15.3 * (m_GameTime + 0400)), 20 * (m_GameTime + 0400))
                         End With
                     End If
 
@@ -351,7 +351,7 @@ Partial Public Class Form1
                         Mtx.RotateAt(10 * (m_GameTime + 0200), New Point(275, 360))
                         With System.Drawing.Graphics.FromImage(CanvasWork)
                             .Transform = Mtx
-                            .DrawImage(PicStartText1_0.Image, CInt(275 - 7.65 * (m_GameTime + 0200)), CInt(360 - 10 * (m_GameTime + 0200)), CInt(15.3 * (m_GameTime + 0200)), 20 * (m_GameTime + 0200))
+                            .DrawImage(PicStartText1_0.Image, CInt(275 - 7.65 * (m_GameTime + 0200)), 360 - 10 * (m_GameTime + 0200), CInt(15.3 * (m_GameTime + 0200)), 20 * (m_GameTime + 0200))
                         End With
                     End If
 
@@ -409,7 +409,7 @@ Partial Public Class Form1
                         ' The size grows by 15 x 20 per frame about the screen centre, reaching
                         ' 540 x 720 at frame 36. At frame 37 the picture is redrawn stretched to
                         ' Screen_Width x Screen_Height.
-                        .DrawImage(ImageName, CInt((Screen_Width / 2) - 7.5 * (m_GameTime - 0) * 1), CInt((Screen_Height / 2) - 10 * (m_GameTime - 0) * 1), CInt(15 * (m_GameTime - 0) * 1), 20 * (m_GameTime - 0) * 1)
+                        .DrawImage(ImageName, CInt((Screen_Width / 2) - 7.5 * (m_GameTime - 0) * 1), CInt((Screen_Height / 2) - 10 * (m_GameTime - 0) * 1), 15 * (m_GameTime - 0) * 1, 20 * (m_GameTime - 0) * 1)
                     End With
                 End If
 

@@ -73,7 +73,7 @@ Partial Public Class Form1
                 ' With t = GameTime - 5001 running 0 to 99, the size is 0x0 at t = 0. At t =
                 ' 99, after CInt rounding, it is 356x792 at (97, 93), one step short of the
                 ' full size drawn from 5101.
-                gr.DrawImage(PicLayerImage1_1.Image, CInt(275 - 1.8 * (m_GameTime - 5001)), CInt(409 - 4 * (m_GameTime - 5001) + 80), CInt(3.6 * (m_GameTime - 5001)), CInt(8 * (m_GameTime - 5001)))
+                gr.DrawImage(PicLayerImage1_1.Image, CInt(275 - 1.8 * (m_GameTime - 5001)), 409 - 4 * (m_GameTime - 5001) + 80, CInt(3.6 * (m_GameTime - 5001)), 8 * (m_GameTime - 5001))
             End If
             If m_GameTime >= 5101 And m_GameTime <= 5500 Then
                 gr = Drawing.Graphics.FromImage(CanvasWork)
@@ -83,7 +83,7 @@ Partial Public Class Form1
                 gr = Drawing.Graphics.FromImage(CanvasWork)
                 ' Each term is rounded on its own, so at 5600 the picture is still 4x8 at
                 ' (273, 485).
-                gr.DrawImage(PicLayerImage1_1.Image, 275 - 180 + CInt(1.8 * (m_GameTime - 5501)), 89 + CInt(4 * (m_GameTime - 5501)), 360 - CInt(3.6 * (m_GameTime - 5501)), 800 - CInt(8 * (m_GameTime - 5501)))
+                gr.DrawImage(PicLayerImage1_1.Image, 275 - 180 + CInt(1.8 * (m_GameTime - 5501)), 89 + (4 * (m_GameTime - 5501)), 360 - CInt(3.6 * (m_GameTime - 5501)), 800 - (8 * (m_GameTime - 5501)))
             End If
             If m_GameTime >= 5601 And m_GameTime <= 5900 Then
                 gr = Drawing.Graphics.FromImage(CanvasWork)

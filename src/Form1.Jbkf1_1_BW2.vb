@@ -48,7 +48,7 @@ Partial Public Class Form1
             If m_Jiki_No = 2 Then
                 ' Px + 10 - 35 = Px - 25. The mirrored stream uses Px + 10 + 35, so the two launch
                 ' points sit 35 either side of Px + 10.
-                ch_Jbkf1_1_BW2_Val0_0_0_x(Kazu1) = CInt(ch_Jbkf1_1_Px + 10 - 35)
+                ch_Jbkf1_1_BW2_Val0_0_0_x(Kazu1) = ch_Jbkf1_1_Px + 10 - 35
                 ch_Jbkf1_1_BW2_Val0_0_0_y(Kazu1) = ch_Jbkf1_1_Py + 45
             End If
 
@@ -380,7 +380,7 @@ Partial Public Class Form1
     Public Sub PutJbkf1_1_BW2_Val0_0_1(ByVal Kazu1 As Integer)
         If ch_Jbkf1_1_BW2_Val0_0_1_active(Kazu1) = 0 Then
             If m_Jiki_No = 2 Then
-                ch_Jbkf1_1_BW2_Val0_0_1_x(Kazu1) = CInt(ch_Jbkf1_1_Px + 10 + 35)
+                ch_Jbkf1_1_BW2_Val0_0_1_x(Kazu1) = ch_Jbkf1_1_Px + 10 + 35
                 ch_Jbkf1_1_BW2_Val0_0_1_y(Kazu1) = ch_Jbkf1_1_Py + 45
             End If
 

@@ -367,8 +367,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub PutJiki1_1Shot1_1_3Wt1_1(ByVal m_Suu As Integer)
         ' Launches from 10 px right of and 10 px below the ship's top-left corner.
-        ch_Jiki1_1_Shot1_1_3Wt1_1_Px(m_Suu) = CInt(ch_Jiki1_1_Px + 10)
-        ch_Jiki1_1_Shot1_1_3Wt1_1_Py(m_Suu) = CInt(ch_Jiki1_1_Py + 10)
+        ch_Jiki1_1_Shot1_1_3Wt1_1_Px(m_Suu) = ch_Jiki1_1_Px + 10
+        ch_Jiki1_1_Shot1_1_3Wt1_1_Py(m_Suu) = ch_Jiki1_1_Py + 10
         ch_Jiki1_1_Shot1_1_3Wt1_1_Dx(m_Suu) = 0
         ch_Jiki1_1_Shot1_1_3Wt1_1_Dy(m_Suu) = 0
         ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(m_Suu) = 0

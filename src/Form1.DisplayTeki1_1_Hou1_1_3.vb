@@ -141,7 +141,7 @@ Partial Public Class Form1
                             End If
                             ' Body and barrel use separate Graphics objects. Each one keeps its
                             ' own Transform, so the body rotation in m does not carry into the
-                            ' barrel drawn with mu.
+                            ' barrel drawn with mtx.
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = m
                             ' A 60x110 image placed at (Px-15, Py-40) has its centre at (Px+15,
@@ -150,17 +150,17 @@ Partial Public Class Form1
                             g.DrawImage(PicTeki3_0_1_Hd1_0_1.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_Px(Teki1_1_No) - 15, ch_Teki1_1_Py(Teki1_1_No) - 40), New Size(60, 110)), New System.Drawing.Rectangle(New Point(0, 0), New Size(60, 110)), GraphicsUnit.Pixel)
 
                             Dim g2 As Graphics
-                            Dim mu As System.Drawing.Drawing2D.Matrix
-                            mu = New System.Drawing.Drawing2D.Matrix()
+                            Dim mtx As System.Drawing.Drawing2D.Matrix
+                            mtx = New System.Drawing.Drawing2D.Matrix()
                             ' Atan2 takes the vector from the player's centre (Jiki + 25) to the
                             ' pivot and turns it into degrees, plus 90. With the player 100 px
                             ' straight below, dy = -100 and dx = 0, so Atan2 gives -90 and the
                             ' angle is 0. With the player 100 px to the right, Atan2 gives 180 and
                             ' the angle is 270. So this barrel sprite must point down when
                             ' unrotated.
-                            mu.RotateAt(CType((90 + System.Math.Atan2(ch_Teki1_1_Py(Teki1_1_No) + 15 - (ch_Jiki1_1_Py + 25), ch_Teki1_1_Px(Teki1_1_No) + 15 - (ch_Jiki1_1_Px + 25)) * 180 / System.Math.PI), Single), New System.Drawing.Point(ch_Teki1_1_Px(Teki1_1_No) + 15, ch_Teki1_1_Py(Teki1_1_No) + 15))
+                            mtx.RotateAt(CType((90 + System.Math.Atan2(ch_Teki1_1_Py(Teki1_1_No) + 15 - (ch_Jiki1_1_Py + 25), ch_Teki1_1_Px(Teki1_1_No) + 15 - (ch_Jiki1_1_Px + 25)) * 180 / System.Math.PI), Single), New System.Drawing.Point(ch_Teki1_1_Px(Teki1_1_No) + 15, ch_Teki1_1_Py(Teki1_1_No) + 15))
                             g2 = Graphics.FromImage(CanvasWork)
-                            g2.Transform = mu
+                            g2.Transform = mtx
 
                             If (ch_Teki1_1_Rt1_7(Teki1_1_No) >= 1 And ch_Teki1_1_Rt1_7(Teki1_1_No) <= 73) Then
                                 Dim iX As Integer
@@ -190,7 +190,7 @@ Partial Public Class Form1
                             g.Dispose()
                             m.Dispose()
                             g2.Dispose()
-                            mu.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
 
@@ -211,14 +211,14 @@ Partial Public Class Form1
 
 
                             Dim g2 As Graphics
-                            Dim mu As System.Drawing.Drawing2D.Matrix
-                            mu = New System.Drawing.Drawing2D.Matrix()
+                            Dim mtx As System.Drawing.Drawing2D.Matrix
+                            mtx = New System.Drawing.Drawing2D.Matrix()
                             ' Px-5+20 and Py-17+12+20 put this pivot at (Px+15, Py+15), the same
                             ' point as the body's pivot. The barrel turns by -Rt1_6, which is
                             ' opposite to the +Rt1_6 used by slots 210 and 213.
-                            mu.RotateAt(CType(0 - ch_Teki1_1_Rt1_6(Teki1_1_No), Single), New System.Drawing.Point(CType(ch_Teki1_1_Px(Teki1_1_No) - 5 + 20, Integer), CType(ch_Teki1_1_Py(Teki1_1_No) - 17 + 12 + 20, Integer)))
+                            mtx.RotateAt(CType(0 - ch_Teki1_1_Rt1_6(Teki1_1_No), Single), New System.Drawing.Point(CType(ch_Teki1_1_Px(Teki1_1_No) - 5 + 20, Integer), CType(ch_Teki1_1_Py(Teki1_1_No) - 17 + 12 + 20, Integer)))
                             g2 = Graphics.FromImage(CanvasWork)
-                            g2.Transform = mu
+                            g2.Transform = mtx
 
                             If (ch_Teki1_1_Rt1_7(Teki1_1_No) >= 1 And ch_Teki1_1_Rt1_7(Teki1_1_No) <= 65) Then
                                 Dim iX As Integer
@@ -309,7 +309,7 @@ Partial Public Class Form1
                             g.Dispose()
                             m.Dispose()
                             g2.Dispose()
-                            mu.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
 
@@ -333,13 +333,13 @@ Partial Public Class Form1
                             g.DrawImage(PicTeki2_0_1_Hd1_0_1.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_Px(Teki1_1_No) - 15, ch_Teki1_1_Py(Teki1_1_No) - 35), New Size(60, 100)), New System.Drawing.Rectangle(New Point(0, 0), New Size(60, 100)), GraphicsUnit.Pixel)
 
                             Dim g2 As Graphics
-                            Dim mu As System.Drawing.Drawing2D.Matrix
-                            mu = New System.Drawing.Drawing2D.Matrix()
+                            Dim mtx As System.Drawing.Drawing2D.Matrix
+                            mtx = New System.Drawing.Drawing2D.Matrix()
                             ' This pivot works out to (Px+15, Py+15). The barrel turns by +Rt1_6,
                             ' so it spins opposite to the barrels of 209 and 212.
-                            mu.RotateAt(CType(ch_Teki1_1_Rt1_6(Teki1_1_No), Single), New Point(ch_Teki1_1_Px(Teki1_1_No) - 10 + 25, ch_Teki1_1_Py(Teki1_1_No) - 25 + 15 + 25))
+                            mtx.RotateAt(CType(ch_Teki1_1_Rt1_6(Teki1_1_No), Single), New Point(ch_Teki1_1_Px(Teki1_1_No) - 10 + 25, ch_Teki1_1_Py(Teki1_1_No) - 25 + 15 + 25))
                             g2 = Graphics.FromImage(CanvasWork)
-                            g2.Transform = mu
+                            g2.Transform = mtx
 
 
                             If (ch_Teki1_1_Rt1_7(Teki1_1_No) >= 1 And ch_Teki1_1_Rt1_7(Teki1_1_No) <= 73) Then
@@ -369,7 +369,7 @@ Partial Public Class Form1
                             g.Dispose()
                             m.Dispose()
                             g2.Dispose()
-                            mu.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
 
@@ -391,14 +391,14 @@ Partial Public Class Form1
                             g.DrawImage(PicTeki3_0_1_Hd1_0_1.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_Px(Teki1_1_No) - 15, ch_Teki1_1_Py(Teki1_1_No) - 40), New Size(60, 110)), New System.Drawing.Rectangle(New Point(0, 0), New Size(60, 110)), GraphicsUnit.Pixel)
 
                             Dim g2 As Graphics
-                            Dim mu As System.Drawing.Drawing2D.Matrix
-                            mu = New System.Drawing.Drawing2D.Matrix()
+                            Dim mtx As System.Drawing.Drawing2D.Matrix
+                            mtx = New System.Drawing.Drawing2D.Matrix()
                             ' The barrel aim is computed from the player's position alone. It does
                             ' not add the body's 180-degree offset, so 211 tracks the player the
                             ' same way 208 does.
-                            mu.RotateAt(CType((90 + System.Math.Atan2(ch_Teki1_1_Py(Teki1_1_No) + 15 - (ch_Jiki1_1_Py + 25), ch_Teki1_1_Px(Teki1_1_No) + 15 - (ch_Jiki1_1_Px + 25)) * 180 / System.Math.PI), Single), New System.Drawing.Point(ch_Teki1_1_Px(Teki1_1_No) + 15, ch_Teki1_1_Py(Teki1_1_No) + 15))
+                            mtx.RotateAt(CType((90 + System.Math.Atan2(ch_Teki1_1_Py(Teki1_1_No) + 15 - (ch_Jiki1_1_Py + 25), ch_Teki1_1_Px(Teki1_1_No) + 15 - (ch_Jiki1_1_Px + 25)) * 180 / System.Math.PI), Single), New System.Drawing.Point(ch_Teki1_1_Px(Teki1_1_No) + 15, ch_Teki1_1_Py(Teki1_1_No) + 15))
                             g2 = Graphics.FromImage(CanvasWork)
-                            g2.Transform = mu
+                            g2.Transform = mtx
 
                             If (ch_Teki1_1_Rt1_7(Teki1_1_No) >= 1 And ch_Teki1_1_Rt1_7(Teki1_1_No) <= 73) Then
                                 Dim iX As Integer
@@ -425,7 +425,7 @@ Partial Public Class Form1
                             g.Dispose()
                             m.Dispose()
                             g2.Dispose()
-                            mu.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
 
@@ -444,11 +444,11 @@ Partial Public Class Form1
 
 
                             Dim g2 As Graphics
-                            Dim mu As System.Drawing.Drawing2D.Matrix
-                            mu = New System.Drawing.Drawing2D.Matrix()
-                            mu.RotateAt(CType(0 - ch_Teki1_1_Rt1_6(Teki1_1_No), Single), New System.Drawing.Point(ch_Teki1_1_Px(Teki1_1_No) - 5 + 20, ch_Teki1_1_Py(Teki1_1_No) - 17 + 12 + 20))
+                            Dim mtx As System.Drawing.Drawing2D.Matrix
+                            mtx = New System.Drawing.Drawing2D.Matrix()
+                            mtx.RotateAt(CType(0 - ch_Teki1_1_Rt1_6(Teki1_1_No), Single), New System.Drawing.Point(ch_Teki1_1_Px(Teki1_1_No) - 5 + 20, ch_Teki1_1_Py(Teki1_1_No) - 17 + 12 + 20))
                             g2 = Graphics.FromImage(CanvasWork)
-                            g2.Transform = mu
+                            g2.Transform = mtx
 
                             If (ch_Teki1_1_Rt1_7(Teki1_1_No) >= 1 And ch_Teki1_1_Rt1_7(Teki1_1_No) <= 65) Then
                                 Dim iX As Integer
@@ -534,7 +534,7 @@ Partial Public Class Form1
                             g.Dispose()
                             m.Dispose()
                             g2.Dispose()
-                            mu.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
 
@@ -557,12 +557,12 @@ Partial Public Class Form1
                             g.DrawImage(PicTeki2_0_1_Hd1_0_1.Image, New System.Drawing.Rectangle(New Point(ch_Teki1_1_Px(Teki1_1_No) - 15, ch_Teki1_1_Py(Teki1_1_No) - 35), New Size(60, 100)), New System.Drawing.Rectangle(New Point(0, 0), New Size(60, 100)), GraphicsUnit.Pixel)
 
                             Dim g2 As Graphics
-                            Dim mu As System.Drawing.Drawing2D.Matrix
-                            mu = New System.Drawing.Drawing2D.Matrix()
+                            Dim mtx As System.Drawing.Drawing2D.Matrix
+                            mtx = New System.Drawing.Drawing2D.Matrix()
                             ' As for 210, the pivot is (Px+15, Py+15) and the turn is +Rt1_6.
-                            mu.RotateAt(CType(ch_Teki1_1_Rt1_6(Teki1_1_No), Single), New Point(ch_Teki1_1_Px(Teki1_1_No) - 10 + 25, ch_Teki1_1_Py(Teki1_1_No) - 25 + 15 + 25))
+                            mtx.RotateAt(CType(ch_Teki1_1_Rt1_6(Teki1_1_No), Single), New Point(ch_Teki1_1_Px(Teki1_1_No) - 10 + 25, ch_Teki1_1_Py(Teki1_1_No) - 25 + 15 + 25))
                             g2 = Graphics.FromImage(CanvasWork)
-                            g2.Transform = mu
+                            g2.Transform = mtx
 
 
                             If (ch_Teki1_1_Rt1_7(Teki1_1_No) >= 1 And ch_Teki1_1_Rt1_7(Teki1_1_No) <= 73) Then
@@ -590,7 +590,7 @@ Partial Public Class Form1
                             g.Dispose()
                             m.Dispose()
                             g2.Dispose()
-                            mu.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
                 End If

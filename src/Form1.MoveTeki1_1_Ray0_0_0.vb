@@ -3,7 +3,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Per-tick update of the Teki1_1 lasers. Each enemy i has strands vv, and each strand is a
-    ''' chain of segments px launched one tick apart that then follow the same path.
+    ''' chain of segments wj launched one tick apart that then follow the same path.
     ''' </summary>
     Sub MoveTeki1_1_Ray0_0_0()
         If m_Laser_On = 1 Then
@@ -90,10 +90,10 @@ Partial Public Class Form1
                                         ch_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv) = ch_Teki1_1_Py(i) - 5
                                     End If
                                 End If
-                                For mu = 0 To 19
-                                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, mu) = ch_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv) + 1
-                                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, mu) = ch_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv) + 1
-                                Next mu
+                                For wj = 0 To 19
+                                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, wj) = ch_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv) + 1
+                                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, wj) = ch_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv) + 1
+                                Next wj
                             End If
 
                             ' One segment is launched per tick while St runs from 0 to 20, with St
@@ -127,14 +127,14 @@ Partial Public Class Form1
             End If
             For i = 0 To 55
                 For vv = 0 To ch_Teki1_1_Ray0_0_0_ww0_0_0_MAX
-                    For px = 0 To 19
-                        If sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active(i, vv, px) = 1 Then
+                    For wj = 0 To 19
+                        If sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active(i, vv, wj) = 1 Then
 
                             ' A segment curves only during the 21 ticks after its launch. Segment
-                            ' px starts when St equals px and stops curving once St passes 20 +
-                            ' px. St only advances inside the stage 6 block, so on other stages
+                            ' wj starts when St equals wj and stops curving once St passes 20 +
+                            ' wj. St only advances inside the stage 6 block, so on other stages
                             ' these windows stay where they are.
-                            If bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv) >= (0 + px) And bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv) <= (20 + px) Then
+                            If bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv) >= (0 + wj) And bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv) <= (20 + wj) Then
                                 If i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = 19 Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55 Then
                                     If (vv >= 0 And vv <= 2) Then
                                         ' Left strands (vv 0 to 2) take pi/21 off Dr each tick and
@@ -142,28 +142,28 @@ Partial Public Class Form1
                                         ' to 0 on the left and to 2 pi on the right. Both end on
                                         ' the target heading, but the two halves of the fan swing
                                         ' round opposite sides.
-                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) = bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + (+1 / 21) * -Math.PI
+                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) = bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + (+1 / 21) * -Math.PI
                                     End If
                                     If (vv >= 3 And vv <= 5) Then
-                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) = bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + (-1 / 21) * -Math.PI
+                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) = bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + (-1 / 21) * -Math.PI
                                     End If
                                 End If
                                 If i = 0 Or i = 2 Or i = 4 Or i = 6 Or i = 8 Or i = 10 Or i = 12 Or i = 14 Or i = 16 Or i = 18 Or i = 20 Or i = 22 Or i = 24 Or i = 26 Or i = 28 Or i = 30 Or i = 32 Or i = 34 Or i = 36 Or i = 38 Or i = 40 Or i = 42 Or i = 44 Or i = 46 Or i = 48 Or i = 50 Or i = 52 Or i = 54 Then
                                     If (vv >= 0 And vv <= 2) Then
-                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) = bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + (+1 / 21) * -Math.PI
+                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) = bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + (+1 / 21) * -Math.PI
                                     End If
                                     If (vv >= 3 And vv <= 5) Then
-                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) = bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + (-1 / 21) * -Math.PI
+                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) = bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + (-1 / 21) * -Math.PI
                                     End If
                                 End If
 
                                 ' The target sits halfway across Screen_Width and 3500 below Screen_Height.
                                 ' Recomputing it each tick keeps the segment bending toward it as
                                 ' it moves.
-                                bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px) = Math.Atan2((Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px), (Screen_Width / 2) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px))
-                                bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(i, vv, px) = (bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px)) * (180 / Math.PI)
+                                bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, wj) = Math.Atan2((Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, wj), (Screen_Width / 2) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, wj))
+                                bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(i, vv, wj) = (bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, wj)) * (180 / Math.PI)
 
-                                sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_rot(i, vv, px) = bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(i, vv, px)
+                                sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_rot(i, vv, wj) = bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(i, vv, wj)
 
                                 ' When m_Back_No is not 6, 8 or 10, dx and dy are left as they are
                                 ' and the previous step is added again below.
@@ -173,20 +173,20 @@ Partial Public Class Form1
                                         ' smaller than the horizontal one: vv 0 moves 20 by 18, vv
                                         ' 1 moves 28 by 26, vv 2 moves 36 by 34. Right strands use
                                         ' vv - 3, so both halves match.
-                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(i, vv, px) = 2 * (10 + 4 * vv) * Math.Cos(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px))
-                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(i, vv, px) = 2 * (9 + 4 * vv) * Math.Sin(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px))
+                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(i, vv, wj) = 2 * (10 + 4 * vv) * Math.Cos(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, wj))
+                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(i, vv, wj) = 2 * (9 + 4 * vv) * Math.Sin(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, wj))
                                     End If
                                 End If
 
                                 If m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
                                     If (vv >= 3 And vv <= 5) Then
-                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(i, vv, px) = 2 * (10 + 4 * (vv - 3)) * Math.Cos(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px))
-                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(i, vv, px) = 2 * (9 + 4 * (vv - 3)) * Math.Sin(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px))
+                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(i, vv, wj) = 2 * (10 + 4 * (vv - 3)) * Math.Cos(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, wj))
+                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(i, vv, wj) = 2 * (9 + 4 * (vv - 3)) * Math.Sin(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, wj))
                                     End If
                                 End If
 
-                                sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px) = sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(i, vv, px)
-                                sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px) = sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(i, vv, px)
+                                sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, wj) = sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(i, vv, wj)
+                                sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, wj) = sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(i, vv, wj)
 
                             End If
 
@@ -194,45 +194,45 @@ Partial Public Class Form1
                             ' turning. Odd enemies' left strands turn 4 to 6 degrees per tick and
                             ' even enemies' right strands turn -4 to -2. The other halves change
                             ' heading only as Dr2 follows the target.
-                            If bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv) >= (21 + px) Then
+                            If bl_Teki1_1_Ray0_0_0_ww0_0_0_St(i, vv) >= (21 + wj) Then
 
                                 If i = 1 Or i = 3 Or i = 5 Or i = 7 Or i = 9 Or i = 11 Or i = 13 Or i = 15 Or i = 17 Or i = 19 Or i = 21 Or i = 23 Or i = 25 Or i = 27 Or i = 29 Or i = 31 Or i = 33 Or i = 35 Or i = 37 Or i = 39 Or i = 41 Or i = 43 Or i = 45 Or i = 47 Or i = 49 Or i = 51 Or i = 53 Or i = 55 Then
                                     If (vv >= 0 And vv <= 2) Then
-                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) = bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + (4 + vv) * Math.PI / 180
+                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) = bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + (4 + vv) * Math.PI / 180
                                     End If
                                 End If
 
                                 If i = 0 Or i = 2 Or i = 4 Or i = 6 Or i = 8 Or i = 10 Or i = 12 Or i = 14 Or i = 16 Or i = 18 Or i = 20 Or i = 22 Or i = 24 Or i = 26 Or i = 28 Or i = 30 Or i = 32 Or i = 34 Or i = 36 Or i = 38 Or i = 40 Or i = 42 Or i = 44 Or i = 46 Or i = 48 Or i = 50 Or i = 52 Or i = 54 Then
                                     If (vv >= 3 And vv <= 5) Then
-                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) = bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + (-4 + (vv - 3)) * Math.PI / 180
+                                        bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) = bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + (-4 + (vv - 3)) * Math.PI / 180
                                     End If
                                 End If
 
-                                bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px) = Math.Atan2((Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px), (Screen_Width / 2) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px))
-                                bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(i, vv, px) = (bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px)) * (180 / Math.PI)
+                                bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, wj) = Math.Atan2((Screen_Height + 3500) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, wj), (Screen_Width / 2) - sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, wj))
+                                bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(i, vv, wj) = (bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, wj)) * (180 / Math.PI)
 
-                                sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_rot(i, vv, px) = bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(i, vv, px)
+                                sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_rot(i, vv, wj) = bl_Teki1_1_Ray0_0_0_ww0_0_0_D_Mt(i, vv, wj)
 
                                 If m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
-                                    bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(i, vv, px) = 48 * Math.Cos(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px))
-                                    bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(i, vv, px) = 48 * Math.Sin(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px))
+                                    bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(i, vv, wj) = 48 * Math.Cos(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, wj))
+                                    bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(i, vv, wj) = 48 * Math.Sin(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, wj))
                                 End If
                                 If m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
-                                    bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(i, vv, px) = 48 * Math.Cos(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px))
-                                    bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(i, vv, px) = 48 * Math.Sin(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, px))
+                                    bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(i, vv, wj) = 48 * Math.Cos(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, wj))
+                                    bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(i, vv, wj) = 48 * Math.Sin(bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_Dr2(i, vv, wj))
                                 End If
 
-                                sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px) = sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(i, vv, px)
-                                sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px) = sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px) + bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(i, vv, px)
+                                sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, wj) = sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_dx(i, vv, wj)
+                                sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, wj) = sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, wj) + bl_Teki1_1_Ray0_0_0_ww0_0_0_dy(i, vv, wj)
                             End If
                             ' Only segments 1 to 16 are tested here. Of the others, only the last
                             ' one (index 19) is ever switched off, and only through the check below.
-                            If px >= 1 And px <= 16 Then
+                            If wj >= 1 And wj <= 16 Then
                                 ' The margin is 1800 beyond each edge, so a segment can travel far
                                 ' off screen before it is switched off.
-                                If sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px) > (Screen_Width + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, px) < -1800 Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px) > (Screen_Height + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, px) < -1800 Then
-                                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active(i, vv, px) = 2
-                                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_rot(i, vv, px) = 0
+                                If sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, wj) > (Screen_Width + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, wj) < -1800 Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, wj) > (Screen_Height + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, wj) < -1800 Then
+                                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_active(i, vv, wj) = 2
+                                    sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_rot(i, vv, wj) = 0
                                     ' The strand is retired only once its last segment is out of
                                     ' bounds too. Segments still inside keep it running.
                                     If sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, 19) > (Screen_Width + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_x(i, vv, 19) < -1800 Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, 19) > (Screen_Height + 1800) Or sp_bl_1y_Teki1_1_Ray0_0_0_ww0_0_0_y(i, vv, 19) < -1800 Then
@@ -247,7 +247,7 @@ Partial Public Class Form1
                                 End If
                             End If
                         End If
-                    Next px
+                    Next wj
                 Next vv
             Next i
         End If

@@ -355,23 +355,23 @@ Partial Public Class Form1
         ch_Jbk1_2_Shot1_1_3Wt1_1_Py_St = 0
     End Sub
     ''' <summary>
-    ''' m_Suu chooses the shot slot. Init resets only slots 0 to 3.
+    ''' Kazu1 chooses the shot slot. Init resets only slots 0 to 3.
     ''' </summary>
-    Private Sub PutJbk1_2Shot1_1_3Wt1_1(ByVal m_Suu As Integer)
+    Private Sub PutJbk1_2Shot1_1_3Wt1_1(ByVal Kazu1 As Integer)
         ' The -45 and +45 cancel, leaving Px - 60 - 2.8*Rt1_2. For example, Px = 300 and Rt1_2 =
         ' 10 give 212. CInt rounds any fraction left by the 2.8 factor.
-        ch_Jbk1_2_Shot1_1_3Wt1_1_Px(m_Suu) = CInt(ch_Jbk1_1_Px - 45 - 60 - 2.8 * ch_Jbk1_1_Rt1_2 + 45.0)
+        ch_Jbk1_2_Shot1_1_3Wt1_1_Px(Kazu1) = CInt(ch_Jbk1_1_Px - 45 - 60 - 2.8 * ch_Jbk1_1_Rt1_2 + 45.0)
         ' The offsets add up to -215, so Py = 400 places the shot at 185.
-        ch_Jbk1_2_Shot1_1_3Wt1_1_Py(m_Suu) = ch_Jbk1_1_Py - 20 - 35 - 30 - 60 - 90 + 20
-        ch_Jbk1_2_Shot1_1_3Wt1_1_Dx(m_Suu) = 0
-        ch_Jbk1_2_Shot1_1_3Wt1_1_Dy(m_Suu) = 0
+        ch_Jbk1_2_Shot1_1_3Wt1_1_Py(Kazu1) = ch_Jbk1_1_Py - 20 - 35 - 30 - 60 - 90 + 20
+        ch_Jbk1_2_Shot1_1_3Wt1_1_Dx(Kazu1) = 0
+        ch_Jbk1_2_Shot1_1_3Wt1_1_Dy(Kazu1) = 0
         ' 1.5π is three quarters of a full turn. The zero speeds set just above mean the shot does
         ' not move until something else changes Dx or Dy.
-        ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(m_Suu) = 0 : ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(m_Suu) = (Math.PI * 1.5)
-        ch_Jbk1_2_Shot1_1_3Wt1_1_Stf(m_Suu) = 1
-        ch_Jbk1_2_Shot1_1_3Wt1_1_Acnt(m_Suu) = 0
+        ch_Jbk1_2_Shot1_1_3Wt1_1_Drt(Kazu1) = 0 : ch_Jbk1_2_Shot1_1_3Wt1_1_Dr(Kazu1) = (Math.PI * 1.5)
+        ch_Jbk1_2_Shot1_1_3Wt1_1_Stf(Kazu1) = 1
+        ch_Jbk1_2_Shot1_1_3Wt1_1_Acnt(Kazu1) = 0
         ' Active is set last, after every other field of the slot has been written.
-        ch_Jbk1_2_Shot1_1_3Wt1_1_Szt(m_Suu) = 0 : ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(m_Suu) = 0 : ch_Jbk1_2_Shot1_1_3Wt1_1_Active(m_Suu) = 1
+        ch_Jbk1_2_Shot1_1_3Wt1_1_Szt(Kazu1) = 0 : ch_Jbk1_2_Shot1_1_3Wt1_1_Sz(Kazu1) = 0 : ch_Jbk1_2_Shot1_1_3Wt1_1_Active(Kazu1) = 1
     End Sub
 #End Region
 End Class

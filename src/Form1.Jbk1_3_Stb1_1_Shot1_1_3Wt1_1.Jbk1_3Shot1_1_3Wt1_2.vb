@@ -127,28 +127,28 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' m_Suu must be 0 to 3, the slots that InitJbk1_3Shot1_1_3Wt1_2 resets. It is not
+    ''' Kazu1 must be 0 to 3, the slots that InitJbk1_3Shot1_1_3Wt1_2 resets. It is not
     ''' range-checked.
     ''' </summary>
-    Private Sub PutJbk1_3Shot1_1_3Wt1_2(ByVal m_Suu As Int32)
+    Private Sub PutJbk1_3Shot1_1_3Wt1_2(ByVal Kazu1 As Int32)
 
         ' The -40 and +40 cancel. Example: Px 100 and Rt1_2 10 give 100 + 55 + 9 = 164.
-        ch_Jbk1_3_Shot1_1_3Wt1_2_Px(m_Suu) = CInt(ch_Jbk1_1_Px - 40 + 55 + 0.9 * ch_Jbk1_1_Rt1_2 + 40)
+        ch_Jbk1_3_Shot1_1_3Wt1_2_Px(Kazu1) = CInt(ch_Jbk1_1_Px - 40 + 55 + 0.9 * ch_Jbk1_1_Rt1_2 + 40)
         ' The net offset is -120, so Py 600 gives 480.
-        ch_Jbk1_3_Shot1_1_3Wt1_2_Py(m_Suu) = ch_Jbk1_1_Py - 25 + 30 - 60 - 85 + 20
+        ch_Jbk1_3_Shot1_1_3Wt1_2_Py(Kazu1) = ch_Jbk1_1_Py - 25 + 30 - 60 - 85 + 20
 
-        ch_Jbk1_3_Shot1_1_3Wt1_2_Dx(m_Suu) = 0
-        ch_Jbk1_3_Shot1_1_3Wt1_2_Dy(m_Suu) = 0
-        ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(m_Suu) = 0
-        ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(m_Suu) = PI * 3 / 2
+        ch_Jbk1_3_Shot1_1_3Wt1_2_Dx(Kazu1) = 0
+        ch_Jbk1_3_Shot1_1_3Wt1_2_Dy(Kazu1) = 0
+        ch_Jbk1_3_Shot1_1_3Wt1_2_Drt(Kazu1) = 0
+        ch_Jbk1_3_Shot1_1_3Wt1_2_Dr(Kazu1) = PI * 3 / 2
 
-        ch_Jbk1_3_Shot1_1_3Wt1_2_Stf(m_Suu) = 1
+        ch_Jbk1_3_Shot1_1_3Wt1_2_Stf(Kazu1) = 1
 
-        ch_Jbk1_3_Shot1_1_3Wt1_2_Acnt(m_Suu) = 0
+        ch_Jbk1_3_Shot1_1_3Wt1_2_Acnt(Kazu1) = 0
 
-        ch_Jbk1_3_Shot1_1_3Wt1_2_Szt(m_Suu) = 0
-        ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(m_Suu) = 0
-        ch_Jbk1_3_Shot1_1_3Wt1_2_Active(m_Suu) = 1
+        ch_Jbk1_3_Shot1_1_3Wt1_2_Szt(Kazu1) = 0
+        ch_Jbk1_3_Shot1_1_3Wt1_2_Sz(Kazu1) = 0
+        ch_Jbk1_3_Shot1_1_3Wt1_2_Active(Kazu1) = 1
 
     End Sub
 End Class

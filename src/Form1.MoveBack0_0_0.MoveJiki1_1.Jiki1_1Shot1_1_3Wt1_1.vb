@@ -362,23 +362,23 @@ Partial Public Class Form1
         ch_Jiki1_1_Shot1_1_3Wt1_1_Py_St = 0
     End Sub
     ''' <summary>
-    ''' m_Suu must be 0 to 3, matching the slots that the Init method resets. Any other value throws
+    ''' Kazu1 must be 0 to 3, matching the slots that the Init method resets. Any other value throws
     ''' IndexOutOfRangeException. The slot is overwritten even if its shot is still active.
     ''' </summary>
-    Private Sub PutJiki1_1Shot1_1_3Wt1_1(ByVal m_Suu As Integer)
+    Private Sub PutJiki1_1Shot1_1_3Wt1_1(ByVal Kazu1 As Integer)
         ' Launches from 10 px right of and 10 px below the ship's top-left corner.
-        ch_Jiki1_1_Shot1_1_3Wt1_1_Px(m_Suu) = ch_Jiki1_1_Px + 10
-        ch_Jiki1_1_Shot1_1_3Wt1_1_Py(m_Suu) = ch_Jiki1_1_Py + 10
-        ch_Jiki1_1_Shot1_1_3Wt1_1_Dx(m_Suu) = 0
-        ch_Jiki1_1_Shot1_1_3Wt1_1_Dy(m_Suu) = 0
-        ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(m_Suu) = 0
+        ch_Jiki1_1_Shot1_1_3Wt1_1_Px(Kazu1) = ch_Jiki1_1_Px + 10
+        ch_Jiki1_1_Shot1_1_3Wt1_1_Py(Kazu1) = ch_Jiki1_1_Py + 10
+        ch_Jiki1_1_Shot1_1_3Wt1_1_Dx(Kazu1) = 0
+        ch_Jiki1_1_Shot1_1_3Wt1_1_Dy(Kazu1) = 0
+        ch_Jiki1_1_Shot1_1_3Wt1_1_Drt(Kazu1) = 0
         ' Three quarters of a full turn, which is 3π/2 radians or about 4.712.
-        ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(m_Suu) = 3 / 4 * (2 * Math.PI)
-        ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(m_Suu) = 1
-        ch_Jiki1_1_Shot1_1_3Wt1_1_Acnt(m_Suu) = 0
-        ch_Jiki1_1_Shot1_1_3Wt1_1_Szt(m_Suu) = 0
-        ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(m_Suu) = 0
-        ch_Jiki1_1_Shot1_1_3Wt1_1_Active(m_Suu) = 1
+        ch_Jiki1_1_Shot1_1_3Wt1_1_Dr(Kazu1) = 3 / 4 * (2 * Math.PI)
+        ch_Jiki1_1_Shot1_1_3Wt1_1_Stf(Kazu1) = 1
+        ch_Jiki1_1_Shot1_1_3Wt1_1_Acnt(Kazu1) = 0
+        ch_Jiki1_1_Shot1_1_3Wt1_1_Szt(Kazu1) = 0
+        ch_Jiki1_1_Shot1_1_3Wt1_1_Sz(Kazu1) = 0
+        ch_Jiki1_1_Shot1_1_3Wt1_1_Active(Kazu1) = 1
     End Sub
 
 End Class

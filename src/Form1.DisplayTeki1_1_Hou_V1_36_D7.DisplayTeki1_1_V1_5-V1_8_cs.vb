@@ -260,7 +260,7 @@ Partial Public Class Form1
 			For jCount = 0 To ch_Teki1_1_V1_2_Val0_0_0_MAX
 				If ch_Teki1_1_V1_2_Val0_0_0_active(iCount, jCount) = 1 Then
 					If ch_Teki1_1_V1_2_Val0_0_0_bonbon(iCount, jCount) = 0 Then
-						If m_Back_No = 2 And (iCount = 18 Or iCount = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+						If m_Back_No = 2 And (iCount = 18 Or iCount = 19) Then
 							'中心点設定
 							objMtx = New System.Drawing.Drawing2D.Matrix
 							' Stage 2 takes its source column from x = 64.
@@ -279,7 +279,7 @@ Partial Public Class Form1
 						End If
 
 						'2008/06/10
-						If m_Back_No = 4 And (iCount = 18 Or iCount = ch_Teki1_1_V1_2_Val0_0_0_MAX) Then
+						If m_Back_No = 4 And (iCount = 18 Or iCount = 19) Then
 							'中心点設定
 							objMtx = New System.Drawing.Drawing2D.Matrix
 							' Stage 4 reads the slice at column 128. With 16 px slices that is

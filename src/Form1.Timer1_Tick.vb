@@ -422,7 +422,7 @@ Partial Public Class Form1
         Call MoveTeki1_1(16)
         Call MoveTeki1_1(17)
         Call MoveTeki1_1(18)
-        Call MoveTeki1_1(ch_Teki1_1_V1_2_Val0_0_0_MAX)
+        Call MoveTeki1_1(19)
         Call MoveTeki1_1(28)
         Call MoveTeki1_1(29)
         Call MoveTeki1_1(30)
@@ -447,7 +447,7 @@ Partial Public Class Form1
         Call MoveTeki1_1(157)
         Call MoveTeki1_1(158)
         Call MoveTeki1_1(159)
-        Call MoveTeki1_1(ch_Jiki1_1_Bakuhatuen1_1_0_MAX)
+        Call MoveTeki1_1(160)
         Call MoveTeki1_1(170)
         Call MoveTeki1_1(171)
         Call MoveTeki1_1(172)
@@ -477,7 +477,7 @@ Partial Public Class Form1
         Call MoveTeki1_1(196)
         Call MoveTeki1_1(197)
         Call MoveTeki1_1(198)
-        Call MoveTeki1_1(ch_Teki1_1_V1_10_Val0_0_0_MAX)
+        Call MoveTeki1_1(199)
         Call MoveTeki1_1(200)
         Call MoveTeki1_1(201)
         Call MoveTeki1_1(202)
@@ -777,10 +777,9 @@ Partial Public Class Form1
         If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Or m_Back_No = 9 Then
             If m_Game_Level >= 2 Then
                 Dim i As Integer
-                For i = 0 To ch_Jiki1_1_Bakuhatuen1_1_0_MAX
+                For i = 0 To 160
                     ' Two windows with a gap: 400 to 2600 and 3030 to 3800, giving a pause between
-                    ' 2601 and 3029. The loop bound is ch_Jiki1_1_Bakuhatuen1_1_0_MAX, not
-                    ' ch_Teki1_1_MAX.
+                    ' 2601 and 3029. The loop bound is 160, not ch_Teki1_1_MAX.
                     If ((m_GameTime >= 400 And m_GameTime <= 2600) Or (m_GameTime >= 3030 And m_GameTime <= 3800)) And (ch_Teki1_1_Py(i) >= 50 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V36_Val0_0_0(i)
                     End If
@@ -813,7 +812,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
             If m_Game_Level >= 2 Then
                 Dim i As Integer
-                For i = 0 To ch_Jiki1_1_Bakuhatuen1_1_0_MAX
+                For i = 0 To 160
                     If ((m_GameTime >= 400 And m_GameTime <= 3800)) And (ch_Teki1_1_Py(i) >= 50 And ch_Teki1_1_Py(i) <= (Screen_Height - 100)) Then
                         Call SetTeki1_1_V36_4_Val0_0_0(i)
                     End If

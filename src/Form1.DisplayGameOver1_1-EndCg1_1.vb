@@ -279,34 +279,49 @@ Partial Public Class Form1
                     ' Str puts a leading space before a non-negative number, so the text reads
                     ' "SCORE :  120" with two spaces; a negative score shows its minus sign in
                     ' that place.
-                    Graphics.FromImage(CanvasWork).DrawString("SCORE : " & Str(m_Score), ScoreText, ScoreTextBrush, ScoreText1Locate)
+                    Dim ScoreGr As Graphics = Graphics.FromImage(CanvasWork)
+                    ScoreGr.DrawString("SCORE : " & Str(m_Score), ScoreText, ScoreTextBrush, ScoreText1Locate)
 
                     ' The high score shares the top row with the score and starts at x 135.
                     Dim ScoreText2Locate As New Point(135, 2)
                     Dim ScoreTextBrush2 As New SolidBrush(Color.Yellow)
-                    Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), ScoreText, ScoreTextBrush2, ScoreText2Locate)
+                    ScoreGr.DrawString("HISCORE : " & Str(m_HiScore), ScoreText, ScoreTextBrush2, ScoreText2Locate)
+                    ScoreGr.Dispose()
+                    ScoreText.Dispose()
+                    ScoreTextBrush.Dispose()
+                    ScoreTextBrush2.Dispose()
                 End If
 
                 If m_Jiki_No = 2 Then
                     Dim ScoreText As New Font("Geneva", 6, FontStyle.Bold)
                     Dim ScoreTextBrush As New SolidBrush(Color.OrangeRed)
                     Dim ScoreText1Locate As New Point(2, 2)
-                    Graphics.FromImage(CanvasWork).DrawString("SCORE : " & Str(m_Score), ScoreText, ScoreTextBrush, ScoreText1Locate)
+                    Dim ScoreGr As Graphics = Graphics.FromImage(CanvasWork)
+                    ScoreGr.DrawString("SCORE : " & Str(m_Score), ScoreText, ScoreTextBrush, ScoreText1Locate)
 
                     Dim ScoreText2Locate As New Point(135, 2)
                     Dim ScoreTextBrush2 As New SolidBrush(Color.OrangeRed)
-                    Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), ScoreText, ScoreTextBrush2, ScoreText2Locate)
+                    ScoreGr.DrawString("HISCORE : " & Str(m_HiScore), ScoreText, ScoreTextBrush2, ScoreText2Locate)
+                    ScoreGr.Dispose()
+                    ScoreText.Dispose()
+                    ScoreTextBrush.Dispose()
+                    ScoreTextBrush2.Dispose()
                 End If
 
                 If m_Jiki_No = 3 Then
                     Dim ScoreText As New Font("Geneva", 6, FontStyle.Bold)
                     Dim ScoreTextBrush As New SolidBrush(Color.Cyan)
                     Dim ScoreText1Locate As New Point(2, 2)
-                    Graphics.FromImage(CanvasWork).DrawString("SCORE : " & Str(m_Score), ScoreText, ScoreTextBrush, ScoreText1Locate)
+                    Dim ScoreGr As Graphics = Graphics.FromImage(CanvasWork)
+                    ScoreGr.DrawString("SCORE : " & Str(m_Score), ScoreText, ScoreTextBrush, ScoreText1Locate)
 
                     Dim ScoreText2Locate As New Point(135, 2)
                     Dim ScoreTextBrush2 As New SolidBrush(Color.Cyan)
-                    Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), ScoreText, ScoreTextBrush2, ScoreText2Locate)
+                    ScoreGr.DrawString("HISCORE : " & Str(m_HiScore), ScoreText, ScoreTextBrush2, ScoreText2Locate)
+                    ScoreGr.Dispose()
+                    ScoreText.Dispose()
+                    ScoreTextBrush.Dispose()
+                    ScoreTextBrush2.Dispose()
                 End If
             End If
         End If
@@ -321,7 +336,9 @@ Partial Public Class Form1
         If m_Back_No = 0 Then
             If m_GameTime >= -0400 And m_GameTime <= 0750 Then
 
-                Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, Screen_Width, Screen_Height)
+                Dim ClearGr As Graphics = Graphics.FromImage(CanvasWork)
+                ClearGr.FillRectangle(Brushes.Black, 0, 0, Screen_Width, Screen_Height)
+                ClearGr.Dispose()
 
                 If m_Back_No = 0 Then
                     If m_GameTime >= -0400 And m_GameTime <= -0364 Then
@@ -337,13 +354,15 @@ Partial Public Class Form1
                         With System.Drawing.Graphics.FromImage(CanvasWork)
                             .Transform = Mtx
                             .DrawImage(PicTitle00.Image, CInt(275 - 7.65 * (m_GameTime + 0400)), 360 - 10 * (m_GameTime + 0400), CInt(15.3 * (m_GameTime + 0400)), 20 * (m_GameTime + 0400))
+                            .Dispose()
                         End With
+                        Mtx.Dispose()
                     End If
 
                     ' Frame -200 falls in both this window and the next. The next spin starts at
                     ' width 0 there, so it adds nothing visible.
                     If m_GameTime >= -0363 And m_GameTime <= -0200 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicTitle00.Image, 0, 0, Screen_Width, Screen_Height)
+                        DrawCanvasImage(CanvasWork, PicTitle00.Image, 0, 0, Screen_Width, Screen_Height)
                     End If
 
                     If m_GameTime >= -0200 And m_GameTime <= -0164 Then
@@ -352,37 +371,39 @@ Partial Public Class Form1
                         With System.Drawing.Graphics.FromImage(CanvasWork)
                             .Transform = Mtx
                             .DrawImage(PicStartText1_0.Image, CInt(275 - 7.65 * (m_GameTime + 0200)), 360 - 10 * (m_GameTime + 0200), CInt(15.3 * (m_GameTime + 0200)), 20 * (m_GameTime + 0200))
+                            .Dispose()
                         End With
+                        Mtx.Dispose()
                     End If
 
                     If m_GameTime >= -0163 And m_GameTime <= 0750 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStartText1_0.Image, 0, 0, Screen_Width, Screen_Height)
+                        DrawCanvasImage(CanvasWork, PicStartText1_0.Image, 0, 0, Screen_Width, Screen_Height)
                     End If
 
                     If m_GameTime >= -0143 And m_GameTime <= 0750 Then
                         ' The 400 x 4000 strip starts 100 pixels below the bottom edge at frame
                         ' -143 and climbs 7 pixels per frame. By frame -43 its top is at Screen_Height -
                         ' 600.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStartText1_1.Image, Screen_Width - 410, Screen_Height + 100 - 7 * (m_GameTime + 0143), 400, 4000)
+                        DrawCanvasImage(CanvasWork, PicStartText1_1.Image, Screen_Width - 410, Screen_Height + 100 - 7 * (m_GameTime + 0143), 400, 4000)
                     End If
 
                     If m_GameTime >= 0501 And m_GameTime <= 0510 Then
                         ' From frame 501 to 510 the picture grows by 54 x 24 per frame about the
                         ' screen centre, reaching 486 x 216 at 510. At 511 it jumps to the held
                         ' 540 x 240, and the 548 x 240 source is squeezed to 540 wide.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicGoodLuck1_1.Image, New Rectangle(New Point(CInt(Screen_Width / 2 - 27 * (m_GameTime - 501)), CInt(Screen_Height / 2 - 12 * (m_GameTime - 501))), New Size(54 * (m_GameTime - 501), 24 * (m_GameTime - 501))), New Rectangle(New Point(0, 0), New Size(548, 240)), GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicGoodLuck1_1.Image, New Rectangle(New Point(CInt(Screen_Width / 2 - 27 * (m_GameTime - 501)), CInt(Screen_Height / 2 - 12 * (m_GameTime - 501))), New Size(54 * (m_GameTime - 501), 24 * (m_GameTime - 501))), New Rectangle(New Point(0, 0), New Size(548, 240)))
                     End If
 
                     If m_GameTime >= 0511 And m_GameTime <= 0620 Then
                         ' "/" yields a Double, and CInt rounds halves to even, so an odd size
                         ' difference centres to an even pixel.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicGoodLuck1_1.Image, New Rectangle(New Point(CInt((Screen_Width - 540) / 2), CInt((Screen_Height - 240) / 2)), New Size(540, 240)), New Rectangle(New Point(0, 0), New Size(548, 240)), GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicGoodLuck1_1.Image, New Rectangle(New Point(CInt((Screen_Width - 540) / 2), CInt((Screen_Height - 240) / 2)), New Size(540, 240)), New Rectangle(New Point(0, 0), New Size(548, 240)))
                     End If
 
                     If m_GameTime >= 0621 And m_GameTime <= 0630 Then
                         ' Frames 621 to 630 run the growth backwards, from 540 x 240 down to 54 x
                         ' 24 at 630. From 631 the picture is gone.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicGoodLuck1_1.Image, New Rectangle(New Point(CInt(Screen_Width / 2 - 270 + 27 * (m_GameTime - 621)), CInt(Screen_Height / 2 - 120 + 12 * (m_GameTime - 621))), New Size(540 - 54 * (m_GameTime - 621), 240 - 24 * (m_GameTime - 621))), New Rectangle(New Point(0, 0), New Size(548, 240)), GraphicsUnit.Pixel)
+                        DrawCanvasImage(CanvasWork, PicGoodLuck1_1.Image, New Rectangle(New Point(CInt(Screen_Width / 2 - 270 + 27 * (m_GameTime - 621)), CInt(Screen_Height / 2 - 120 + 12 * (m_GameTime - 621))), New Size(540 - 54 * (m_GameTime - 621), 240 - 24 * (m_GameTime - 621))), New Rectangle(New Point(0, 0), New Size(548, 240)))
                     End If
                 End If
             End If
@@ -397,7 +418,9 @@ Partial Public Class Form1
     Public Sub DisplayTitlePtn(ByVal CanvasWork As Bitmap, ByVal ImageName As Image, ByVal Suu10 As Integer)
 
         If m_GameTime >= 0 And m_GameTime <= 0100 Then
-            Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, Screen_Width, Screen_Height)
+            Dim ClearGr As Graphics = Graphics.FromImage(CanvasWork)
+            ClearGr.FillRectangle(Brushes.Black, 0, 0, Screen_Width, Screen_Height)
+            ClearGr.Dispose()
 
             ' DisplayTitle passes back numbers 1 to 12, so this test always passes for its calls.
             If m_Back_No >= 0 Then
@@ -410,11 +433,13 @@ Partial Public Class Form1
                         ' 540 x 720 at frame 36. At frame 37 the picture is redrawn stretched to
                         ' Screen_Width x Screen_Height.
                         .DrawImage(ImageName, CInt((Screen_Width / 2) - 7.5 * (m_GameTime - 0) * 1), CInt((Screen_Height / 2) - 10 * (m_GameTime - 0) * 1), 15 * (m_GameTime - 0) * 1, 20 * (m_GameTime - 0) * 1)
+                        .Dispose()
                     End With
+                    Mtx.Dispose()
                 End If
 
                 If m_GameTime >= 0037 And m_GameTime <= 0100 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(ImageName, 0, 0, Screen_Width, Screen_Height)
+                    DrawCanvasImage(CanvasWork, ImageName, 0, 0, Screen_Width, Screen_Height)
                 End If
 
             End If
@@ -458,7 +483,9 @@ Partial Public Class Form1
     ''' outside these windows.
     ''' </summary>
     Public Sub DisplayEndCg1_1_Ptn(ByVal CanvasWork As Bitmap, ByVal ImageCg As Image, ByVal Suu200 As Integer)
-        Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, Screen_Width, Screen_Height)
+        Dim ClearGr As Graphics = Graphics.FromImage(CanvasWork)
+        ClearGr.FillRectangle(Brushes.Black, 0, 0, Screen_Width, Screen_Height)
+        ClearGr.Dispose()
 
         If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then
             Dim Mtx As New System.Drawing.Drawing2D.Matrix
@@ -466,11 +493,13 @@ Partial Public Class Form1
             With System.Drawing.Graphics.FromImage(CanvasWork)
                 .Transform = Mtx
                 .DrawImage(ImageCg, CInt(275 - 7.65 * (m_GameTime - (1 + Suu200))), CInt(360 - 10 * (m_GameTime - (1 + Suu200))), CInt(15.3 * (m_GameTime - (1 + Suu200))), 20 * (m_GameTime - (1 + Suu200)))
+                .Dispose()
             End With
+            Mtx.Dispose()
         End If
 
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 0, 0, Screen_Width, Screen_Height)
+            DrawCanvasImage(CanvasWork, ImageCg, 0, 0, Screen_Width, Screen_Height)
         End If
 
         '終わる-------------------------------------------------------------
@@ -483,7 +512,9 @@ Partial Public Class Form1
                 ' relative frame 200 (u = 36) the rectangle is x 275, y 360, width CInt(-0.8) = -1
                 ' and height 0, so the picture has vanished at the centre.
                 .DrawImage(ImageCg, CInt(0 + 7.65 * (m_GameTime - (164 + Suu200))), CInt(0 + 10 * (m_GameTime - (164 + Suu200))), CInt(550 - 7.65 * 2 * (m_GameTime - (164 + Suu200))), 720 - 10 * 2 * (m_GameTime - (164 + Suu200)))
+                .Dispose()
             End With
+            Mtx.Dispose()
         End If
     End Sub
 

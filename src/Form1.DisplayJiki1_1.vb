@@ -55,30 +55,30 @@ Partial Public Class Form1
                 If D2_1D = 1 Then
 
                     '横方向ダメージ
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicMyshot1yg.Image, New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + (9 / 2) + 1 + 3, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) + 16 + 16 + 16), New Size(16 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicMyshot1yg.Image, New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + (9 / 2) + 1 + 3, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) + 16 + 16 + 16), New Size(16 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)))
                     ' (9 / 2) is the Double 4.5. With Option Strict Off, each sum is rounded half
                     ' to even when it becomes an Integer Point coordinate. So the left plume lands
                     ' 8 or 9 pixels right of Px - Sx1_1, depending on whether that value is even
                     ' or odd, and Sy / 2 rounds the same way when Sy is odd.
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicMyshot1yg.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 25 + (9 / 2) + 1 - 4, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) + 16 + 16 + 16), New Size(16 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicMyshot1yg.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 25 + (9 / 2) + 1 - 4, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) + 16 + 16 + 16), New Size(16 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)))
                     '----------
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) - 15), New Size(30 + ch_Jiki1_1_Sx1_1, 80 + ch_Jiki1_1_Sy1_1)), New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30, 80)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicJiki1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) - 15), New Size(30 + ch_Jiki1_1_Sx1_1, 80 + ch_Jiki1_1_Sy1_1)), New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30, 80)))
                     ' The 60x80 ship frame is drawn as two 30-pixel halves. The left half's source
                     ' starts at 60 * Acn and the right half's 30 pixels later. Each half moves up
                     ' by half its Sy so it grows evenly up and down; for example, Sy 10 draws 90
                     ' pixels tall starting at Py - 20.
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 + 30, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) - 15), New Size(30 + ch_Jiki1_1_Sx1_2, 80 + ch_Jiki1_1_Sy1_2)), New Rectangle(New Point(30 + 60 * ch_Jiki1_1_Acn, 0), New Size(30, 80)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicJiki1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 + 30, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) - 15), New Size(30 + ch_Jiki1_1_Sx1_2, 80 + ch_Jiki1_1_Sy1_2)), New Rectangle(New Point(30 + 60 * ch_Jiki1_1_Acn, 0), New Size(30, 80)))
                     '横方向ダメージ
                 Else
                     'Dokan
 
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicMyshot1yg.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 - (16 / 2), ch_Jiki1_1_Py + 16 + 16 + 16), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicMyshot1yg.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 - (16 / 2), ch_Jiki1_1_Py + 16 + 16 + 16), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)))
                     ' Undamaged, each plume is one 16x8 source row at y 8, stretched to 8 + 16 *
                     ' BkfCnt tall and starting 48 below Py; BkfCnt 3 gives 56 pixels. The two jets
                     ' sit at Px + 9 and Px + 26.
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicMyshot1yg.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 + (16 / 2) + 1, ch_Jiki1_1_Py + 16 + 16 + 16), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicMyshot1yg.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 + (16 / 2) + 1, ch_Jiki1_1_Py + 16 + 16 + 16), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)))
                     '----------
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 15), New Size(30 + 30, 80)), New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30 + 30, 80)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicJiki1_1.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 15), New Size(30 + 30, 80)), New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30 + 30, 80)))
                     'Dokan
                 End If
 
@@ -91,25 +91,25 @@ Partial Public Class Form1
                         If D2_1D = 1 Then
                             '横方向
                             '火炎放射
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_1_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - ch_Jiki1_1_Sx1_1 + 3 - 15, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) + 32 + 4 + 2), New Size(24 + ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Sy1_1 + 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(24, 20 + (6 * 16))), GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_1_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - ch_Jiki1_1_Sx1_1 + 3 - 15, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) + 32 + 4 + 2), New Size(24 + ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Sy1_1 + 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(24, 20 + (6 * 16))))
                             ' Each flame column comes from a source 24 wide and 20 + 6 * 16 = 116
                             ' tall. It is stretched to Sy + 16 * BkfCnt pixels, so BkfCnt 4 with
                             ' Sy 0 gives 64.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_1_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 3 + 15, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) + 32 + 4 + 2), New Size(24 + ch_Jiki1_1_Sx1_2, ch_Jiki1_1_Sy1_2 + 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(24, 20 + (6 * 16))), GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_1_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 3 + 15, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) + 32 + 4 + 2), New Size(24 + ch_Jiki1_1_Sx1_2, ch_Jiki1_1_Sy1_2 + 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(24, 20 + (6 * 16))))
                             '火炎放射
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_1_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 30 - ch_Jiki1_1_Sx1_1, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) - 30), New Size(45 + ch_Jiki1_1_Sx1_1, 45 + 45 + ch_Jiki1_1_Sy1_1)), New Rectangle(New Point(0, 0), New Size(45, 45 + 45)), GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_1_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 30 - ch_Jiki1_1_Sx1_1, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) - 30), New Size(45 + ch_Jiki1_1_Sx1_1, 45 + 45 + ch_Jiki1_1_Sy1_1)), New Rectangle(New Point(0, 0), New Size(45, 45 + 45)))
                             ' The glow's source is split into 45-pixel halves at x 0 and x 45. The
                             ' right half stays at Jbkf_Px + 15, while the left half moves left by
                             ' Sx1_1 as it widens.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_1_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 30 + 45, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) - 30), New Size(45 + ch_Jiki1_1_Sx1_2, 45 + 45 + ch_Jiki1_1_Sy1_2)), New Rectangle(New Point(45, 0), New Size(45, 45 + 45)), GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_1_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 30 + 45, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) - 30), New Size(45 + ch_Jiki1_1_Sx1_2, 45 + 45 + ch_Jiki1_1_Sy1_2)), New Rectangle(New Point(45, 0), New Size(45, 45 + 45)))
                         Else
                             'Dokan
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_1_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 3 - 15, ch_Jbkf1_1_Py + 48 - 10), New Size(24, 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(24, 20 + (6 * 16))), GraphicsUnit.Pixel) '炎
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_1_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 3 + 15, ch_Jbkf1_1_Py + 48 - 10), New Size(24, 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(24, 20 + (6 * 16))), GraphicsUnit.Pixel) '炎
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_1_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 3 - 15, ch_Jbkf1_1_Py + 48 - 10), New Size(24, 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(24, 20 + (6 * 16)))) '炎
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_1_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 3 + 15, ch_Jbkf1_1_Py + 48 - 10), New Size(24, 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(24, 20 + (6 * 16)))) '炎
                             ' Undamaged, the 90x90 glow is drawn unscaled, with its top-left at
                             ' -30, which puts its centre at (Jbkf_Px + 15, Jbkf_Py + 15). All
                             ' three models keep that same centre.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_1_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 30, ch_Jbkf1_1_Py - 30), New Size(30 * 3, 30 * 3)), New Rectangle(New Point(0, 0), New Size(30 * 3, 30 * 3)), GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_1_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 30, ch_Jbkf1_1_Py - 30), New Size(30 * 3, 30 * 3)), New Rectangle(New Point(0, 0), New Size(30 * 3, 30 * 3)))
                             'Dokan
                         End If
                     End If
@@ -141,19 +141,19 @@ Partial Public Class Form1
                 If D2_1D = 1 Then
 
                     '横方向ダメージ
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicMyshot1ygb.Image, New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + (9 / 2) + 1 + 3, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) + 16 + 16 + 16), New Size(16 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicMyshot1ygb.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 25 + (9 / 2) + 1 - 4, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) + 16 + 16 + 16), New Size(16 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicMyshot1ygb.Image, New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + (9 / 2) + 1 + 3, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) + 16 + 16 + 16), New Size(16 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)))
+                    DrawCanvasImage(CanvasWork, Me.PicMyshot1ygb.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 25 + (9 / 2) + 1 - 4, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) + 16 + 16 + 16), New Size(16 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)))
                     '----------
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_2.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) - 15), New Size(30 + ch_Jiki1_1_Sx1_1, 80 + ch_Jiki1_1_Sy1_1)), New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30, 80)), GraphicsUnit.Pixel)
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_2.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 + 30, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) - 15), New Size(30 + ch_Jiki1_1_Sx1_2, 80 + ch_Jiki1_1_Sy1_2)), New Rectangle(New Point(30 + 60 * ch_Jiki1_1_Acn, 0), New Size(30, 80)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicJiki1_2.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) - 15), New Size(30 + ch_Jiki1_1_Sx1_1, 80 + ch_Jiki1_1_Sy1_1)), New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30, 80)))
+                    DrawCanvasImage(CanvasWork, Me.PicJiki1_2.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 + 30, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) - 15), New Size(30 + ch_Jiki1_1_Sx1_2, 80 + ch_Jiki1_1_Sy1_2)), New Rectangle(New Point(30 + 60 * ch_Jiki1_1_Acn, 0), New Size(30, 80)))
                     '横方向ダメージ
                 Else
                     'Dokan
 
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicMyshot1ygb.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 - (16 / 2), ch_Jiki1_1_Py + 16 + 16 + 16), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicMyshot1ygb.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 + (16 / 2) + 1, ch_Jiki1_1_Py + 16 + 16 + 16), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicMyshot1ygb.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 - (16 / 2), ch_Jiki1_1_Py + 16 + 16 + 16), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)))
+                    DrawCanvasImage(CanvasWork, Me.PicMyshot1ygb.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 + (16 / 2) + 1, ch_Jiki1_1_Py + 16 + 16 + 16), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)))
                     '----------
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_2.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 15), New Size(30 + 30, 80)), New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30 + 30, 80)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicJiki1_2.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 15), New Size(30 + 30, 80)), New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30 + 30, 80)))
                     'Dokan
                 End If
 
@@ -163,19 +163,19 @@ Partial Public Class Form1
                         If D2_1D = 1 Then
                             '横方向
                             '火炎放射
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_2_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - ch_Jiki1_1_Sx1_1 + 5 + 2 - 19, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) + 32 + 4 + 2), New Size(20 + ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Sy1_1 + 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(20, 114)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_2_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 5 + 2 + 15, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) + 32 + 4 + 2), New Size(20 + ch_Jiki1_1_Sx1_2, ch_Jiki1_1_Sy1_2 + 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(20, 114)), GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_2_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - ch_Jiki1_1_Sx1_1 + 5 + 2 - 19, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) + 32 + 4 + 2), New Size(20 + ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Sy1_1 + 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(20, 114)))
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_2_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 5 + 2 + 15, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) + 32 + 4 + 2), New Size(20 + ch_Jiki1_1_Sx1_2, ch_Jiki1_1_Sy1_2 + 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(20, 114)))
                             '火炎放射
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_2_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 35 - ch_Jiki1_1_Sx1_1, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) - 35), New Size(55 - 5 + ch_Jiki1_1_Sx1_1, 55 - 5 + 55 - 5 + ch_Jiki1_1_Sy1_1)), New Rectangle(New Point(0, 0), New Size(55 - 5, 55 - 5 + 55 - 5)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_2_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 35 + 50, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) - 35), New Size(55 - 5 + ch_Jiki1_1_Sx1_2, 55 - 5 + 55 - 5 + ch_Jiki1_1_Sy1_2)), New Rectangle(New Point(55 - 5, 0), New Size(55 - 5, 55 - 5 + 55 - 5)), GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_2_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 35 - ch_Jiki1_1_Sx1_1, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) - 35), New Size(55 - 5 + ch_Jiki1_1_Sx1_1, 55 - 5 + 55 - 5 + ch_Jiki1_1_Sy1_1)), New Rectangle(New Point(0, 0), New Size(55 - 5, 55 - 5 + 55 - 5)))
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_2_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 35 + 50, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) - 35), New Size(55 - 5 + ch_Jiki1_1_Sx1_2, 55 - 5 + 55 - 5 + ch_Jiki1_1_Sy1_2)), New Rectangle(New Point(55 - 5, 0), New Size(55 - 5, 55 - 5 + 55 - 5)))
                         Else
                             'Dokan
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_2_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 5 + 2 - 19, ch_Jbkf1_1_Py + 48 - 10), New Size(20, 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(20, 114)), GraphicsUnit.Pixel) '炎
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_2_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 5 + 2 + 15, ch_Jbkf1_1_Py + 48 - 10), New Size(20, 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(20, 114)), GraphicsUnit.Pixel) '炎
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_2_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 5 + 2 - 19, ch_Jbkf1_1_Py + 48 - 10), New Size(20, 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(20, 114))) '炎
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_2_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 5 + 2 + 15, ch_Jbkf1_1_Py + 48 - 10), New Size(20, 16 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(20, 114))) '炎
                             ' Model 2 uses a 100x100 glow in two 50-pixel halves, written 55 - 5
                             ' in the side-damage lines, with its top-left at -35. Its columns come
                             ' from a 20x114 source.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_2_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 35, ch_Jbkf1_1_Py - 35), New Size(50 + 50, 50 + 50)), New Rectangle(New Point(0, 0), New Size(50 + 50, 50 + 50)), GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_2_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 35, ch_Jbkf1_1_Py - 35), New Size(50 + 50, 50 + 50)), New Rectangle(New Point(0, 0), New Size(50 + 50, 50 + 50)))
                             'Dokan
                         End If
                     End If
@@ -207,21 +207,21 @@ Partial Public Class Form1
                 If D2_1D = 1 Then
 
                     '横方向ダメージ
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + (9 / 2) + 1 + 3, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) + 16 + 16 + 16), New Size(16 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 25 + (9 / 2) + 1 - 4, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) + 16 + 16 + 16), New Size(16 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + (9 / 2) + 1 + 3, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) + 16 + 16 + 16), New Size(16 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)))
+                    DrawCanvasImage(CanvasWork, Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 25 + (9 / 2) + 1 - 4, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) + 16 + 16 + 16), New Size(16 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)))
                     '----------
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_3.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) - 15), New Size(30 + ch_Jiki1_1_Sx1_1, 80 + ch_Jiki1_1_Sy1_1)), New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30, 80)), GraphicsUnit.Pixel)
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_3.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 + 30, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) - 15), New Size(30 + ch_Jiki1_1_Sx1_2, 80 + ch_Jiki1_1_Sy1_2)), New Rectangle(New Point(30 + 60 * ch_Jiki1_1_Acn, 0), New Size(30, 80)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicJiki1_3.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) - 15), New Size(30 + ch_Jiki1_1_Sx1_1, 80 + ch_Jiki1_1_Sy1_1)), New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30, 80)))
+                    DrawCanvasImage(CanvasWork, Me.PicJiki1_3.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5 + 30, ch_Jiki1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) - 15), New Size(30 + ch_Jiki1_1_Sx1_2, 80 + ch_Jiki1_1_Sy1_2)), New Rectangle(New Point(30 + 60 * ch_Jiki1_1_Acn, 0), New Size(30, 80)))
                     '横方向ダメージ
                 Else
                     'Dokan
 
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 - 17 + 8, ch_Jiki1_1_Py + 16 + 16 + 16), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 - 17 + 8, ch_Jiki1_1_Py + 16 + 16 + 16), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)))
                     ' Model 3 places its jets at Px + 8 and Px + 27, one pixel further out on each
                     ' side than models 1 and 2.
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 + 17 - 8 + 1, ch_Jiki1_1_Py + 16 + 16 + 16), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicMyshot1ygy.Image, New Rectangle(New Point(ch_Jiki1_1_Px + 17 + 17 - 8 + 1, ch_Jiki1_1_Py + 16 + 16 + 16), New Size(16, 8 + 16 * ch_Jiki1_1_BkfCnt1_1)), New Rectangle(New Point(0, 8), New Size(16, 8)))
                     '----------
-                    Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_3.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 15), New Size(30 + 30, 80)), New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30 + 30, 80)), GraphicsUnit.Pixel)
+                    DrawCanvasImage(CanvasWork, Me.PicJiki1_3.Image, New Rectangle(New Point(ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 15), New Size(30 + 30, 80)), New Rectangle(New Point(60 * ch_Jiki1_1_Acn, 0), New Size(30 + 30, 80)))
                     'Dokan
                 End If
 
@@ -231,19 +231,19 @@ Partial Public Class Form1
                         If D2_1D = 1 Then
                             '横方向
                             '火炎放射
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_3_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - ch_Jiki1_1_Sx1_1 + 6 - 36, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) + 32 + 4 + 2 + 16), New Size(32 + ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Sy1_1 + (16 + 4) * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(32, 132)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_3_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 6 + 22, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) + 32 + 4 + 2 + 16), New Size(32 + ch_Jiki1_1_Sx1_2, ch_Jiki1_1_Sy1_2 + (16 + 4) * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(32, 132)), GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_3_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - ch_Jiki1_1_Sx1_1 + 6 - 36, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) + 32 + 4 + 2 + 16), New Size(32 + ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Sy1_1 + (16 + 4) * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(32, 132)))
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_3_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 6 + 22, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) + 32 + 4 + 2 + 16), New Size(32 + ch_Jiki1_1_Sx1_2, ch_Jiki1_1_Sy1_2 + (16 + 4) * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(32, 132)))
                             '火炎放射
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_3_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 15 - 30 - ch_Jiki1_1_Sx1_1, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) - 15 - 30), New Size(40 + 20 + ch_Jiki1_1_Sx1_1, 40 + 20 + 40 + 20 + ch_Jiki1_1_Sy1_1)), New Rectangle(New Point(0, 0), New Size(40 + 20, 40 + 20 + 40 + 20)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_3_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 15 - 30 + 40 + 20, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) - 15 - 30), New Size(40 + 20 + ch_Jiki1_1_Sx1_2, 40 + 20 + 40 + 20 + ch_Jiki1_1_Sy1_2)), New Rectangle(New Point(40 + 20, 0), New Size(40 + 20, 40 + 20 + 40 + 20)), GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_3_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 15 - 30 - ch_Jiki1_1_Sx1_1, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_1 / 2) - 15 - 30), New Size(40 + 20 + ch_Jiki1_1_Sx1_1, 40 + 20 + 40 + 20 + ch_Jiki1_1_Sy1_1)), New Rectangle(New Point(0, 0), New Size(40 + 20, 40 + 20 + 40 + 20)))
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_3_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 15 - 30 + 40 + 20, ch_Jbkf1_1_Py - (ch_Jiki1_1_Sy1_2 / 2) - 15 - 30), New Size(40 + 20 + ch_Jiki1_1_Sx1_2, 40 + 20 + 40 + 20 + ch_Jiki1_1_Sy1_2)), New Rectangle(New Point(40 + 20, 0), New Size(40 + 20, 40 + 20 + 40 + 20)))
                         Else
                             'Dokan
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_3_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 6 - 36, ch_Jbkf1_1_Py + 54), New Size(32, 20 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(32, 132)), GraphicsUnit.Pixel) '炎
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_3_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 6 + 22, ch_Jbkf1_1_Py + 54), New Size(32, 20 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(32, 132)), GraphicsUnit.Pixel) '炎
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_3_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 6 - 36, ch_Jbkf1_1_Py + 54), New Size(32, 20 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(32, 132))) '炎
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_3_S_Bf1_1_Bkf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px + 6 + 22, ch_Jbkf1_1_Py + 54), New Size(32, 20 * ch_Jbkf1_1_BkfCnt1_1)), New Rectangle(New Point(0, 0), New Size(32, 132))) '炎
                             ' Model 3 uses a 120x120 glow in 60-pixel halves, written 40 + 20,
                             ' with its top-left at -45. Its columns come from a 32x132 source,
                             ' start at Py + 54 and grow 20 pixels per BkfCnt instead of 16.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicJiki1_3_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 15 - 30, ch_Jbkf1_1_Py - 15 - 30), New Size(40 * 3, 40 * 3)), New Rectangle(New Point(0, 0), New Size(40 * 3, 40 * 3)), GraphicsUnit.Pixel)
+                            DrawCanvasImage(CanvasWork, Me.PicJiki1_3_S_Bf1_1.Image, New Rectangle(New Point(ch_Jbkf1_1_Px - 15 - 30, ch_Jbkf1_1_Py - 15 - 30), New Size(40 * 3, 40 * 3)), New Rectangle(New Point(0, 0), New Size(40 * 3, 40 * 3)))
                             'Dokan
                         End If
                     End If
@@ -274,28 +274,28 @@ Partial Public Class Form1
                                         ' Each one is centred on the particle's x and y and scaled
                                         ' from an 80x80 source cell.
                                         If k >= 0 And k <= 15 Then
-                                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                            DrawCanvasImage(CanvasWork, Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)))
                                         End If
                                         If k >= 16 And k <= 31 Then
-                                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 20), New Size(40, 40)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                            DrawCanvasImage(CanvasWork, Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 20), New Size(40, 40)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(80, 80)))
                                         End If
                                         If k >= 32 And k <= 47 Then
-                                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 30), New Size(60, 60)), New Rectangle(New Point(3 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                            DrawCanvasImage(CanvasWork, Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 30), New Size(60, 60)), New Rectangle(New Point(3 * 80, 0), New Size(80, 80)))
                                         End If
                                         If k >= 48 And k <= 64 Then
-                                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 40), New Size(80, 80)), New Rectangle(New Point(5 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                            DrawCanvasImage(CanvasWork, Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 40), New Size(80, 80)), New Rectangle(New Point(5 * 80, 0), New Size(80, 80)))
                                         End If
                                         If k >= 65 And k <= 79 Then
-                                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                            DrawCanvasImage(CanvasWork, Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)))
                                         End If
                                         If k >= 80 And k <= 96 Then
-                                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 20), New Size(40, 40)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                            DrawCanvasImage(CanvasWork, Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 20), New Size(40, 40)), New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 0), New Size(80, 80)))
                                         End If
                                         If k >= 98 And k <= 129 Then
-                                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 30), New Size(60, 60)), New Rectangle(New Point(3 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                            DrawCanvasImage(CanvasWork, Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 30), New Size(60, 60)), New Rectangle(New Point(3 * 80, 0), New Size(80, 80)))
                                         End If
                                         If k >= 130 And k <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
-                                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 40), New Size(80, 80)), New Rectangle(New Point(5 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                            DrawCanvasImage(CanvasWork, Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 40), New Size(80, 80)), New Rectangle(New Point(5 * 80, 0), New Size(80, 80)))
                                         End If
                                     End If
                                     If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Or m_Back_No = 10 Then
@@ -332,6 +332,8 @@ Partial Public Class Form1
                                         If k >= 130 And k <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
                                             g.DrawImage(Me.PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(k) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(k) - 40), New Size(80, 80)), New Rectangle(New Point(5 * 80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                                         End If
+                                        g.Dispose()
+                                        myMatrix.Dispose()
                                     End If
                                 End If
                             End If

@@ -127,6 +127,7 @@ Partial Public Class Form1
                     End If
 
                     gh.Dispose()
+                    ch_Matrix.Dispose()
 
                     'X線弾の描画終了(â END
 
@@ -165,6 +166,7 @@ Partial Public Class Form1
                     End If
 
                     gh.Dispose()
+                    ch_Matrix.Dispose()
 
                     'X線弾の描画終了(â END
 
@@ -235,6 +237,7 @@ Partial Public Class Form1
                             End If
 
                             gh.Dispose()
+                            ch_Matrix.Dispose()
 
                             'X線弾の描画終了(â END
 
@@ -273,6 +276,7 @@ Partial Public Class Form1
                             End If
 
                             gh.Dispose()
+                            ch_Matrix.Dispose()
 
                             'X線弾の描画終了(â END
 
@@ -311,6 +315,7 @@ Partial Public Class Form1
                             End If
 
                             gh.Dispose()
+                            ch_Matrix.Dispose()
 
                             'X線弾の描画終了(â END
 
@@ -388,6 +393,7 @@ Partial Public Class Form1
                     End If
 
                     gh.Dispose()
+                    ch_Matrix.Dispose()
 
                     'X線弾の描画終了(â END
 
@@ -423,6 +429,7 @@ Partial Public Class Form1
                     End If
 
                     gh.Dispose()
+                    ch_Matrix.Dispose()
 
                     'X線弾の描画終了(â END
 
@@ -459,6 +466,7 @@ Partial Public Class Form1
                     End If
 
                     gh.Dispose()
+                    ch_Matrix.Dispose()
 
                     'X線弾の描画終了(â END
 

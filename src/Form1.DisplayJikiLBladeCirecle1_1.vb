@@ -140,11 +140,15 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_1_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125 + 150 - 15 * (ch_Jiki1_1_BonBon_Cnt - 1), ch_Jiki1_1_Py - 135 - 180 + 240 - 24 * (ch_Jiki1_1_BonBon_Cnt - 1), 30 * (ch_Jiki1_1_BonBon_Cnt - 1), 48 * (ch_Jiki1_1_BonBon_Cnt - 1))
+                        g.Dispose()
+                        t.Dispose()
                         t = New System.Drawing.Drawing2D.Matrix()
                         t.RotateAt(90, New Point(ch_Jiki1_1_Px - 125 + 150, ch_Jiki1_1_Py - 135 + 150))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_1_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125 + 150 - 15 * (ch_Jiki1_1_BonBon_Cnt - 1), ch_Jiki1_1_Py - 135 - 180 + 240 - 24 * (ch_Jiki1_1_BonBon_Cnt - 1), 30 * (ch_Jiki1_1_BonBon_Cnt - 1), 48 * (ch_Jiki1_1_BonBon_Cnt - 1))
+                        g.Dispose()
+                        t.Dispose()
 
                     End If
                     If m_Jiki_No = 2 Then
@@ -154,11 +158,15 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_2_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125 + 150 - 15 * (ch_Jiki1_1_BonBon_Cnt - 1), ch_Jiki1_1_Py - 135 - 180 + 240 - 24 * (ch_Jiki1_1_BonBon_Cnt - 1), 30 * (ch_Jiki1_1_BonBon_Cnt - 1), 48 * (ch_Jiki1_1_BonBon_Cnt - 1))
+                        g.Dispose()
+                        t.Dispose()
                         t = New System.Drawing.Drawing2D.Matrix()
                         t.RotateAt(90, New Point(ch_Jiki1_1_Px - 125 + 150, ch_Jiki1_1_Py - 135 + 150))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_2_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125 + 150 - 15 * (ch_Jiki1_1_BonBon_Cnt - 1), ch_Jiki1_1_Py - 135 - 180 + 240 - 24 * (ch_Jiki1_1_BonBon_Cnt - 1), 30 * (ch_Jiki1_1_BonBon_Cnt - 1), 48 * (ch_Jiki1_1_BonBon_Cnt - 1))
+                        g.Dispose()
+                        t.Dispose()
 
                     End If
                     If m_Jiki_No = 3 Then
@@ -168,11 +176,15 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_3_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125 + 150 - 15 * (ch_Jiki1_1_BonBon_Cnt - 1), ch_Jiki1_1_Py - 135 - 180 + 240 - 24 * (ch_Jiki1_1_BonBon_Cnt - 1), 30 * (ch_Jiki1_1_BonBon_Cnt - 1), 48 * (ch_Jiki1_1_BonBon_Cnt - 1))
+                        g.Dispose()
+                        t.Dispose()
                         t = New System.Drawing.Drawing2D.Matrix()
                         t.RotateAt(90, New Point(ch_Jiki1_1_Px - 125 + 150, ch_Jiki1_1_Py - 135 + 150))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_3_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125 + 150 - 15 * (ch_Jiki1_1_BonBon_Cnt - 1), ch_Jiki1_1_Py - 135 - 180 + 240 - 24 * (ch_Jiki1_1_BonBon_Cnt - 1), 30 * (ch_Jiki1_1_BonBon_Cnt - 1), 48 * (ch_Jiki1_1_BonBon_Cnt - 1))
+                        g.Dispose()
+                        t.Dispose()
 
                     End If
                 End If
@@ -187,6 +199,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_1_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135 - 180, 300, 480)
+                        g.Dispose()
+                        t.Dispose()
 
                         ' The second copy is drawn after the first on the same canvas, so it lies
                         ' on top wherever the two overlap.
@@ -195,6 +209,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicJiki1_1_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135 - 180, 300, 480)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                     If m_Jiki_No = 2 Then
@@ -204,12 +220,16 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_2_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135 - 180, 300, 480)
+                        g.Dispose()
+                        t.Dispose()
 
                         mtx = New System.Drawing.Drawing2D.Matrix()
                         mtx.RotateAt(90 - 18 * (ch_Jiki1_1_BonBon_Cnt - 11), New Point(ch_Jiki1_1_Px - 125 + 150, ch_Jiki1_1_Py - 135 + 150))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicJiki1_2_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135 - 180, 300, 480)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                     If m_Jiki_No = 3 Then
@@ -219,12 +239,16 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_3_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135 - 180, 300, 480)
+                        g.Dispose()
+                        t.Dispose()
 
                         mtx = New System.Drawing.Drawing2D.Matrix()
                         mtx.RotateAt(90 - 18 * (ch_Jiki1_1_BonBon_Cnt - 11), New Point(ch_Jiki1_1_Px - 125 + 150, ch_Jiki1_1_Py - 135 + 150))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicJiki1_3_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125, ch_Jiki1_1_Py - 135 - 180, 300, 480)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If
@@ -239,12 +263,16 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_1_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125 + 15 * (ch_Jiki1_1_BonBon_Cnt - 31), ch_Jiki1_1_Py - 135 - 180 + 24 * (ch_Jiki1_1_BonBon_Cnt - 31), 300 - 30 * (ch_Jiki1_1_BonBon_Cnt - 31), 480 - 48 * (ch_Jiki1_1_BonBon_Cnt - 31))
+                        g.Dispose()
+                        t.Dispose()
 
                         t = New System.Drawing.Drawing2D.Matrix()
                         t.RotateAt(90, New Point(ch_Jiki1_1_Px - 125 + 150, ch_Jiki1_1_Py - 135 + 150))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_1_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125 + 15 * (ch_Jiki1_1_BonBon_Cnt - 31), ch_Jiki1_1_Py - 135 - 180 + 24 * (ch_Jiki1_1_BonBon_Cnt - 31), 300 - 30 * (ch_Jiki1_1_BonBon_Cnt - 31), 480 - 48 * (ch_Jiki1_1_BonBon_Cnt - 31))
+                        g.Dispose()
+                        t.Dispose()
 
                     End If
                     If m_Jiki_No = 2 Then
@@ -254,12 +282,16 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_2_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125 + 15 * (ch_Jiki1_1_BonBon_Cnt - 31), ch_Jiki1_1_Py - 135 - 180 + 24 * (ch_Jiki1_1_BonBon_Cnt - 31), 300 - 30 * (ch_Jiki1_1_BonBon_Cnt - 31), 480 - 48 * (ch_Jiki1_1_BonBon_Cnt - 31))
+                        g.Dispose()
+                        t.Dispose()
 
                         t = New System.Drawing.Drawing2D.Matrix()
                         t.RotateAt(90, New Point(ch_Jiki1_1_Px - 125 + 150, ch_Jiki1_1_Py - 135 + 150))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_2_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125 + 15 * (ch_Jiki1_1_BonBon_Cnt - 31), ch_Jiki1_1_Py - 135 - 180 + 24 * (ch_Jiki1_1_BonBon_Cnt - 31), 300 - 30 * (ch_Jiki1_1_BonBon_Cnt - 31), 480 - 48 * (ch_Jiki1_1_BonBon_Cnt - 31))
+                        g.Dispose()
+                        t.Dispose()
 
                     End If
                     If m_Jiki_No = 3 Then
@@ -269,12 +301,16 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_3_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125 + 15 * (ch_Jiki1_1_BonBon_Cnt - 31), ch_Jiki1_1_Py - 135 - 180 + 24 * (ch_Jiki1_1_BonBon_Cnt - 31), 300 - 30 * (ch_Jiki1_1_BonBon_Cnt - 31), 480 - 48 * (ch_Jiki1_1_BonBon_Cnt - 31))
+                        g.Dispose()
+                        t.Dispose()
 
                         t = New System.Drawing.Drawing2D.Matrix()
                         t.RotateAt(90, New Point(ch_Jiki1_1_Px - 125 + 150, ch_Jiki1_1_Py - 135 + 150))
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = t
                         g.DrawImage(PicJiki1_3_L_Kou1_1_1.Image, ch_Jiki1_1_Px - 125 + 15 * (ch_Jiki1_1_BonBon_Cnt - 31), ch_Jiki1_1_Py - 135 - 180 + 24 * (ch_Jiki1_1_BonBon_Cnt - 31), 300 - 30 * (ch_Jiki1_1_BonBon_Cnt - 31), 480 - 48 * (ch_Jiki1_1_BonBon_Cnt - 31))
+                        g.Dispose()
+                        t.Dispose()
 
                     End If
                 End If

@@ -43,11 +43,12 @@ Partial Public Class Form1
                     Dim TitleFont1_1 As Font = New Font("Geneva", 14, FontStyle.Bold)
                     Dim TitleFont1_2 As Font = New Font("Geneva", 15, FontStyle.Bold)
                     Dim DrawBrush1_1 As New SolidBrush(Color.Yellow)
+                    Dim StaffGr As Graphics = Graphics.FromImage(CanvasWork)
                     If (ch_StaffRoll1_1_Py >= 240 And ch_StaffRoll1_1_Py <= 480) Then
                         ' X and y each get their own pair of draws, so the text can move in any
                         ' direction, not just along one axis.
                         Dim pt0 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", TitleFont1_1, DrawBrush1_1, pt0)
+                        StaffGr.DrawString("STAFF ROLL", TitleFont1_1, DrawBrush1_1, pt0)
                         ' The banner is drawn after the string, so its opaque pixels cover the
                         ' text. Its top is 120 above the line's y and it is 240 tall. It is
                         ' therefore centred vertically on the text's top edge, and consecutive
@@ -55,125 +56,129 @@ Partial Public Class Form1
                         ' by 240, so the image's top-left 550 by 240 is copied without scaling.
                         ' The banner's offsets use fresh draws, so the banner and its text shake
                         ' independently.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         ' Outside the shake band, text and banner are drawn at exact positions.
                         ' The text sits at ch_StaffRoll1_1_Px, and the banner always starts at x
                         ' 0, not at Px.
                         Dim pt0 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", TitleFont1_1, DrawBrush1_1, pt0)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("STAFF ROLL", TitleFont1_1, DrawBrush1_1, pt0)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 240) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 240 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   J. Doe", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawString("Programing   J. Doe", TitleFont1_1, DrawBrush1_1, pt2)
                         ' The banner top is the line's y minus 120. With Py = 100 that is 100 +
                         ' 240 - 120 = 220, so the banner covers 220 to 460.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 240 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 240 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 240)
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   J. Doe", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 240 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Programing   J. Doe", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 240 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -240 And ch_StaffRoll1_1_Py <= 0) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 480 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("CG   John Doe", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 480 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("CG   John Doe", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 480 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                        Graphics.FromImage(CanvasWork).DrawString("CG   John Doe", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 480 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("CG   John Doe", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 480 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -240) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 720 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Pat Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 720 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("BGM  Pat Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 720 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 720)
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Pat Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 720 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("BGM  Pat Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 720 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -720 And ch_StaffRoll1_1_Py <= -480) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 960 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Chris Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 960 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Produce  Chris Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 960 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Chris Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 960 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Produce  Chris Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 960 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -720) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1200 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Kim", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1200 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Text  Kim", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1200 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1200)
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Kim", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1200 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Text  Kim", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1200 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -1200 And ch_StaffRoll1_1_Py <= -960) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1440 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Max Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1440 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Test Play   Max Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1440 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Max Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1440 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Test Play   Max Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1440 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1200) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1680 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  NOVAWING GAME WORLD", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1680 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  NOVAWING GAME WORLD", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1680 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1680)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  NOVAWING GAME WORLD", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1680 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  NOVAWING GAME WORLD", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1680 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -1680 And ch_StaffRoll1_1_Py <= -1440) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1920 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  NOVAWING STG COM", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1920 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  NOVAWING STG COM", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1920 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  NOVAWING STG COM", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1920 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  NOVAWING STG COM", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1920 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -1920 And ch_StaffRoll1_1_Py <= -1680) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2160 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE MAX SAMPLE RHYTHM", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2160 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  ONLINE MAX SAMPLE RHYTHM", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2160 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2160)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE MAX SAMPLE RHYTHM", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2160 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  ONLINE MAX SAMPLE RHYTHM", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2160 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -2160 And ch_StaffRoll1_1_Py <= -1920) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2400 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  NOVAWING BLOG", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2400 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Blog  NOVAWING BLOG", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2400 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2400)
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  NOVAWING BLOG", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2400 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Blog  NOVAWING BLOG", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2400 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -2400 And ch_StaffRoll1_1_Py <= -2160) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2640 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2640 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Ci-en  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2640 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2640)
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2640 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Ci-en  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2640 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -2640 And ch_StaffRoll1_1_Py <= -2400) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2880 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2022  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2880 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("(c)2022  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2880 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2880)
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2022  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2880 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("(c)2022  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2880 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
+                    StaffGr.Dispose()
+                    TitleFont1_1.Dispose()
+                    TitleFont1_2.Dispose()
+                    DrawBrush1_1.Dispose()
                 End If
 
                 ' Ship 2 uses the same layout, offsets and shake bands as ship 1; only the text
@@ -183,123 +188,128 @@ Partial Public Class Form1
                     Dim TitleFont1_2 As Font = New Font("Geneva", 15, FontStyle.Bold)
                     ' OrangeRed is the only difference from the ship 1 block.
                     Dim DrawBrush1_1 As New SolidBrush(Color.OrangeRed)
+                    Dim StaffGr As Graphics = Graphics.FromImage(CanvasWork)
                     If (ch_StaffRoll1_1_Py >= 240 And ch_StaffRoll1_1_Py <= 480) Then
                         Dim pt0 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", TitleFont1_1, DrawBrush1_1, pt0)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("STAFF ROLL", TitleFont1_1, DrawBrush1_1, pt0)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt0 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", TitleFont1_1, DrawBrush1_1, pt0)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("STAFF ROLL", TitleFont1_1, DrawBrush1_1, pt0)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 240) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 240 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   J. Doe", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 240 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Programing   J. Doe", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 240 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 240)
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   J. Doe", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 240 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Programing   J. Doe", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 240 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -240 And ch_StaffRoll1_1_Py <= 0) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 480 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("CG   John Doe", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 480 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("CG   John Doe", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 480 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                        Graphics.FromImage(CanvasWork).DrawString("CG   John Doe", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 480 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("CG   John Doe", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 480 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -240) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 720 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Pat Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 720 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("BGM  Pat Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 720 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 720)
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Pat Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 720 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("BGM  Pat Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 720 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -720 And ch_StaffRoll1_1_Py <= -480) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 960 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Chris Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 960 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Produce  Chris Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 960 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Chris Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 960 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Produce  Chris Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 960 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -720) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1200 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Kim", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1200 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Text  Kim", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1200 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1200)
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Kim", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1200 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Text  Kim", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1200 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -1200 And ch_StaffRoll1_1_Py <= -960) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1440 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Max Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1440 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Test Play   Max Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1440 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Max Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1440 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Test Play   Max Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1440 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1200) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1680 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  NOVAWING GAME WORLD", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1680 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  NOVAWING GAME WORLD", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1680 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1680)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  NOVAWING GAME WORLD", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1680 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  NOVAWING GAME WORLD", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1680 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -1680 And ch_StaffRoll1_1_Py <= -1440) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1920 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  NOVAWING STG COM", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1920 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  NOVAWING STG COM", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1920 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  NOVAWING STG COM", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1920 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  NOVAWING STG COM", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1920 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -1920 And ch_StaffRoll1_1_Py <= -1680) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2160 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE MAX SAMPLE RHYTHM", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2160 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  ONLINE MAX SAMPLE RHYTHM", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2160 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2160)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE MAX SAMPLE RHYTHM", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2160 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  ONLINE MAX SAMPLE RHYTHM", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2160 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -2160 And ch_StaffRoll1_1_Py <= -1920) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2400 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  NOVAWING BLOG", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2400 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Blog  NOVAWING BLOG", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2400 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2400)
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  NOVAWING BLOG", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2400 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Blog  NOVAWING BLOG", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2400 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -2400 And ch_StaffRoll1_1_Py <= -2160) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2640 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2640 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Ci-en  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2640 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2640)
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2640 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Ci-en  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2640 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -2640 And ch_StaffRoll1_1_Py <= -2400) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2880 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2022  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2880 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("(c)2022  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2880 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2880)
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2022  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2880 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("(c)2022  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2880 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
+                    StaffGr.Dispose()
+                    TitleFont1_1.Dispose()
+                    TitleFont1_2.Dispose()
+                    DrawBrush1_1.Dispose()
                 End If
 
                 ' Ship 3 uses the same layout, offsets and shake bands as ship 1; only the text
@@ -309,123 +319,128 @@ Partial Public Class Form1
                     Dim TitleFont1_2 As Font = New Font("Geneva", 15, FontStyle.Bold)
                     ' Cyan is the only difference from the ship 1 block.
                     Dim DrawBrush1_1 As New SolidBrush(Color.Cyan)
+                    Dim StaffGr As Graphics = Graphics.FromImage(CanvasWork)
                     If (ch_StaffRoll1_1_Py >= 240 And ch_StaffRoll1_1_Py <= 480) Then
                         Dim pt0 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", TitleFont1_1, DrawBrush1_1, pt0)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("STAFF ROLL", TitleFont1_1, DrawBrush1_1, pt0)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt0 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                        Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", TitleFont1_1, DrawBrush1_1, pt0)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("STAFF ROLL", TitleFont1_1, DrawBrush1_1, pt0)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 240) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 240 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   J. Doe", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 240 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Programing   J. Doe", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 240 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 240)
-                        Graphics.FromImage(CanvasWork).DrawString("Programing   J. Doe", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 240 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Programing   J. Doe", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 240 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -240 And ch_StaffRoll1_1_Py <= 0) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 480 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("CG   John Doe", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 480 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("CG   John Doe", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 480 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                        Graphics.FromImage(CanvasWork).DrawString("CG   John Doe", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 480 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("CG   John Doe", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 480 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -240) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 720 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Pat Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 720 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("BGM  Pat Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 720 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 720)
-                        Graphics.FromImage(CanvasWork).DrawString("BGM  Pat Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 720 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("BGM  Pat Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 720 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -720 And ch_StaffRoll1_1_Py <= -480) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 960 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Chris Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 960 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Produce  Chris Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 960 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                        Graphics.FromImage(CanvasWork).DrawString("Produce  Chris Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 960 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Produce  Chris Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 960 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -720) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1200 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Kim", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1200 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Text  Kim", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1200 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1200)
-                        Graphics.FromImage(CanvasWork).DrawString("Text  Kim", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1200 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Text  Kim", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1200 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -1200 And ch_StaffRoll1_1_Py <= -960) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1440 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Max Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1440 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Test Play   Max Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1440 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                        Graphics.FromImage(CanvasWork).DrawString("Test Play   Max Sample", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1440 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Test Play   Max Sample", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1440 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1200) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1680 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  NOVAWING GAME WORLD", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1680 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  NOVAWING GAME WORLD", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1680 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1680)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  NOVAWING GAME WORLD", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1680 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  NOVAWING GAME WORLD", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1680 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -1680 And ch_StaffRoll1_1_Py <= -1440) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1920 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  NOVAWING STG COM", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1920 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  NOVAWING STG COM", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 1920 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  NOVAWING STG COM", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1920 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  NOVAWING STG COM", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 1920 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -1920 And ch_StaffRoll1_1_Py <= -1680) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2160 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE MAX SAMPLE RHYTHM", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2160 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  ONLINE MAX SAMPLE RHYTHM", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2160 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2160)
-                        Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE MAX SAMPLE RHYTHM", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2160 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Hp  ONLINE MAX SAMPLE RHYTHM", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2160 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -2160 And ch_StaffRoll1_1_Py <= -1920) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2400 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  NOVAWING BLOG", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2400 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Blog  NOVAWING BLOG", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2400 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2400)
-                        Graphics.FromImage(CanvasWork).DrawString("Blog  NOVAWING BLOG", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2400 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Blog  NOVAWING BLOG", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2400 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -2400 And ch_StaffRoll1_1_Py <= -2160) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2640 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2640 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Ci-en  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2640 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2640)
-                        Graphics.FromImage(CanvasWork).DrawString("Ci-en  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2640 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("Ci-en  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2640 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
                     If (ch_StaffRoll1_1_Py >= -2640 And ch_StaffRoll1_1_Py <= -2400) Then
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px + gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2880 + gRand.Next(10) - gRand.Next(10))
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2022  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2880 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("(c)2022  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(gRand.Next(10) - gRand.Next(10), ch_StaffRoll1_1_Py + 2880 - 120 + gRand.Next(10) - gRand.Next(10)), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     Else
                         Dim pt2 As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 2880)
-                        Graphics.FromImage(CanvasWork).DrawString("(c)2022  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2880 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
+                        StaffGr.DrawString("(c)2022  NOVAWING", TitleFont1_1, DrawBrush1_1, pt2)
+                        StaffGr.DrawImage(PicStaff1_1.Image, New Rectangle(New Point(0, ch_StaffRoll1_1_Py + 2880 - 120), New Size(550, 240)), New Rectangle(New Point(0, 0), New Size(550, 240)), GraphicsUnit.Pixel)
                     End If
+                    StaffGr.Dispose()
+                    TitleFont1_1.Dispose()
+                    TitleFont1_2.Dispose()
+                    DrawBrush1_1.Dispose()
                 End If
 
                 ' The horizontal step is zero, so the roll scrolls only vertically.

@@ -207,6 +207,8 @@ Partial Public Class Form1
 													New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
 										ch_Teki1_1_V36_4_Val0_0_0_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 								If m_Back_No = 6 Then
@@ -226,6 +228,8 @@ Partial Public Class Form1
 													New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
 										ch_Teki1_1_V36_4_Val0_0_0_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 								If m_Back_No = 8 Then
@@ -245,6 +249,8 @@ Partial Public Class Form1
 													New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
 										ch_Teki1_1_V36_4_Val0_0_0_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 								If m_Back_No = 10 Then
@@ -264,6 +270,8 @@ Partial Public Class Form1
 													New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
 										ch_Teki1_1_V36_4_Val0_0_0_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 							End If
@@ -331,6 +339,8 @@ Partial Public Class Form1
 													New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
 										ch_Teki1_1_V36_4_Val0_0_1_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 								If m_Back_No = 6 Then
@@ -350,6 +360,8 @@ Partial Public Class Form1
 													New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
 										ch_Teki1_1_V36_4_Val0_0_1_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 								If m_Back_No = 8 Then
@@ -369,6 +381,8 @@ Partial Public Class Form1
 													New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
 										ch_Teki1_1_V36_4_Val0_0_1_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 								If m_Back_No = 10 Then
@@ -388,6 +402,8 @@ Partial Public Class Form1
 													New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
 										ch_Teki1_1_V36_4_Val0_0_1_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 							End If
@@ -442,6 +458,8 @@ Partial Public Class Form1
 													New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
 										ch_Teki1_1_V36_5_Val0_0_0_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 							End If
@@ -484,6 +502,8 @@ Partial Public Class Form1
 													New Rectangle(New Point(0, 0), New Size(16, 16)), GraphicsUnit.Pixel)
 										ch_Teki1_1_V36_5_Val0_0_1_stf(ch_Teki1_1_i, ch_Teki1_1_ii) = 1
 									End If
+									g.Dispose()
+									matObj.Dispose()
 								End If
 								
 							End If

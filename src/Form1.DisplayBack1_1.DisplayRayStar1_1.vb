@@ -20,16 +20,16 @@ Partial Public Class Form1
                     ' Each scrolling layer is drawn twice, one Screen_Height apart, and the two copies meet
                     ' exactly at Py. For example, with Screen_Height at 480 and Py at 100, the copies cover
                     ' −380 to 100 and 100 to 580.
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py - Screen_Height, Screen_Width, Screen_Height)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py, Screen_Width, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py - Screen_Height, Screen_Width, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py, Screen_Width, Screen_Height)
                 End If
                 If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 10 Then
-                    DrawCanvasImage(CanvasWork, PicBack1_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py - Screen_Height, Screen_Width, Screen_Height)
-                    DrawCanvasImage(CanvasWork, PicBack1_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py, Screen_Width, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack1_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py - Screen_Height, Screen_Width, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack1_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py, Screen_Width, Screen_Height)
                 End If
                 If m_Back_No = 5 Or m_Back_No = 6 Or m_Back_No = 7 Or m_Back_No = 8 Or m_Back_No = 9 Then
-                    DrawCanvasImage(CanvasWork, PicBack2_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py - Screen_Height, Screen_Width, Screen_Height)
-                    DrawCanvasImage(CanvasWork, PicBack2_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py, Screen_Width, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack2_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py - Screen_Height, Screen_Width, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack2_0_0.Image, ch_Back0_0_0_Px, ch_Back0_0_0_Py, Screen_Width, Screen_Height)
                 End If
             End If
 
@@ -62,68 +62,68 @@ Partial Public Class Form1
                 If m_Back_No = 2 Or m_Back_No = 4 Then
                     ' Rails are 72 high (12 × 6) and Screen_Width wide. This first pass puts them at −720,
                     ' −360, 0 and +360 from Py, each with a twin one Screen_Height higher.
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 12 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 12, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 6 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 6, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 12 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 12, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 6 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 6, Screen_Width, 12 * 6)
 
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py, Screen_Width, 12 * 6)
 
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 6 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 6, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 6 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 6, Screen_Width, 12 * 6)
                 End If
                 ' Stages 9 and 10 draw their rails from the Sd coordinate pair, with the same
                 ' 360-pixel steps as stages 2 and 4.
                 If m_Back_No = 9 Or m_Back_No = 10 Then
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 12 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 12, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 6 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 6, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 12 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 12, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 6 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 6, Screen_Width, 12 * 6)
 
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py, Screen_Width, 12 * 6)
 
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py + 60 * 6 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py + 60 * 6, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py + 60 * 6 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py + 60 * 6, Screen_Width, 12 * 6)
                 End If
 
                 If m_Back_No = 1 Or m_Back_No = 2 Then
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj1_0_1.Image, ch_Back0_0_1_Px + 241, ch_Back0_0_1_Py - Screen_Height, 68, Screen_Height)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj1_0_1.Image, ch_Back0_0_1_Px + 241, ch_Back0_0_1_Py, 68, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj1_0_1.Image, ch_Back0_0_1_Px + 241, ch_Back0_0_1_Py - Screen_Height, 68, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj1_0_1.Image, ch_Back0_0_1_Px + 241, ch_Back0_0_1_Py, 68, Screen_Height)
                 End If
                 If m_Back_No = 2 Or m_Back_No = 7 Or m_Back_No = 8 Or m_Back_No = 9 Or m_Back_No = 10 Then
                     ' These two rails sit 80 either side of the single rail's 241 offset, at 161
                     ' and 321.
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj1_0_1.Image, ch_Back0_0_2_Px + 241 - 80, ch_Back0_0_2_Py - Screen_Height, 68, Screen_Height)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj1_0_1.Image, ch_Back0_0_2_Px + 241 - 80, ch_Back0_0_2_Py, 68, Screen_Height)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj1_0_1.Image, ch_Back0_0_2_Px + 241 + 80, ch_Back0_0_2_Py - Screen_Height, 68, Screen_Height)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj1_0_1.Image, ch_Back0_0_2_Px + 241 + 80, ch_Back0_0_2_Py, 68, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj1_0_1.Image, ch_Back0_0_2_Px + 241 - 80, ch_Back0_0_2_Py - Screen_Height, 68, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj1_0_1.Image, ch_Back0_0_2_Px + 241 - 80, ch_Back0_0_2_Py, 68, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj1_0_1.Image, ch_Back0_0_2_Px + 241 + 80, ch_Back0_0_2_Py - Screen_Height, 68, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj1_0_1.Image, ch_Back0_0_2_Px + 241 + 80, ch_Back0_0_2_Py, 68, Screen_Height)
                 End If
                 If m_Back_No = 1 Then
                     ' This object is drawn once and not tiled. It sits two Screen_Height heights above
                     ' En_Py, so it shows only while En_Py is far enough down the screen.
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj4_0_1.Image, ch_Back0_0_2_En_Px, ch_Back0_0_2_En_Py - Screen_Height * 2, Screen_Width, Screen_Width)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj4_0_1.Image, ch_Back0_0_2_En_Px, ch_Back0_0_2_En_Py - Screen_Height * 2, Screen_Width, Screen_Width)
                 End If
                 If m_Back_No = 1 Then
                     Call DisplayTeki1_1_Hou1_1_3(CanvasWork)
                 End If
 
                 If m_Back_No = 3 Or m_Back_No = 4 Or m_Back_No = 5 Or m_Back_No = 6 Then
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Px + 204, ch_Back0_0_1_Py - Screen_Height, 142, Screen_Height)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Px + 204, ch_Back0_0_1_Py, 142, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Px + 204, ch_Back0_0_1_Py - Screen_Height, 142, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Px + 204, ch_Back0_0_1_Py, 142, Screen_Height)
                 End If
                 If m_Back_No = 8 Or m_Back_No = 9 Or m_Back_No = 10 Then
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Sd_Px + 204, ch_Back0_0_1_Sd_Py - Screen_Height, 142, Screen_Height)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Sd_Px + 204, ch_Back0_0_1_Sd_Py, 142, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Sd_Px + 204, ch_Back0_0_1_Sd_Py - Screen_Height, 142, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Sd_Px + 204, ch_Back0_0_1_Sd_Py, 142, Screen_Height)
                 End If
                 If m_Back_No = 7 Or m_Back_No = 8 Or m_Back_No = 9 Or m_Back_No = 10 Then
                     ' The 142-wide pillar drawn at −71 straddles the band edge evenly, 71 on each
                     ' side. The second copy does the same at the right edge, Px + Screen_Width.
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Px - 71, ch_Back0_0_1_Py - Screen_Height, 142, Screen_Height)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Px - 71, ch_Back0_0_1_Py, 142, Screen_Height)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Px + Screen_Width - 71, ch_Back0_0_1_Py - Screen_Height, 142, Screen_Height)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Px + Screen_Width - 71, ch_Back0_0_1_Py, 142, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Px - 71, ch_Back0_0_1_Py - Screen_Height, 142, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Px - 71, ch_Back0_0_1_Py, 142, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Px + Screen_Width - 71, ch_Back0_0_1_Py - Screen_Height, 142, Screen_Height)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj3_0_1.Image, ch_Back0_0_1_Px + Screen_Width - 71, ch_Back0_0_1_Py, 142, Screen_Height)
                 End If
 
                 If m_Back_No = 1 Or m_Back_No = 2 Or m_Back_No = 7 Or m_Back_No = 8 Or m_Back_No = 9 Or m_Back_No = 10 Then
@@ -136,15 +136,15 @@ Partial Public Class Form1
                 ' drawn in between, and half lie over them. Moving either block changes which ones
                 ' overlap.
                 If m_Back_No = 2 Or m_Back_No = 4 Then
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 9 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 9, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 3 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 3, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 9 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 9, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 3 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 3, Screen_Width, 12 * 6)
 
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 3 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 3, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 9 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 9, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 3 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 3, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 9 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 9, Screen_Width, 12 * 6)
                 End If
 
 
@@ -155,15 +155,15 @@ Partial Public Class Form1
                 End If
 
                 If m_Back_No = 9 Or m_Back_No = 10 Then
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 9 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 9, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 3 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 3, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 9 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 9, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 3 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py - 60 * 3, Screen_Width, 12 * 6)
 
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py + 60 * 3 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py + 60 * 3, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px,  ch_Back0_0_3_Sd_Py + 60 * 9 - Screen_Height, Screen_Width, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px,  ch_Back0_0_3_Sd_Py + 60 * 9, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py + 60 * 3 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px, ch_Back0_0_3_Sd_Py + 60 * 3, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px,  ch_Back0_0_3_Sd_Py + 60 * 9 - Screen_Height, Screen_Width, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_1.Image, ch_Back0_0_3_Sd_Px,  ch_Back0_0_3_Sd_Py + 60 * 9, Screen_Width, 12 * 6)
                 End If
 
                 If m_Back_No = 6 Or m_Back_No = 7 Or m_Back_No = 8 Or m_Back_No = 9 Or m_Back_No = 10 Then
@@ -172,49 +172,49 @@ Partial Public Class Form1
                     ' Left walls use the same eight 180-pixel steps as the rails, from −720 to
                     ' +540. Stages 9 and 10 also draw these walls from the ch_Back0_0_3 pair, not
                     ' the Sd pair.
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 12 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 12, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 9 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 9, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 12 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 12, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 9 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 9, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
 
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 6 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 6, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 3 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 3, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 6 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 6, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 3 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 60 * 3, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
 
                     '*******************************************
                     '奥から順番に描く
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
 
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 3 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 3, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 6 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 6, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 3 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 3, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 6 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 6, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
 
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 9 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 9, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 9 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, picBack0_0_0_FrObj0_0_2.Image, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 60 * 9, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
 
                     ' The right wall is placed at Px + Screen_Width − 160, so its right edge lines up with
                     ' the right edge of the Screen_Width-wide band.
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 12 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 12, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 9 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 9, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 6 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 6, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 3 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 3, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 12 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 12, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 9 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 9, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 6 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 6, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 3 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - 60 * 3, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
 
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
 
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py + 60 * 3 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py + 60 * 3, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py + 60 * 6 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py + 60 * 6, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py + 60 * 9 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
-                    DrawCanvasImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py + 60 * 9, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py + 60 * 3 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py + 60 * 3, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py + 60 * 6 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py + 60 * 6, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py + 60 * 9 - Screen_Height, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
+                    DrawGageImage(CanvasWork, PicBack0_0_0_FrObj0_0_3.Image, ch_Back0_0_3_Px + Screen_Width - Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, ch_Back0_0_3_Py + 60 * 9, Ch_Jiki1_1_Bakuhatuen1_1_0_MAX, 12 * 6)
                 End If
 
 

@@ -362,7 +362,7 @@ Partial Public Class Form1
                     ' Frame -200 falls in both this window and the next. The next spin starts at
                     ' width 0 there, so it adds nothing visible.
                     If m_GameTime >= -0363 And m_GameTime <= -0200 Then
-                        DrawCanvasImage(CanvasWork, PicTitle00.Image, 0, 0, Screen_Width, Screen_Height)
+                        DrawGageImage(CanvasWork, PicTitle00.Image, 0, 0, Screen_Width, Screen_Height)
                     End If
 
                     If m_GameTime >= -0200 And m_GameTime <= -0164 Then
@@ -377,14 +377,14 @@ Partial Public Class Form1
                     End If
 
                     If m_GameTime >= -0163 And m_GameTime <= 0750 Then
-                        DrawCanvasImage(CanvasWork, PicStartText1_0.Image, 0, 0, Screen_Width, Screen_Height)
+                        DrawGageImage(CanvasWork, PicStartText1_0.Image, 0, 0, Screen_Width, Screen_Height)
                     End If
 
                     If m_GameTime >= -0143 And m_GameTime <= 0750 Then
                         ' The 400 x 4000 strip starts 100 pixels below the bottom edge at frame
                         ' -143 and climbs 7 pixels per frame. By frame -43 its top is at Screen_Height -
                         ' 600.
-                        DrawCanvasImage(CanvasWork, PicStartText1_1.Image, Screen_Width - 410, Screen_Height + 100 - 7 * (m_GameTime + 0143), 400, 4000)
+                        DrawGageImage(CanvasWork, PicStartText1_1.Image, Screen_Width - 410, Screen_Height + 100 - 7 * (m_GameTime + 0143), 400, 4000)
                     End If
 
                     If m_GameTime >= 0501 And m_GameTime <= 0510 Then
@@ -439,7 +439,7 @@ Partial Public Class Form1
                 End If
 
                 If m_GameTime >= 0037 And m_GameTime <= 0100 Then
-                    DrawCanvasImage(CanvasWork, ImageName, 0, 0, Screen_Width, Screen_Height)
+                    DrawGageImage(CanvasWork, ImageName, 0, 0, Screen_Width, Screen_Height)
                 End If
 
             End If
@@ -499,7 +499,7 @@ Partial Public Class Form1
         End If
 
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then
-            DrawCanvasImage(CanvasWork, ImageCg, 0, 0, Screen_Width, Screen_Height)
+            DrawGageImage(CanvasWork, ImageCg, 0, 0, Screen_Width, Screen_Height)
         End If
 
         '終わる-------------------------------------------------------------

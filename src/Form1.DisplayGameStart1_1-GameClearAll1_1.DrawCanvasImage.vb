@@ -449,10 +449,5 @@ Partial Public Class Form1
             G.DrawImage(SrcImage, DestRect, SrcRect, GraphicsUnit.Pixel)
         End Using
     End Sub
-    Private Sub DrawCanvasImage(ByVal CanvasWork As Bitmap, ByVal SrcImage As Image, ByVal X As Integer, ByVal Y As Integer, ByVal W As Integer, ByVal H As Integer) 'キャンバス描画共通処理（位置と大きさ）
-        Using G As Graphics = Graphics.FromImage(CanvasWork)
-            G.DrawImage(SrcImage, X, Y, W, H)
-        End Using
-    End Sub
 
 End Class
